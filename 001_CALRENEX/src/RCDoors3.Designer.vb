@@ -1,0 +1,351 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class RCDoors3
+#Region "Windows Form Designer generated code "
+	'Form overrides dispose to clean up the component list.
+	Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	Public ToolTip1 As System.Windows.Forms.ToolTip
+	Public WithEvents lblSheetID As System.Windows.Forms.Label
+	Public WithEvents lblSubmitLevel As System.Windows.Forms.Label
+	Public WithEvents lblProjSponsor As System.Windows.Forms.Label
+	Public WithEvents lblProjName As System.Windows.Forms.Label
+	Public WithEvents lblFormTitle As System.Windows.Forms.Label
+	Public WithEvents fraHeader As System.Windows.Forms.GroupBox
+	Public WithEvents lblSite As System.Windows.Forms.Label
+	Public WithEvents lblMeasure As System.Windows.Forms.Label
+	Public WithEvents lblSiteName As System.Windows.Forms.Label
+	Public WithEvents lblMeasureName As System.Windows.Forms.Label
+	Public WithEvents lblEquipDescp As System.Windows.Forms.Label
+	Friend WithEvents DataGrid1 As System.Windows.Forms.DataGrid
+	Public WithEvents cmbLineItem As System.Windows.Forms.ComboBox
+	Public WithEvents Label1 As System.Windows.Forms.Label
+	Public WithEvents lblExistingProposed As System.Windows.Forms.Label
+	Public WithEvents Label18 As System.Windows.Forms.Label
+	Friend WithEvents chkHasMonthlyOps As System.Windows.Forms.CheckBox
+	Friend WithEvents SpcNavBar1 As TalmeZo.SPCNavBar
+	Friend WithEvents ScaleLayout1 As AESC_LayoutEngine.ScaleLayout
+	'NOTE: The following procedure is required by the Windows Form Designer
+	'It can be modified using the Windows Form Designer.
+	'Do not modify it using the code editor.
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+		Me.components = New System.ComponentModel.Container
+		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
+		Me.chkHasMonthlyOps = New System.Windows.Forms.CheckBox
+		Me.fraHeader = New System.Windows.Forms.GroupBox
+		Me.lblSheetID = New System.Windows.Forms.Label
+		Me.lblSubmitLevel = New System.Windows.Forms.Label
+		Me.lblProjSponsor = New System.Windows.Forms.Label
+		Me.lblProjName = New System.Windows.Forms.Label
+		Me.lblFormTitle = New System.Windows.Forms.Label
+		Me.lblSite = New System.Windows.Forms.Label
+		Me.lblMeasure = New System.Windows.Forms.Label
+		Me.lblSiteName = New System.Windows.Forms.Label
+		Me.lblMeasureName = New System.Windows.Forms.Label
+		Me.lblEquipDescp = New System.Windows.Forms.Label
+		Me.DataGrid1 = New System.Windows.Forms.DataGrid
+		Me.cmbLineItem = New System.Windows.Forms.ComboBox
+		Me.Label1 = New System.Windows.Forms.Label
+		Me.lblExistingProposed = New System.Windows.Forms.Label
+		Me.Label18 = New System.Windows.Forms.Label
+		Me.ScaleLayout1 = New AESC_LayoutEngine.ScaleLayout(Me.components)
+		Me.SpcNavBar1 = New TalmeZo.SPCNavBar
+		Me.fraHeader.SuspendLayout()
+		CType(Me.DataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.ScaleLayout1, System.ComponentModel.ISupportInitialize).BeginInit()
+		Me.SuspendLayout()
+		'
+		'chkHasMonthlyOps
+		'
+		Me.chkHasMonthlyOps.Location = New System.Drawing.Point(480, 136)
+		Me.chkHasMonthlyOps.Name = "chkHasMonthlyOps"
+		Me.chkHasMonthlyOps.Size = New System.Drawing.Size(16, 24)
+		Me.chkHasMonthlyOps.TabIndex = 127
+		Me.ToolTip1.SetToolTip(Me.chkHasMonthlyOps, "Check if the doorway operating hours vary throughout the year.")
+		'
+		'fraHeader
+		'
+		Me.fraHeader.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.fraHeader.Controls.Add(Me.lblSheetID)
+		Me.fraHeader.Controls.Add(Me.lblSubmitLevel)
+		Me.fraHeader.Controls.Add(Me.lblProjSponsor)
+		Me.fraHeader.Controls.Add(Me.lblProjName)
+		Me.fraHeader.Controls.Add(Me.lblFormTitle)
+		Me.ScaleLayout1.SetEnabled(Me.fraHeader, True)
+		Me.fraHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.fraHeader.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.fraHeader.Location = New System.Drawing.Point(0, 0)
+		Me.fraHeader.Name = "fraHeader"
+		Me.fraHeader.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.fraHeader.Size = New System.Drawing.Size(630, 42)
+		Me.fraHeader.TabIndex = 14
+		Me.fraHeader.TabStop = False
+		'
+		'lblSheetID
+		'
+		Me.lblSheetID.AutoSize = True
+		Me.lblSheetID.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.lblSheetID.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblSheetID.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblSheetID.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblSheetID.Location = New System.Drawing.Point(311, 24)
+		Me.lblSheetID.Name = "lblSheetID"
+		Me.lblSheetID.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblSheetID.Size = New System.Drawing.Size(15, 14)
+		Me.lblSheetID.TabIndex = 30
+		Me.lblSheetID.Text = "**"
+		Me.lblSheetID.TextAlign = System.Drawing.ContentAlignment.TopCenter
+		'
+		'lblSubmitLevel
+		'
+		Me.lblSubmitLevel.AutoSize = True
+		Me.lblSubmitLevel.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.lblSubmitLevel.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblSubmitLevel.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblSubmitLevel.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblSubmitLevel.Location = New System.Drawing.Point(8, 8)
+		Me.lblSubmitLevel.Name = "lblSubmitLevel"
+		Me.lblSubmitLevel.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblSubmitLevel.Size = New System.Drawing.Size(15, 14)
+		Me.lblSubmitLevel.TabIndex = 17
+		Me.lblSubmitLevel.Text = "**"
+		'
+		'lblProjSponsor
+		'
+		Me.lblProjSponsor.AutoSize = True
+		Me.lblProjSponsor.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.lblProjSponsor.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblProjSponsor.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblProjSponsor.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblProjSponsor.Location = New System.Drawing.Point(615, 8)
+		Me.lblProjSponsor.Name = "lblProjSponsor"
+		Me.lblProjSponsor.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblProjSponsor.Size = New System.Drawing.Size(15, 14)
+		Me.lblProjSponsor.TabIndex = 16
+		Me.lblProjSponsor.Text = "**"
+		Me.lblProjSponsor.TextAlign = System.Drawing.ContentAlignment.TopRight
+		'
+		'lblProjName
+		'
+		Me.lblProjName.AutoSize = True
+		Me.lblProjName.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.lblProjName.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblProjName.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblProjName.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblProjName.Location = New System.Drawing.Point(615, 24)
+		Me.lblProjName.Name = "lblProjName"
+		Me.lblProjName.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblProjName.Size = New System.Drawing.Size(15, 14)
+		Me.lblProjName.TabIndex = 15
+		Me.lblProjName.Text = "**"
+		Me.lblProjName.TextAlign = System.Drawing.ContentAlignment.TopRight
+		'
+		'lblFormTitle
+		'
+		Me.lblFormTitle.AutoSize = True
+		Me.lblFormTitle.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.lblFormTitle.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblFormTitle.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblFormTitle.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblFormTitle.Location = New System.Drawing.Point(310, 8)
+		Me.lblFormTitle.Name = "lblFormTitle"
+		Me.lblFormTitle.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblFormTitle.Size = New System.Drawing.Size(18, 16)
+		Me.lblFormTitle.TabIndex = 31
+		Me.lblFormTitle.Text = "**"
+		Me.lblFormTitle.TextAlign = System.Drawing.ContentAlignment.TopCenter
+		'
+		'lblSite
+		'
+		Me.lblSite.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.lblSite.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblSite.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblSite.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblSite.Location = New System.Drawing.Point(8, 48)
+		Me.lblSite.Name = "lblSite"
+		Me.lblSite.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblSite.Size = New System.Drawing.Size(113, 17)
+		Me.lblSite.TabIndex = 35
+		Me.lblSite.Text = "Site Name"
+		'
+		'lblMeasure
+		'
+		Me.lblMeasure.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.lblMeasure.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblMeasure.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblMeasure.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblMeasure.Location = New System.Drawing.Point(312, 48)
+		Me.lblMeasure.Name = "lblMeasure"
+		Me.lblMeasure.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblMeasure.Size = New System.Drawing.Size(129, 17)
+		Me.lblMeasure.TabIndex = 32
+		Me.lblMeasure.Text = "Measure Name"
+		'
+		'lblSiteName
+		'
+		Me.lblSiteName.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+		Me.lblSiteName.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblSiteName.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblSiteName.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblSiteName.Location = New System.Drawing.Point(128, 48)
+		Me.lblSiteName.Name = "lblSiteName"
+		Me.lblSiteName.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblSiteName.Size = New System.Drawing.Size(169, 17)
+		Me.lblSiteName.TabIndex = 28
+		'
+		'lblMeasureName
+		'
+		Me.lblMeasureName.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+		Me.lblMeasureName.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblMeasureName.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblMeasureName.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblMeasureName.Location = New System.Drawing.Point(448, 48)
+		Me.lblMeasureName.Name = "lblMeasureName"
+		Me.lblMeasureName.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblMeasureName.Size = New System.Drawing.Size(169, 17)
+		Me.lblMeasureName.TabIndex = 23
+		'
+		'lblEquipDescp
+		'
+		Me.lblEquipDescp.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.lblEquipDescp.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblEquipDescp.Font = New System.Drawing.Font("Arial", 12.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblEquipDescp.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblEquipDescp.Location = New System.Drawing.Point(96, 80)
+		Me.lblEquipDescp.Name = "lblEquipDescp"
+		Me.lblEquipDescp.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblEquipDescp.Size = New System.Drawing.Size(465, 25)
+		Me.lblEquipDescp.TabIndex = 21
+		Me.lblEquipDescp.Text = "Operating Characteristics"
+		Me.lblEquipDescp.TextAlign = System.Drawing.ContentAlignment.TopCenter
+		'
+		'DataGrid1
+		'
+		Me.DataGrid1.AllowSorting = False
+		Me.DataGrid1.BackgroundColor = System.Drawing.Color.White
+		Me.DataGrid1.CaptionBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.DataGrid1.CaptionForeColor = System.Drawing.SystemColors.WindowText
+		Me.DataGrid1.CaptionVisible = False
+		Me.DataGrid1.DataMember = ""
+		Me.DataGrid1.HeaderBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.DataGrid1.HeaderFont = New System.Drawing.Font("Arial", 27.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.DataGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText
+		Me.DataGrid1.Location = New System.Drawing.Point(8, 160)
+		Me.DataGrid1.Name = "DataGrid1"
+		Me.DataGrid1.ParentRowsVisible = False
+		Me.DataGrid1.Size = New System.Drawing.Size(616, 208)
+		Me.DataGrid1.TabIndex = 104
+		'
+		'cmbLineItem
+		'
+		Me.cmbLineItem.BackColor = System.Drawing.SystemColors.Window
+		Me.cmbLineItem.Cursor = System.Windows.Forms.Cursors.Default
+		Me.cmbLineItem.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+		Me.cmbLineItem.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.cmbLineItem.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.cmbLineItem.Location = New System.Drawing.Point(144, 136)
+		Me.cmbLineItem.Name = "cmbLineItem"
+		Me.cmbLineItem.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.cmbLineItem.Size = New System.Drawing.Size(88, 22)
+		Me.cmbLineItem.TabIndex = 123
+		'
+		'Label1
+		'
+		Me.Label1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.Label1.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.Label1.Location = New System.Drawing.Point(8, 136)
+		Me.Label1.Name = "Label1"
+		Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label1.Size = New System.Drawing.Size(128, 17)
+		Me.Label1.TabIndex = 124
+		Me.Label1.Text = "Doorway Type No."
+		'
+		'lblExistingProposed
+		'
+		Me.lblExistingProposed.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.lblExistingProposed.Cursor = System.Windows.Forms.Cursors.Default
+		Me.lblExistingProposed.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblExistingProposed.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.lblExistingProposed.Location = New System.Drawing.Point(8, 112)
+		Me.lblExistingProposed.Name = "lblExistingProposed"
+		Me.lblExistingProposed.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.lblExistingProposed.Size = New System.Drawing.Size(313, 17)
+		Me.lblExistingProposed.TabIndex = 125
+		Me.lblExistingProposed.Text = "Existing Door Characteristics"
+		Me.lblExistingProposed.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+		Me.lblExistingProposed.Visible = False
+		'
+		'Label18
+		'
+		Me.Label18.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me.Label18.Cursor = System.Windows.Forms.Cursors.Default
+		Me.Label18.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Label18.ForeColor = System.Drawing.Color.Black
+		Me.Label18.Location = New System.Drawing.Point(296, 136)
+		Me.Label18.Name = "Label18"
+		Me.Label18.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.Label18.Size = New System.Drawing.Size(176, 17)
+		Me.Label18.TabIndex = 128
+		Me.Label18.Text = "Operation Varies by Month?"
+		'
+		'ScaleLayout1
+		'
+		Me.ScaleLayout1.DefaultScaleMode = CType(3, AESC_LayoutEngine.ItemScaleMode)
+		Me.ScaleLayout1.IsSPCForm = True
+		'
+		'SpcNavBar1
+		'
+		Me.SpcNavBar1.BackEnabled = True
+		Me.SpcNavBar1.Dock = System.Windows.Forms.DockStyle.Bottom
+		Me.SpcNavBar1.FinishEnabled = True
+		Me.SpcNavBar1.HelpEnabled = True
+		Me.SpcNavBar1.HomeEnabled = True
+		Me.SpcNavBar1.Location = New System.Drawing.Point(0, 374)
+		Me.SpcNavBar1.Name = "SpcNavBar1"
+		Me.SpcNavBar1.NextEnabled = True
+		Me.SpcNavBar1.SaveEnabled = True
+		Me.SpcNavBar1.Size = New System.Drawing.Size(630, 41)
+		Me.SpcNavBar1.TabIndex = 129
+		'
+		'RCDoors3
+		'
+		Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+		Me.ClientSize = New System.Drawing.Size(630, 420)
+		Me.Controls.Add(Me.SpcNavBar1)
+		Me.Controls.Add(Me.Label18)
+		Me.Controls.Add(Me.chkHasMonthlyOps)
+		Me.Controls.Add(Me.lblExistingProposed)
+		Me.Controls.Add(Me.cmbLineItem)
+		Me.Controls.Add(Me.Label1)
+		Me.Controls.Add(Me.DataGrid1)
+		Me.Controls.Add(Me.fraHeader)
+		Me.Controls.Add(Me.lblSite)
+		Me.Controls.Add(Me.lblMeasure)
+		Me.Controls.Add(Me.lblSiteName)
+		Me.Controls.Add(Me.lblMeasureName)
+		Me.Controls.Add(Me.lblEquipDescp)
+		Me.ScaleLayout1.SetEnabled(Me, True)
+		Me.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Location = New System.Drawing.Point(3, 22)
+		Me.MinimumSize = New System.Drawing.Size(638, 454)
+		Me.Name = "RCDoors3"
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+		Me.Text = "RCDoors3"
+		Me.fraHeader.ResumeLayout(False)
+		Me.fraHeader.PerformLayout()
+		CType(Me.DataGrid1, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.ScaleLayout1, System.ComponentModel.ISupportInitialize).EndInit()
+		Me.ResumeLayout(False)
+
+	End Sub
+#End Region 
+End Class

@@ -1,0 +1,22 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SPCBuildingSpecifications
+    Inherits EngageAPI.UserControls.Ctrl_BuildingSpecifications
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+
+        If disposing Then
+            If Not (components Is Nothing) Then components.Dispose()
+        End If
+
+        MyBase.Dispose(disposing)
+
+
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        components = New System.ComponentModel.Container()
+    End Sub
+
+End Class

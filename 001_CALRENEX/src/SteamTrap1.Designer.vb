@@ -1,0 +1,411 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SteamTrap1
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents ScaleLayout1 As AESC_LayoutEngine.ScaleLayout
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents gridSummary As AxMSFlexGridLib.AxMSFlexGrid
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents cmbLineItem As System.Windows.Forms.ComboBox
+    Public WithEvents fraHeader As System.Windows.Forms.GroupBox
+    Public WithEvents lblSheetID As System.Windows.Forms.Label
+    Public WithEvents lblFormTitle As System.Windows.Forms.Label
+    Public WithEvents lblSubmitLevel As System.Windows.Forms.Label
+    Public WithEvents lblProjSponsor As System.Windows.Forms.Label
+    Public WithEvents lblProjName As System.Windows.Forms.Label
+    Public WithEvents lblSite As System.Windows.Forms.Label
+    Public WithEvents lblMeasureName As System.Windows.Forms.Label
+    Public WithEvents lblSiteName As System.Windows.Forms.Label
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents lblMeasure As System.Windows.Forms.Label
+    Friend WithEvents steamTrapTypeComboBox As System.Windows.Forms.ComboBox
+    Public WithEvents txtSteamTrapTypes As System.Windows.Forms.TextBox
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents cmdSteamTrapDetailsButton As System.Windows.Forms.Button
+    Friend WithEvents SpcNavBar1 As TalmeZo.SPCNavBar
+    Public WithEvents cmdCopyLineItem As System.Windows.Forms.Button
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(SteamTrap1))
+        Me.ScaleLayout1 = New AESC_LayoutEngine.ScaleLayout(Me.components)
+        Me.fraHeader = New System.Windows.Forms.GroupBox
+        Me.lblSheetID = New System.Windows.Forms.Label
+        Me.lblFormTitle = New System.Windows.Forms.Label
+        Me.lblSubmitLevel = New System.Windows.Forms.Label
+        Me.lblProjSponsor = New System.Windows.Forms.Label
+        Me.lblProjName = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.gridSummary = New AxMSFlexGridLib.AxMSFlexGrid
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.cmbLineItem = New System.Windows.Forms.ComboBox
+        Me.lblSite = New System.Windows.Forms.Label
+        Me.lblMeasureName = New System.Windows.Forms.Label
+        Me.lblSiteName = New System.Windows.Forms.Label
+        Me.Label14 = New System.Windows.Forms.Label
+        Me.lblMeasure = New System.Windows.Forms.Label
+        Me.cmdSteamTrapDetailsButton = New System.Windows.Forms.Button
+        Me.steamTrapTypeComboBox = New System.Windows.Forms.ComboBox
+        Me.txtSteamTrapTypes = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.cmdCopyLineItem = New System.Windows.Forms.Button
+        Me.SpcNavBar1 = New TalmeZo.SPCNavBar
+        CType(Me.ScaleLayout1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.fraHeader.SuspendLayout()
+        CType(Me.gridSummary, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'ScaleLayout1
+        '
+        Me.ScaleLayout1.DefaultScaleMode = AESC_LayoutEngine.ItemScaleMode.Scale
+        Me.ScaleLayout1.IsSPCForm = True
+        '
+        'fraHeader
+        '
+        Me.fraHeader.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.fraHeader.Controls.Add(Me.lblSheetID)
+        Me.fraHeader.Controls.Add(Me.lblFormTitle)
+        Me.fraHeader.Controls.Add(Me.lblSubmitLevel)
+        Me.fraHeader.Controls.Add(Me.lblProjSponsor)
+        Me.fraHeader.Controls.Add(Me.lblProjName)
+        Me.ScaleLayout1.SetEnabled(Me.fraHeader, True)
+        Me.fraHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fraHeader.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.fraHeader.Location = New System.Drawing.Point(0, 1)
+        Me.fraHeader.Name = "fraHeader"
+        Me.fraHeader.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.fraHeader.Size = New System.Drawing.Size(630, 42)
+        Me.fraHeader.TabIndex = 217
+        Me.fraHeader.TabStop = False
+        '
+        'lblSheetID
+        '
+        Me.lblSheetID.AutoSize = True
+        Me.lblSheetID.BackColor = System.Drawing.Color.Transparent
+        Me.lblSheetID.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblSheetID.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSheetID.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblSheetID.Location = New System.Drawing.Point(304, 24)
+        Me.lblSheetID.Name = "lblSheetID"
+        Me.lblSheetID.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblSheetID.Size = New System.Drawing.Size(15, 14)
+        Me.lblSheetID.TabIndex = 20
+        Me.lblSheetID.Text = "**"
+        Me.lblSheetID.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'lblFormTitle
+        '
+        Me.lblFormTitle.AutoSize = True
+        Me.lblFormTitle.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblFormTitle.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblFormTitle.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblFormTitle.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblFormTitle.Location = New System.Drawing.Point(303, 8)
+        Me.lblFormTitle.Name = "lblFormTitle"
+        Me.lblFormTitle.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblFormTitle.Size = New System.Drawing.Size(18, 16)
+        Me.lblFormTitle.TabIndex = 19
+        Me.lblFormTitle.Text = "**"
+        Me.lblFormTitle.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'lblSubmitLevel
+        '
+        Me.lblSubmitLevel.AutoSize = True
+        Me.lblSubmitLevel.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblSubmitLevel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblSubmitLevel.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSubmitLevel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblSubmitLevel.Location = New System.Drawing.Point(8, 8)
+        Me.lblSubmitLevel.Name = "lblSubmitLevel"
+        Me.lblSubmitLevel.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblSubmitLevel.Size = New System.Drawing.Size(15, 14)
+        Me.lblSubmitLevel.TabIndex = 18
+        Me.lblSubmitLevel.Text = "**"
+        '
+        'lblProjSponsor
+        '
+        Me.lblProjSponsor.AutoSize = True
+        Me.lblProjSponsor.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblProjSponsor.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblProjSponsor.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblProjSponsor.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblProjSponsor.Location = New System.Drawing.Point(600, 8)
+        Me.lblProjSponsor.Name = "lblProjSponsor"
+        Me.lblProjSponsor.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblProjSponsor.Size = New System.Drawing.Size(15, 14)
+        Me.lblProjSponsor.TabIndex = 17
+        Me.lblProjSponsor.Text = "**"
+        '
+        'lblProjName
+        '
+        Me.lblProjName.AutoSize = True
+        Me.lblProjName.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblProjName.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblProjName.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblProjName.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblProjName.Location = New System.Drawing.Point(600, 24)
+        Me.lblProjName.Name = "lblProjName"
+        Me.lblProjName.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblProjName.Size = New System.Drawing.Size(15, 14)
+        Me.lblProjName.TabIndex = 16
+        Me.lblProjName.Text = "**"
+        '
+        'Label3
+        '
+        Me.Label3.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label3.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label3.Font = New System.Drawing.Font("Arial", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label3.Location = New System.Drawing.Point(168, 128)
+        Me.Label3.Name = "Label3"
+        Me.Label3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label3.Size = New System.Drawing.Size(272, 17)
+        Me.Label3.TabIndex = 228
+        Me.Label3.Text = "Input Summary"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'gridSummary
+        '
+        Me.gridSummary.Location = New System.Drawing.Point(8, 152)
+        Me.gridSummary.Name = "gridSummary"
+        Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.gridSummary.Size = New System.Drawing.Size(616, 216)
+        Me.gridSummary.TabIndex = 226
+        '
+        'Label4
+        '
+        Me.Label4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label4.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label4.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label4.Location = New System.Drawing.Point(200, 96)
+        Me.Label4.Name = "Label4"
+        Me.Label4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label4.Size = New System.Drawing.Size(96, 20)
+        Me.Label4.TabIndex = 225
+        Me.Label4.Text = "Steam Trap Type"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label1.Location = New System.Drawing.Point(8, 96)
+        Me.Label1.Name = "Label1"
+        Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label1.Size = New System.Drawing.Size(96, 20)
+        Me.Label1.TabIndex = 224
+        Me.Label1.Text = "Line Item"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'cmbLineItem
+        '
+        Me.cmbLineItem.BackColor = System.Drawing.SystemColors.Window
+        Me.cmbLineItem.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmbLineItem.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbLineItem.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbLineItem.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.cmbLineItem.Location = New System.Drawing.Point(112, 96)
+        Me.cmbLineItem.Name = "cmbLineItem"
+        Me.cmbLineItem.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmbLineItem.Size = New System.Drawing.Size(80, 22)
+        Me.cmbLineItem.TabIndex = 223
+        '
+        'lblSite
+        '
+        Me.lblSite.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblSite.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblSite.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSite.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblSite.Location = New System.Drawing.Point(8, 49)
+        Me.lblSite.Name = "lblSite"
+        Me.lblSite.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblSite.Size = New System.Drawing.Size(113, 17)
+        Me.lblSite.TabIndex = 221
+        Me.lblSite.Text = "Site Name"
+        '
+        'lblMeasureName
+        '
+        Me.lblMeasureName.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lblMeasureName.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblMeasureName.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblMeasureName.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblMeasureName.Location = New System.Drawing.Point(448, 49)
+        Me.lblMeasureName.Name = "lblMeasureName"
+        Me.lblMeasureName.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblMeasureName.Size = New System.Drawing.Size(169, 17)
+        Me.lblMeasureName.TabIndex = 220
+        '
+        'lblSiteName
+        '
+        Me.lblSiteName.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lblSiteName.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblSiteName.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSiteName.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblSiteName.Location = New System.Drawing.Point(128, 49)
+        Me.lblSiteName.Name = "lblSiteName"
+        Me.lblSiteName.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblSiteName.Size = New System.Drawing.Size(169, 17)
+        Me.lblSiteName.TabIndex = 219
+        '
+        'Label14
+        '
+        Me.Label14.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label14.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label14.Font = New System.Drawing.Font("Arial", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label14.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label14.Location = New System.Drawing.Point(168, 73)
+        Me.Label14.Name = "Label14"
+        Me.Label14.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label14.Size = New System.Drawing.Size(273, 17)
+        Me.Label14.TabIndex = 222
+        Me.Label14.Text = "Equipment Information"
+        Me.Label14.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'lblMeasure
+        '
+        Me.lblMeasure.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblMeasure.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblMeasure.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblMeasure.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblMeasure.Location = New System.Drawing.Point(312, 49)
+        Me.lblMeasure.Name = "lblMeasure"
+        Me.lblMeasure.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblMeasure.Size = New System.Drawing.Size(129, 17)
+        Me.lblMeasure.TabIndex = 218
+        Me.lblMeasure.Text = "Measure Name"
+        '
+        'cmdSteamTrapDetailsButton
+        '
+        Me.cmdSteamTrapDetailsButton.BackColor = System.Drawing.SystemColors.Control
+        Me.cmdSteamTrapDetailsButton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmdSteamTrapDetailsButton.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdSteamTrapDetailsButton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdSteamTrapDetailsButton.Location = New System.Drawing.Point(512, 96)
+        Me.cmdSteamTrapDetailsButton.Name = "cmdSteamTrapDetailsButton"
+        Me.cmdSteamTrapDetailsButton.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmdSteamTrapDetailsButton.Size = New System.Drawing.Size(112, 31)
+        Me.cmdSteamTrapDetailsButton.TabIndex = 215
+        Me.cmdSteamTrapDetailsButton.Text = "Edit Steam Trap Details"
+        Me.cmdSteamTrapDetailsButton.UseVisualStyleBackColor = False
+        '
+        'steamTrapTypeComboBox
+        '
+        Me.steamTrapTypeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.steamTrapTypeComboBox.Items.AddRange(New Object() {"", "Thermostatic", "Float/Thermostatic", "Inverted Bucket", "Thermodynamic"})
+        Me.steamTrapTypeComboBox.Location = New System.Drawing.Point(304, 96)
+        Me.steamTrapTypeComboBox.Name = "steamTrapTypeComboBox"
+        Me.steamTrapTypeComboBox.Size = New System.Drawing.Size(200, 21)
+        Me.steamTrapTypeComboBox.TabIndex = 231
+        '
+        'txtSteamTrapTypes
+        '
+        Me.txtSteamTrapTypes.AcceptsReturn = True
+        Me.txtSteamTrapTypes.BackColor = System.Drawing.SystemColors.Window
+        Me.txtSteamTrapTypes.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtSteamTrapTypes.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtSteamTrapTypes.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtSteamTrapTypes.Location = New System.Drawing.Point(184, 96)
+        Me.txtSteamTrapTypes.MaxLength = 0
+        Me.txtSteamTrapTypes.Name = "txtSteamTrapTypes"
+        Me.txtSteamTrapTypes.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtSteamTrapTypes.Size = New System.Drawing.Size(96, 19)
+        Me.txtSteamTrapTypes.TabIndex = 232
+        Me.txtSteamTrapTypes.Visible = False
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label2.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label2.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label2.Location = New System.Drawing.Point(8, 96)
+        Me.Label2.Name = "Label2"
+        Me.Label2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label2.Size = New System.Drawing.Size(168, 17)
+        Me.Label2.TabIndex = 233
+        Me.Label2.Text = "Number of Steam Trap Types"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label2.Visible = False
+        '
+        'cmdCopyLineItem
+        '
+        Me.cmdCopyLineItem.BackColor = System.Drawing.SystemColors.Control
+        Me.cmdCopyLineItem.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmdCopyLineItem.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdCopyLineItem.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdCopyLineItem.Location = New System.Drawing.Point(512, 128)
+        Me.cmdCopyLineItem.Name = "cmdCopyLineItem"
+        Me.cmdCopyLineItem.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmdCopyLineItem.Size = New System.Drawing.Size(112, 20)
+        Me.cmdCopyLineItem.TabIndex = 234
+        Me.cmdCopyLineItem.Text = "Copy Steam Trap"
+        Me.cmdCopyLineItem.UseVisualStyleBackColor = False
+        '
+        'SpcNavBar1
+        '
+        Me.SpcNavBar1.BackEnabled = True
+        Me.SpcNavBar1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.SpcNavBar1.FinishEnabled = True
+        Me.SpcNavBar1.HelpEnabled = True
+        Me.SpcNavBar1.HomeEnabled = True
+        Me.SpcNavBar1.Location = New System.Drawing.Point(0, 373)
+        Me.SpcNavBar1.Name = "SpcNavBar1"
+        Me.SpcNavBar1.NextEnabled = True
+        Me.SpcNavBar1.SaveEnabled = True
+        Me.SpcNavBar1.Size = New System.Drawing.Size(630, 41)
+        Me.SpcNavBar1.TabIndex = 235
+        '
+        'SteamTrap1
+        '
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(630, 427)
+        Me.Controls.Add(Me.SpcNavBar1)
+        Me.Controls.Add(Me.cmdCopyLineItem)
+        Me.Controls.Add(Me.txtSteamTrapTypes)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.steamTrapTypeComboBox)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.gridSummary)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.cmbLineItem)
+        Me.Controls.Add(Me.fraHeader)
+        Me.Controls.Add(Me.lblSite)
+        Me.Controls.Add(Me.lblMeasureName)
+        Me.Controls.Add(Me.lblSiteName)
+        Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.lblMeasure)
+        Me.Controls.Add(Me.cmdSteamTrapDetailsButton)
+        Me.ScaleLayout1.SetEnabled(Me, True)
+        Me.MinimumSize = New System.Drawing.Size(638, 454)
+        Me.Name = "SteamTrap1"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "SteamTrap1"
+        CType(Me.ScaleLayout1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.fraHeader.ResumeLayout(False)
+        Me.fraHeader.PerformLayout()
+        CType(Me.gridSummary, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

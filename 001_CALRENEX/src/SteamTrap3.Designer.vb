@@ -1,0 +1,238 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SteamTrap3
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Public WithEvents lblPaybackCalc As System.Windows.Forms.Label
+    Public WithEvents lblPaybackCalcDesc As System.Windows.Forms.Label
+    Public WithEvents gridSummary As AxMSFlexGridLib.AxMSFlexGrid
+    Public WithEvents lblMeasEnerSvgs As System.Windows.Forms.Label
+    Public WithEvents fraHeader As System.Windows.Forms.GroupBox
+    Public WithEvents lblSheetID As System.Windows.Forms.Label
+    Public WithEvents lblSubmitLevel As System.Windows.Forms.Label
+    Public WithEvents lblProjSponsor As System.Windows.Forms.Label
+    Public WithEvents lblProjName As System.Windows.Forms.Label
+    Friend WithEvents ScaleLayout1 As AESC_LayoutEngine.ScaleLayout
+    Friend WithEvents SpcNavBar1 As TalmeZo.SPCNavBar
+    Public WithEvents lblFormTitle As System.Windows.Forms.Label
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(SteamTrap3))
+        Me.lblPaybackCalc = New System.Windows.Forms.Label
+        Me.lblPaybackCalcDesc = New System.Windows.Forms.Label
+        Me.gridSummary = New AxMSFlexGridLib.AxMSFlexGrid
+        Me.lblMeasEnerSvgs = New System.Windows.Forms.Label
+        Me.fraHeader = New System.Windows.Forms.GroupBox
+        Me.lblSheetID = New System.Windows.Forms.Label
+        Me.lblSubmitLevel = New System.Windows.Forms.Label
+        Me.lblProjSponsor = New System.Windows.Forms.Label
+        Me.lblProjName = New System.Windows.Forms.Label
+        Me.lblFormTitle = New System.Windows.Forms.Label
+        Me.ScaleLayout1 = New AESC_LayoutEngine.ScaleLayout(Me.components)
+        Me.SpcNavBar1 = New TalmeZo.SPCNavBar
+        CType(Me.gridSummary, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.fraHeader.SuspendLayout()
+        CType(Me.ScaleLayout1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lblPaybackCalc
+        '
+        Me.lblPaybackCalc.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lblPaybackCalc.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblPaybackCalc.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblPaybackCalc.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPaybackCalc.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblPaybackCalc.Location = New System.Drawing.Point(304, 353)
+        Me.lblPaybackCalc.Name = "lblPaybackCalc"
+        Me.lblPaybackCalc.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblPaybackCalc.Size = New System.Drawing.Size(81, 17)
+        Me.lblPaybackCalc.TabIndex = 212
+        Me.lblPaybackCalc.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lblPaybackCalc.Visible = False
+        '
+        'lblPaybackCalcDesc
+        '
+        Me.lblPaybackCalcDesc.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblPaybackCalcDesc.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblPaybackCalcDesc.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPaybackCalcDesc.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblPaybackCalcDesc.Location = New System.Drawing.Point(8, 353)
+        Me.lblPaybackCalcDesc.Name = "lblPaybackCalcDesc"
+        Me.lblPaybackCalcDesc.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblPaybackCalcDesc.Size = New System.Drawing.Size(288, 17)
+        Me.lblPaybackCalcDesc.TabIndex = 211
+        Me.lblPaybackCalcDesc.Text = "Simple Payback, estimated (@ $XXX /kWh)"
+        Me.lblPaybackCalcDesc.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblPaybackCalcDesc.Visible = False
+        '
+        'gridSummary
+        '
+        Me.gridSummary.Location = New System.Drawing.Point(4, 89)
+        Me.gridSummary.Name = "gridSummary"
+        Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.gridSummary.Size = New System.Drawing.Size(617, 257)
+        Me.gridSummary.TabIndex = 206
+        '
+        'lblMeasEnerSvgs
+        '
+        Me.lblMeasEnerSvgs.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblMeasEnerSvgs.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblMeasEnerSvgs.Font = New System.Drawing.Font("Arial", 12.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblMeasEnerSvgs.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblMeasEnerSvgs.Location = New System.Drawing.Point(84, 57)
+        Me.lblMeasEnerSvgs.Name = "lblMeasEnerSvgs"
+        Me.lblMeasEnerSvgs.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblMeasEnerSvgs.Size = New System.Drawing.Size(465, 25)
+        Me.lblMeasEnerSvgs.TabIndex = 210
+        Me.lblMeasEnerSvgs.Text = "Measure Energy Savings, Runtime Hours && Incentive "
+        Me.lblMeasEnerSvgs.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'fraHeader
+        '
+        Me.fraHeader.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.fraHeader.Controls.Add(Me.lblSheetID)
+        Me.fraHeader.Controls.Add(Me.lblSubmitLevel)
+        Me.fraHeader.Controls.Add(Me.lblProjSponsor)
+        Me.fraHeader.Controls.Add(Me.lblProjName)
+        Me.fraHeader.Controls.Add(Me.lblFormTitle)
+        Me.ScaleLayout1.SetEnabled(Me.fraHeader, True)
+        Me.fraHeader.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fraHeader.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.fraHeader.Location = New System.Drawing.Point(0, 1)
+        Me.fraHeader.Name = "fraHeader"
+        Me.fraHeader.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.fraHeader.Size = New System.Drawing.Size(630, 42)
+        Me.fraHeader.TabIndex = 205
+        Me.fraHeader.TabStop = False
+        '
+        'lblSheetID
+        '
+        Me.lblSheetID.AutoSize = True
+        Me.lblSheetID.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblSheetID.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblSheetID.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSheetID.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblSheetID.Location = New System.Drawing.Point(311, 24)
+        Me.lblSheetID.Name = "lblSheetID"
+        Me.lblSheetID.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblSheetID.Size = New System.Drawing.Size(15, 14)
+        Me.lblSheetID.TabIndex = 30
+        Me.lblSheetID.Text = "**"
+        Me.lblSheetID.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'lblSubmitLevel
+        '
+        Me.lblSubmitLevel.AutoSize = True
+        Me.lblSubmitLevel.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblSubmitLevel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblSubmitLevel.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSubmitLevel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblSubmitLevel.Location = New System.Drawing.Point(8, 8)
+        Me.lblSubmitLevel.Name = "lblSubmitLevel"
+        Me.lblSubmitLevel.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblSubmitLevel.Size = New System.Drawing.Size(15, 14)
+        Me.lblSubmitLevel.TabIndex = 17
+        Me.lblSubmitLevel.Text = "**"
+        '
+        'lblProjSponsor
+        '
+        Me.lblProjSponsor.AutoSize = True
+        Me.lblProjSponsor.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblProjSponsor.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblProjSponsor.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblProjSponsor.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblProjSponsor.Location = New System.Drawing.Point(615, 8)
+        Me.lblProjSponsor.Name = "lblProjSponsor"
+        Me.lblProjSponsor.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblProjSponsor.Size = New System.Drawing.Size(15, 14)
+        Me.lblProjSponsor.TabIndex = 16
+        Me.lblProjSponsor.Text = "**"
+        Me.lblProjSponsor.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'lblProjName
+        '
+        Me.lblProjName.AutoSize = True
+        Me.lblProjName.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblProjName.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblProjName.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblProjName.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblProjName.Location = New System.Drawing.Point(615, 24)
+        Me.lblProjName.Name = "lblProjName"
+        Me.lblProjName.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblProjName.Size = New System.Drawing.Size(15, 14)
+        Me.lblProjName.TabIndex = 15
+        Me.lblProjName.Text = "**"
+        Me.lblProjName.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'lblFormTitle
+        '
+        Me.lblFormTitle.AutoSize = True
+        Me.lblFormTitle.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblFormTitle.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblFormTitle.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblFormTitle.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblFormTitle.Location = New System.Drawing.Point(310, 8)
+        Me.lblFormTitle.Name = "lblFormTitle"
+        Me.lblFormTitle.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblFormTitle.Size = New System.Drawing.Size(18, 16)
+        Me.lblFormTitle.TabIndex = 31
+        Me.lblFormTitle.Text = "**"
+        Me.lblFormTitle.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'ScaleLayout1
+        '
+        Me.ScaleLayout1.DefaultScaleMode = AESC_LayoutEngine.ItemScaleMode.ScaleBoth
+        Me.ScaleLayout1.IsSPCForm = True
+        '
+        'SpcNavBar1
+        '
+        Me.SpcNavBar1.BackEnabled = True
+        Me.SpcNavBar1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.SpcNavBar1.FinishEnabled = True
+        Me.SpcNavBar1.HelpEnabled = True
+        Me.SpcNavBar1.HomeEnabled = True
+        Me.SpcNavBar1.Location = New System.Drawing.Point(0, 373)
+        Me.SpcNavBar1.Name = "SpcNavBar1"
+        Me.SpcNavBar1.NextEnabled = True
+        Me.SpcNavBar1.SaveEnabled = True
+        Me.SpcNavBar1.Size = New System.Drawing.Size(630, 41)
+        Me.SpcNavBar1.TabIndex = 213
+        '
+        'SteamTrap3
+        '
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(630, 427)
+        Me.Controls.Add(Me.SpcNavBar1)
+        Me.Controls.Add(Me.lblPaybackCalc)
+        Me.Controls.Add(Me.lblPaybackCalcDesc)
+        Me.Controls.Add(Me.gridSummary)
+        Me.Controls.Add(Me.lblMeasEnerSvgs)
+        Me.Controls.Add(Me.fraHeader)
+        Me.ScaleLayout1.SetEnabled(Me, True)
+        Me.MinimumSize = New System.Drawing.Size(638, 454)
+        Me.Name = "SteamTrap3"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "SteamTrap3"
+        CType(Me.gridSummary, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.fraHeader.ResumeLayout(False)
+        Me.fraHeader.PerformLayout()
+        CType(Me.ScaleLayout1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

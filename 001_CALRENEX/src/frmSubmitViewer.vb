@@ -1,0 +1,110 @@
+Option Strict Off
+Option Explicit On
+Friend Class frmSubmitViewer
+    Inherits System.Windows.Forms.Form
+
+#Region "Windows Form Designer generated code "
+    Public Sub New()
+        MyBase.New()
+        ' Only the first instance becomes the default, and only while DefInstance is building it
+        ' or when this is the start-up form.
+        If m_vb6FormDefInstance Is Nothing Then
+            If m_InitializingDefInstance Then
+                m_vb6FormDefInstance = Me
+            Else
+                Try
+                    'For the start-up form, the first instance created is the default instance.
+                    If System.Reflection.Assembly.GetExecutingAssembly.EntryPoint.DeclaringType Is Me.GetType Then
+                        m_vb6FormDefInstance = Me
+                    End If
+                Catch
+                End Try
+            End If
+        End If
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+    End Sub
+#End Region
+
+#Region "Upgrade Support "
+    Private Shared m_vb6FormDefInstance As frmSubmitViewer
+    Private Shared m_InitializingDefInstance As Boolean
+    Public Shared Property DefInstance() As frmSubmitViewer
+        Get
+            ' Finish disposes the form, so the next access builds a fresh one.
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New frmSubmitViewer
+                m_InitializingDefInstance = False
+            End If
+            DefInstance = m_vb6FormDefInstance
+        End Get
+        Set(ByVal Value As frmSubmitViewer)
+            m_vb6FormDefInstance = Value
+        End Set
+    End Property
+#End Region
+
+    Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
+        Call HandleHelpButton(Me, "")
+    End Sub
+
+    Private Sub cmdMainPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdMainPage.Click
+        ' Saved first so PositionForm can restore it next time.
+        Call SavePosition(Me, False)
+        Call FormStack.GotoMainPage(Me)
+    End Sub
+
+    Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+        ' Abort marks Finish; Print and Save report Ignore instead.
+        Me.DialogResult = System.Windows.Forms.DialogResult.Abort
+        Me.Close()
+        Me.Dispose()
+    End Sub
+
+    Private Sub cmdPrint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrint.Click
+        ' Errors are skipped so the result is still set to Ignore.
+        On Error Resume Next
+        WB.Print()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Ignore
+    End Sub
+
+    Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
+        On Error Resume Next
+        WB.ShowSaveAsDialog()
+        Me.DialogResult = System.Windows.Forms.DialogResult.Ignore
+    End Sub
+
+    Private Sub frmSubmitViewer_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+
+        Call SetFormColors(Me)
+
+        Call PositionForm(Me, False)
+
+        ' Reading DefInstance creates a start screen if none exists.
+        Me.Icon = frmStartScreen.DefInstance.Icon
+        Me.Text = "CALRENEX Submittal"
+
+    End Sub
+
+    Public Sub ShowHTML(ByVal sHTML As String)
+        WB.DocumentText = sHTML
+
+    End Sub
+
+    Public Sub ShowFile(ByVal sHTMLFile As String)
+        WB.Navigate(sHTMLFile)
+
+    End Sub
+
+    ''' <summary>
+    ''' Runs when the scale layout moves the footer, so the browser fills the width and stops at the
+    ''' footer top (384 at design size).
+    ''' </summary>
+    Private Sub fraFooter1_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles fraFooter1.Layout
+        WB.Width = Me.ClientRectangle.Width
+        WB.Height = fraFooter1.Top
+
+    End Sub
+
+End Class

@@ -1,0 +1,18 @@
+Imports EngageAPI
+Imports EngageAPI.Data
+
+''' <summary>
+''' Shows only an amber "second phase" notice label and takes no input.
+''' </summary>
+Public Class Ctrl_HVM_PEHVACMotors
+
+    Public Sub New()
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+
+    End Sub
+
+End Class
