@@ -146,12 +146,12 @@ Public Class Ctrl_BuildingMeasureSpecs
         Return True
     End Function
 
-    Public Overrides ReadOnly Property PreviousActivity() As EngageAPI.Activity
+    Public Overrides ReadOnly Property PreviousActivity() As EngageAPI.UserControls.Activity
         Get
             Return Activity.DoBuildingMeasureSelect
         End Get
     End Property
-    Public Overrides ReadOnly Property NextActivity() As EngageAPI.Activity
+    Public Overrides ReadOnly Property NextActivity() As EngageAPI.UserControls.Activity
         Get
             Return Activity.DoBuildingMeasureAnalysis
         End Get

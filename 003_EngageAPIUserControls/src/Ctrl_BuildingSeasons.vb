@@ -118,14 +118,14 @@ Public Class Ctrl_BuildingSeasons
 
     ' Public properties ##################################################################################
 
-    Public Overrides ReadOnly Property PreviousActivity() As Common.Activity
+    Public Overrides ReadOnly Property PreviousActivity() As EngageAPI.UserControls.Activity
         Get
             ' This step comes after the building specs step in the wizard.
             Return Activity.DoBuildingSpecs
         End Get
     End Property
 
-    Public Overrides ReadOnly Property NextActivity() As Common.Activity
+    Public Overrides ReadOnly Property NextActivity() As EngageAPI.UserControls.Activity
         Get
             ' This step leads on to the building operations step.
             Return Activity.DoBuildingOps

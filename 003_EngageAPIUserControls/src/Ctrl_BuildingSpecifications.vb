@@ -61,13 +61,13 @@ Partial Public Class Ctrl_BuildingSpecifications
         Return "Building Specifications"
     End Function
 
-    Public Overrides ReadOnly Property PreviousActivity() As EngageAPI.Activities.Activity
+    Public Overrides ReadOnly Property PreviousActivity() As EngageAPI.UserControls.Activity
         Get
             Return Activity.DoStartup
         End Get
     End Property
 
-    Public Overrides ReadOnly Property NextActivity() As EngageAPI.Activities.Activity
+    Public Overrides ReadOnly Property NextActivity() As EngageAPI.UserControls.Activity
         Get
             ' Reading this property clears the dirty flag, so only the first read after a change
             ' returns DoLoadPrototype. Later reads return DoBuildingSeasons until the stage marks

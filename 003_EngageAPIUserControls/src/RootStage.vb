@@ -13,6 +13,22 @@ Public Enum Activity
     DoBuildingMeasureAnalysis
     DoBuildingMeasureResults
     DoReport
+    MeasureRetrofitOptions
+    MeasureSummary
+    ' The same steps under the names the calling program's wizard uses.
+    NONE = DoNothing
+    BUILDING_SPECIFICATIONS = DoCreateNewProject
+    MEASURE_SPECIFICATIONS = DoOpenExistingProject
+    BUILDING_DESCRIPTION = DoLoadPrototype
+    SPC_BUILDING_SPECIFICATIONS = DoBuildingSpecs
+    BUILDING_SEASONS = DoBuildingSeasons
+    Seasons = DoBuildingSeasons
+    BUILDING_OPERATIONS = DoBuildingOps
+    BUILDING_MEASURE = DoBuildingMeasureSelect
+    MEA_Apply = DoBuildingMeasureSelect
+    BUILDING_MEASURE_SPECS = DoBuildingMeasureAnalysis
+    BUILDING_MEASURE_ANALYSIS = DoBuildingMeasureResults
+    END_OF_SCREEN_MEASURE = DoReport
 End Enum
 
 Public Class Ctrl_RootStage

@@ -109,6 +109,8 @@ Namespace Base
             DataTypeSym = 2
             DataTypeStr = 3
             DataTypeObj = 4
+            ' The names the data controls use.
+            DATA_TYPE_INT = 0 : DATA_TYPE_FLOAT = 1 : vtInteger = 0 : vtFloat = 1
         End Enum
 
 

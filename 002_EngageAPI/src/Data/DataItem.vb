@@ -9,7 +9,7 @@ Namespace Data
     ''' API call this item makes.
     ''' </summary>
     Public MustInherit Class DataItem
-        Implements IDataItem, EngageAPI.Base.IDataValidator
+        Implements IDataItem, IDataValidator
 
 
 #Region "member variables"
@@ -125,11 +125,11 @@ Namespace Data
 
 #Region "IDataValidator Members"
         Protected m_validator As IDataValidator
-        Public Property Validator() As EngageAPI.Base.IDataValidator
+        Public Property Validator() As IDataValidator
             Get
                 Return m_validator
             End Get
-            Set(ByVal value As EngageAPI.Base.IDataValidator)
+            Set(ByVal value As IDataValidator)
                 m_validator = value
             End Set
         End Property
@@ -144,7 +144,7 @@ Namespace Data
             End Set
         End Property
 
-        Public Overridable Sub Validate(ByVal value As Object) Implements EngageAPI.Base.IDataValidator.Validate
+        Public Overridable Sub Validate(ByVal value As Object) Implements IDataValidator.Validate
             If Validator IsNot Nothing Then
                 Validator.Validate(value)
             End If
@@ -164,7 +164,7 @@ Namespace Data
             m_SuspendChangeNotification = True
         End Sub
 
-        Public Sub ResumeChangeNotificaiton() Implements IDataItem.ResumeChangeNotificaiton
+        Public Sub ResumeChangeNotification() Implements IDataItem.ResumeChangeNotification
             m_SuspendChangeNotification = False
         End Sub
 

@@ -16,10 +16,10 @@ Namespace Data
         ''' </summary>
         Public Sub New(ByVal Name As String, _
                        ByVal StageRule As String, _
-                       ByVal Dependency As INotifyPropertyChanged, _
-                       ByVal Component As Integer, _
-                       ByVal Instance As Integer, _
-                       ByVal Precision As Integer)
+                       Optional ByVal Dependency As INotifyPropertyChanged = Nothing, _
+                       Optional ByVal Component As Integer = 0, _
+                       Optional ByVal Instance As Integer = 0, _
+                       Optional ByVal Precision As Integer = 0)
 
             MyBase.New(DataType.DataTypeFlt, Name, StageRule, Dependency, Component, Instance)
 

@@ -86,11 +86,11 @@ Namespace Data
         ' Sets the name, dependency, allowed stages and type for this data item.
         Public Sub New(ByVal Name As String, _
                        ByVal StageRule As String, _
-                       ByVal Dependency As INotifyPropertyChanged, _
-                       ByVal Component As Integer, _
-                       ByVal Instance As Integer, _
-                       ByVal IsComponent As Boolean, _
-                       ByVal IsLocked As Boolean)
+                       Optional ByVal Dependency As INotifyPropertyChanged = Nothing, _
+                       Optional ByVal Component As Integer = 0, _
+                       Optional ByVal Instance As Integer = 0, _
+                       Optional ByVal IsComponent As Boolean = False, _
+                       Optional ByVal IsLocked As Boolean = False)
 
             ' Lists use the integer data type, and the selection is the engine's integer value.
             MyBase.New(DataType.DataTypeInt, Name, StageRule, Dependency, Component, Instance)

@@ -14,10 +14,10 @@ Namespace Data
 #Region "Constructor(s)"
 
         Public Sub New(ByVal Name As String, _
-                       ByVal StageRule As String, _
-                       ByVal Dependency As INotifyPropertyChanged, _
-                       ByVal Component As Integer, _
-                       ByVal Instance As Integer)
+                       Optional ByVal StageRule As String = Nothing, _
+                       Optional ByVal Dependency As INotifyPropertyChanged = Nothing, _
+                       Optional ByVal Component As Integer = 0, _
+                       Optional ByVal Instance As Integer = 0)
 
             MyBase.New(DataType.DataTypeStr, Name, StageRule, Dependency, Component, Instance)
 

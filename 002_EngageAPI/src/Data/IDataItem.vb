@@ -25,6 +25,6 @@ Public Interface IDataItem
     ''' <param name="e">The event description as type PropertyChangedEventArgs</param>
     Event ChangeMadeByClient(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs)
     Sub SuspendChangeNotification()
-    Sub ResumeChangeNotificaiton()
+    Sub ResumeChangeNotification()
 End Interface
 End Namespace

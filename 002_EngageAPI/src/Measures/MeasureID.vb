@@ -42,5 +42,34 @@ Public Enum MeasureID
     ID_ILP_OccupancySensor200 = 3
     ID_ILP_OccupancySensor1000 = 4
     ID_ILP_PlugLoadReduction = 12
+
+    ' The same measures under the names the user controls and the calling program use.
+    HVS_HEAir_Equip_DX = ID_HVS_HEAirAC
+    HVS_HEAir_Equip_HP = ID_HVS_HEAirHP
+    HVS_HEAir_Equip_WS = ID_HVS_HEWSHP
+    HVS_HEAirIDX = ID_HVS_HEAirAC
+    HVS_HEAHPR = ID_HVS_HEAirHP
+    HVS_HEAWSHPR = ID_HVS_HEWSHP
+    LOW_SHGC_WINDOWS_ENGAGE = ID_GDL_LSHGCWindows
+    NRNC_ShadingShading_LShgc = ID_GDL_LSHGCWindows
+    HVAC_SAVINGS_ESTIMATE_ENGAGE = ID_HVC_HEChillers
+    CMC_CoolingHVAC_HighEffChiller = ID_HVC_HEChillers
+    HVAC_SPLIT_AC_REPLACEMENT_ENGAGE = ID_HVS_HEAirAC
+    CMC_CoolingHVAC_HighEffAC = ID_HVS_HEAirAC
+    HVAC_SPLIT_HP_RETROFIT_ENGAGE = ID_HVS_HEAirHP
+    CMC_CoolingHVAC_HighEffAHP = ID_HVS_HEAirHP
+    ECONO_CYCLE_RETROFIT_ENGAGE = ID_HVM_AirSideEcon
+    CMC_CoolingHVAC_AirSideEcon = ID_HVM_AirSideEcon
+    COOLING_TOWER_VSD_ENGAGE = ID_HVM_VSDTowerFans
+    CMC_CoolingHVAC_VsdTowerFans = ID_HVM_VSDTowerFans
+    VAV_RETROFIT_ENGAGE = ID_HVM_VAVRetrofit
+    CMC_CoolingHVAC_VavRetrofit = ID_HVM_VAVRetrofit
+    WATER_SOURCE_HEAT_PUMP_ENGAGE = ID_HVS_HEWSHP
+    CMC_CoolingHVAC_HighEffWSHP = ID_HVS_HEWSHP
+    COOL_ROOF_ENGAGE = ID_BDE_CoolRoof
+    RRC_Roof_BDE = ID_BDE_CoolRoof
+    ' Not offered by this library: no measure class carries these numbers.
+    INDUSTRIAL_EVAPCOOL_BASIC = -2
+    INDUSTRIAL_EVAPCOOL_ADV = -3
 End Enum
 End Namespace

@@ -29,19 +29,19 @@ Partial Public Class BuildingOperations
     ''' Values 0 to 2 are used directly as array indices and compared against NumSeasons.
     ''' </summary>
     Enum Seasons
-        One
-        Two
-        Thr
+        SeasonI
+        SeaonII
+        SeasonIII
     End Enum
     Enum Days
-        Mon
-        Tue
-        Wed
-        Thu
-        Fri
-        Sat
-        Sun
-        Hol
+        Monday
+        Tuesday
+        Wednesday
+        Thursday
+        Friday
+        Saturday
+        Sunday
+        Holiday
     End Enum
 #End Region
 
@@ -184,7 +184,7 @@ Partial Public Class BuildingOperations
         Dim t As Object
 
 		For Each season In [Enum].GetValues(GetType(Seasons))
-            ' With NumSeasons 2, seasons One (0) and Two (1) are enabled and Thr (2) is disabled.
+            ' With NumSeasons 2, seasons SeasonI (0) and SeaonII (1) are enabled and SeasonIII (2) is disabled.
             bEnabled = CBool(m_IntNumSeasons.Value > season)
             m_RayGroupSeason(season).Enabled = bEnabled
             m_RayStrLabelSeason(season).Enabled = bEnabled
