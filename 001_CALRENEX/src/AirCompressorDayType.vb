@@ -162,6 +162,11 @@ Imports ADODB
             RaiseEvent ProfileKWChanged(Me, New System.EventArgs)
         End Set
     End Property
+    Public ReadOnly Property KWProfile(ByVal idx As Integer) As AirCompressorProfile
+        Get
+            Return m_ProfileKW(idx)
+        End Get
+    End Property
 
     Public ReadOnly Property HourlyKW(ByVal hr As Integer) As Double
         Get
@@ -309,6 +314,22 @@ End Class
         Set(ByVal Value As Double)
             m_HourlyValue(idx) = Value
             RaiseEvent HourlyValueChanged(Me, New System.EventArgs)
+        End Set
+    End Property
+    Public Property HourlyACFM(ByVal idx As Integer) As Double
+        Get
+            Return HourlyValue(idx)
+        End Get
+        Set(ByVal Value As Double)
+            HourlyValue(idx) = Value
+        End Set
+    End Property
+    Public Property Item(ByVal idx As Integer) As Double
+        Get
+            Return HourlyValue(idx)
+        End Get
+        Set(ByVal Value As Double)
+            HourlyValue(idx) = Value
         End Set
     End Property
 

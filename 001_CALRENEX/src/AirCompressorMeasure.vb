@@ -55,6 +55,16 @@ Imports CALRENEX.Utils
 			m_BaselineCompressors(Idx) = Value
 		End Set
 	End Property
+	Public ReadOnly Property Compressor(ByVal Idx As Integer) As AirCompressor
+		Get
+			Return m_BaselineCompressors(Idx)
+		End Get
+	End Property
+	Public ReadOnly Property Compressors(ByVal Idx As Integer) As AirCompressor
+		Get
+			Return m_BaselineCompressors(Idx)
+		End Get
+	End Property
 
 	Public Event HasReplacementChanged As EventHandler
 	Public Property HasReplacement() As Boolean

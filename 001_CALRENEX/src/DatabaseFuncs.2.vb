@@ -428,7 +428,7 @@ Partial Module DatabaseFuncs
     ''' MissingData holds a list of form names, each followed by a comma, e.g. "Site,Meter,". A name
     ''' is appended only if it does not already appear anywhere in the string.
     ''' </summary>
-    Sub SetMissingData(ByRef sFormName As String, ByRef iID As Short, ByRef iType As FormType, ByRef bMissing As Boolean)
+    Sub SetMissingData(ByRef sFormName As String, ByRef iID As Short, ByRef iType As FormType, Optional ByRef bMissing As Boolean = True)
         Dim tblName As String
         Dim sql As String
         Dim missing As String

@@ -394,7 +394,7 @@ Partial Module DatabaseFuncs
     ''' still to be filled in, from its measure type and calculation method. The result replaces the
     ''' previous value, and only frmMeasureData1 is carried over from it.
     ''' </summary>
-    Public Sub SetInitialMeasureMissingData(ByRef iMeasID As Short, ByRef iType As CALRENEX.MeasureType, ByRef iCalc As CALRENEX.CalcMethod)
+    Public Sub SetInitialMeasureMissingData(ByRef iMeasID As Short, ByRef iType As CALRENEX.MeasureType, Optional ByRef iCalc As CALRENEX.CalcMethod = CALRENEX.CalcMethod.METHOD_MEASURED_SAVINGS)
 		
         Dim sMD As String
         Dim sOldMD As String

@@ -248,7 +248,7 @@ Partial Module DatabaseFuncs
 	''' row is read. A missing row, a non-numeric column or any error yields iDefault. Without
 	''' DBConn the query runs on WorkingDatabase.
 	''' </summary>
-	Public Function LookupIntegerField(ByRef sField As String, ByRef sTable As String, ByRef sCrit As String, ByRef iDefault As Short, Optional ByRef DBConn As ADODB.Connection = Nothing) As Short
+	Public Function LookupIntegerField(ByRef sField As String, ByRef sTable As String, ByRef sCrit As String, Optional ByRef iDefault As Short = 0, Optional ByRef DBConn As ADODB.Connection = Nothing) As Short
 		Dim sSql As String
 		Dim rsSql As ADODB.Recordset
 		
@@ -279,7 +279,7 @@ Partial Module DatabaseFuncs
 		End Try
 	End Function
 	
-	Public Function LookupFloatField(ByRef sField As String, ByRef sTable As String, ByRef sCrit As String, ByRef fDefault As Double, Optional ByRef DBConn As ADODB.Connection = Nothing) As Double
+	Public Function LookupFloatField(ByRef sField As String, ByRef sTable As String, ByRef sCrit As String, Optional ByRef fDefault As Double = 0, Optional ByRef DBConn As ADODB.Connection = Nothing) As Double
 		Dim sSql As String
 		Dim rsSql As ADODB.Recordset
 		
@@ -310,7 +310,7 @@ Partial Module DatabaseFuncs
 		End Try
 	End Function
 	
-	Public Function LookupStringField(ByRef sField As String, ByRef sTable As String, ByRef sCrit As String, ByRef sDefault As String, Optional ByRef DBConn As ADODB.Connection = Nothing) As String
+	Public Function LookupStringField(ByRef sField As String, ByRef sTable As String, ByRef sCrit As String, Optional ByRef sDefault As String = "", Optional ByRef DBConn As ADODB.Connection = Nothing) As String
 		Dim sSql As String
 		Dim rsSql As ADODB.Recordset
 		
@@ -632,5 +632,117 @@ Partial Module DatabaseFuncs
 				ProgramTypeID2UtilityID = 0
 		End Select
 	End Function
+	
+	'Field types ****************************************************************
+	Public Function IsStringType(ByVal t As ADODB.DataTypeEnum) As Boolean
+		Select Case t
+			Case DataTypeEnum.adBSTR, DataTypeEnum.adChar, DataTypeEnum.adVarChar, DataTypeEnum.adLongVarChar, DataTypeEnum.adWChar, DataTypeEnum.adVarWChar, DataTypeEnum.adLongVarWChar
+				IsStringType = True
+		End Select
+	End Function
+	
+	Public Function IsNumericType(ByVal t As ADODB.DataTypeEnum) As Boolean
+		Select Case t
+			Case DataTypeEnum.adTinyInt, DataTypeEnum.adSmallInt, DataTypeEnum.adInteger, DataTypeEnum.adBigInt, DataTypeEnum.adUnsignedTinyInt, DataTypeEnum.adUnsignedSmallInt, DataTypeEnum.adUnsignedInt, DataTypeEnum.adUnsignedBigInt, DataTypeEnum.adSingle, DataTypeEnum.adDouble, DataTypeEnum.adCurrency, DataTypeEnum.adDecimal, DataTypeEnum.adNumeric, DataTypeEnum.adVarNumeric
+				IsNumericType = True
+		End Select
+	End Function
+	
+	Public Function IsBlobType(ByVal t As ADODB.DataTypeEnum) As Boolean
+		Select Case t
+			Case DataTypeEnum.adBinary, DataTypeEnum.adVarBinary, DataTypeEnum.adLongVarBinary
+				IsBlobType = True
+		End Select
+	End Function
+	
+	''' <summary>
+	''' The first field of the first row sSQL selects from WorkingDatabase, Nothing without a row.
+	''' Each ? takes the next value, a String as text and anything else as an integer.
+	''' </summary>
+	Public Function LookupByParam(ByVal sSQL As String, ByVal ParamArray vValues() As Object) As Object
+		Dim cmd As New ADODB.Command
+		Dim rs As ADODB.Recordset
+		Dim v As Object
+		cmd.ActiveConnection = WorkingDatabase
+		cmd.CommandText = sSQL
+		For Each v In vValues
+			cmd.Parameters.Append(cmd.CreateParameter("P" & cmd.Parameters.Count, IIf(TypeOf v Is String, DataTypeEnum.adVarWChar, DataTypeEnum.adInteger), ParameterDirectionEnum.adParamInput, 255, v))
+		Next v
+		rs = cmd.Execute()
+		If Not rs.EOF Then LookupByParam = rs.Fields(0).Value
+		rs.Close()
+	End Function
+	
+	'Name/ID of a lookup table (Utility, CoolSystemType, WeatherZone, FanSystemFanTypes ...)
+	Public Function Id2Name(ByVal id As Object, ByVal sTable As String) As String
+		Id2Name = SafeCStr(LookupByParam("SELECT Name FROM " & sTable & " WHERE ID=?", SafeCInt(id)))
+	End Function
+	
+	Public Function Name2ID(ByVal sName As String, ByVal sTable As String) As Short
+		Name2ID = SafeCInt(LookupByParam("SELECT ID FROM " & sTable & " WHERE Name=?", sName))
+	End Function
+	
+	Public Function iUtilityMeterNum2UtilityID(ByVal sMeterNum As String) As Short
+		iUtilityMeterNum2UtilityID = SafeCInt(LookupByParam("SELECT UtilityID FROM Meter WHERE UtilityMeterNum=?", sMeterNum))
+	End Function
+	
+	Public Function MeasureID2UtilityID(ByRef iMeasID As Short) As Short
+		MeasureID2UtilityID = ProjectID2UtilityID(MeasureID2ProjectID(iMeasID))
+	End Function
+	
+	'Lighting controls: control type of a line item, and the usage factor and name of a space type
+	Public Function LineItem2ControlType(ByVal iItem As Short, ByVal iMeasID As Short) As Short
+		LineItem2ControlType = SafeCInt(LookupByParam("SELECT ControlType FROM LightingControlDetail WHERE ID=? AND LineItem=?", CInt(iMeasID), CInt(iItem)))
+	End Function
+	
+	Public Function SpaceType2UsagePerc(ByVal iSpaceType As Short) As Double
+		SpaceType2UsagePerc = SafeCDbl(LookupByParam("SELECT Usage FROM LightingSpaceTypes WHERE ID=?", CInt(iSpaceType)))
+	End Function
+	
+	Public Function SpaceType2Description(ByVal iSpaceType As Short) As String
+		SpaceType2Description = SafeCStr(LookupByParam("SELECT Description FROM LightingSpaceTypes WHERE ID=?", CInt(iSpaceType)))
+	End Function
+
+	
+	''' <summary>
+	''' 1 when the measure's savings are counted in therms (a gas end use), 0 when in kWh.
+	''' </summary>
+	Public Function GetType_Renamed(ByVal iMeasID As Integer) As Short
+		Dim endUse As EndUseType = LookupMeasureEndUse(iMeasID)
+		GetType_Renamed = IIf(endUse = EndUseType.GAS Or endUse = EndUseType.MARKET_TRANSFORMATION_GAS, 1, 0)
+	End Function
+	
+	''' <summary>
+	''' Writes a calculated measure's results and its incentive to its Measure row.
+	''' </summary>
+	Public Sub SaveMeasureResults(ByRef iID As Short, ByRef Res As CalcResults.CALC_RESULTS, ByVal fIncentive As Double)
+		Dim cmd As New ADODB.Command
+		Dim rs As New ADODB.Recordset
+		cmd.ActiveConnection = WorkingDatabase
+		cmd.CommandText = "SELECT * FROM Measure WHERE ID=?"
+		cmd.Parameters.Append(cmd.CreateParameter("ID", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 0, CInt(iID)))
+		rs.Open(cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
+		If Not rs.EOF Then
+			rs.Fields("BaselineKW").Value = Res.dBaselineKW
+			rs.Fields("BaselineKWh").Value = Res.dBaselineKWH
+			rs.Fields("BaselineTherm").Value = Res.dBaselineTherms
+			rs.Fields("BaselineHours").Value = Res.dBaselineHourMod
+			rs.Fields("BaselineHoursFL").Value = Res.dBaselineHourFL
+			rs.Fields("ProposedKW").Value = Res.dProposedKW
+			rs.Fields("ProposedKWh").Value = Res.dProposedKWH
+			rs.Fields("ProposedTherm").Value = Res.dProposedTherms
+			rs.Fields("ProposedHours").Value = Res.dProposedHourMod
+			rs.Fields("ProposedHoursFL").Value = Res.dProposedHourFL
+			rs.Fields("SavedKW").Value = Math.Max(0, Res.dBaselineKW - Res.dProposedKW)
+			rs.Fields("SavedKWh").Value = Math.Max(0, Res.dBaselineKWH - Res.dProposedKWH)
+			rs.Fields("SavedTherm").Value = Math.Max(0, Res.dBaselineTherms - Res.dProposedTherms)
+			rs.Fields("InteractiveKw").Value = Res.dInteractiveKw
+			rs.Fields("InteractiveKwh").Value = Res.dInteractiveKwh
+			rs.Fields("InteractiveTherm").Value = Res.dInteractiveTherms
+			rs.Fields("Incentive").Value = IIf(bBELRAVELSuper And iDefaultUtility = Utility.BELRAVEL, 0, Math.Max(0, fIncentive))
+			rs.Update()
+		End If
+		rs.Close()
+	End Sub
 	
 End Module

@@ -17,6 +17,8 @@ Public Class DripIrrigationMeasure
     Enum CropTypes As Integer
         FIELD_ROW = 1
         TREE_VINE
+        CT_FIELD = FIELD_ROW
+        CT_TREE = TREE_VINE
     End Enum
 
     Enum GrowthPhases As Integer

@@ -8,10 +8,11 @@ Imports System.IO
 Imports System.Text
 Imports ADODB
 
-Module GlobalVars
+Public Module GlobalVars
     Public Const IS_BETA As Boolean = False
     Public Const c_SPC_YEAR As Short = 2012
     Public Const DEFAULT_FORM_CAPTION As String = "CALRENEX"
+    Public gsAppName As String = DEFAULT_FORM_CAPTION
     Public Const DEFAULT_INCENTIVE As Double = 0.0#
     Public Const DEFAULT_IMG_LOGO_FILE As String = "CCTLogo.gif"
     Public Const MAX_CUST As Short = 50
@@ -213,6 +214,13 @@ Module GlobalVars
         METHOD_MEASURED_SAVINGS = 2
         METHOD_GENERAL = 3
         METHOD_PRESCRIBED = 4
+        METHOD_MARKTRAN_LIGHT = 5
+        METHOD_MARKTRAN_VSD = 6
+        METHOD_MARKTRAN_HVACCTRL = 7
+        METHOD_MARKTRAN_AIRCOMP = 8
+        METHOD_MARKTRAN_REFRIG = 9
+        METHOD_DEEM_CALC = METHOD_CALC_SAVINGS
+        METHOD_HRLY_SIM_CALC = METHOD_MEASURED_SAVINGS
     End Enum
 
     Public Enum ApplicationType
@@ -220,6 +228,7 @@ Module GlobalVars
         ENERGY_CALCULATOR = 1
         BELRAVEL_PEAK_LIGHTING = 2
         PGE_DR = 3
+        JALNORIA_DR = PGE_DR
     End Enum
 
     Public iApplicationType As ApplicationType
@@ -284,6 +293,8 @@ Module GlobalVars
         PGE = 1
         SDGE = 2
         BELRAVEL = 3
+        JALNORIA = PGE
+        ALMELOR = SDGE
     End Enum
     Public iDefaultUtility As Utility
 
@@ -605,6 +616,22 @@ Module GlobalVars
         TYPE_HVAC_SPLIT_AC_ENGAGE = 51
         TYPE_HVAC_SPLIT_HP_ENGAGE = 52
         TYPE_FAN_SYSTEM = 53
+        TYPE_HIGH_PERFORMING_BAL = 54
+        TYPE_VEND_DISP_CONTROL = 55
+        TYPE_PGE_DR = TYPE_PGE_DEMAND_RESPONSE
+        MEASTYPEID_HVAC_VSD = TYPE_VSD
+        MEASURE_RAPID_CLOSE_DOOR = TYPE_RAPID_CLOSE_DOORS
+        MEAS_RAPID_CLOSE_DOOR = TYPE_RAPID_CLOSE_DOORS
+        MEAS_RCDOORS = TYPE_RAPID_CLOSE_DOORS
+        MEASURE_REPLACE_WASTEWATER_AERATION = TYPE_WASTEWATER_RETRO
+        MEASURE_WastewaterSystem = TYPE_WASTEWATER_RETRO
+        MEAS_WASTEWATER = TYPE_WASTEWATER_RETRO
+        WASTE_WATER = TYPE_WASTEWATER_RETRO
+        MEASURE_THERMALOXIDIZERS = TYPE_THERMAL_OXIDIZER
+        MEASURE_THERMAL_OXIDIZER = TYPE_THERMAL_OXIDIZER
+        MEAS_OXIDIZERS = TYPE_THERMAL_OXIDIZER
+        MEASURE_WET_CLEAN = TYPE_WET_CLEANING
+        MEAS_ECM_PROCESS_CHILLER = TYPE_PROCESS_CHILLER
     End Enum
 
     Public Sub InitGlobalVars()

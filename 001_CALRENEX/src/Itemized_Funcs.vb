@@ -372,6 +372,11 @@ Public Class PeakLightingControls
       CType(m_Items.Item(index), PeakLightingControlsRec).SiteID = Value
     End Set
   End Property
+  Public ReadOnly Property Sites(ByVal index As Integer) As Integer
+    Get
+      Sites = SiteID(index)
+    End Get
+  End Property
   
   Public Property Enabled(ByVal index As Integer) As Boolean
     Get

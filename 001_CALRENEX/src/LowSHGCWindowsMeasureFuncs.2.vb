@@ -165,6 +165,14 @@ Public Module LowSHGCWindowsMeasureFuncs
                 m_WindowArea(windowType, direction) = Value
             End Set
         End Property
+        Public Property Windows(ByVal windowType As Integer, ByVal direction As DirectionType) As Double
+            Get
+                Windows = m_WindowArea(windowType, direction)
+            End Get
+            Set(ByVal Value As Double)
+                m_WindowArea(windowType, direction) = Value
+            End Set
+        End Property
         Public Property WindowProperties(ByVal cond As Integer, ByVal type As Integer) As WindowProperties
             Get
                 WindowProperties = m_WindowProperties(cond, type)

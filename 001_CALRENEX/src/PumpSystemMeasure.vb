@@ -123,6 +123,11 @@ Imports ADODB
             m_BaselinePumps(Idx) = Value
         End Set
     End Property
+    Public ReadOnly Property ExisitingPumps(ByVal Idx As Integer) As PumpSystem
+        Get
+            ExisitingPumps = m_BaselinePumps(Idx)
+        End Get
+    End Property
 
     '*************** m_HasReplacement Accessors ***************
     Public Event HasReplacementChanged As EventHandler  'This event is raised when the m_HasReplacement variable is set.

@@ -166,7 +166,7 @@ Option Explicit On
     ''' full-load efficiency. For example, a curve value of 0.98 at 95 percent gives 0.98 * 0.95 =
     ''' 0.931. Returns 0 when efficiency is not positive.
     ''' </summary>
-    Public ReadOnly Property PartLoad(ByVal load As Double) As Double
+    Default Public ReadOnly Property PartLoad(ByVal load As Double) As Double
         '_________________________________________________________________________
         'description: function that returns the efficiency of the motor
         ' at a given percentage load

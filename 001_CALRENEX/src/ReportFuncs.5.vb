@@ -36,6 +36,20 @@ Partial Module ReportFuncs
 
 #End Region
 
+    Private Const DOUBLE_ASTERISK As String = "**"
+    ' LampTypeID of a user-specified (custom) fixture, whose details sit in the *Custom table.
+    Private Const CUSTOM_FIXTURE As Integer = 999
+
+    Private Function isCustomLightingDetail(ByRef rs As Recordset, ByRef EqType As Boolean, ByRef DispType As Boolean) As Boolean
+        EqType = (SafeCInt(rs.Fields("LampTypeIDE")) = CUSTOM_FIXTURE)
+        DispType = (SafeCInt(rs.Fields("LampTypeIDP")) = CUSTOM_FIXTURE)
+        isCustomLightingDetail = EqType Or DispType
+    End Function
+
+    Private Function isCustomLightingControlDetail(ByVal MeasureID As Short, ByVal LineItem As Short) As Boolean
+        isCustomLightingControlDetail = (SafeCInt(LookupByParam("SELECT LampTypeID FROM LightingControlDetail WHERE ID=? AND LineItem=?", CInt(MeasureID), CInt(LineItem))) = CUSTOM_FIXTURE)
+    End Function
+
     '
     'Note: there are ways to clean up this kind of stuff: for now, it works
     '

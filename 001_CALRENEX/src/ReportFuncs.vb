@@ -167,7 +167,7 @@ Partial Module ReportFuncs
 
                     'If a peak lighting control measure is included then add
                     'the specific pages
-                    If (HasOccupancySensors(ProjID) Or HasOtherControls(ProjID)) Then
+                    If (BELRAVELPeakLightingApp.HasOccupancySensors(ProjID) Or BELRAVELPeakLightingApp.HasOtherControls(ProjID)) Then
                         RptNewPage(FileNum)
 
                         GenericReport(FileNum, PEAK_LIGHTING_CONTROL_TEMPLATE, ProjID)
@@ -205,7 +205,7 @@ Partial Module ReportFuncs
 
                 'If a peak lighting control measure is included then add
                 'the specific pages
-                If (HasOccupancySensors(ProjID) Or HasOtherControls(ProjID)) Then
+                If (BELRAVELPeakLightingApp.HasOccupancySensors(ProjID) Or BELRAVELPeakLightingApp.HasOtherControls(ProjID)) Then
                     RptNewPage(FileNum)
 
                     GenericReport(FileNum, PEAK_LIGHTING_CONTROL_TEMPLATE, ProjID)
@@ -446,5 +446,38 @@ Partial Module ReportFuncs
         tempRs.Close()
         getY1IncentiveEarned = dTemp
     End Function
+
+    ''' <summary>
+    ''' The IDs of a project's customers, sites or measures in Nums(1 To n); Nums(0) is unused.
+    ''' </summary>
+    Private Sub LoadProjIDs(ByVal sSQL As String, ByVal ProjID As Short, ByRef Nums() As Short)
+        Dim cmd As New ADODB.Command
+        Dim rs As ADODB.Recordset
+        Dim n As Short
+        cmd.ActiveConnection = WorkingDatabase
+        cmd.CommandText = sSQL
+        cmd.Parameters.Append(cmd.CreateParameter("ProjectID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 0, CInt(ProjID)))
+        rs = cmd.Execute()
+        ReDim Nums(0)
+        Do While Not rs.EOF
+            n = n + 1
+            ReDim Preserve Nums(n)
+            Nums(n) = SafeCInt(rs.Fields(0))
+            rs.MoveNext()
+        Loop
+        rs.Close()
+    End Sub
+
+    Sub LoadProjCusts(ByVal ProjID As Short, ByRef CustNums() As Short)
+        LoadProjIDs("SELECT CustomerID FROM ProjectCustomer WHERE ProjectID=? ORDER BY CustomerID", ProjID, CustNums)
+    End Sub
+
+    Sub LoadProjSites(ByVal ProjID As Short, ByRef SiteNums() As Short)
+        LoadProjIDs("SELECT SiteID FROM ProjectSite WHERE ProjectID=? ORDER BY SiteID", ProjID, SiteNums)
+    End Sub
+
+    Sub LoadProjMeasures(ByVal ProjID As Short, ByRef MeasNums() As Short)
+        LoadProjIDs("SELECT MeasureID FROM ProjectMeasure WHERE ProjectID=? ORDER BY MeasureID", ProjID, MeasNums)
+    End Sub
 
 End Module

@@ -2,6 +2,8 @@
 Partial Class SPCBuildingSpecifications
     Inherits EngageAPI.UserControls.Ctrl_BuildingSpecifications
 
+    Private components As System.ComponentModel.IContainer
+
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
 

@@ -5,6 +5,8 @@ Imports EngageAPI
 Imports System.Data.SqlClient
 Public Class SPCBuildingSpecifications
 
+    Private m_EngageMeasureID As Integer
+
     Public Sub New(ByRef Project As BuildingProject)
         MyBase.New(Project)
         InitializeComponent()

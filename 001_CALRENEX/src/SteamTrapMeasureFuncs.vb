@@ -5,6 +5,11 @@ Imports CALRENEX.DatabaseFuncs
 
 Module SteamTrapMeasureFuncs
 
+    ' "Not entered" markers of the line-item fields (the forms test for -32768 and "").
+    Public Const EMPTY_INT As Integer = -32768
+    Public Const EMPTY_DBL As Double = -32768
+    Public Const EMPTY_STR As String = ""
+
     ''' <summary>
     ''' One steam-trap line item. Numeric fields start at the EMPTY_INT or EMPTY_DBL markers rather
     ''' than zero, so an untouched field can be told apart from an entered zero.
@@ -307,6 +312,11 @@ Module SteamTrapMeasureFuncs
                 m_SteamTrapItem(Idx) = NewVal
                 RaiseEvent SteamTrapItemChanged(Me, New System.EventArgs)
             End Set
+        End Property
+        Public ReadOnly Property Item(ByVal Idx As Integer) As SteamTrapItem
+            Get
+                Item = m_SteamTrapItem(Idx)
+            End Get
         End Property
 
 

@@ -785,6 +785,11 @@ Module TankinsMeasureFuncs
         RaiseEvent TankinsItemChanged(Me, New System.EventArgs)
       End Set
     End Property
+    Public ReadOnly Property Item(ByVal Idx As Integer) As TankinsItem
+      Get
+        Return m_TankinsItem(Idx)
+      End Get
+    End Property
     Public Sub New()
       Dim i As Short
       For i = 0 To m_NumTankTypes - 1

@@ -117,6 +117,11 @@ Public Class ThermalOxidizerMeasure
             End If
         End Set
     End Property
+    Public ReadOnly Property Item(ByVal bExisting As Boolean) As ThermalOxidizer
+        Get
+            Item = Oxidizer(bExisting)
+        End Get
+    End Property
 
     Public Property HeatExchanger() As ThermalOxidizerHX
         Get

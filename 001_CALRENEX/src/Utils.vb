@@ -28,6 +28,9 @@ Module Utils
 	''' Compared directly with getDiskSpaceRemaining, so both must stay in the same unit.
 	''' </summary>
 	Private Const c_REQ_DISK_SPACE As Integer = 1200
+	' Boiler size classes (Btu/h)
+	Private Const c_BTUPHR_BOILER_GT_300K As Double = 300000
+	Private Const c_BTUPHR_BOILER_GT_2p5M As Double = 2500000
 
 
 	''' <summary>
@@ -38,6 +41,17 @@ Module Utils
 		DAYPERWEEK = 2
 		WEEKPERYEAR = 3
 		HOURPERYEAR = 4
+		HOURS_A_DAY = HOURPERDAY
+		HOURS_PER_DAY = HOURPERDAY
+		DAYS_A_WEEK = DAYPERWEEK
+		DAYS_PER_WEEK = DAYPERWEEK
+		WEEKS_A_YEAR = WEEKPERYEAR
+		WEEKS_PER_YEAR = WEEKPERYEAR
+		HoursPerYear = HOURPERYEAR
+		TYPE_HOUR = HOURPERYEAR
+		DTINT = HOURPERYEAR
+		DATETIME_HOURSDAY = HOURPERYEAR
+		HOURS_INPUT = HOURPERYEAR
 	End Enum
 
     Public Function getDiskSpaceRemaining(ByVal sDriveChar As String) As Double
@@ -1265,7 +1279,7 @@ Except:
 	'===================================================================================================
 		'Set the text to label "lblFormTitle" and "framHeader"
 		'These sub is for adding additional label "lblSheetID" to identify the sheet type or page number
-		Public Sub SetFormHeader(ByVal f1 As System.Windows.Forms.Form, ByVal sTitle As String, ByVal sID As String)
+		Public Sub SetFormHeader(ByVal f1 As System.Windows.Forms.Form, ByVal sTitle As String, Optional ByVal sID As String = "")
 			Dim sConsum As String
             Dim ctrl As System.Windows.Forms.Label
             Dim Box As System.Windows.Forms.GroupBox
@@ -1472,7 +1486,7 @@ Except:
         Frm.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
-    Public Sub HandleHelpButton(ByRef CurForm As System.Windows.Forms.Form, ByRef CurField As String)
+    Public Sub HandleHelpButton(ByRef CurForm As System.Windows.Forms.Form, Optional ByRef CurField As String = "")
 
         Call getHelpManualSection("S3. Software Instructions", CurForm)
 
@@ -1497,7 +1511,7 @@ Except:
         End If
     End Function
 
-    Public Sub PositionForm(ByRef Frm As System.Windows.Forms.Form, ByRef bPrompt As Boolean)
+    Public Sub PositionForm(ByRef Frm As System.Windows.Forms.Form, Optional ByRef bPrompt As Boolean = False)
         If Frm.WindowState = System.Windows.Forms.FormWindowState.Minimized Then
             Exit Sub
         End If
@@ -1519,7 +1533,7 @@ Except:
 
     End Sub
 
-    Public Sub SavePosition(ByRef Frm As System.Windows.Forms.Form, ByRef bPrompt As Boolean)
+    Public Sub SavePosition(ByRef Frm As System.Windows.Forms.Form, Optional ByRef bPrompt As Boolean = False)
         ' Minimized coordinates are not stored, so the last normal position survives.
         If Frm.WindowState = System.Windows.Forms.FormWindowState.Minimized Then
             Exit Sub

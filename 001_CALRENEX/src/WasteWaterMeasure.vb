@@ -122,6 +122,7 @@ Imports System.Math
     ''' </summary>
     Private Const iBaseID As Short = 1
     Private Const iPropID As Short = 2
+    Private Const CONVERT_HR_TO_YR As Double = 8760 ' hours in a year
 
     ''' <summary>
     ''' Kept between passes: pass 2 of AC scales ACBasekWh, and AC's baseline falls back to

@@ -5,6 +5,7 @@ Imports Engage.Utils2
 Imports System.Math
 Friend Class frmAirComp04_2
 	Inherits System.Windows.Forms.Form
+	Private Const CalcSheet3_4B As String = "CalcSheet3_4B"
 
 #Region "Upgrade Support "
 	Private Shared m_vb6FormDefInstance As frmAirComp04_2

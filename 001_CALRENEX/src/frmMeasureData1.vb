@@ -239,7 +239,7 @@ Friend Class frmMeasureData1
         Dim utility2URLString As String
 
         If Not iAppType = ApplicationType.BELRAVEL_PEAK_LIGHTING And iMeasType = MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING Then
-            ShowUnallowedMessage()
+            BELRAVELPeakLightingApp.ShowUnallowedMessage()
             Exit Sub
         End If
         If Trim(txtName.Text) = "" Then

@@ -190,7 +190,7 @@ Friend Class frmPeakLighting2
 		iBallast = CurInfo(iCurItem).BallastType(iExisting)
 		iLampsPer = CurInfo(iCurItem).LampsPerFix(iExisting)
 		iWattsPer = CurInfo(iCurItem).WattsPerLamp(iExisting)
-		CurInfo(iCurItem).WattsPerFix(iExisting) = DatabaseFuncs.LookupPeakWattsPerFix(iLampType, iTubeLen, iBallast, iLampsPer, iWattsPer)
+		CurInfo(iCurItem).WattsPerFix(iExisting) = DatabaseFuncs.LookupWattsPerFix(iLampType, iTubeLen, iBallast, iLampsPer, iWattsPer)
 
 		gridSummary.set_TextMatrix(iCurItem, 7, cmbWattsPerLamp.Text)
 		gridSummary.set_TextMatrix(iCurItem, 8, Utils.SafeCStr(CurInfo(iCurItem).WattsPerFix(iExisting)))

@@ -1,7 +1,7 @@
 Option Explicit On
 Imports ADODB
 Imports System.IO
-Imports NetBSLib.WinHTTP
+Imports CALRENEX.WinHTTP
 Imports CALRENEX.GlobalVars
 Imports ADOX
 Imports Background
@@ -473,7 +473,7 @@ Fix_Exit:
             ' do not process even if there was an old one...
         End If
 
-        sMyString = Command()
+        sMyString = Interaction.Command()
         If sMyString <> "" Then
         End If
 

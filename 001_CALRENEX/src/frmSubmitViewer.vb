@@ -66,12 +66,19 @@ Friend Class frmSubmitViewer
         ' Errors are skipped so the result is still set to Ignore.
         On Error Resume Next
         WB.Print()
+        ' Mono's WebBrowser cannot print: print the report file's text on the default printer.
+        If Err.Number <> 0 Then PrintReportText()
         Me.DialogResult = System.Windows.Forms.DialogResult.Ignore
     End Sub
 
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
         On Error Resume Next
         WB.ShowSaveAsDialog()
+        ' Mono's WebBrowser has no Save As: copy the report file where the user chooses.
+        If Err.Number <> 0 Then
+            Dim dlg As New SaveFileDialog With {.Filter = "HTML (*.html)|*.html", .FileName = IO.Path.GetFileName(sReportFile)}
+            If dlg.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then IO.File.Copy(sReportFile, dlg.FileName, True)
+        End If
         Me.DialogResult = System.Windows.Forms.DialogResult.Ignore
     End Sub
 
@@ -93,8 +100,25 @@ Friend Class frmSubmitViewer
     End Sub
 
     Public Sub ShowFile(ByVal sHTMLFile As String)
+        sReportFile = sHTMLFile
         WB.Navigate(sHTMLFile)
 
+    End Sub
+
+    Private sReportFile As String
+
+    Private Sub PrintReportText()
+        Dim sText As String = Net.WebUtility.HtmlDecode(System.Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(sReportFile), "<[^>]*>", " "))
+        sText = System.Text.RegularExpressions.Regex.Replace(sText, "[ \t]*(\r?\n[ \t]*)+", vbLf).Trim()
+        Dim doc As New Printing.PrintDocument
+        AddHandler doc.PrintPage, Sub(sender As Object, e As Printing.PrintPageEventArgs)
+                                      Dim n, l As Integer
+                                      e.Graphics.MeasureString(sText, Font, e.MarginBounds.Size, StringFormat.GenericTypographic, n, l)
+                                      e.Graphics.DrawString(sText, Font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+                                      sText = sText.Substring(n)
+                                      e.HasMorePages = n > 0 And sText <> ""
+                                  End Sub
+        doc.Print()
     End Sub
 
     ''' <summary>

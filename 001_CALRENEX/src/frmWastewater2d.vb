@@ -146,8 +146,8 @@ Friend Class frmWasteWater2d
         iCurMeasureID = iMeasID
 
         'Determine the sheet number of this data entry form
-        Me.SetFormHeader(DatabaseFuncs.MeasureTypeIDToStr(MSR_WASTEWATER_BLOWERS), _
-                      "Sheet 2 of " & CStr(SheetsPerMeasure(MSR_WASTEWATER_BLOWERS, METHOD_MEASURED_SAVINGS)))
+        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(MeasureType.TYPE_WASTEWATER_RETRO), _
+                      "Sheet 2 of " & CStr(SheetsPerMeasure(MeasureType.TYPE_WASTEWATER_RETRO, CalcMethod.METHOD_MEASURED_SAVINGS)))
 
         LoadData()
         bModifiedInit = False
@@ -155,7 +155,7 @@ Friend Class frmWasteWater2d
         Visible = True
 
         'If step by step was checked process this form and continue
-        If iEntryMode = MODE_STEP Then
+        If iEntryMode = DataEntryMode.MODE_STEP Then
             If ProcessStepByStep(Me) = MsgBoxResult.Ok Then cmdNextPage_Click(Me, New System.EventArgs())
         End If
     End Sub
@@ -219,9 +219,9 @@ Friend Class frmWasteWater2d
         ' The missing-data flag is set after the save and keyed by the form's Name and the measure
         ' ID. Renaming the form changes the key the flag is stored under.
         If Utils.GetMissingFields(Me) <> "" Then
-            DatabaseFuncs.SetMissingData(Me.Name, iCurMeasureID, FORM_MEASURE, True)
+            DatabaseFuncs.SetMissingData(Me.Name, iCurMeasureID, FormType.FORM_MEASURE, True)
         Else
-            DatabaseFuncs.SetMissingData(Me.Name, iCurMeasureID, FORM_MEASURE, False)
+            DatabaseFuncs.SetMissingData(Me.Name, iCurMeasureID, FormType.FORM_MEASURE, False)
         End If
 
     End Sub
