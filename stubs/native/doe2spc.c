@@ -46,7 +46,7 @@ _Static_assert(sizeof(MsrAnalInps) == 4956 && sizeof(SPCAnalInps) == 232 + sizeo
 /* One value (stored, or a default when occ/inst is -1 = any), one symbol, one result-input line. */
 typedef struct { char key[64]; int occ, inst, type, status, l; float f; char s[256]; } Val;
 typedef struct { char key[64]; int v; char t[96]; } SymE;
-typedef struct { char key[64]; int inst, run; char dir; float ref; } Eff;
+typedef struct { char key[64]; int inst, run; char dir; float ref; char area[64]; } Eff;
 static Val *store, *dflt; static SymE *syms, *names; static Eff *effs;
 static int nstore, ndflt, nsyms, nnames, neffs, loaded, initialised;
 static ProjectData project; static ResultDetails details; static MsrResults summary; static int have_results;
@@ -77,7 +77,7 @@ static void load_data(void)
     else if (*line == 'S' || *line == 'N') { SymE *s = *line == 'S' ? GROW(syms, nsyms) : GROW(names, nnames);
       cpy(s->key, p[1], 64); s->v = atoi(p[2]); cpy(s->t, p[3], 96); }
     else if (*line == 'E' && n >= 6) { Eff *e = GROW(effs, neffs); cpy(e->key, p[1], 64); e->inst = atoi(p[2]);
-      e->run = atoi(p[3]); e->dir = *p[4]; e->ref = (float)atof(p[5]); } }
+      e->run = atoi(p[3]); e->dir = *p[4]; e->ref = (float)atof(p[5]); cpy(e->area, p[6], 64); } }
   fclose(f); }
 
 static Val *find(Val *a, int n, const char *key, int occ, int inst)
@@ -158,7 +158,8 @@ int SPCBDB_GetNameArray(SymArray *a)
   a->iNumSymbols = n; return 0; }
 
 /* Library path: per run, the end uses of a building of the stored size, open the stored hours, scaled for
-   the location; HVAC end uses follow the run's inputs (data-file 'E' lines: value/ref or ref/value). */
+   the location; HVAC end uses follow the run's inputs (data-file 'E' lines: value/ref or ref/value, applied
+   to the share of the building that an area key names, if any). */
 static void building_run(int run, RunDetails *r)
 { static const float kwh[13] = {0, 3.6f, .2f, 3, .2f, 3, .3f, .5f, 1.5f, .3f, .05f, .2f, .4f}, hvac[13] = {0,0,0,0,1,1,1,1,1,0,1,0,0};
   float area = num("DEERProto:SPCInp_BldgSize", 0, 0) + num("DEERProto:SPCInp_SecBldgSize", 0, 0), hours = 0, g = 1;
@@ -166,7 +167,8 @@ static void building_run(int run, RunDetails *r)
   for (int d = 0; d < 7; d++) { float o = num("ShellWiz:OpenSeas1", 0, d), s = num("ShellWiz:CloseSeas1", 0, d);
     if (o > 0 && s > o) hours += (s - o) / 4 * 52; }
   for (int i = 0; i < neffs; i++) if (effs[i].run == run) { float v = num(effs[i].key, 0, effs[i].inst);
-    if (v > 0 && effs[i].ref > 0) g *= effs[i].dir == '+' ? v / effs[i].ref : effs[i].ref / v; }
+    float w = *effs[i].area && area > 0 ? num(effs[i].area, 0, 0) / area : 1; /* share of the building the measure covers */
+    if (v > 0 && effs[i].ref > 0) g *= 1 + w * ((effs[i].dir == '+' ? v / effs[i].ref : effs[i].ref / v) - 1); }
   memset(r, 0, sizeof *r);
   for (int i = 1; i < 13; i++) { float e = area * kwh[i] * (i == 12 ? 1 : hours / 3000) * (hvac[i] ? g : 1) * (i == 5 || i == 6 ? c : i == 4 || i == 10 ? 1.6f - c : 1);
     r->energy.e[i] = e; r->peak.e[i] = i == 12 || hours <= 0 ? 0 : e / (hours * .8f); r->noncoin.e[i] = i == 12 ? e / 4000 : r->peak.e[i] * 1.15f;

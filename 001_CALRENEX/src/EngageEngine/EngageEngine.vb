@@ -649,6 +649,7 @@ Namespace EngageEngine
 
 			' pre-set some values
 			m_spcInps.pAdditionalData = IntPtr.Zero
+			ReDim m_spcInps.iOnTime(6), m_spcInps.iOffTime(6), m_spcInps.iPeakOnTime(6), m_spcInps.iPeakOffTime(6), m_spcInps.fNonPeakLevel(6)
 
 			' get the generic information
 			m_measureType = DatabaseFuncs.LookupMeasureType(CShort(iMeasureID))
