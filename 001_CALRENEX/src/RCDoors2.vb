@@ -526,7 +526,6 @@ Friend Class RCDoors2
         Dim fmt As New RCDoorsMeasure.RCDoorsFormatter
         Dim dtDoorDevices As New DataTable
         Dim dtOpenDoorDevices As New DataTable
-        Dim da As New OleDb.OleDbDataAdapter
         '
         ' ** OpensTo
         cmbOpensTo.Items.Clear()
@@ -567,11 +566,11 @@ Friend Class RCDoors2
         cmbOpenDoorDevice.Items.Clear()
         '
         rs = WorkingDatabase.Execute("SELECT * FROM RCDDoorTypes")
-        da.Fill(dtDoorDevices, rs)
+        rs.Fill(dtDoorDevices)
         rs.Close()
         '
         rs = WorkingDatabase.Execute("SELECT * FROM RCDDoorTypes WHERE Description not like 'standard%'")
-        da.Fill(dtOpenDoorDevices, rs)
+        rs.Fill(dtOpenDoorDevices)
         rs.Close()
         rs = Nothing
         '
