@@ -1,4 +1,5 @@
 Public Class SPCBuildingMeasureSpecs : Inherits EngageAPI.UserControls.Ctrl_BuildingMeasureSpecs
+    Private m_MeasID As EngageAPI.Measures.MeasureID
 
     Public Sub New(ByRef Project As EngageAPI.BuildingProject, ByVal MeasureID As EngageAPI.Measures.MeasureID, ByRef Appearance As EngageAPI.UserControls.IAppearance)
         MyBase.New(Project, Appearance)

@@ -118,8 +118,8 @@ Friend Module Jet
         If d = "" Then Return DataTypeEnum.adEmpty
         If d.Contains("MEMO") OrElse d.Contains("LONGTEXT") OrElse d.Contains("CLOB") Then Return DataTypeEnum.adLongVarWChar
         If d.Contains("CHAR") OrElse d.Contains("TEXT") OrElse d.Contains("STRING") Then Return DataTypeEnum.adVarWChar
-        If d.Contains("BLOB") OrElse d.Contains("BINARY") OrElse d.Contains("IMAGE") OrElse d.Contains("OLE") Then Return DataTypeEnum.adLongVarBinary
         If d.Contains("BOOL") OrElse d.StartsWith("BIT") OrElse d.Contains("YESNO") OrElse d.Contains("LOGICAL") Then Return DataTypeEnum.adBoolean
+        If d.Contains("BLOB") OrElse d.Contains("BINARY") OrElse d.Contains("IMAGE") OrElse d.Contains("OLEOBJECT") Then Return DataTypeEnum.adLongVarBinary
         If d.Contains("DATE") OrElse d.Contains("TIME") Then Return DataTypeEnum.adDate
         If d.Contains("CURRENCY") OrElse d.Contains("MONEY") Then Return DataTypeEnum.adCurrency
         If d.Contains("BIGINT") Then Return DataTypeEnum.adBigInt
@@ -162,7 +162,10 @@ Friend Module Jet
                         Return CDate(v)
                     End If
                     Return Date.FromOADate(CDbl(v))
-                Case DataTypeEnum.adInteger, DataTypeEnum.adUnsignedInt : Return CInt(v)
+                Case DataTypeEnum.adInteger, DataTypeEnum.adUnsignedInt
+                    Dim l As Long = CLng(v)
+                    If l >= Integer.MinValue AndAlso l <= Integer.MaxValue Then Return CInt(l)
+                    Return l
                 Case DataTypeEnum.adSmallInt, DataTypeEnum.adUnsignedSmallInt : Return CShort(v)
                 Case DataTypeEnum.adTinyInt, DataTypeEnum.adUnsignedTinyInt : Return CByte(v)
                 Case DataTypeEnum.adBigInt, DataTypeEnum.adUnsignedBigInt : Return CLng(v)
