@@ -858,14 +858,15 @@ INSERT INTO DCVDef (WeatherZone, "Economy Cycle", "Equip Efficiency", "Bldg Type
   (13, 1, 2, 2, 5000.0, 3.45, 2.83, 7245, 5651),
   (13, 1, 2, 2, 50000.0, 34.5, 28.29, 72450, 56511);
 -- average pump efficiency by flow (gpm) and pump type
-INSERT INTO PumpSystemEfficiency (FlowRate, Type0_Avg, Type1_Avg, Type2_Avg, Type3_Avg, Type4_Avg, Type5_Avg, Type6_Avg, Type7_Avg, Type8_Avg) VALUES
-  (50.0, 0.569, 0.586, 0.597, 0.602, 0.601, 0.594, 0.581, 0.562, 0.537),
-  (100.0, 0.59, 0.607, 0.618, 0.623, 0.622, 0.615, 0.602, 0.583, 0.558),
-  (250.0, 0.618, 0.635, 0.646, 0.651, 0.65, 0.643, 0.63, 0.611, 0.586),
-  (500.0, 0.639, 0.656, 0.667, 0.672, 0.671, 0.664, 0.651, 0.632, 0.607),
-  (1000.0, 0.66, 0.677, 0.688, 0.693, 0.692, 0.685, 0.672, 0.653, 0.628),
-  (2500.0, 0.688, 0.705, 0.716, 0.721, 0.72, 0.713, 0.7, 0.681, 0.656),
-  (5000.0, 0.709, 0.726, 0.737, 0.742, 0.741, 0.734, 0.721, 0.702, 0.677);
+-- Pump efficiency in percent by flow (gpm) and PumpSystem.PumpTypes (0-8): average and best in class
+INSERT INTO PumpSystemEfficiency (FlowRate, Type0_Avg, Type1_Avg, Type2_Avg, Type3_Avg, Type4_Avg, Type5_Avg, Type6_Avg, Type7_Avg, Type8_Avg, Type0_Max, Type1_Max, Type2_Max, Type3_Max, Type4_Max, Type5_Max, Type6_Max, Type7_Max, Type8_Max) VALUES
+  (50.0, 56.9, 58.6, 59.7, 60.2, 60.1, 59.4, 58.1, 56.2, 53.7, 62.9, 64.6, 65.7, 66.2, 66.1, 65.4, 64.1, 62.2, 59.7),
+  (100.0, 59.0, 60.7, 61.8, 62.3, 62.2, 61.5, 60.2, 58.3, 55.8, 65.0, 66.7, 67.8, 68.3, 68.2, 67.5, 66.2, 64.3, 61.8),
+  (250.0, 61.8, 63.5, 64.6, 65.1, 65.0, 64.3, 63.0, 61.1, 58.6, 67.8, 69.5, 70.6, 71.1, 71.0, 70.3, 69.0, 67.1, 64.6),
+  (500.0, 63.9, 65.6, 66.7, 67.2, 67.1, 66.4, 65.1, 63.2, 60.7, 69.9, 71.6, 72.7, 73.2, 73.1, 72.4, 71.1, 69.2, 66.7),
+  (1000.0, 66.0, 67.7, 68.8, 69.3, 69.2, 68.5, 67.2, 65.3, 62.8, 72.0, 73.7, 74.8, 75.3, 75.2, 74.5, 73.2, 71.3, 68.8),
+  (2500.0, 68.8, 70.5, 71.6, 72.1, 72.0, 71.3, 70.0, 68.1, 65.6, 74.8, 76.5, 77.6, 78.1, 78.0, 77.3, 76.0, 74.1, 71.6),
+  (5000.0, 70.9, 72.6, 73.7, 74.2, 74.1, 73.4, 72.1, 70.2, 67.7, 76.9, 78.6, 79.7, 80.2, 80.1, 79.4, 78.1, 76.2, 73.7);
 -- SpeedFraction in percent; the 100 row is the full-load efficiency
 INSERT INTO PumpSystemVSDPerformance (SpeedFraction, VSDEfficiency, NormalizedEfficiency) VALUES
   (10.0, 0.772, 0.71),
@@ -878,110 +879,89 @@ INSERT INTO PumpSystemVSDPerformance (SpeedFraction, VSDEfficiency, NormalizedEf
   (80.0, 0.963, 0.981),
   (90.0, 0.968, 0.994),
   (100.0, 0.97, 1.0);
-INSERT INTO FanSystemFanTypes (ID, Name, System, IsExhaust) VALUES
-  (1, 'Centrifugal airfoil supply fan', 1, 0),
-  (2, 'Centrifugal forward-curved supply fan', 1, 0),
-  (3, 'Vane axial supply fan', 1, 0),
-  (4, 'Centrifugal exhaust fan', 2, -1),
-  (5, 'Propeller exhaust fan', 2, -1);
+-- ID = FanProperties.FanTypes; System = FanSystemMeasure.FanSystemTypes; Efficiency = peak static efficiency, percent
+INSERT INTO FanSystemFanTypes (ID, Name, System, IsExhaust, Efficiency) VALUES
+  (1, 'Centrifugal airfoil, single inlet', 1, 0, 84.0),
+  (2, 'Centrifugal airfoil, double inlet', 1, 0, 86.0),
+  (3, 'Centrifugal backward-inclined, single inlet', 1, 0, 80.0),
+  (4, 'Centrifugal backward-inclined, double inlet', 1, 0, 82.0),
+  (5, 'Centrifugal radial, single inlet', 1, 0, 68.0),
+  (6, 'Centrifugal radial tip, single inlet', 1, 0, 74.0),
+  (7, 'Centrifugal forward-curved, single inlet', 1, 0, 62.0),
+  (8, 'Centrifugal forward-curved, double inlet', 1, 0, 64.0),
+  (9, 'Centrifugal tubular', 1, 0, 72.0),
+  (10, 'Centrifugal exhaust', 1, -1, 60.0),
+  (11, 'Industrial centrifugal, air handling', 1, 0, 78.0),
+  (12, 'Industrial centrifugal, material handling', 1, 0, 68.0),
+  (13, 'Industrial centrifugal, long shavings', 1, 0, 60.0),
+  (14, 'Vaneaxial', 2, 0, 85.0),
+  (15, 'Tubeaxial', 2, 0, 72.0),
+  (16, 'Propeller', 2, 0, 55.0),
+  (17, 'Axial exhaust', 2, -1, 58.0);
+-- Building-type and vintage IDs are the simulation engine's DEERProto:BldgType and DEERProto:Vintage values
 INSERT INTO EngageSymbols (ID, Type, Description) VALUES
-  (1, 'BuildingType', 'Office - Small'),
-  (2, 'BuildingType', 'Retail - Single Story'),
-  (3, 'BuildingType', 'School - Primary'),
-  (11, 'Vintage', 'Before 1978'),
-  (12, 'Vintage', '1978-1992'),
-  (13, 'Vintage', '1993-2001'),
-  (14, 'Vintage', 'After 2001');
--- MeasureID = GlobalVars.MeasureType
-INSERT INTO EngageMsrBldgVint (MeasureID, BuildingID, VintageID) VALUES
-  (43, 1, 11),
-  (43, 1, 12),
-  (43, 1, 13),
-  (43, 1, 14),
-  (43, 2, 11),
-  (43, 2, 12),
-  (43, 2, 13),
-  (43, 2, 14),
-  (44, 1, 11),
-  (44, 1, 12),
-  (44, 1, 13),
-  (44, 1, 14),
-  (44, 2, 11),
-  (44, 2, 12),
-  (44, 2, 13),
-  (44, 2, 14),
-  (46, 1, 11),
-  (46, 1, 12),
-  (46, 1, 13),
-  (46, 1, 14),
-  (46, 2, 11),
-  (46, 2, 12),
-  (46, 2, 13),
-  (46, 2, 14),
-  (47, 1, 11),
-  (47, 1, 12),
-  (47, 1, 13),
-  (47, 1, 14),
-  (47, 2, 11),
-  (47, 2, 12),
-  (47, 2, 13),
-  (47, 2, 14),
-  (49, 1, 11),
-  (49, 1, 12),
-  (49, 1, 13),
-  (49, 1, 14),
-  (49, 2, 11),
-  (49, 2, 12),
-  (49, 2, 13),
-  (49, 2, 14);
+  (1, 'BuildingType', 'Assembly'),
+  (2, 'BuildingType', 'Education - Primary School'),
+  (3, 'BuildingType', 'Education - Secondary School'),
+  (4, 'BuildingType', 'Education - Community College'),
+  (5, 'BuildingType', 'Education - University'),
+  (6, 'BuildingType', 'Grocery'),
+  (7, 'BuildingType', 'Health/Medical - Hospital'),
+  (8, 'BuildingType', 'Health/Medical - Nursing Home'),
+  (9, 'BuildingType', 'Lodging - Hotel'),
+  (10, 'BuildingType', 'Lodging - Motel'),
+  (11, 'BuildingType', 'Manufacturing - Light Industrial'),
+  (12, 'BuildingType', 'Office - Large'),
+  (13, 'BuildingType', 'Office - Small'),
+  (14, 'BuildingType', 'Restaurant - Sit-Down'),
+  (15, 'BuildingType', 'Restaurant - Fast-Food'),
+  (16, 'BuildingType', 'Retail - Multistory Large'),
+  (17, 'BuildingType', 'Retail - Single-Story Large'),
+  (18, 'BuildingType', 'Retail - Small'),
+  (19, 'BuildingType', 'Storage - Conditioned'),
+  (1, 'Vintage', 'Before 1978'),
+  (2, 'Vintage', '1978 - 1992'),
+  (3, 'Vintage', '1993 - 2001'),
+  (4, 'Vintage', '2002 - 2005'),
+  (5, 'Vintage', '2006 and later');
+-- MeasureID = EngageEngine.EngageMeasure: HVAC unit types (CoolSystemType.ID), their economizer/VSD codes
+-- (MeasureIDEconomizer, MeasureIDVSD, default 58), 51 fan VSD, 505 low-SHGC windows
+INSERT INTO EngageMsrBldgVint (MeasureID, BuildingID, VintageID)
+  WITH m(ID) AS (VALUES (1), (2), (3), (4), (5), (46), (48), (49), (51), (58), (505)),
+       b(ID) AS (VALUES (9), (12), (13), (17), (18))
+  SELECT m.ID, b.ID, v.ID FROM m, b, EngageSymbols v WHERE v.Type = 'Vintage' ORDER BY 1, 2, 3;
 INSERT INTO EngageBldgSizes (BuildingID, MinArea, MaxArea, MinFloors, MaxFloors) VALUES
-  (1, 1000.0, 25000.0, 1, 3),
-  (2, 5000.0, 150000.0, 1, 1),
-  (3, 10000.0, 120000.0, 1, 2);
-INSERT INTO EngageLookupBuildingType (ID, BuildingType) VALUES
-  (1, 'Office - Small'),
-  (2, 'Retail - Single Story'),
-  (3, 'School - Primary');
-INSERT INTO EngageLookupVintage (ID, Vintage) VALUES
-  (1, 'Before 1978'),
-  (2, '1978-1992'),
-  (3, '1993-2001'),
-  (4, 'After 2001');
+  (9, 20000.0, 400000.0, 2, 20),
+  (12, 50000.0, 1000000.0, 3, 40),
+  (13, 1000.0, 50000.0, 1, 3),
+  (17, 20000.0, 200000.0, 1, 1),
+  (18, 1000.0, 20000.0, 1, 2);
+INSERT INTO EngageLookupBuildingType (ID, BuildingType)
+  SELECT ID, Description FROM EngageSymbols WHERE Type = 'BuildingType' ORDER BY ID;
+INSERT INTO EngageLookupVintage (ID, Vintage)
+  SELECT ID, Description FROM EngageSymbols WHERE Type = 'Vintage' ORDER BY ID;
+-- IDs are the engine's DEERProto:MsrPrototype values
 INSERT INTO EngageLookupHVACPrototype (ID, HVACPrototype) VALUES
-  (1, 'Packaged single zone'),
-  (2, 'Packaged VAV'),
-  (3, 'Built-up VAV with chiller');
--- ID = simulation measure ID
-INSERT INTO EngageLookupMeasureCompatibility (ID, BuildingTypeID, VintageID, HVACPrototypeID) VALUES
-  (44, 1, 1, 1),
-  (44, 1, 2, 1),
-  (44, 1, 3, 1),
-  (44, 1, 4, 1),
-  (44, 2, 1, 1),
-  (44, 2, 2, 1),
-  (44, 2, 3, 1),
-  (44, 2, 4, 1),
-  (46, 1, 1, 1),
-  (46, 1, 2, 1),
-  (46, 1, 3, 1),
-  (46, 1, 4, 1),
-  (46, 2, 1, 1),
-  (46, 2, 2, 1),
-  (46, 2, 3, 1),
-  (46, 2, 4, 1),
-  (49, 1, 1, 1),
-  (49, 1, 2, 1),
-  (49, 1, 3, 1),
-  (49, 1, 4, 1),
-  (49, 2, 1, 1),
-  (49, 2, 2, 1),
-  (49, 2, 3, 1),
-  (49, 2, 4, 1);
+  (1, 'Packaged Single Zone AC'),
+  (2, 'Packaged Single Zone Heat Pump'),
+  (3, 'Packaged VAV'),
+  (4, 'Built-up VAV with Chiller'),
+  (5, 'Water-Source Heat Pump');
+-- ID = EngageAPI.Measures.MeasureID, with the HVAC prototypes each measure applies to
+INSERT INTO EngageLookupMeasureCompatibility (ID, BuildingTypeID, VintageID, HVACPrototypeID)
+  WITH m(ID, Proto) AS (VALUES (505, 1), (505, 3), (512, 1), (512, 3), (516, 4), (518, 1), (518, 3), (520, 2),
+                               (521, 1), (521, 3), (525, 4), (527, 3), (527, 4), (528, 5)),
+       b(ID) AS (VALUES (9), (12), (13), (17), (18))
+  SELECT m.ID, b.ID, v.ID, m.Proto FROM m, b, EngageLookupVintage v ORDER BY 1, 2, 3, 4;
+-- HVAC system types offered per EngageSymbols building type (BuildingID)
 INSERT INTO EngageLowSHGCWindows (ID, BuildingID, Description) VALUES
-  (1, 1, 'Packaged single zone'),
-  (2, 1, 'Packaged VAV'),
-  (3, 2, 'Packaged single zone'),
-  (4, 3, 'Packaged single zone');
+  (1, 9, 'Packaged single zone'),
+  (2, 9, 'Packaged VAV'),
+  (3, 12, 'Packaged VAV'),
+  (4, 12, 'Built-up VAV with chiller'),
+  (5, 13, 'Packaged single zone'),
+  (6, 17, 'Packaged single zone'),
+  (7, 18, 'Packaged single zone');
 INSERT INTO PrescribedMeasureInformation (ID, MeasureID, MeasureName, MeasureDescription, MeasureTypeID, Unit, Units, Incentive, kWhSavings, ThermsSavings, PeakDemandReduction, LightingMeasure, IROnly, AllowPGE, AllowSDGE, AllowBELRAVEL) VALUES
   (1, 'L101', 'T8 2-lamp fixture replacing T12', 'Replace a 2-lamp T12 magnetic fixture with a 2-lamp T8 electronic fixture', 1, 'fixture', 'fixtures', 15.0, 105.0, -0.5, 0.025, 1, 0, -1, -1, -1),
   (2, 'L102', 'Occupancy sensor, wall mount', 'Wall-mounted occupancy sensor controlling up to 500 W', 11, 'sensor', 'sensors', 30.0, 280.0, 0.0, 0.0, 1, 0, -1, -1, -1),

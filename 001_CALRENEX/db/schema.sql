@@ -358,7 +358,23 @@ CREATE INDEX ix_Customer_key ON Customer (ID);
 
 -- DairyPumpMeasure   key: (ID)
 CREATE TABLE DairyPumpMeasure (
-    ID INTEGER
+    ID                     INTEGER,
+    Location               TEXT COLLATE NOCASE,
+    Description            TEXT COLLATE NOCASE,
+    OpHourPerDayE          INTEGER,
+    OpHourPerDayP          INTEGER,
+    PrimPumpSizeE          INTEGER,
+    PrimPumpSizeP          INTEGER,
+    AddPumpSizeE           INTEGER,
+    AddPumpNumE            INTEGER,
+    PrimASDInstalledP      INTEGER,
+    PrimTypeMotorE         INTEGER,
+    PrimTypeMotorP         INTEGER,
+    AddTypeServiceP        INTEGER,
+    VacuumTypeE            INTEGER,
+    VacuumTypeP            INTEGER,
+    MilkingDemandReduction REAL,
+    WashDemandReduction    REAL
 );
 CREATE INDEX ix_DairyPumpMeasure_key ON DairyPumpMeasure (ID);
 
@@ -731,8 +747,34 @@ CREATE INDEX ix_EngageVSDTowerFansProperties_key ON EngageVSDTowerFansProperties
 
 -- FanSystemMeasure   key: (ID)
 CREATE TABLE FanSystemMeasure (
-    ID           INTEGER,
-    LocationCity INTEGER -- read via LookupIntegerField (must be numeric)
+    ID                  INTEGER,
+    AmbientAirTemp      BOOLEAN,
+    DataType            INTEGER,
+    DesignMaxFlow       REAL,
+    Exhaust             BOOLEAN,
+    FanSystemType       INTEGER,
+    HourInputType       INTEGER,
+    InletAirTemp        REAL,
+    LocationCity        INTEGER,
+    NumFans             INTEGER,
+    NumOperatingModes   INTEGER,
+    OperDays_0          INTEGER,
+    OperDays_1          INTEGER,
+    OperDays_2          INTEGER,
+    OperDays_3          INTEGER,
+    OperDays_4          INTEGER,
+    OperDays_5          INTEGER,
+    OperDays_6          INTEGER,
+    OperDays_7          INTEGER,
+    OperDays_8          INTEGER,
+    OperDays_9          INTEGER,
+    OperDays_10         INTEGER,
+    OperDays_11         INTEGER,
+    ReplacementType0    INTEGER,
+    ReplacementType1    INTEGER,
+    ReportMessages      TEXT COLLATE NOCASE,
+    SystemName          TEXT COLLATE NOCASE,
+    TotalStaticPressure REAL
 );
 CREATE INDEX ix_FanSystemMeasure_key ON FanSystemMeasure (ID);
 
@@ -1262,7 +1304,27 @@ CREATE INDEX ix_OperatingPercentages_key ON OperatingPercentages (ID);
 
 -- PCDMeasure   key: (ID)
 CREATE TABLE PCDMeasure (
-    ID INTEGER -- only referenced through generic copy helpers
+    ID                 INTEGER,
+    IMManufacturer     TEXT COLLATE NOCASE,
+    IMModel            TEXT COLLATE NOCASE,
+    IMSerial           TEXT COLLATE NOCASE,
+    IMUnitCapacity     REAL,
+    IMUnits            INTEGER,
+    PCDManufacturer    TEXT COLLATE NOCASE,
+    PCDModel           TEXT COLLATE NOCASE,
+    PCDSerial          TEXT COLLATE NOCASE,
+    PumpEstMethod      INTEGER,
+    PumpInputPower     REAL,
+    PumpInputUnit      INTEGER,
+    PumpUnits          INTEGER,
+    ThermAnnualOpHours INTEGER,
+    ThermEstMethod     INTEGER,
+    ThermInputPower    REAL,
+    ThermManufacturer  TEXT COLLATE NOCASE,
+    ThermModel         TEXT COLLATE NOCASE,
+    ThermSerial        TEXT COLLATE NOCASE,
+    ThermType          INTEGER,
+    ThermUnits         INTEGER
 );
 CREATE INDEX ix_PCDMeasure_key ON PCDMeasure (ID);
 
@@ -1467,6 +1529,7 @@ CREATE INDEX ix_PumpOffControllerMeasure_key ON PumpOffControllerMeasure (ID);
 CREATE TABLE PumpSystemDetails (
     ID                    INTEGER,
     LineItem              INTEGER,
+    ControlType           INTEGER,
     DriveMotEfficiency    REAL,
     DriveMotEnclosureType INTEGER,
     DriveMotHP            REAL,
@@ -1474,22 +1537,37 @@ CREATE TABLE PumpSystemDetails (
     DriveMotModel         TEXT COLLATE NOCASE,
     DriveMotServiceFactor REAL,
     DriveMotSpeed         REAL,
+    Efficiency            REAL,
     FanMotEfficiency      REAL,
     FanMotEnclosureType   INTEGER,
     FanMotHP              REAL,
     FanMotManufacturer    TEXT COLLATE NOCASE,
     FanMotModel           TEXT COLLATE NOCASE,
     FanMotServiceFactor   REAL,
-    FanMotSpeed           REAL
+    FanMotSpeed           REAL,
+    Flow                  REAL,
+    Manufacturer          TEXT COLLATE NOCASE,
+    Model                 TEXT COLLATE NOCASE,
+    NumOfStages           INTEGER,
+    PumpDischargePressure REAL,
+    PumpID                TEXT COLLATE NOCASE,
+    PumpType              INTEGER,
+    SerialNum             TEXT COLLATE NOCASE,
+    TotalDevelopedHead    REAL
 );
 CREATE INDEX ix_PumpSystemDetails_key ON PumpSystemDetails (ID, LineItem);
 
 -- PumpSystemMeasure   key: (ID)
 CREATE TABLE PumpSystemMeasure (
     ID                    INTEGER,
+    City                  INTEGER,
+    FluidSpecificGravity  REAL,
+    FluidTemp             REAL,
+    FluidType             TEXT COLLATE NOCASE,
     HasReplacement        BOOLEAN,
     HasVSD                BOOLEAN,
     NumOperModes          INTEGER,
+    NumPumps              INTEGER,
     OperatingUnits        INTEGER,
     OperDays_0            INTEGER,
     OperDays_1            INTEGER,
@@ -1503,20 +1581,44 @@ CREATE TABLE PumpSystemMeasure (
     OperDays_9            INTEGER,
     OperDays_10           INTEGER,
     OperDays_11           INTEGER,
+    PumpSystemType        INTEGER,
     ReplacementType0      INTEGER,
     ReplacementType1      INTEGER,
     ReportMessages        TEXT COLLATE NOCASE,
+    SiteFlow              REAL,
+    SiteName              TEXT COLLATE NOCASE,
+    StaticHead            REAL,
+    SupplyPressure        REAL,
+    TotalDevelopedHead    REAL,
     VSDEfficiencyMinSpeed REAL,
     VSDFullLoadEfficiency REAL,
     VSDMinOperatingSpeed  REAL
 );
 CREATE INDEX ix_PumpSystemMeasure_key ON PumpSystemMeasure (ID);
 
--- PumpSystemOperMode   key: (ID)
+-- PumpSystemOperMode   key: (ID, LineItem)
 CREATE TABLE PumpSystemOperMode (
-    ID INTEGER
+    ID             INTEGER,
+    LineItem       INTEGER,
+    AvgFlowRate    REAL,
+    GallonsPerYear REAL,
+    HoursPerYear   INTEGER,
+    IsOnPeak       BOOLEAN,
+    ModeName       TEXT COLLATE NOCASE,
+    Profile0       INTEGER,
+    Profile1       INTEGER,
+    Profile2       INTEGER,
+    Profile3       INTEGER,
+    Profile4       INTEGER,
+    Profile5       INTEGER,
+    Profile6       INTEGER,
+    Profile7       INTEGER,
+    Profile8       INTEGER,
+    Profile9       INTEGER,
+    Profile10      INTEGER,
+    Profile11      INTEGER
 );
-CREATE INDEX ix_PumpSystemOperMode_key ON PumpSystemOperMode (ID);
+CREATE INDEX ix_PumpSystemOperMode_key ON PumpSystemOperMode (ID, LineItem);
 
 -- PVSDMeasure   key: (ID)
 CREATE TABLE PVSDMeasure (
@@ -2291,10 +2393,11 @@ CREATE INDEX ix_EPACTEfficiency_key ON EPACTEfficiency (HP);
 
 -- FanSystemFanTypes   key: (ID)
 CREATE TABLE FanSystemFanTypes (
-    ID        INTEGER, -- assumed: DatabaseFuncs.Id2Name(id, table) is called (FanSystem2.vb:247) but its source is missing
-    IsExhaust BOOLEAN, -- type from code reading
-    Name      TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    System    INTEGER
+    ID         INTEGER,
+    Efficiency REAL,
+    IsExhaust  BOOLEAN,
+    Name       TEXT COLLATE NOCASE,
+    System     INTEGER
 );
 CREATE INDEX ix_FanSystemFanTypes_key ON FanSystemFanTypes (ID);
 
@@ -2523,7 +2626,7 @@ CREATE INDEX ix_ProgramType_key ON ProgramType (ID);
 
 -- PumpSystemEfficiency
 CREATE TABLE PumpSystemEfficiency (
-    FlowRate  REAL, -- no usage evidence; type from name
+    FlowRate  REAL,
     Type0_Avg REAL,
     Type1_Avg REAL,
     Type2_Avg REAL,
@@ -2532,7 +2635,16 @@ CREATE TABLE PumpSystemEfficiency (
     Type5_Avg REAL,
     Type6_Avg REAL,
     Type7_Avg REAL,
-    Type8_Avg REAL
+    Type8_Avg REAL,
+    Type0_Max REAL,
+    Type1_Max REAL,
+    Type2_Max REAL,
+    Type3_Max REAL,
+    Type4_Max REAL,
+    Type5_Max REAL,
+    Type6_Max REAL,
+    Type7_Max REAL,
+    Type8_Max REAL
 );
 
 -- PumpSystemVSDPerformance

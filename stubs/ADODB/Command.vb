@@ -46,6 +46,12 @@ Public Class Parameters
     Public Sub Append(ByVal [Object] As Object)
         List.Add(DirectCast([Object], Parameter))
     End Sub
+
+    Public ReadOnly Property Count() As Integer
+        Get
+            Return List.Count
+        End Get
+    End Property
 End Class
 
 Public Class Parameter
