@@ -1,0 +1,33 @@
+Imports System.IO
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program's globals once per test run, as frmStartScreen does, on fresh copies of the
+''' databases the build made (DocumentDirectory in app.config names the folder).
+''' </summary>
+Friend Module TestDatabases
+    Private m_Started As Boolean
+
+    Public ReadOnly Property OutDir() As String
+        Get
+            Return Path.GetDirectoryName(New Uri(GetType(TestDatabases).Assembly.CodeBase).LocalPath) & "/"
+        End Get
+    End Property
+
+    Public Sub Start()
+        If m_Started Then Exit Sub
+        Dim DBDir As String = "/tmp/CALRENEX.Tests/DB/"
+        If Directory.Exists(DBDir) Then Directory.Delete(DBDir, True)
+        Directory.CreateDirectory(DBDir)
+        File.Copy(OutDir & "CCT2012/DB/Blank2012.MDB", DBDir & "Blank2012.MDB")
+        File.Copy(OutDir & "CCT2012/DB/working2012.mdb", DBDir & "working2012.mdb")
+        CALRENEX.GlobalVars.InitGlobalVars()
+        ' Under the test host the program's folder is the test output.
+        CALRENEX.GlobalVars.sBaseDir = OutDir
+        CALRENEX.GlobalVars.sTemplateDir = OutDir & "Template2012/"
+        CALRENEX.GlobalVars.sManualDir = OutDir & "Manual2012/"
+        m_Started = True
+    End Sub
+End Module
