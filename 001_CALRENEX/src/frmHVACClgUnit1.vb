@@ -38,6 +38,7 @@ Friend Class frmHVACClgUnit1
 	End Property
 
 	Public Sub DoFormDisplay(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short)
+		Dim i As Short
 		SpcNavBar1.FinishEnabled = False
 		bModifiedInit = True
 		iCurProjID = iProjID
@@ -48,6 +49,10 @@ Friend Class frmHVACClgUnit1
 		Call Utils.SetFormHeader(Me, MeasureTypeIDToStr(iMeasType), "Sheet 1 of " & CStr(SheetsPerMeasure(iMeasType, CalcMethod.METHOD_MEASURED_SAVINGS)))
 		' The unit types offered depend on the measure type.
 		Call Utils.LoadCoolSystemType(cmbUnitType, iMeasType)
+		cmbEconomizer.Items.Clear()
+		For i = EconomizerType.NONE To EconomizerType.NONINTEGRATED
+			cmbEconomizer.Items.Add(Utils.EconomizerTypeToStr(i))
+		Next i
 		Call LoadData()
 		bModifiedInit = False
 		Me.Visible = True
@@ -102,12 +107,7 @@ Friend Class frmHVACClgUnit1
 	End Sub
 
 	Private Sub frmHVACClgUnit1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-		Dim i As Short
 		Call Utils2.SetFormColors(Me)
-		cmbEconomizer.Items.Clear()
-		For i = EconomizerType.NONE To EconomizerType.NONINTEGRATED
-			cmbEconomizer.Items.Add(Utils.EconomizerTypeToStr(i))
-		Next i
 		Call Utils.PositionForm(Me, False)
 		Call FormStack.SetToolTips(Me)
 	End Sub
