@@ -67,7 +67,7 @@ Imports ADODB
         Dim rs As Recordset
         Dim strSQL As String
 
-        strSQL = "SELECT * FROM DCVMeasure"
+        strSQL = "SELECT * FROM DCVMeasure WHERE ID=" & ID
         ' With no connection passed in, the shared WorkingDatabase connection is used.
         If DBConn Is Nothing Then
             rs = WorkingDatabase.Execute(strSQL)

@@ -256,7 +256,7 @@ Friend Class PumpSystem4
         m_MeasureInfo.SaveToDB(iCurMeasureID, WorkingDatabase)
     End Sub
 
-    Private Sub PumpSystem4_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub PumpSystem4_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
         PositionForm(Me, False)
 
         ' m_MeasureInfo is Nothing after moving to another sheet, so returning reloads from the
@@ -327,6 +327,12 @@ Friend Class PumpSystem4
             DayInfo = m_MeasureInfo.OperModes(CurDayType)
         End If
         ' Each control is cleared before adding. Binding the same property twice throws.
+        ' Under Mono a cleared binding still writes back on Validating, so the old mode's are stopped first.
+        For Each ctl As Control In New Control() {txtModeName, chkHasWeekdayOps, txtAvgFlowRate}
+            For Each b As Binding In ctl.DataBindings
+                b.DataSourceUpdateMode = DataSourceUpdateMode.Never
+            Next
+        Next
         txtModeName.DataBindings.Clear()
         chkHasWeekdayOps.DataBindings.Clear()
         txtAvgFlowRate.DataBindings.Clear()

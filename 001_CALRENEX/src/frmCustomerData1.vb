@@ -89,6 +89,8 @@ Friend Class frmCustomerData1
 		If Not rs.EOF Then
 			rs.Fields("Name").Value = NonEmptyString(txtCustName.Text)
 			rs.Fields("FTParticipant").Value = IIf(chkFTParticipant.Checked, 1, 0)
+			' The scope pages find the customer by the project's sponsor.
+			rs.Fields("SponsorID").Value = LookupIntegerField("SponsorID", "Project", "ID > 0", 0, WorkingDatabase)
 			rs.Update()
 		End If
 		rs.Close()

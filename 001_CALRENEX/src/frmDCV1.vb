@@ -4,7 +4,7 @@ Friend Class frmDCV1
     Private Shared m_vb6FormDefInstance As frmDCV1
     Private Shared m_InitializingDefInstance As Boolean
 
-    Private m_DCVMeasure As DCVMeasure
+    Private m_DCVMeasure As New DCVMeasure
     Private m_DCVData As DCVData
 
     Private iCurProjID As Short

@@ -242,6 +242,7 @@ Const SC_CLOSE As Int32 = &HF060
             ' The displayed incentive is the electric rate times the clamped kWh savings. For
             ' example, 0.10 × 12,000 kWh gives $1,200.00.
             lblIncentive.Text = Format(fElecIncentRate * kWhSaved, "$#,###,##0.00")
+            CalcSavings = True
 
         End If
 	End Function

@@ -543,7 +543,7 @@ Fix_Exit:
             CloseAllDatabases()
 
             Dim myProcessInfo As System.Diagnostics.ProcessStartInfo = New System.Diagnostics.ProcessStartInfo()
-            myProcessInfo.WorkingDirectory = GlobalVars.sUpdateDir
+            myProcessInfo.WorkingDirectory = GlobalVars.sUpdateDir.TrimEnd("\"c)
             myProcessInfo.FileName = GlobalVars.sUpdateDir & "CALRENEXUpdate.exe"
             myProcessInfo.WindowStyle = System.Diagnostics.ProcessWindowStyle.Normal
             myProcessInfo.Arguments = "/quiet /msicl" & IIf(m_WantRestart, " LAUNCHPRODUCT=2", " LAUNCHPRODUCT=0")
@@ -1116,7 +1116,7 @@ Restore_Year:
                                         m_DownloadProc.StartInfo.WindowStyle = ProcessWindowStyle.Normal
 
                                         m_DownloadProc.StartInfo.FileName = "SPCDownloader.exe"
-                                        m_DownloadProc.StartInfo.WorkingDirectory = sBaseDir
+                                        m_DownloadProc.StartInfo.WorkingDirectory = sBaseDir.TrimEnd("\"c)
 
                                         m_DownloadProc.StartInfo.Arguments = "http://www.spc-updates.example/download/" & CStr(2012) & "/CALRENEXUpdate.exe " & sUpdateDir & "CALRENEXUpdate.exe"
 
@@ -1281,7 +1281,7 @@ Restore_Year:
             Application.Restart()
         End If
     End Sub
-    Private Sub menuUtility_Select(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuUtility.Select
+    Private Sub menuUtility_Select(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuUtility.Click
         Dim Menu As New StartScreenMenu(True)
         Menu.ShowDialog()
     End Sub

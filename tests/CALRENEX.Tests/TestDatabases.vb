@@ -4,8 +4,9 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Starts the program's globals once per test run, as frmStartScreen does, on fresh copies of the
-''' databases the build made (DocumentDirectory in app.config names the folder).
+''' Starts the program once per test run through its start screen (whose start-up runs InitGlobalVars),
+''' on fresh copies of the databases the build made (DocumentDirectory in app.config names the folder).
+''' The pages take their icon from the start screen, so it must be the one made here.
 ''' </summary>
 Friend Module TestDatabases
     Private m_Started As Boolean
@@ -23,7 +24,8 @@ Friend Module TestDatabases
         Directory.CreateDirectory(DBDir)
         File.Copy(OutDir & "CCT2012/DB/Blank2012.MDB", DBDir & "Blank2012.MDB")
         File.Copy(OutDir & "CCT2012/DB/working2012.mdb", DBDir & "working2012.mdb")
-        CALRENEX.GlobalVars.InitGlobalVars()
+        CALRENEX.frmStartScreen.DefInstance.Hide()
+        CALRENEX.GlobalVars.Splash.Close()
         ' Under the test host the program's folder is the test output.
         CALRENEX.GlobalVars.sBaseDir = OutDir
         CALRENEX.GlobalVars.sTemplateDir = OutDir & "Template2012/"

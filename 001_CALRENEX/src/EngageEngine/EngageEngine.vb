@@ -43,7 +43,7 @@ Namespace EngageEngine
 		Private m_owningForm As System.Windows.Forms.Form
 		Private m_progress As MsrProgress
 		Private m_engageResults As MsrAnalRes
-		Private m_calcResults As CalcResults.CALC_RESULTS2
+		Private m_calcResults As New CalcResults.CALC_RESULTS2
 		Private m_measureType As GlobalVars.MeasureType
 		Private m_hasEarlyRetirement As Boolean
 		Private m_totalCoolingTons As Double

@@ -1,0 +1,57 @@
+Imports Xunit
+Imports CALRENEX
+
+Public Class Issue17Tests
+    <Fact>
+    Public Sub IncentiveProgramMenuSavesTheChosenUtilityAndItsProgramType()
+        TestDatabases.Start()
+        Dim iUtil = GlobalVars.iDefaultUtility, iProg = GlobalVars.iDefaultProgramType, iInc = GlobalVars.iDefaultIncentiveProgram
+        Try
+            Dim menu As New StartScreenMenu(False)
+            menu.Show()
+            For i As Integer = 0 To menu.cbUtility.Items.Count - 1
+                If menu.cbUtility.Items(i).iValue = GlobalVars.Utility.PGE Then menu.cbUtility.SelectedIndex = i
+            Next
+            menu.ButtonOK.PerformClick()
+            menu.Close()
+            Assert.Equal("1", DatabaseFuncs.LookupStringField("Message", "Messages", "Code='DefaultUtility'", "", GlobalVars.FinalDatabase))
+            ' The program type follows the new utility.
+            Dim sProg As String = DatabaseFuncs.LookupStringField("Message", "Messages", "Code='DefaultProgramType'", "", GlobalVars.FinalDatabase)
+            Assert.Equal(1, CInt(DatabaseFuncs.LookupIntegerField("UtilityID", "ProgramType", "ID=" & sProg, -1, GlobalVars.FinalDatabase)))
+        Finally
+            GlobalVars.iDefaultUtility = iUtil : GlobalVars.iDefaultProgramType = iProg : GlobalVars.iDefaultIncentiveProgram = iInc
+            GlobalVars.SaveGlobalVars()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NewProjectRefusesIllegalNamesAndTakesATypedOrChosenSponsor()
+        TestDatabases.Start()
+        Assert.True(Utils.bHasIllegalChars("Bad/Name"))
+        Assert.False(Utils.bHasIllegalChars("Good Name"))
+        Dim sProg As String = DatabaseFuncs.ProgramTypeID2FullName("1")
+        Dim iA As Short = DatabaseFuncs.CreateNewProject("Issue17 A", "Issue17 New Sponsor", 0, sProg, GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        Dim iB As Short = DatabaseFuncs.CreateNewProject("Issue17 B", "Issue17 New Sponsor", 0, sProg, GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        Dim iSponA As Short = DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "ID=" & iA, -1, GlobalVars.FinalDatabase)
+        Assert.Equal("Issue17 New Sponsor", DatabaseFuncs.LookupStringField("Name", "Sponsor", "ID=" & iSponA, "", GlobalVars.FinalDatabase))
+        ' The second project chose the sponsor the first one typed.
+        Assert.Equal(iSponA, DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "ID=" & iB, -1, GlobalVars.FinalDatabase))
+    End Sub
+
+    <Fact>
+    Public Sub CustomerPageSavesTheCustomerUnderTheSponsorIntoTheFinalDatabase()
+        TestDatabases.Start()
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Wizard", "Issue17 Wizard Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        DatabaseFuncs.ClearWorkingDB()
+        DatabaseFuncs.CopyToWorkingDB("Issue17 Wizard")
+        DatabaseFuncs.CreateNewEmptyCustomer(iProj)
+        Dim frm As frmCustomerData1 = frmCustomerData1.DefInstance
+        frm.InitCustomerData()
+        frm.DoFormDisplay(1)
+        frm.txtCustName.Text = "Issue17 Customer"
+        frm.SpcNavBar1.cmdSave.PerformClick()
+        frm.Close()
+        Dim iSpon As Short = DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "ID=" & iProj, -1, GlobalVars.FinalDatabase)
+        Assert.Equal("Issue17 Customer", DatabaseFuncs.LookupStringField("Name", "Customer", "SponsorID=" & iSpon, "", GlobalVars.FinalDatabase))
+    End Sub
+End Class

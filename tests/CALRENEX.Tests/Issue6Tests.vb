@@ -1,0 +1,47 @@
+Imports System.IO
+Imports Xunit
+Imports CALRENEX
+
+Public Class Issue6Tests
+    <Fact>
+    Public Sub ProjectGoesToTheWorkingFileAndComesBackToTheFinalFile()
+        TestDatabases.Start()
+        DatabaseFuncs.CreateNewProject("Issue6 Copy", "Issue6 Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        DatabaseFuncs.ClearWorkingDB()
+        DatabaseFuncs.CopyToWorkingDB("Issue6 Copy")
+        Dim iProj As Short = DatabaseFuncs.LookupIntegerField("ID", "Project", "Name='Issue6 Copy'", -1, GlobalVars.WorkingDatabase)
+        Dim iSpon As Short = DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "ID=" & iProj, -1, GlobalVars.WorkingDatabase)
+        Assert.Equal("Issue6 Sponsor", DatabaseFuncs.LookupStringField("Name", "Sponsor", "ID=" & iSpon, "", GlobalVars.WorkingDatabase))
+        ' An edit in the working file reaches the final file on Save.
+        GlobalVars.WorkingDatabase.Execute("UPDATE Sponsor SET Name='Issue6 Renamed' WHERE ID=" & iSpon)
+        DatabaseFuncs.CopyFromWorkingDB()
+        Assert.Equal("Issue6 Renamed", DatabaseFuncs.LookupStringField("Name", "Sponsor", "ID=" & iSpon, "", GlobalVars.FinalDatabase))
+        Assert.Equal(iSpon, DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "Name='Issue6 Copy'", -1, GlobalVars.FinalDatabase))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateTablesBringsTheSchemaUpToTheModel()
+        TestDatabases.Start()
+        Dim sDir As String = "/tmp/CALRENEX.Tests/Issue6/"
+        Directory.CreateDirectory(sDir)
+        File.Copy(TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB", sDir & "old.mdb", True)
+        Dim connDB As New ADODB.Connection, connModel As New ADODB.Connection
+        connDB.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sDir & "old.mdb")
+        connModel.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB")
+        connDB.Execute("ALTER TABLE Sponsor DROP COLUMN City")
+        connDB.Execute("ALTER TABLE Sponsor ADD COLUMN Retired TEXT")
+        connDB.Execute("DROP TABLE ThirdPartyPayee")
+        Assert.True(ADOXWrapper.UpdateTables(connDB, connModel))
+        Dim rs As ADODB.Recordset = connDB.Execute("SELECT * FROM Sponsor")
+        Dim names As New List(Of String)
+        For Each f As ADODB.Field In rs.Fields
+            names.Add(f.Name)
+        Next
+        rs.Close()
+        Assert.Contains("City", names)
+        Assert.DoesNotContain("Retired", names)
+        Assert.Equal(0, connDB.Execute("SELECT COUNT(*) FROM ThirdPartyPayee").Fields(0).Value)
+        connDB.Close()
+        connModel.Close()
+    End Sub
+End Class
