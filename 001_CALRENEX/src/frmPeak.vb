@@ -420,7 +420,7 @@ Friend Class frmPeak
             ' Selecting a saved city runs cmbCity_SelectedIndexChanged, which sets chkDEEREligible
             ' back to checked after the DEEREligible value was loaded above. SelectedItem only
             ' changes when the stored text matches a list entry exactly.
-            cmbCity.SelectedItem = pdRs.Fields("DEERCity").Value
+            If cmbCity.Items.Contains(pdRs.Fields("DEERCity").Value) Then cmbCity.SelectedItem = pdRs.Fields("DEERCity").Value
             cmbCity.Visible = True
 
         Else
@@ -834,7 +834,7 @@ Friend Class frmPeak
                 cityID = iMeasID
             Case 37
                 JnTable = "PumpSystemMeasure"
-                JnField = "CityID"
+                JnField = "City"
                 cityID = iMeasID
             Case 53
                 JnTable = "FanSystemMeasure"

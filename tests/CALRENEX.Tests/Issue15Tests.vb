@@ -43,4 +43,24 @@ Public Class Issue15Tests
         Assert.Contains("$987.60", sHtml)
         Assert.Contains("19,134", sHtml)
     End Sub
+
+    <Fact>
+    Public Sub EachManualSectionOpensAnExistingFileInTheViewer()
+        TestDatabases.Start()
+        Dim uWas As GlobalVars.Utility = GlobalVars.iDefaultUtility
+        Dim pdf As Object = frmHelpViewer.DefInstance.Pdf1
+        Dim fFile As Reflection.FieldInfo = pdf.GetType().GetField("m_File", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each u As GlobalVars.Utility In New GlobalVars.Utility() {GlobalVars.Utility.PGE, GlobalVars.Utility.SDGE, GlobalVars.Utility.BELRAVEL}
+            GlobalVars.iDefaultUtility = u
+            Dim sections As New List(Of String)(Utils.ManualSectionToStrArr(0))
+            sections.Add("S1. Policy")
+            For Each sName As String In sections
+                fFile.SetValue(pdf, "")
+                Utils.getManualSection(sName, frmStartScreen.DefInstance, 0, 1)
+                Assert.True(File.Exists(CStr(fFile.GetValue(pdf))), u.ToString() & ": " & sName)
+            Next
+        Next
+        GlobalVars.iDefaultUtility = uWas
+        frmHelpViewer.DefInstance.Close()
+    End Sub
 End Class

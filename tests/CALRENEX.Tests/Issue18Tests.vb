@@ -4,6 +4,21 @@ Imports CALRENEX
 
 Public Class Issue18Tests
     <Fact>
+    Public Sub PeakWorksheetTakesThePumpMeasuresCity()
+        TestProject.Make("Pk18", 5000, 700)
+        Dim iMeas As Short = CShort(GlobalVars.WorkingDatabase.Execute("SELECT MAX(ID) FROM Measure").Fields(0).Value)
+        GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET MeasureTypeID=37 WHERE ID=" & iMeas)
+        GlobalVars.WorkingDatabase.Execute("INSERT INTO PumpSystemMeasure (ID, City) VALUES (" & iMeas & ", 2)")
+        Dim iYear As Short = GlobalVars.iProjectYear
+        GlobalVars.iProjectYear = 2012
+        Dim f As frmPeak = frmPeak.DefInstance
+        f.DoFormDisplay(iMeas)
+        GlobalVars.iProjectYear = iYear
+        Assert.Equal("Fresno 93721", f.cmbCity.SelectedItem)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub EmailLandsInTheOutboxWithItsAttachment()
         TestDatabases.Start()
         Dim sBox As String = "/tmp/CALRENEX.Tests/Outbox18"
@@ -12,6 +27,17 @@ Public Class Issue18Tests
         File.WriteAllText("/tmp/CALRENEX.Tests/att18.txt", "attached")
         Dim f As frmAppEmail = frmAppEmail.DefInstance
         f.Show()
+        ' An empty To is refused with a message box (closed here as the user would) and nothing is sent.
+        Dim t As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               For Each o As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If o.Modal Then o.Close()
+                               Next
+                           End Sub
+        f.txtTo.Text = " "
+        f.cmdOK.PerformClick()
+        t.Dispose()
+        Assert.False(Directory.Exists(sBox))
         f.txtTo.Text = "someone@example.com"
         f.txtSubject.Text = "Submittal 18"
         f.txtBody.Text = "Body 18"
