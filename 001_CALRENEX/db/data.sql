@@ -573,10 +573,10 @@ INSERT INTO DripCropType (ID, "Crop Type", Name) VALUES
   (2, 2, 'Orchard'),
   (3, 3, 'Vineyard');
 INSERT INTO DripCropEfficiency (ID, "Crop Name", "Crop Type", KcAB, KcCD, KcE, PercSeasonB, PercSeasonC, PercSeasonD) VALUES
-  (1, 'Tomatoes', 1, 0.6, 1.15, 0.8, 0.25, 0.4, 0.3),
-  (2, 'Lettuce', 1, 0.7, 1.0, 0.95, 0.2, 0.3, 0.4),
-  (3, 'Almonds', 2, 0.4, 0.95, 0.7, 0.2, 0.25, 0.45),
-  (4, 'Wine Grapes', 3, 0.3, 0.7, 0.45, 0.15, 0.25, 0.45);
+  (1, 'Tomatoes', 1, 0.6, 1.15, 0.8, 25, 65, 95),
+  (2, 'Lettuce', 1, 0.7, 1.0, 0.95, 20, 50, 90),
+  (3, 'Almonds', 2, 0.4, 0.95, 0.7, 20, 45, 90),
+  (4, 'Wine Grapes', 3, 0.3, 0.7, 0.45, 15, 40, 85);
 INSERT INTO DripSoilType (ID, SoilType) VALUES
   (1, 'Sandy'),
   (2, 'Loam'),

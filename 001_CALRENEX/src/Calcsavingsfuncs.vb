@@ -305,10 +305,12 @@ Module CalcSavingsFuncs
     Public Sub ClearCalcSavingsMeasure(ByRef CalcMeasure As CalcSavingsMeasure)
         Dim iLine As Short
 
-        ' MeasType is deliberately kept. Slot 0 of each array is not touched.
+        ' MeasType is deliberately kept. The arrays are sized here before they are cleared.
+        CalcMeasure.Initialize()
         CalcMeasure.BldgType = 0
         CalcMeasure.City = 0
         For iLine = 1 To 20
+            CalcMeasure.LineItems(iLine).Initialize()
             CalcMeasure.LineItems(iLine).EquipCodeID(1) = 0
             CalcMeasure.LineItems(iLine).Quantity(1) = 0
             CalcMeasure.LineItems(iLine).Demand(1) = 0

@@ -220,8 +220,8 @@ Friend Class frmDripIrrigation2
 					End If
 
 					txtArea.Text = CStr(CurInfo.LineItems(iCurItem).CropArea)
-					datPlantingDate.Text = CStr(CurInfo.LineItems(iCurItem).PlantingDate)
-					datHarvestDate.Text = CStr(CurInfo.LineItems(iCurItem).HarvestDate)
+					datPlantingDate.Value = DateTime.Parse(CStr(CurInfo.LineItems(iCurItem).PlantingDate))
+					datHarvestDate.Value = DateTime.Parse(CStr(CurInfo.LineItems(iCurItem).HarvestDate))
 
 					If CurInfo.LineItems(iCurItem).SoilType > 0 Then
 						Call SelMatchingItem(cmbSoilType, DatabaseFuncs.LookupStringField("[SoilType]", "DripSoilType", "ID=" & CurInfo.LineItems(iCurItem).SoilType, "", Nothing))

@@ -11,9 +11,9 @@ Public Class Issue24Tests
         Dim iProj As Short = DatabaseFuncs.CreateNewProject(sName, sName & " Sponsor", 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
         DatabaseFuncs.CreateNewEmptySite(iProj)
         Dim iMeas As Short = DatabaseFuncs.CreateNewEmptyMeasure(iProj)
+        DatabaseFuncs.CopyToWorkingDB(sName)
         DatabaseFuncs.SetMeasureType(iMeas, iType)
         DatabaseFuncs.SetMeasureCalcMethod(iMeas, iMethod)
-        DatabaseFuncs.CopyToWorkingDB(sName)
         DatabaseFuncs.SetMeasureProgramType(iMeas, GlobalVars.iDefaultProgramType)
         If sTable <> "" Then DatabaseFuncs.CreateMeasureEntry(iMeas, sTable, iType, iMethod)
         Return iMeas
@@ -79,5 +79,59 @@ Public Class Issue24Tests
         Dim dRate As Double = GenMeasureFuncs.getGenMeasureIncentiveRate(iMeas, d.EndUseId)
         Assert.True(dRate > 0)
         Assert.Equal(2000 * dRate, MarketTransformationFuncs.getMarketTransformationMeasureIncentive(iMeas), 6)
+    End Sub
+
+    <Fact>
+    Public Sub M34_PeakIncentiveIsTheDispatchableKWTimesTheRate()
+        Dim iMeas As Short = NewMeasure("DR24", "", GlobalVars.MeasureType.TYPE_PGE_DEMAND_RESPONSE, GlobalVars.CalcMethod.METHOD_GENERAL)
+        Dim f As PeakIncentive = PeakIncentive.DefInstance
+        f.Show()
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, f)
+        f.txtQualRed.Text = "12.5"
+        GetType(PeakIncentive).GetMethod("cmdSave_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f, EventArgs.Empty})
+        f.Close()
+        Assert.Equal(3125.0, WorkingValue("SELECT Incentive FROM MeasureDemandReduction WHERE ID=" & iMeas))
+    End Sub
+
+    <Fact>
+    Public Sub M18_DripSheetsShowTheCropAndSaveTheSavings()
+        Dim iMeas As Short = NewMeasure("Drip24", "DripIrrigationMeasure", GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim m As New DripIrrigationMeasure
+        m.Site.ETZone = 1 : m.Site.WellDepth = 100 : m.Site.PumpLift = 50 : m.Site.Flow = 500 : m.Site.PressureHead = 30 : m.Site.OverallPumpEff = 70
+        m.Site.PipeDiameter = 6 : m.Site.DistanceWellPump = 100
+        m.SaveDripMeasureInfo(iMeas, GlobalVars.WorkingDatabase)
+        Dim c As DripIrrigationMeasure.CropMeasure
+        c.Initialize()
+        With c.LineItems(1)
+            .CropType = 1 : .CropName = 1 : .CropArea = 40 : .SoilType = 2
+            .PlantingDate = #3/1/2024# : .HarvestDate = #8/1/2024#
+            .ExABMethod = 1 : .ExBCMethod = 1 : .ExCDMethod = 1 : .ExDEMethod = 1
+            .PrABMethod = 3 : .PrBCMethod = 3 : .PrCDMethod = 3 : .PrDEMethod = 3
+        End With
+        m.SaveCropDetailInfo(iMeas, c)
+        frmDripIrrigation2.DefInstance.DripIrrigationMeas = m
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmDripIrrigation2.DefInstance)
+        Assert.Equal(#3/1/2024#, frmDripIrrigation2.DefInstance.datPlantingDate.Value)
+        frmDripIrrigation2.DefInstance.Close()
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmDripIrrigation3.DefInstance)
+        frmDripIrrigation3.DefInstance.Close()
+        Assert.True(WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas) > 0)
+    End Sub
+
+    <Fact>
+    Public Sub M30_CalcSavingsStoresTheLineItemsSavings()
+        Dim iMeas As Short = NewMeasure("CS24", "", GlobalVars.MeasureType.TYPE_LIGHTING, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
+        DatabaseFuncs.CreateCSEntry(iMeas)
+        Dim d As CalcSavingsFuncs.CalcSavingsMeasure
+        d.MeasType = GlobalVars.MeasureType.TYPE_LIGHTING
+        CalcSavingsFuncs.LoadCSMeasure(iMeas, d)
+        d.BldgType = 1
+        d.LineItems(1).EquipCodeID(1) = 1 : d.LineItems(1).Quantity(1) = 10 : d.LineItems(1).Demand(1) = 0.1
+        d.LineItems(1).EquipCodeID(2) = 2 : d.LineItems(1).Quantity(2) = 10 : d.LineItems(1).Demand(2) = 0.06
+        CalcSavingsFuncs.SaveCSMeasure(iMeas, d)
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmCalcSavings2.DefInstance)
+        frmCalcSavings2.DefInstance.Close()
+        Assert.Equal(0.4, WorkingValue("SELECT SavedKW FROM Measure WHERE ID=" & iMeas), 6)
+        Assert.Equal(0.4 * 3400, WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas), 6)
     End Sub
 End Class

@@ -1,0 +1,85 @@
+Imports System.IO
+Imports Xunit
+Imports CALRENEX
+
+Public Class Issue19Tests
+    Implements IDisposable
+    ' The calculator state these tests set is put back for the tests that follow.
+    Private ReadOnly m_AppState As GlobalVars.ApplicationState = GlobalVars.iAppState
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        GlobalVars.iAppState = m_AppState
+    End Sub
+
+    ' A measure kept under project 0, made as frmMeasure.PerformCreateCalcMeasure makes it.
+    Private Function NewCalcMeasure(ByVal sName As String) As Short
+        GlobalVars.FinalDatabase = GlobalVars.Final2012
+        GlobalVars.WorkingDatabase = GlobalVars.Working2012
+        DatabaseFuncs.ClearWorkingDB()
+        Dim id As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
+        GlobalVars.iCurCalcMeasure = id
+        GlobalVars.iAppState = GlobalVars.ApplicationState.APP_CALC
+        DatabaseFuncs.CopyToWorkingDB("Energy Savings Calculator", Nothing)
+        DatabaseFuncs.SetMeasureName(id, sName)
+        DatabaseFuncs.SetMeasureType(id, GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION)
+        Return id
+    End Function
+
+    <Fact>
+    Public Sub CalculatorMeasureIsKeptUnderProjectZeroWithItsName()
+        TestDatabases.Start()
+        Dim id As Short = NewCalcMeasure("Calc A24")
+        DatabaseFuncs.CopyFromWorkingDB()
+        Assert.Equal("Calc A24", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & id, "", GlobalVars.Final2012))
+        Assert.Equal(0S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & id, -1, GlobalVars.Final2012))
+    End Sub
+
+    <Fact>
+    Public Sub ImportedMeasureGetsANewIdUnderProjectZero()
+        TestDatabases.Start()
+        Dim src As String = "/tmp/CALRENEX.Tests/DB/Import19.mdb"
+        File.Copy(TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB", src, True)
+        Dim conn As New ADODB.Connection
+        Assert.True(DatabaseFuncs.OpenDatabase(conn, src))
+        GlobalVars.FinalDatabase = conn
+        Dim orig As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
+        DatabaseFuncs.SetStringField("Name", "Measure", "ID=" & orig, "Imported A31", conn)
+        ' As frmImport.cmdOK_Click does for a measure row.
+        Dim newId As Integer = Import.getNewID("Measure", GlobalVars.Final2012, "ID")
+        Import.ImportMeasure(0, newId, GlobalVars.Final2012, CInt(orig), conn, False, True)
+        conn.Close()
+        GlobalVars.FinalDatabase = GlobalVars.Final2012
+        Assert.NotEqual(CInt(orig), newId)
+        Assert.Equal("Imported A31", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & newId, "", GlobalVars.Final2012))
+        Assert.Equal(0S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & newId, -1, GlobalVars.Final2012))
+    End Sub
+
+    <Fact>
+    Public Sub SavedMeasureBecomesANewProject()
+        TestDatabases.Start()
+        Dim id As Short = NewCalcMeasure("Calc A27")
+        DatabaseFuncs.CopyFromWorkingDB()
+        ' As frmMeasure.cmdNewProject_Click does.
+        Dim proj As Short = DatabaseFuncs.CreateNewProject("Project A27", "", 0, "", 0, GlobalVars.iDefaultIncentiveProgram)
+        DatabaseFuncs.LinkProjID2CalcMeasureID(proj, id)
+        DatabaseFuncs.CreateNewEmptyCustomer(proj)
+        DatabaseFuncs.CreateNewEmptySite(proj)
+        DatabaseFuncs.ClearWorkingDB()
+        Import.DoImport(CInt(proj), GlobalVars.FinalDatabase, GlobalVars.WorkingDatabase, Nothing, True)
+        Assert.Equal(proj, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & id, -1, GlobalVars.WorkingDatabase))
+        Assert.Equal("Calc A27", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & id, "", GlobalVars.WorkingDatabase))
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsVersionLogoNoticesAndSupport()
+        TestDatabases.Start()
+        Dim f As New frmAbout
+        f.Show()
+        Assert.Equal("Version " & FileVersionInfo.GetVersionInfo(GetType(frmAbout).Assembly.Location).ProductVersion, f.lblVersion.Text)
+        Assert.NotNull(f.imgIcon.Image)
+        Assert.Contains("Notices", f.rtbDisclaimers.Text)
+        f.cmdSupport.PerformClick()
+        Assert.StartsWith("For software support, contact", f.txtlblTitle.Text)
+        f.Close()
+    End Sub
+End Class
