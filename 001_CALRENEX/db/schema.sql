@@ -645,7 +645,7 @@ CREATE INDEX ix_EngageLowSHGCWindowsProperties_key ON EngageLowSHGCWindowsProper
 -- EngageMeasure   key: (ID)
 CREATE TABLE EngageMeasure (
     ID          INTEGER,
-    ProjectData INTEGER
+    ProjectData BLOB
 );
 CREATE INDEX ix_EngageMeasure_key ON EngageMeasure (ID);
 

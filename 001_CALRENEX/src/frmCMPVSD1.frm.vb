@@ -225,7 +225,7 @@ Partial Friend Class frmCMPVSD1
 		Dim i As Short
 		
 		'positioned here because it is only executed if data changes
-		iStrategy = StrategyStrToID(cboOperStrategy.SelectedItem)
+		iStrategy = StrategyStrToID(cboOperStrategy.Text)
 		' Pump strategies zero and lock speed boxes 1 to 4. Setting Text fires their change
 		' handlers, which clears the matching hour slots and re-totals.
 		If iStrategy = Strategies.POS_DISPLACEMENT_PUMP Or iStrategy = Strategies.CENTRIFUGAL_PUMP Then
@@ -502,7 +502,7 @@ Partial Friend Class frmCMPVSD1
 		rs.Fields("Function").Value = txtFunction.Text & " "
 		rs.Fields("Designation").Value = txtDesignation.Text & " "
 		rs.Fields("Quantity").Value = iQuantity
-		rs.Fields("Strategy").Value = StrategyStrToID(cboOperStrategy.SelectedItem)
+		rs.Fields("Strategy").Value = StrategyStrToID(cboOperStrategy.Text)
 		rs.Update()
 		rs.Close()
 		

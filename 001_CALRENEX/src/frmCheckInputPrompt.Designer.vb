@@ -113,6 +113,7 @@
 		Me.cmdOK.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.cmdOK.TabStop = True
 		Me.cmdOK.Name = "cmdOK"
+		Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
 		Me.cmdCancel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		Me.CancelButton = Me.cmdCancel
 		Me.cmdCancel.Text = "&Cancel"
@@ -128,6 +129,7 @@
 		Me.cmdCancel.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.cmdCancel.TabStop = True
 		Me.cmdCancel.Name = "cmdCancel"
+		Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
 		Me.fraFooter1.BackColor = System.Drawing.Color.FromARGB(0, 192, 192)
 		Me.fraFooter1.Size = New System.Drawing.Size(105, 41)
 		Me.fraFooter1.Location = New System.Drawing.Point(0, 112)

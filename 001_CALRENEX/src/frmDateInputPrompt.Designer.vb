@@ -75,6 +75,7 @@ Partial Class frmDateInputPrompt
         Me.cmdOK.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmdOK.Location = New System.Drawing.Point(112, 16)
         Me.cmdOK.Name = "cmdOK"
+        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdOK.Size = New System.Drawing.Size(73, 17)
         Me.cmdOK.TabIndex = 1

@@ -187,6 +187,7 @@ Partial Class frmMultOptionTextPrompt
 		Me.cmdCancel.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.cmdCancel.TabStop = True
 		Me.cmdCancel.Name = "cmdCancel"
+		Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
 		Me.cmdOK.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		Me.cmdOK.Text = "&OK"
 		Me.AcceptButton = cmdOK
@@ -202,6 +203,7 @@ Partial Class frmMultOptionTextPrompt
 		Me.cmdOK.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.cmdOK.TabStop = True
 		Me.cmdOK.Name = "cmdOK"
+		Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
 		Me.Label2.TextAlign = System.Drawing.ContentAlignment.TopRight
 		Me.Label2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
 		Me.Label2.Text = "Project Name"

@@ -89,6 +89,7 @@ Partial Class frmMultiTextInputPrompt
         Me.cmdCancel.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdCancel.TabStop = True
         Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.cmdOK.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.cmdOK.Text = "&OK"
         Me.cmdOK.Size = New System.Drawing.Size(73, 17)
@@ -103,6 +104,7 @@ Partial Class frmMultiTextInputPrompt
         Me.cmdOK.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdOK.TabStop = True
         Me.cmdOK.Name = "cmdOK"
+        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.txtUserInput.AutoSize = False
         Me.txtUserInput.Size = New System.Drawing.Size(217, 35)
         Me.txtUserInput.Location = New System.Drawing.Point(48, 72)

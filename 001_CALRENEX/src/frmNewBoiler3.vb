@@ -108,9 +108,8 @@ Friend Class frmNewBoiler3
 			End If
 		End If
 		rs.Close()
-		If iApplication <> BoilerApplication.REPLACE_SPACE_HEAT_BOILER Then
-			Results.SavedTherms = Results.BaselineTherms - Results.ProposedTherms
-		End If
+		' A space-heating boiler's baseline and proposed therms are the engine's, stored by RunEngage.
+		Results.SavedTherms = Results.BaselineTherms - Results.ProposedTherms
 		Results.Incentive = getMeasureIncentiveRate(iCurMeasureID) * Results.SavedTherms
 
 		lblBaseTherms.Text = Format(Results.BaselineTherms, "#,##0")

@@ -1118,7 +1118,7 @@ Restore_Year:
                                         m_DownloadProc.StartInfo.FileName = "SPCDownloader.exe"
                                         m_DownloadProc.StartInfo.WorkingDirectory = sBaseDir.TrimEnd("\"c)
 
-                                        m_DownloadProc.StartInfo.Arguments = "http://www.spc-updates.example/download/" & CStr(2012) & "/CALRENEXUpdate.exe " & sUpdateDir & "CALRENEXUpdate.exe"
+                                        m_DownloadProc.StartInfo.Arguments = "http://www.spc-updates.example/download/" & CStr(2012) & "/CALRENEXUpdate.exe """ & sUpdateDir & "CALRENEXUpdate.exe"""
 
                                         m_DownloadProc.StartInfo.UseShellExecute = False
 

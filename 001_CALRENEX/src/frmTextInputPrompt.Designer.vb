@@ -95,6 +95,7 @@ Partial Class frmTextInputPrompt
         Me.cmdOK.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdOK.TabStop = True
         Me.cmdOK.Name = "cmdOK"
+        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdCancel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.CancelButton = Me.cmdCancel
         Me.cmdCancel.Text = "&Cancel"
@@ -110,6 +111,7 @@ Partial Class frmTextInputPrompt
         Me.cmdCancel.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.cmdCancel.TabStop = True
         Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.fraFooter1.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.fraFooter1.Size = New System.Drawing.Size(105, 41)
         Me.fraFooter1.Location = New System.Drawing.Point(0, 112)

@@ -203,15 +203,38 @@ static void unit_run(const MsrAnalInps *a, const SPCAnalInps *s, float eff, floa
   out[0] = kwton * hours * .4f * c * (econ > 0 ? .85f : 1) + fan * hours + (s->iElecResistHeat ? heat / 3.412f : 0);
   out[1] = s->iElecResistHeat ? 0 : heat; out[2] = (kwton * .9f * c + fan) * 1000; (void)area; }
 
+/* Supply-fan speed drive (measure 51): results per motor horsepower at 75% load and the motor's efficiency;
+   without a drive the fan runs at full speed, with one its speed follows the cooling load and its power the
+   cube of the speed, less the drive's loss. */
+static void fan_run(const MsrAnalInps *a, const SPCAnalInps *s, int vsd, float out[3])
+{ float hours = 0, speed = .4f + .3f * (.7f + .04f * a->iRegion), eff = s->fBaselineEff > 1 ? s->fBaselineEff / 100 : s->fBaselineEff;
+  for (int d = 0; d < 7; d++) { int on = s->iOnTime[d], off = s->iOffTime[d]; hours += 52 * (off > on ? off - on : off < on ? off + 24 - on : 0); }
+  float kw = eff > 0 ? .746f * .75f / eff * (vsd ? (speed > 1 ? 1 : speed * speed * speed) / .95f : 1) : 0;
+  out[0] = kw * hours; out[1] = 0; out[2] = kw * 1000; }
+
+/* Low-SHGC windows (measure 505, the window groups in pAdditionalData, layout of SPC_BD_Fbnd.vb's SHGCInputs):
+   per 100 ft2 of window, the cooling that removes the sun each group lets in (its SHGC) and the heat lost
+   through its glass (its U-factor), by the climate, each group weighted by its area. */
+typedef struct { int iHVACType, iBuildingTypeExt; struct { int iOrient, iBaseSrc; float fBaseU, fBaseSHGC; int iPropSrc;
+  float fPropU, fPropSHGC; } g[2]; int iTotalArea, iArea[2][4]; } SHGCInps;
+static void window_run(const MsrAnalInps *a, const SPCAnalInps *s, int prop, float out[3])
+{ const SHGCInps *w = s->pAdditionalData; float c = .7f + .04f * a->iRegion, all = 0; memset(out, 0, 3 * sizeof *out);
+  for (int i = 0; i < 2; i++) { float area = w->iArea[i][0] + w->iArea[i][1] + w->iArea[i][2] + w->iArea[i][3];
+    float shgc = prop ? w->g[i].fPropSHGC : w->g[i].fBaseSHGC, u = prop ? w->g[i].fPropU : w->g[i].fBaseU; all += area;
+    out[0] += area * shgc * 250 * c / 3.412f / 3; out[1] += area * u * 60 * (1.6f - c) / .8f; out[2] += area * shgc * 200 * c / 3.412f / 3; }
+  for (int i = 0; i < 3; i++) out[i] = all > 0 ? out[i] * 100 / all : 0; }
+
 int D2LVB_PerformMeasureAnalysis(MsrAnalInps *a, SPCAnalInps *s)
 { static const char *steps[3] = {"Existing baseline run", "Code baseline run", "Proposed measure run"};
   float x[3], c[3], p[3], area; MsrResults *r = &d2results;
   if (!a || !s) return 1; d2running = 1; d2done = 0; progress.iCancelAnalysis = 0;
   for (int i = 0; i < 30 && !progress.iCancelAnalysis; i++) { progress.iPercentComplete = i * 100 / 30;
     cpy((char *)progress.sCurrentStep, steps[i / 10], 80); usleep(20000); }
+  if (a->iMeasure == 51) { fan_run(a, s, 0, x); fan_run(a, s, 0, c); fan_run(a, s, 1, p); }
+  else if (a->iMeasure == 505 && s->pAdditionalData) { window_run(a, s, 0, x); window_run(a, s, 0, c); window_run(a, s, 1, p); } else {
   unit_run(a, s, s->fBaselineEff, s->fBaselineHeatEff, s->iBaselineEconType, x);
   unit_run(a, s, (s->fBaselineEff + s->fProposedEff) / 2, (s->fBaselineHeatEff + s->fProposedHeatEff) / 2, s->iProposedEconType, c);
-  unit_run(a, s, s->fProposedEff, s->fProposedHeatEff, s->iProposedEconType, p);
+  unit_run(a, s, s->fProposedEff, s->fProposedHeatEff, s->iProposedEconType, p); }
   area = s->fBuildingSize + s->fSecBuildingSize; if (area <= 0) area = s->fAreaServed;
   memset(r, 0, sizeof *r); cpy(r->sRunAcronym, a->sRunAcronym, 20); cpy(r->sCommonUnit, "tons", 64); cpy(r->sMeasureFuel, "E", 4);
   r->fReportArea = area; r->fCommonUnitDiv = area / 350;

@@ -54,4 +54,23 @@ Public Class Issue17Tests
         Dim iSpon As Short = DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "ID=" & iProj, -1, GlobalVars.FinalDatabase)
         Assert.Equal("Issue17 Customer", DatabaseFuncs.LookupStringField("Name", "Customer", "SponsorID=" & iSpon, "", GlobalVars.FinalDatabase))
     End Sub
+
+    <Fact>
+    Public Sub PromptOkLeavesTheOwnerEnabledForTheNextPrompt()
+        ' newApp asks for the name right after the Create/Edit choice; the second prompt needs its owner enabled.
+        TestDatabases.Start()
+        Dim owner As New Form
+        owner.Show()
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               frmTextInputPrompt.DefInstance.cmdOK.PerformClick()
+                           End Sub
+        t.Start()
+        Dim sName As String = ""
+        Assert.Equal(1, CInt(InputBoxFuncs.GetTextInput("Name", "Issue17 Typed", owner, "", sName)))
+        Assert.Equal("Issue17 Typed", sName)
+        Assert.True(owner.Enabled)
+        owner.Close()
+    End Sub
 End Class

@@ -1,0 +1,159 @@
+Imports Xunit
+Imports CALRENEX
+Imports CALRENEX.DatabaseFuncs
+Imports CALRENEX.GlobalVars
+
+Public Class Issue21Tests
+    ' An HVAC unit measure as frmHVACClgUnit1 and frmBuildingDef1 leave it: a building in Fresno
+    ' of the given size, ten packaged units of the given EER replacing the standard.
+    Private Shared Function HVACMeasure(ByVal Area As Single, ByVal EER As Single) As Short
+        TestDatabases.Start()
+        Dim iMeas As Short = CreateNewEmptyMeasure(0)
+        WorkingDatabase.Execute("UPDATE Measure SET MeasureTypeID=2, CalcMethodID=1 WHERE ID=" & iMeas)
+        CreateHVACEntry(iMeas)
+        Dim iUnit As Integer = LookupIntegerField("HVACDetail", "HVACMeasure", "ID=" & iMeas)
+        Building(LookupIntegerField("BuildingDetail", "HVACMeasure", "ID=" & iMeas), Area)
+        WorkingDatabase.Execute("UPDATE HVACDetail SET UnitType=2, NumUnits=10, RatedCap=10, EffType=2, Efficiency=" & EER & " WHERE ID=" & iUnit)
+        Return iMeas
+    End Function
+
+    ' The building as frmBuildingDef1 leaves it: an office in Fresno, open 8 to 18 on weekdays.
+    Private Shared Sub Building(ByVal iBldg As Integer, ByVal Area As Single)
+        WorkingDatabase.Execute("UPDATE BuildingDetail SET BldgType=1, City=2, VintageID=1, NumFloors=2, TotalArea=" & Area & ", ConditionedArea=" & Area & " WHERE ID=" & iBldg)
+        WorkingDatabase.Execute("UPDATE StartStopTimes SET MondayOn=8, MondayOff=18, TuesdayOn=8, TuesdayOff=18, WednesdayOn=8, WednesdayOff=18, ThursdayOn=8, ThursdayOff=18, FridayOn=8, FridayOff=18 WHERE ID=" & LookupIntegerField("StartStopTimes", "BuildingDetail", "ID=" & iBldg))
+    End Sub
+
+    Private Shared Function Stored(ByVal sField As String, ByVal iMeas As Short) As Double
+        Return CDbl(WorkingDatabase.Execute("SELECT " & sField & " FROM Measure WHERE ID=" & iMeas).Fields(0).Value)
+    End Function
+
+    ' Issue 11: the engine run through RunEngage/EngageEngine follows the building it is given.
+    <Fact>
+    Public Sub EngageAnalysisFollowsTheBuilding()
+        Dim Small As Short = HVACMeasure(20000, 12)
+        Dim Large As Short = HVACMeasure(60000, 12)
+        Assert.True(Utils.RunEngage(Small, Nothing))
+        Assert.True(Utils.RunEngage(Large, Nothing))
+        Dim fSmall As Double = Stored("BaselineKWh", Small)
+        Assert.True(fSmall > 0)
+        Assert.NotEqual(fSmall, Stored("BaselineKWh", Large))
+    End Sub
+
+    ' M4: the result sheet runs the engine, computes savings and incentive and stores them.
+    <Fact>
+    Public Sub HVACUnitSavingsFollowTheEfficiency()
+        Dim Fair As Short = HVACMeasure(40000, 12)
+        Dim Good As Short = HVACMeasure(40000, 14)
+        For Each iMeas As Short In New Short() {Fair, Good}
+            Dim frm As New frmHVACClgUnit2a
+            frm.RecalcSavings(0, 0, 0, iMeas, True)
+        Next
+        Dim fFair As Double = Stored("SavedKWh", Fair)
+        Assert.True(fFair > 0)
+        Assert.True(Stored("SavedKWh", Good) > fFair)
+    End Sub
+    Private Shared Function NewMeasure(ByVal iType As MeasureType) As Short
+        TestDatabases.Start()
+        Dim iMeas As Short = CreateNewEmptyMeasure(0)
+        WorkingDatabase.Execute("UPDATE Measure SET MeasureTypeID=" & CInt(iType) & ", CalcMethodID=1 WHERE ID=" & iMeas)
+        Return iMeas
+    End Function
+
+    ' M13: the cool-roof result sheet saves more with a more reflective proposed roof.
+    <Fact>
+    Public Sub CoolRoofSavingsFollowTheReflectance()
+        Dim Saved As New List(Of Double)
+        For Each fRefl As Double In New Double() {0.5, 0.8}
+            Dim iMeas As Short = NewMeasure(MeasureType.TYPE_COOLROOF)
+            CreateCoolRoofEntry(iMeas)
+            WorkingDatabase.Execute("UPDATE CoolRoofMeasure SET City=2, RValue=11, SolarReflectanceEx=0.1, InfraredEmittanceEx=0.9, InfraredEmittancePr=0.9, AirCondEfficiencyUnits=2, AirCondEfficiency=10, HeatingSystemEfficiencySource=1, HeatingSystemEfficiency=80, BldgSize=20000, TotalBldgSize=20000, SolarReflectancePr=" & fRefl & " WHERE ID=" & iMeas)
+            Dim frm As New frmCoolRoof2
+            frm.RecalcSavings(0, 0, 0, iMeas, True)
+            Saved.Add(Stored("SavedKWh", iMeas))
+        Next
+        Assert.True(Saved(0) > 0)
+        Assert.True(Saved(1) > Saved(0))
+    End Sub
+
+    ' M5: the VSD result sheet runs the engine on the fan motors frmMotorDetails describes.
+    <Fact>
+    Public Sub HVACVSDSavingsFollowTheMotors()
+        Dim Saved As New List(Of Double)
+        For Each fHP As Single In New Single() {10, 20}
+            Dim iMeas As Short = NewMeasure(MeasureType.TYPE_VSD)
+            CreateVSDEntry(iMeas)
+            Building(LookupIntegerField("BuildingDetail", "VSDMeasure", "ID=" & iMeas), 40000)
+            WorkingDatabase.Execute("UPDATE VSDMeasure SET NumMotors=2 WHERE ID=" & iMeas)
+            WorkingDatabase.Execute("UPDATE MotorDetails SET Efficiency=91, RPM=1800, Enclosure=1, HP=" & fHP & " WHERE ID=" & LookupIntegerField("MotorDetail", "VSDMeasure", "ID=" & iMeas))
+            Dim frm As New frmHvacVSD2
+            frm.RecalcSavings(0, 0, 0, iMeas, True)
+            Saved.Add(Stored("SavedKWh", iMeas))
+        Next
+        Assert.True(Saved(0) > 0)
+        Assert.True(Saved(1) > Saved(0))
+    End Sub
+
+    ' M6: a space-heating boiler goes through the engine on frmNewBoiler3; a better boiler saves more gas.
+    <Fact>
+    Public Sub BoilerSavingsFollowTheEfficiency()
+        Dim Saved As New List(Of Double)
+        For Each fEff As Single In New Single() {88, 95}
+            Dim iMeas As Short = NewMeasure(MeasureType.TYPE_BOILER)
+            iProjectYear = 2012
+            CreateBoilerEntry(iMeas)
+            Building(LookupIntegerField("BuildingDetail", "BoilerDetail", "ID=" & iMeas), 40000)
+            WorkingDatabase.Execute("UPDATE BoilerDetail SET Application=3, BoilerOutTypeP=2, InputBtuP=500000, OutputBtuP=400000, NumOfBoilerP=1, BoilerEfficiencyE=75, BoilerEfficiencyP=" & fEff & " WHERE ID=" & iMeas)
+            Dim frm As New frmNewBoiler3
+            frm.RecalcSavings(0, 0, 0, iMeas, True)
+            Saved.Add(Stored("SavedTherm", iMeas))
+        Next
+        Assert.True(Saved(0) > 0)
+        Assert.True(Saved(1) > Saved(0))
+    End Sub
+
+    ' M26: frmBuildingDef1 runs the engine on the window groups; LowSHGCWindows2 stores the savings.
+    <Fact>
+    Public Sub LowSHGCSavingsFollowTheGlass()
+        Dim Saved As New List(Of Double)
+        For Each fSHGC As Double In New Double() {0.5, 0.3}
+            Dim iMeas As Short = NewMeasure(MeasureType.TYPE_LOW_SHGC_WINDOWS)
+            CreateMeasureEntry(iMeas, "LowSHGCWindowsMeasure", MeasureType.TYPE_LOW_SHGC_WINDOWS, CalcMethod.METHOD_MEASURED_SAVINGS)
+            Dim iBldg As Short = CreateBuildingDetailEntry()
+            Building(iBldg, 40000)
+            WorkingDatabase.Execute("UPDATE LowSHGCWindowsMeasure SET BuildingDetail=" & iBldg & ", TotalWindowArea=1000, Type1South=1000 WHERE ID=" & iMeas)
+            WorkingDatabase.Execute("INSERT INTO LowSHGCWindowsProperties (ID, Condition, Type, South, Ufactor, SHGC) VALUES (" & iMeas & ", 0, 0, 1, 0.6, 0.7)")
+            WorkingDatabase.Execute("INSERT INTO LowSHGCWindowsProperties (ID, Condition, Type, South, Ufactor, SHGC) VALUES (" & iMeas & ", 1, 0, 1, 0.5, " & fSHGC & ")")
+            Assert.True(Utils.RunEngage(iMeas, Nothing))
+            Dim frm As New LowSHGCWindows2
+            frm.RecalcSavings(0, 0, 0, iMeas, True)
+            Saved.Add(Stored("SavedKWh", iMeas))
+        Next
+        Assert.True(Saved(0) > 0)
+        Assert.True(Saved(1) > Saved(0))
+    End Sub
+
+    ' M14: sheet 1 takes the building, sheet 2 interpolates the DCV table and stores the savings.
+    <Fact>
+    Public Sub DCVSavingsFollowTheBuildingArea()
+        Dim Saved As New List(Of Double)
+        For Each sArea As String In New String() {"10000", "30000"}
+            Dim iMeas As Short = NewMeasure(MeasureType.TYPE_DEMAND_CONTROL_VENT)
+            Dim frm As frmDCV1 = frmDCV1.DefInstance
+            frm.DoFormDisplay(0, 0, 0, iMeas)
+            frm.cmbCity.SelectedIndex = 1
+            frm.cmbBldgType.SelectedIndex = 0
+            frm.OpNo.Checked = True
+            frm.OpLow.Checked = True
+            frm.txtBldgArea.Text = sArea
+            frm.txtBldgArea.DataBindings("Text").WriteValue()
+            frm.txtManufacturer.Text = "Maker"
+            frm.txtModel.Text = "M1"
+            GetType(frmDCV1).GetMethod("cmdNextPage_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {frm, EventArgs.Empty})
+            Saved.Add(Stored("SavedKWh", iMeas))
+            frmDCV2.DefInstance.Close()
+            frm.Close()
+        Next
+        Assert.True(Saved(0) > 0)
+        Assert.True(Saved(1) > Saved(0))
+    End Sub
+End Class
