@@ -610,20 +610,26 @@ Friend Class frmAirComp04_6
     End Sub
 
     Private Sub txtAirflowIncrease0_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAirflowIncrease0.Validated
+        ' Mono validates every box when a hidden page is closed at the end of the measure, after
+        ' the measure was dropped; there is nothing to show then.
+        If m_MeasureInfo Is Nothing Then Exit Sub
         ' Validated runs after the binding has written AirflowIncrease, so the new-flow column
         ' reflects the typed value.
         CType(txtProposed(0), System.Windows.Forms.TextBox).Text = Format(dBaselineFlow(0) * (1 + m_MeasureInfo.DayTypes(0).AirflowIncrease / 100), "#,##0.0")
     End Sub
 
     Private Sub txtAirflowIncrease1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAirflowIncrease1.Validated
+        If m_MeasureInfo Is Nothing Then Exit Sub
         CType(txtProposed(1), System.Windows.Forms.TextBox).Text = Format(dBaselineFlow(1) * (1 + m_MeasureInfo.DayTypes(1).AirflowIncrease / 100), "#,##0.0")
     End Sub
 
     Private Sub txtAirflowIncrease2_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAirflowIncrease2.Validated
+        If m_MeasureInfo Is Nothing Then Exit Sub
         CType(txtProposed(2), System.Windows.Forms.TextBox).Text = Format(dBaselineFlow(2) * (1 + m_MeasureInfo.DayTypes(2).AirflowIncrease / 100), "#,##0.0")
     End Sub
 
     Private Sub txtAirflowIncrease3_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAirflowIncrease3.Validated
+        If m_MeasureInfo Is Nothing Then Exit Sub
         CType(txtProposed(3), System.Windows.Forms.TextBox).Text = Format(dBaselineFlow(3) * (1 + m_MeasureInfo.DayTypes(3).AirflowIncrease / 100), "#,##0.0")
     End Sub
 

@@ -2,6 +2,20 @@ Imports Xunit
 Imports CALRENEX
 
 Public Class Issue23Tests
+    ' A project with one measure of the given type, as the wizard makes it.
+    Private Shared Function NewMeasure(ByVal sName As String, ByVal iType As GlobalVars.MeasureType, ByVal iMethod As GlobalVars.CalcMethod) As Short
+        TestDatabases.Start()
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject(sName, sName, 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        DatabaseFuncs.CreateNewEmptySite(iProj)
+        NewMeasure = DatabaseFuncs.CreateNewEmptyMeasure(iProj)
+        DatabaseFuncs.SetMeasureType(NewMeasure, iType)
+        DatabaseFuncs.SetMeasureCalcMethod(NewMeasure, iMethod)
+        DatabaseFuncs.CopyToWorkingDB(sName)
+    End Function
+
+    Private Shared Function Saved(ByVal sField As String, ByVal iMeas As Short) As Double
+        Return DatabaseFuncs.LookupFloatField(sField, "Measure", "ID=" & iMeas, 0, GlobalVars.WorkingDatabase)
+    End Function
     <Fact>
     Public Sub SteamTrapSavingsComeFromTheSteamPropertiesOfFlash67()
         TestDatabases.Start()
@@ -49,5 +63,84 @@ Public Class Issue23Tests
         Assert.Equal(30000, m.Results.SavedKWH, 6)
         Assert.Equal(12, m.Results.SavedKW, 6)
         Assert.Equal(2400, m.Results.Incentive, 6)
+    End Sub
+    <Fact>
+    Public Sub MeasuredAirCompressorSavesTheLowerKWOfTheNewCompressor()
+        TestDatabases.Start()
+        ' As frmAirComp04_1.._6 enter: one lead on/off compressor, 250 of 500 acfm all day, 5 d x 52 wk.
+        Dim m As New AirCompressorMeasure
+        m.Units = AirCompressorMeasure.ProfileUnits.ACFM : m.NumDayTypes = 1
+        m.Site.NumCompressors = 1 : m.Site.NominalSupplyPressure = 100 : m.Site.AverageAmbientTemp = 60
+        For Each c As AirCompressor In New AirCompressor() {m.BaselineCompressors(0), m.ProposedCompressors(0)}
+            c.RatedCapacity = 500 : c.FullLoadPressure = 100 : c.FullLoadKW = IIf(c Is m.BaselineCompressors(0), 100, 80)
+            c.ControlType = AirCompressor.ControlTypes.ON_OFF : c.OperatingMode = AirCompressor.OperatingModes.LEAD_BASELOAD
+        Next
+        With m.DayTypes(0)
+            .HasWeekdayOps = True : .DaysPerWeek = 5 : .WeeksPerYear = 52 : .AirflowIncrease = 20
+            For h As Integer = 0 To 23 : .ProfileACFM(0)(h) = 250 : Next
+        End With
+        m.SaveToDB(2310, GlobalVars.WorkingDatabase)
+        Dim loaded As New AirCompressorMeasure
+        loaded.LoadFromDB(2310, GlobalVars.WorkingDatabase)
+        loaded.CalcSavings(GlobalVars.InstallType.RETROFIT)
+        ' About 50 kW x 24 h x 260 d; the new compressor draws 80 % of it.
+        Dim baseKWH As Double = loaded.Results.dBaselineKWH
+        Assert.InRange(baseKWH, 311000, 313000)
+        Assert.Equal(0.8 * baseKWH, loaded.Results.dProposedKWH, 3)
+        ' A 20 % increased load raises both sides by 20 %.
+        loaded.CalcSavings(GlobalVars.InstallType.RETROFIT_INCREASED_LOAD)
+        Assert.Equal(1.2 * baseKWH, loaded.Results.dBaselineKWH, 3)
+        Assert.Equal(0.96 * baseKWH, loaded.Results.dProposedKWH, 3)
+    End Sub
+    <Fact>
+    Public Sub CalculatedAirCompressorReadsTheTypesTableAtTheClosestPressure()
+        Dim iMeas As Short = NewMeasure("AC23", GlobalVars.MeasureType.TYPE_AIR_COMP, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
+        ' As frmCSAirComp1 saves: one 50 hp lubricated rotary screw, load/unload, 120 psig, two shifts.
+        Dim info As New modCSAirComp.AirCompCSInfo
+        info.iNumUnits = 1 : info.iCompType = 1 : info.iCompControl = 4 : info.fMotorHP = 50 : info.fOpPressure = 120 : info.iShifts = 2
+        modCSAirComp.SaveAirCompCSData(iMeas, info)
+        frmCSAirComp2.DefInstance.RecalcSavings(0, 0, 0, iMeas, True)
+        ' The 125 psig columns: 32.1 kW now, 26.9 kW proposed, 4500 h.
+        Assert.Equal(5.2, Saved("SavedKW", iMeas), 6)
+        Assert.Equal(23400, Saved("SavedKWh", iMeas), 6)
+    End Sub
+
+    <Fact>
+    Public Sub TankInsulationTotalsTheStoredMonthsAndSavesMoreWithMoreInsulation()
+        Dim iMeas As Short = NewMeasure("Tank23", GlobalVars.MeasureType.TYPE_REFRIGERATED_TANK, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim kWh(1) As Double
+        For i As Integer = 0 To 1
+            ' As Tankins2 and Tankins1 save one outdoor tank type; then Tankins4 totals it.
+            Dim m As New TankinsMeasureFuncs.TankinsMeasure
+            With m(0)
+                .Description = "Wine" : .NumOfTanks = 2 : .CityID = 1 : .TankLocationIndex = 1 : .TankColorIndex = 1
+                .CondensorTypeIndex = 1 : .PressureHeadTypeIndex = 1 : .TankWallHeight = 20 : .TankJcktHeight = 5 : .TankRoofDiameter = 10
+                .ExistRValue = 1 : .ExistWallThickness = 1 : .ExistRoofThickness = 1
+                .PropRValue = 1 + 3 * i : .PropWallThickness = 1 + i : .PropRoofThickness = 1 + i
+                For mo As Integer = 0 To 11 : .AvgDailyMeanTemp(mo) = 75 : Next
+            End With
+            m.SaveToDatabase(iMeas)
+            m(0).SaveMonthlyPowerSavings(iMeas, 1)
+            Tankins4.DefInstance.RecalcSavings(0, 0, 0, iMeas, True)
+            kWh(i) = Saved("SavedKWh", iMeas)
+            Assert.Equal(m.GetExistingTotalPowerConsumption(iMeas, 1) - m.GetProposedTotalPowerConsumption(iMeas, 1), kWh(i), 1)
+        Next
+        Assert.True(kWh(1) > kWh(0) And kWh(0) > 0, kWh(0) & " " & kWh(1))
+    End Sub
+    <Fact>
+    Public Sub OxidizerHeatExchangerSavesTheGasOfTheLowerExhaustTemperature()
+        TestDatabases.Start()
+        ' As frmThermalOxidizers1 and 3 save: 10,000 scfm at 100 F, chamber 1500 F, exhaust 500 F, a 50 % exchanger, 4000 h.
+        Dim m As New ThermalOxidizerMeasure
+        m.MeasureType = ThermalOxidizerMeasure.OxidizerMeasureTypes.HEAT_EXCHANGER_ADDITION
+        m.Site.WasteGasFlow = 10000 : m.Site.WasteGasTemp = 100 : m.Site.AverageAmbientTemp = 60 : m.Site.AnnualOpHoursFull = 4000
+        m.HeatExchanger.CombustionChamberTemp = 1500 : m.HeatExchanger.OxidizerExhaustTemp = 500 : m.HeatExchanger.Effectiveness = 50
+        m.SaveToDatabase(2321, GlobalVars.WorkingDatabase)
+        Dim loaded As New ThermalOxidizerMeasure
+        loaded.LoadFromDatabase(2321, GlobalVars.WorkingDatabase)
+        loaded.CalcSavings()
+        ' Gas heated by 400 F now and by 311.1 F with the exchanger, at 504 therms per degree.
+        Assert.Equal(201600, loaded.Results.dBaselineTherms)
+        Assert.Equal(156800, loaded.Results.dProposedTherms)
     End Sub
 End Class
