@@ -223,7 +223,7 @@ Friend Class frmCSAirComp2
             MeasureRes.dBaselineHourFL = 0
 			MeasureRes.dBaselineHourMod = AirCompCSHoursPerYear(ACData.iShifts)
             MeasureRes.dBaselineKW = rs.Fields(sBaseline).Value * ACData.iNumUnits
-			MeasureRes.dBaselineKWH = MeasureRes.dBaselineKW * MeasureRes.dBaselineHourMod * ACData.iNumUnits
+			MeasureRes.dBaselineKWH = MeasureRes.dBaselineKW * MeasureRes.dBaselineHourMod
 			MeasureRes.dBaselineTherms = 0
 
 			MeasureRes.dProposedHourFL = 0
@@ -231,7 +231,7 @@ Friend Class frmCSAirComp2
             ' difference.
             MeasureRes.dProposedHourMod = MeasureRes.dBaselineHourMod
             MeasureRes.dProposedKW = rs.Fields(sProposed).Value * ACData.iNumUnits
-			MeasureRes.dProposedKWH = MeasureRes.dProposedKW * MeasureRes.dProposedHourMod * ACData.iNumUnits
+			MeasureRes.dProposedKWH = MeasureRes.dProposedKW * MeasureRes.dProposedHourMod
 			MeasureRes.dProposedTherms = 0
 
 		End If

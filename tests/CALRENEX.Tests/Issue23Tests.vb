@@ -95,14 +95,14 @@ Public Class Issue23Tests
     <Fact>
     Public Sub CalculatedAirCompressorReadsTheTypesTableAtTheClosestPressure()
         Dim iMeas As Short = NewMeasure("AC23", GlobalVars.MeasureType.TYPE_AIR_COMP, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
-        ' As frmCSAirComp1 saves: one 50 hp lubricated rotary screw, load/unload, 120 psig, two shifts.
+        ' As frmCSAirComp1 saves: two 50 hp lubricated rotary screws, load/unload, 120 psig, two shifts.
         Dim info As New modCSAirComp.AirCompCSInfo
-        info.iNumUnits = 1 : info.iCompType = 1 : info.iCompControl = 4 : info.fMotorHP = 50 : info.fOpPressure = 120 : info.iShifts = 2
+        info.iNumUnits = 2 : info.iCompType = 1 : info.iCompControl = 4 : info.fMotorHP = 50 : info.fOpPressure = 120 : info.iShifts = 2
         modCSAirComp.SaveAirCompCSData(iMeas, info)
         frmCSAirComp2.DefInstance.RecalcSavings(0, 0, 0, iMeas, True)
-        ' The 125 psig columns: 32.1 kW now, 26.9 kW proposed, 4500 h.
-        Assert.Equal(5.2, Saved("SavedKW", iMeas), 6)
-        Assert.Equal(23400, Saved("SavedKWh", iMeas), 6)
+        ' The 125 psig columns: 32.1 kW now, 26.9 kW proposed, 4500 h, for each unit.
+        Assert.Equal(10.4, Saved("SavedKW", iMeas), 6)
+        Assert.Equal(46800, Saved("SavedKWh", iMeas), 6)
     End Sub
 
     <Fact>
