@@ -73,4 +73,32 @@ Public Class Issue17Tests
         Assert.True(owner.Enabled)
         owner.Close()
     End Sub
+
+    <Fact>
+    Public Sub MeasureListOpensTheFirstCalculatorFormOfEachChosenType()
+        TestDatabases.Start()
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Measures", "Issue17 Meas Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        DatabaseFuncs.ClearWorkingDB()
+        DatabaseFuncs.CopyToWorkingDB("Issue17 Measures")
+        DatabaseFuncs.CreateNewEmptyMeter(DatabaseFuncs.CreateNewEmptySite(iProj))
+        DatabaseFuncs.CreateNewEmptyMeasure(iProj)
+        Dim frm As frmMeasureData1 = frmMeasureData1.DefInstance
+        frm.InitMeasureData()
+        frm.DoFormDisplay(1)
+        frm.cmbSelSite.SelectedIndex = 0
+        frm.txtName.Text = "Issue17 Measure"
+        frm.cmbCategory.SelectedIndex = 0
+        For i As Integer = 0 To frm.cmbCalcMethod.Items.Count - 1
+            If Utils.CalcMethodName2ID(frm.cmbCalcMethod.Items(i)) = GlobalVars.CalcMethod.METHOD_HRLY_SIM_CALC Then frm.cmbCalcMethod.SelectedIndex = i
+        Next
+        If frm.cmbNewInstall.SelectedIndex < 0 Then frm.cmbNewInstall.SelectedIndex = 0
+        frm.cmbMeasureType.SelectedIndex = 0
+        frm.txtCost.Text = "1000"
+        Dim iType As Short = DatabaseFuncs.MeasureTypeStrToID(frm.cmbMeasureType.Text)
+        frm.cmdMeasureDetails.PerformClick()
+        ' The list hides itself behind the calculator form it opened for the saved type.
+        Assert.False(frm.Visible)
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) f.Visible AndAlso f IsNot frm AndAlso f.Text <> "")
+        Assert.Equal(iType, CInt(DatabaseFuncs.LookupIntegerField("MeasureTypeID", "Measure", "ID IN (SELECT MeasureID FROM ProjectMeasure WHERE ProjectID=" & iProj & ")", -1, GlobalVars.WorkingDatabase)))
+    End Sub
 End Class

@@ -82,4 +82,14 @@ Public Class Issue19Tests
         Assert.StartsWith("For software support, contact", f.txtlblTitle.Text)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub EndOfMeasureReportShowsTheCalculatorMeasure()
+        TestDatabases.Start()
+        NewCalcMeasure("Calc A29")
+        ' As FormStack.EndAppCalc asks for it through ShowSubmittal.
+        Dim sFile As String = GlobalVars.sDocDir & "Report19.html"
+        ReportFuncs.GenerateReport(sFile, 0, GlobalVars.ApplicationState.APP_CALC)
+        Assert.Contains("Calc A29", File.ReadAllText(sFile))
+    End Sub
 End Class
