@@ -133,7 +133,7 @@ int SPCBDB_SetData(BDBaseIO *io)
   if (!v) { v = GROW(store, nstore); cpy(v->key, io->sCompParam, 64); v->occ = io->iCompOccur; v->inst = io->iDBInstance; }
   const char *t = io->IDataType == 0 ? symtext(io->sCompParam, io->lData) : NULL;
   fill(v, io->IDataType, io->lData, io->fData, io->sData); if (t) cpy(v->s, t, sizeof v->s);
-  v->status = io->iStatus; have_results = 0; return 0; }
+  v->status = io->iStatus; return 0; }
 
 int SPCBDB_SetDataDefault(BDBaseIO *io)
 { if (!io) return 1; if (!initialised) return 9; if (io->iStatus < 0 || io->iStatus > 8) return 8;
