@@ -134,4 +134,66 @@ Public Class Issue24Tests
         Assert.Equal(0.4, WorkingValue("SELECT SavedKW FROM Measure WHERE ID=" & iMeas), 6)
         Assert.Equal(0.4 * 3400, WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas), 6)
     End Sub
+
+    <Fact>
+    Public Sub M20_WasteWaterSheetStoresAndShowsThePumpSavings()
+        Dim iMeas As Short = NewMeasure("WW24", "WastewaterMeasure", GlobalVars.MeasureType.WASTE_WATER, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim m As New WasteWaterMeasure, d As WasteWaterMeasure.WasteWaterInfo
+        m.LoadFromDatabase(iMeas, d)
+        d.PEChecked = True
+        d.PESystemHeadFT(1) = 100 : d.PEFlowrate(1) = 1000 : d.PEFluidGravity(1) = 1 : d.PEPumpEffcy(1) = 75 : d.PEMotorEffcy(1) = 90
+        d.PESystemHeadFT(2) = 100 : d.PEFlowrate(2) = 1000 : d.PEFluidGravity(2) = 1 : d.PEPumpEffcy(2) = 85 : d.PEMotorEffcy(2) = 95
+        d.PEAnnualHours(1) = 1000 : d.PECapacity(1) = 100
+        m.SaveToDatabase(iMeas, d)
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmWasteWater3.DefInstance)
+        Dim sShown As String = frmWasteWater3.DefInstance.lblSaveKWh.Text
+        frmWasteWater3.DefInstance.Close()
+        Dim dSaved As Double = Math.Round(100000000.0 / (5310 * 0.75 * 0.9)) - Math.Round(100000000.0 / (5310 * 0.85 * 0.95))
+        Assert.Equal(dSaved, WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas))
+        Assert.Equal(Format(dSaved, "#,###,##0"), sShown)
+    End Sub
+
+    <Fact>
+    Public Sub M31_PrescribedSummaryStoresAndShowsTheLineItems()
+        Dim iMeas As Short = NewMeasure("PM24", "", CType(2, GlobalVars.MeasureType), GlobalVars.CalcMethod.METHOD_PRESCRIBED)
+        Dim d As PrescribedMeasuresFuncs.PrescribedMeasure
+        PrescribedMeasuresFuncs.LoadPMMeasure(iMeas, d)
+        d.LineItems(1).MeasureTypeID = 2 : d.LineItems(1).MeasureIndex = 3 : d.LineItems(1).Quantity = 4 : d.LineItems(1).TotalCost = 1000
+        PrescribedMeasuresFuncs.SavePMMeasure(iMeas, d)
+        Dim f As frmPrescribedMeasures2 = frmPrescribedMeasures2.DefInstance
+        f.Show()
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, f)
+        Dim sShown As String = f.gridSummary.TextMatrix(f.gridSummary.Rows - 1, 4)
+        f.Close()
+        Assert.Equal(760.0, WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas))
+        Assert.Equal(0.48, WorkingValue("SELECT SavedKW FROM Measure WHERE ID=" & iMeas), 6)
+        Assert.Equal(200.0, WorkingValue("SELECT Incentive FROM Measure WHERE ID=" & iMeas))
+        Assert.Equal(Format(200, "Currency"), sShown)
+    End Sub
+
+    <Fact>
+    Public Sub M24_RapidCloseDoorResultsStoreAndShowTheDoorSavings()
+        Dim iMeas As Short = NewMeasure("RCD24", "RCDoorMeasure", GlobalVars.MeasureType.TYPE_RAPID_CLOSE_DOORS, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim m As New RCDoorsMeasure.RapidCloseDoorMeasure
+        m.City = "Fresno"
+        m.DoorTypes(0).NumDoors = 2
+        For Each d As RCDoorsMeasure.DoorDefinition In New RCDoorsMeasure.DoorDefinition() {m.DoorTypes(0).ExistingDoor, m.DoorTypes(0).ProposedDoor}
+            d.OpensTo = RCDoorsMeasure.DoorDefinition.OpeningType.DOCK_FROM_COOLER
+            d.Width = 8 : d.Height = 10 : d.RefrigerationEff = 1.5 : d.RefrigerationEffUnits = RCDoorsMeasure.DoorDefinition.EffUnits.KW_PER_TON
+            d.DoorDevice = If(d Is m.DoorTypes(0).ExistingDoor, 1, 3)
+            For i As Integer = 0 To 11
+                d.Operation(i) = 70 : d.Operation.InsideTemp(i) = 35 : d.Operation.HoursPerDay(i) = 16
+                d.Operation.OpeningsPerHour(i) = 10 : d.Operation.TimeDoorStandsOpen(i) = 20
+            Next
+        Next
+        m.SaveToDB(iMeas, GlobalVars.WorkingDatabase)
+        RCDoors4.DefInstance.Show()
+        RCDoors4.DefInstance.DoFormDisplay(1, 1, 1, iMeas)
+        Dim sShown As String = RCDoors4.DefInstance.lblSaveKWh.Text
+        RCDoors4.DefInstance.Close()
+        Dim dSaved As Double = WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas)
+        Assert.True(dSaved > 0)
+        Assert.Equal(Format(dSaved, "#,##0"), sShown)
+        Assert.Equal(dSaved * IncentiveFuncs.getMeasureIncentiveRate(iMeas), WorkingValue("SELECT Incentive FROM Measure WHERE ID=" & iMeas), 2)
+    End Sub
 End Class
