@@ -145,9 +145,9 @@ int SPCBDB_GetSymbolArray(SymArray *a)
 { int skip, n = 0, total = 0; if (!a) return 1; if (!initialised) return 9; skip = a->iNumSymbols;
   for (int i = 0; i < nsyms; i++) if (!strcmp(syms[i].key, a->sCompParam) && total++ >= skip && n < 80) {
     a->aSymbols[n].iValue = syms[i].v; cpy(a->aSymbols[n++].sString, syms[i].t, 96); }
-  if (!total && !strncmp(a->sCompParam, "ShellWiz:", 9)) /* opening and closing times: 0 = closed, then quarter hours */
-    for (total = 97; n < 80 && skip + n < total; n++) { a->aSymbols[n].iValue = skip + n;
-      if (skip + n) snprintf(a->aSymbols[n].sString, 96, "%02d:%02d", (skip + n - 1) / 4, (skip + n - 1) % 4 * 15); else cpy(a->aSymbols[n].sString, "Closed", 96); }
+  if (!total && !strncmp(a->sCompParam, "ShellWiz:", 9)) /* opening and closing hours (BuildingOperations): 0 = closed, 1-24, 25 = all day */
+    for (total = 26; n < 80 && skip + n < total; n++) { a->aSymbols[n].iValue = skip + n;
+      if ((skip + n) % 25) snprintf(a->aSymbols[n].sString, 96, "%02d:00", skip + n); else cpy(a->aSymbols[n].sString, skip + n ? "All day" : "Closed", 96); }
   if (!total) { a->aSymbols[0].iValue = 0; cpy(a->aSymbols[0].sString, "- none -", 96); n = skip ? 0 : 1; total = 1; }
   a->iNumSymbols = n; return skip + n < total ? 5 : 0; }
 
@@ -165,7 +165,7 @@ static void building_run(int run, RunDetails *r)
   float area = num("DEERProto:SPCInp_BldgSize", 0, 0) + num("DEERProto:SPCInp_SecBldgSize", 0, 0), hours = 0, g = 1;
   float c = .7f + .04f * (num("DEERProto:Location", 0, 0) - 16 * (int)(num("DEERProto:Location", 0, 0) / 16));
   for (int d = 0; d < 7; d++) { float o = num("ShellWiz:OpenSeas1", 0, d), s = num("ShellWiz:CloseSeas1", 0, d);
-    if (o > 0 && s > o) hours += (s - o) / 4 * 52; }
+    if (o > 0 && (s > o || o == 25)) hours += (o == 25 ? 24 : s - o) * 52; }
   for (int i = 0; i < neffs; i++) if (effs[i].run == run) { float v = num(effs[i].key, 0, effs[i].inst);
     float w = *effs[i].area && area > 0 ? num(effs[i].area, 0, 0) / area : 1; /* share of the building the measure covers */
     if (v > 0 && effs[i].ref > 0) g *= 1 + w * ((effs[i].dir == '+' ? v / effs[i].ref : effs[i].ref / v) - 1); }

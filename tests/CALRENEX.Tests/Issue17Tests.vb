@@ -101,4 +101,45 @@ Public Class Issue17Tests
         Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) f.Visible AndAlso f IsNot frm AndAlso f.Text <> "")
         Assert.Equal(iType, CInt(DatabaseFuncs.LookupIntegerField("MeasureTypeID", "Measure", "ID IN (SELECT MeasureID FROM ProjectMeasure WHERE ProjectID=" & iProj & ")", -1, GlobalVars.WorkingDatabase)))
     End Sub
+
+    <Fact>
+    Public Sub ImportCopiesACalculatorMeasureIntoTheProjectUnderANewID()
+        TestDatabases.Start()
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Import", "Issue17 Imp Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        Dim iCal As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
+        For Each f In {"Name='Issue17 Calc'", "ProgramTypeID=" & GlobalVars.iDefaultProgramType, "IncentiveProgramID=" & GlobalVars.iDefaultIncentiveProgram, "MeasureTypeID=1", "CalcMethodID=1"}
+            GlobalVars.FinalDatabase.Execute("UPDATE Measure SET " & f & " WHERE ID=" & iCal)
+        Next
+        DatabaseFuncs.ClearWorkingDB()
+        DatabaseFuncs.CopyToWorkingDB("Issue17 Import")
+        DatabaseFuncs.CreateNewEmptyCustomer(iProj)
+        DatabaseFuncs.CreateNewEmptySite(iProj)
+        Dim frm As frmApplicationScope = frmApplicationScope.DefInstance
+        frm.Show()
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each p As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not p.Visible Then Continue For
+                                   If TypeOf p Is frmComboInputPrompt Then
+                                       Dim c = DirectCast(p, frmComboInputPrompt)
+                                       If c.cmbUserInput.Items.Contains("Issue17 Calc") Then c.cmbUserInput.Text = "Issue17 Calc"
+                                       c.cmdOK.PerformClick()
+                                   ElseIf TypeOf p Is frmTextInputPrompt Then
+                                       DirectCast(p, frmTextInputPrompt).txtUserInput.Text = "10"
+                                       DirectCast(p, frmTextInputPrompt).cmdOK.PerformClick()
+                                   ElseIf TypeOf p Is frmMultiTextInputPrompt Then
+                                       DirectCast(p, frmMultiTextInputPrompt).cmdOK.PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        frm.cmdImportMeasure.PerformClick()
+        t.Stop()
+        frm.Close()
+        Dim iNew As Short = DatabaseFuncs.LookupIntegerField("MeasureID", "ProjectMeasure", "ProjectID=" & iProj, -1, GlobalVars.WorkingDatabase)
+        Assert.NotEqual(iCal, iNew)
+        Assert.Equal("Issue17 Calc", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & iNew, "", GlobalVars.WorkingDatabase))
+        Assert.Equal(10.0, CDbl(DatabaseFuncs.LookupStringField("Cost", "Measure", "ID=" & iNew, "", GlobalVars.WorkingDatabase)))
+        Assert.Equal(0S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & iCal, -1, GlobalVars.FinalDatabase))
+    End Sub
 End Class
