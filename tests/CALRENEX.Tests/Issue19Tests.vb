@@ -92,4 +92,45 @@ Public Class Issue19Tests
         ReportFuncs.GenerateReport(sFile, 0, GlobalVars.ApplicationState.APP_CALC)
         Assert.Contains("Calc A29", File.ReadAllText(sFile))
     End Sub
+
+    <Fact>
+    Public Sub EmailedMeasureFileLandsInTheOutbox()
+        TestDatabases.Start()
+        Dim id As Short = NewCalcMeasure("Calc A26")
+        DatabaseFuncs.CopyFromWorkingDB()
+        Dim sBox As String = "/tmp/CALRENEX.Tests/Outbox19"
+        If Directory.Exists(sBox) Then Directory.Delete(sBox, True)
+        Environment.SetEnvironmentVariable("CALRENEX_OUTBOX", sBox)
+        Dim f As New frmMeasure
+        f.Show()
+        f.optEmail.Checked = True
+        f.lstMeasures.SelectedIndex = f.GetIndexForIDNum(CInt(id))
+        ' Answers the .mdx prompt and the mail dialog as the user would; closes what is left after 30 s.
+        Dim iTicks As Integer
+        Dim t As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               iTicks += 1
+                               For Each o As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If TypeOf o Is frmOptionInputPrompt AndAlso o.Visible Then
+                                       DirectCast(o, frmOptionInputPrompt).optUserInput2.Checked = True
+                                       DirectCast(o, frmOptionInputPrompt).cmdOK.PerformClick()
+                                   ElseIf TypeOf o Is frmAppEmail AndAlso o.Visible AndAlso iTicks < 100 Then
+                                       iTicks = 100 ' once; clicked outside this handler, so a message box cannot stop the ticks
+                                       DirectCast(o, frmAppEmail).txtTo.Text = "someone@example.com"
+                                       DirectCast(o, frmAppEmail).txtSubject.Text = "Measure A26" ' the mailer refuses a blank subject
+                                       o.BeginInvoke(New MethodInvoker(AddressOf DirectCast(o, frmAppEmail).cmdOK.PerformClick))
+                                   ElseIf o.Modal AndAlso iTicks > 200 Then
+                                       o.Close()
+                                   End If
+                               Next
+                           End Sub
+        f.GetType().GetMethod("cmdNextPage_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+        t.Dispose()
+        f.Close()
+        Dim sDir As String = Directory.GetDirectories(sBox).Single()
+        Dim cn As New ADODB.Connection
+        Assert.True(DatabaseFuncs.OpenDatabase(cn, sDir & "/Calc A26.mdx"))
+        Assert.Equal("Calc A26", CStr(cn.Execute("SELECT Name FROM Measure WHERE ID=" & id).Fields(0).Value))
+        cn.Close()
+    End Sub
 End Class
