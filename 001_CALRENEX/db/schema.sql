@@ -338,7 +338,7 @@ CREATE INDEX ix_CoolRoofMeasure_key ON CoolRoofMeasure (ID);
 CREATE TABLE COSensorMeasure (
     ID                        INTEGER,
     AnnualOpHours             REAL, -- no usage evidence; type from name
-    ExhaustFanMotor           TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    ExhaustFanMotor           INTEGER, -- COSensorData.MotorHP
     ExhaustFanMotorEfficiency REAL,
     Manufacturer              TEXT COLLATE NOCASE,
     ModelNum                  TEXT COLLATE NOCASE,
@@ -403,8 +403,8 @@ CREATE TABLE DCVMeasure (
     ID             INTEGER,
     BuildingArea   REAL,
     BuildingType   INTEGER,
-    CityZone       TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    EconomyCycle   TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    CityZone       INTEGER, -- DCVData.City
+    EconomyCycle   INTEGER, -- DCVData.IsEconomy
     EquipmentEffcy REAL,
     Manufacturer   TEXT COLLATE NOCASE,
     ModelNum       TEXT COLLATE NOCASE

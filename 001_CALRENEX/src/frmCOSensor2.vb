@@ -33,7 +33,7 @@ Friend Class frmCOSensor2
 	
 	Private SavingsRes As CalcResults.CALC_RESULTS
 	
-	Private m_COSensorMeasure As COSensorMeasure
+	Private m_COSensorMeasure As New COSensorMeasure
 	Public m_PrevForm As System.Windows.Forms.Form
 	
 	Private fElectricRate As Double
@@ -153,7 +153,9 @@ Friend Class frmCOSensor2
 	End Sub
 	
 	Public Sub RecalcSavings(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short, ByRef bUnload As Boolean)
-		
+		iCurProjID = iProjID
+		iCurMeasureID = iMeasID
+		fElecIncentRate = getMeasureIncentiveRate(iMeasID)
 		Call LoadData()
 		
 		If CalcSavings() Then Call SaveData()
@@ -192,8 +194,6 @@ Friend Class frmCOSensor2
 	
 	Private Sub LoadData()
 		
-		' COSensorMeas must be set before DoFormDisplay or RecalcSavings; this line has no Nothing
-		' check.
 		m_COSensorMeasure.LoadFromDatabase(iCurMeasureID, WorkingDatabase)
 		
 		' For earlier project years fElectricRate is not loaded here and keeps its previous value,
@@ -246,6 +246,7 @@ Friend Class frmCOSensor2
 			lblSaveKWh.Text = VB.Format(fTemp, "#,###,##0")
 			'   Annual Energy Incentive
 			lblIncentive.Text = VB.Format(fElecIncentRate * fTemp, "$#,###,##0.00")
+			CalcSavings = True
 		End If
 		
 	End Function

@@ -41,7 +41,7 @@ Friend Class frmDCV2
 	Private pDiscRate As Double
 
 	Private SavingsRes As CalcResults.CALC_RESULTS
-    Private m_DCVMeasure As DCVMeasure
+    Private m_DCVMeasure As New DCVMeasure
     Public m_PrevForm As System.Windows.Forms.Form
     Public Property DCVMeas() As DCVMeasure
         Get
@@ -137,6 +137,9 @@ Friend Class frmDCV2
 		End If
 	End Sub
 	Public Sub RecalcSavings(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short, Optional ByRef bUnload As Boolean = False)
+		iCurProjID = iProjID
+		iCurMeasureID = iMeasID
+		fElecIncentRate = getMeasureIncentiveRate(iMeasID)
 		LoadData()
 		
 		' The payback, NPV and IRR fields are hidden again on every recalculation.
@@ -187,7 +190,6 @@ Const SC_CLOSE As Int32 = &HF060
 	
 	
 	Public Sub LoadData()
-        ' m_DCVMeasure must be assigned through DCVMeas before this runs, or this call throws.
         m_DCVMeasure.LoadFromDatabase(iCurMeasureID, GlobalVars.WorkingDatabase)
 
 		' Projects before 2005 never use simple payback and keep their previous electric rate.

@@ -127,6 +127,9 @@ Friend Class frmDripIrrigation3
 	
 	
 	Public Sub RecalcSavings(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short, ByRef bUnload As Boolean)
+		iCurProjID = iProjID
+		iCurMeasureID = iMeasID
+		fElecIncentRate = getMeasureIncentiveRate(iMeasID)
 		Call LoadData()
 		Me.lblPBPlabel.Visible = False : Me.lblNPVLable.Visible = False : Me.lblIRRlabel.Visible = False : Me.lblPBP.Visible = False : Me.lblNPV.Visible = False : Me.lblIRR.Visible = False
 		If CalcSavings() = True Then

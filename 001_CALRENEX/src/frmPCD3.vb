@@ -20,7 +20,7 @@ Friend Class frmPCD3
 
 	Private SavingsRes As CalcResults.CALC_RESULTS
 	'member variable for holding the current measure
-	Private m_PCDMeasure As PCDMeasure
+	Private m_PCDMeasure As New PCDMeasure
 Public m_PrevForm As System.Windows.Forms.Form
     Private fElectricRate As Double
     Private bSimplePayback As Boolean
@@ -205,6 +205,9 @@ Public m_PrevForm As System.Windows.Forms.Form
     ''' With bUnload False the form stays open, which is how DoFormDisplay uses it.
     ''' </summary>
     Public Sub RecalcSavings(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short, ByRef bUnload As Boolean)
+        iCurProjID = iProjID
+        iCurMeasureID = iMeasID
+        fElecIncentRate = IncentiveFuncs.getMeasureIncentiveRate(iMeasID)
         LoadData()
         If CalcSavings() Then
             SaveData()
@@ -248,8 +251,6 @@ Public m_PrevForm As System.Windows.Forms.Form
     End Sub
 
     Public Sub LoadData()
-        ' m_PCDMeasure must be assigned through PCDMeas before this runs. Unlike CalcSavings,
-        ' there is no Nothing check here.
         m_PCDMeasure.LoadFromDatabase(iCurMeasureID, WorkingDatabase)
 
         'get setting for whether to calculate simple payback

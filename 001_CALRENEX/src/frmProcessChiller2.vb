@@ -170,6 +170,9 @@ Partial Friend Class frmProcessChiller2
     End Sub
 
     Public Sub RecalcSavings(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short, ByRef bUnload As Boolean)
+        iCurProjID = iProjID
+        iCurMeasureID = iMeasID
+        fIncentRate = getMeasureIncentiveRate(iMeasID)
         Call LoadData()
         If (CalcSavings() = True) Then
             SaveData()

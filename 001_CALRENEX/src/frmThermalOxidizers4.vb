@@ -172,6 +172,10 @@ Friend Class frmThermalOxidizers4
     End Sub
 
     Sub RecalcSavings(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short, ByRef bUnload As Boolean)
+        iCurProjID = iProjID
+        iCurMeasureID = iMeasID
+        fElecIncentRate = getMeasureTypeIncentiveRate(34)
+        fGasIncentRate = getMeasureIncentiveRate(iCurMeasureID)
         LoadData()
         If CalcSavings() Then SaveData()
 
@@ -295,7 +299,7 @@ Friend Class frmThermalOxidizers4
             bModified = True
         End If
 
-        Return False
+        Return Not m_ThermalOxMeasure Is Nothing
     End Function
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)

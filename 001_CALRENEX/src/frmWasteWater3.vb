@@ -190,6 +190,9 @@ Friend Class frmWasteWater3
 
 		'Called by other forms to recalculate savings
         Public Sub RecalcSavings(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short, ByRef bUnload As Boolean)
+            iCurProjID = iProjID
+            iCurMeasureID = iMeasID
+            fIncentRate = getMeasureIncentiveRate(iMeasID)
 
             'Save results in array and file first
             LoadData()

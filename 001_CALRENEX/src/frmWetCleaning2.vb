@@ -149,6 +149,9 @@ Friend Class frmWetCleaning2
 	
 	Public Sub RecalcSavings(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short, ByRef bUnload As Boolean)
         ' recalculates the savings from the calling form
+        iCurProjID = iProjID
+        iCurMeasureID = iMeasID
+        fIncentRate = getMeasureIncentiveRate(iMeasID)
         LoadData()
         If (CalcSavings()) Then
             SaveData()

@@ -66,6 +66,8 @@ Namespace LayoutEngine
             Dim c As Control = DirectCast(sender, Control)
             Dim b As Size
             If Not m_Base.TryGetValue(c, b) OrElse b.Width = 0 OrElse b.Height = 0 OrElse c.ClientSize.Width = 0 OrElse c.ClientSize.Height = 0 Then Return
+            ' While the container autoscales (its AutoScaleDimensions not yet current), the framework scales the children itself.
+            If TypeOf c Is ContainerControl AndAlso DirectCast(c, ContainerControl).AutoScaleDimensions <> DirectCast(c, ContainerControl).CurrentAutoScaleDimensions Then Return
             Dim dw As Integer = c.ClientSize.Width - b.Width, dh As Integer = c.ClientSize.Height - b.Height
             Dim sx As Double = c.ClientSize.Width / b.Width, sy As Double = c.ClientSize.Height / b.Height
             Dim k As Double = Math.Min(sx, sy)

@@ -83,8 +83,15 @@ static void load_data(void)
 static Val *find(Val *a, int n, const char *key, int occ, int inst)
 { for (int i = 0; i < n; i++) if ((a[i].occ == occ || a[i].occ < 0) && (a[i].inst == inst || a[i].inst < 0) && !strcmp(a[i].key, key)) return &a[i];
   return NULL; }
-static Val *value(const char *key, int occ, int inst)
-{ Val *v = find(store, nstore, key, occ, inst); if (v) return v;
+static float num(const char *key, int occ, int inst);
+static Val *value(const char *key, int occ, int inst) /* X/RAllU_OverallCap and _ClEff: summed from the units */
+{ static Val all; char k[64]; float cap = 0, eff = 0;
+  if (!strncmp(key, "DEERProto:", 10) && strchr("XR", key[10]) && (!strcmp(key + 11, "AllU_OverallCap") || !strcmp(key + 11, "AllU_ClEff"))) {
+    for (int i = 0; i < 15; i++) { snprintf(k, 64, "DEERProto:%cUnit_Count", key[10]); float t = num(k, 0, i);
+      snprintf(k, 64, "DEERProto:%cUnit_ClSize", key[10]); t *= num(k, 0, i);
+      snprintf(k, 64, "DEERProto:%cUnit_ClEff", key[10]); cap += t; eff += t * num(k, 0, i); }
+    if (cap > 0) { cpy(all.key, key, 64); all.status = 4; fill(&all, 1, 0, key[16] == 'O' ? cap : eff / cap, ""); return &all; } }
+  Val *v = find(store, nstore, key, occ, inst); if (v) return v;
   for (int i = 0; i < ndflt; i++) if (dflt[i].inst == inst && !strcmp(dflt[i].key, key)) return &dflt[i];
   return find(dflt, ndflt, key, -1, -1); }
 static const char *symtext(const char *key, int v)

@@ -5,6 +5,7 @@ Public Class Issue13Tests
     <Fact>
     Public Sub PumpSystemWithTwoOperatingModesSavesWithADrive()
         TestDatabases.Start()
+        GlobalVars.iProjectYear = 2012
         Dim m As New PumpSystemMeasure
         m.Site.NumPumps = 1
         m.Site.City = 1

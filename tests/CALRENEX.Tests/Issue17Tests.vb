@@ -77,29 +77,35 @@ Public Class Issue17Tests
     <Fact>
     Public Sub MeasureListOpensTheFirstCalculatorFormOfEachChosenType()
         TestDatabases.Start()
-        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Measures", "Issue17 Meas Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
-        DatabaseFuncs.ClearWorkingDB()
-        DatabaseFuncs.CopyToWorkingDB("Issue17 Measures")
-        DatabaseFuncs.CreateNewEmptyMeter(DatabaseFuncs.CreateNewEmptySite(iProj))
-        DatabaseFuncs.CreateNewEmptyMeasure(iProj)
-        Dim frm As frmMeasureData1 = frmMeasureData1.DefInstance
-        frm.InitMeasureData()
-        frm.DoFormDisplay(1)
-        frm.cmbSelSite.SelectedIndex = 0
-        frm.txtName.Text = "Issue17 Measure"
-        frm.cmbCategory.SelectedIndex = 0
-        For i As Integer = 0 To frm.cmbCalcMethod.Items.Count - 1
-            If Utils.CalcMethodName2ID(frm.cmbCalcMethod.Items(i)) = GlobalVars.CalcMethod.METHOD_HRLY_SIM_CALC Then frm.cmbCalcMethod.SelectedIndex = i
+        Dim n As Integer = 0
+        For Each sCat As String In Utils.ApplicationCategoryStrArr(GlobalVars.iDefaultUtility)
+            For Each sType As String In Utils.MeasureNamesToStrArr(Utils.EndUseTypeStrToID(sCat), GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS, GlobalVars.InstallType.RETROFIT, GlobalVars.iDefaultUtility, GlobalVars.ApplicationType.NORMAL_SPC, True)
+                n += 1
+                Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Measures " & n, "Issue17 Meas Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+                DatabaseFuncs.ClearWorkingDB()
+                DatabaseFuncs.CopyToWorkingDB("Issue17 Measures " & n)
+                DatabaseFuncs.CreateNewEmptyMeter(DatabaseFuncs.CreateNewEmptySite(iProj))
+                DatabaseFuncs.CreateNewEmptyMeasure(iProj)
+                Dim frm As frmMeasureData1 = frmMeasureData1.DefInstance
+                frm.InitMeasureData()
+                frm.DoFormDisplay(1)
+                frm.cmbSelSite.SelectedIndex = 0
+                frm.txtName.Text = "Issue17 Measure"
+                frm.cmbCategory.Text = sCat
+                frm.cmbCalcMethod.Text = Utils.CalcMethodID2Name(GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+                frm.cmbNewInstall.SelectedIndex = 0
+                frm.cmbMeasureType.Text = sType
+                frm.txtCost.Text = "1000"
+                frm.cmdMeasureDetails.PerformClick()
+                ' The list hides itself behind the calculator form FormStack names for the saved type.
+                Dim iType As Short = DatabaseFuncs.LookupIntegerField("MeasureTypeID", "Measure", "ID IN (SELECT MeasureID FROM ProjectMeasure WHERE ProjectID=" & iProj & ")", -1, GlobalVars.WorkingDatabase)
+                Assert.Equal(DatabaseFuncs.MeasureTypeStrToID(sType), iType)
+                Dim dlg As Form = FormStack.getMeasureForm(iType, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+                Assert.False(frm.Visible, sType)
+                Assert.True(dlg IsNot Nothing AndAlso dlg.Visible, sType)
+                dlg.Hide()
+            Next
         Next
-        If frm.cmbNewInstall.SelectedIndex < 0 Then frm.cmbNewInstall.SelectedIndex = 0
-        frm.cmbMeasureType.SelectedIndex = 0
-        frm.txtCost.Text = "1000"
-        Dim iType As Short = DatabaseFuncs.MeasureTypeStrToID(frm.cmbMeasureType.Text)
-        frm.cmdMeasureDetails.PerformClick()
-        ' The list hides itself behind the calculator form it opened for the saved type.
-        Assert.False(frm.Visible)
-        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) f.Visible AndAlso f IsNot frm AndAlso f.Text <> "")
-        Assert.Equal(iType, CInt(DatabaseFuncs.LookupIntegerField("MeasureTypeID", "Measure", "ID IN (SELECT MeasureID FROM ProjectMeasure WHERE ProjectID=" & iProj & ")", -1, GlobalVars.WorkingDatabase)))
     End Sub
 
     <Fact>
@@ -141,5 +147,36 @@ Public Class Issue17Tests
         Assert.Equal("Issue17 Calc", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & iNew, "", GlobalVars.WorkingDatabase))
         Assert.Equal(10.0, CDbl(DatabaseFuncs.LookupStringField("Cost", "Measure", "ID=" & iNew, "", GlobalVars.WorkingDatabase)))
         Assert.Equal(0S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & iCal, -1, GlobalVars.FinalDatabase))
+    End Sub
+
+    <Fact>
+    Public Sub LoweringTheMeasureCountRemovesTheChosenMeasureFromTheProject()
+        TestDatabases.Start()
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Delete", "Issue17 Del Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        DatabaseFuncs.CreateNewEmptyCustomer(iProj)
+        DatabaseFuncs.CreateNewEmptySite(iProj)
+        Dim iKeep As Short = DatabaseFuncs.CreateNewEmptyMeasure(iProj), iGone As Short = DatabaseFuncs.CreateNewEmptyMeasure(iProj)
+        DatabaseFuncs.ClearWorkingDB()
+        DatabaseFuncs.CopyToWorkingDB("Issue17 Delete")
+        Dim frm As frmApplicationScope = frmApplicationScope.DefInstance
+        frm.Show()
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each p As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If p.Visible AndAlso TypeOf p Is frmComboInputPrompt Then
+                                       DirectCast(p, frmComboInputPrompt).cmbUserInput.SelectedIndex = 1
+                                       DirectCast(p, frmComboInputPrompt).cmdOK.PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        frm.cmbNumMeasure.SelectedIndex = 0
+        frm.SpcNavBar1.cmdSave.PerformClick()
+        t.Stop()
+        frm.Close()
+        For Each db In {GlobalVars.WorkingDatabase, GlobalVars.FinalDatabase}
+            Assert.Equal(-1S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & iGone, -1, db))
+            Assert.Equal(iProj, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & iKeep, -1, db))
+        Next
     End Sub
 End Class

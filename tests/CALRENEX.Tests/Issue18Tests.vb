@@ -134,4 +134,107 @@ Public Class Issue18Tests
         t.Dispose()
         Assert.Contains("Measure #2 Information", sShown)
     End Sub
+
+    <Fact>
+    Public Sub RecalcAllSavesTheSavingsOfEachCalculatorsResultForm()
+        TestDatabases.Start()
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("All18", "All18 Sponsor", 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        DatabaseFuncs.CreateNewEmptySite(iProj)
+        Dim types() As GlobalVars.MeasureType = {GlobalVars.MeasureType.TYPE_GARAGE_CO_SENSOR, GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.MeasureType.TYPE_PULSE_COOLING, GlobalVars.MeasureType.TYPE_PROCESS_CHILLER, GlobalVars.MeasureType.TYPE_WASTEWATER_RETRO, GlobalVars.MeasureType.TYPE_WET_CLEANING, GlobalVars.MeasureType.TYPE_THERMAL_OXIDIZER}
+        Dim tables() As String = {"COSensorMeasure", "DripIrrigationMeasure", "PCDMeasure", "ProcessChillerMeasure", "WastewaterMeasure", "WetCleaningMeasure", "ThermalOxidizerMeasure"}
+        Dim ids(types.Length - 1) As Short
+        For i As Integer = 0 To types.Length - 1 : ids(i) = DatabaseFuncs.CreateNewEmptyMeasure(iProj) : Next
+        DatabaseFuncs.CopyToWorkingDB("All18")
+        For i As Integer = 0 To types.Length - 1
+            DatabaseFuncs.SetMeasureType(ids(i), types(i))
+            DatabaseFuncs.SetMeasureCalcMethod(ids(i), GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+            DatabaseFuncs.CreateMeasureEntry(ids(i), tables(i), types(i), GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Next
+        ' Each calculator's input, as its input sheets save it (see Issue23Tests and Issue24Tests).
+        Dim co As New COSensorMeasure
+        co.Site = New COSensorData("Maker", "M1", 2, 10, 0.9, 4000)
+        co.SaveToDatabase(ids(0), GlobalVars.WorkingDatabase)
+        Dim drip As New DripIrrigationMeasure
+        drip.Site.ETZone = 1 : drip.Site.WellDepth = 100 : drip.Site.PumpLift = 50 : drip.Site.Flow = 500 : drip.Site.PressureHead = 30 : drip.Site.OverallPumpEff = 70
+        drip.Site.PipeDiameter = 6 : drip.Site.DistanceWellPump = 100
+        drip.SaveDripMeasureInfo(ids(1), GlobalVars.WorkingDatabase)
+        Dim crop As DripIrrigationMeasure.CropMeasure
+        crop.Initialize()
+        With crop.LineItems(1)
+            .CropType = 1 : .CropName = 1 : .CropArea = 40 : .SoilType = 2 : .PlantingDate = #3/1/2024# : .HarvestDate = #8/1/2024#
+            .ExABMethod = 1 : .ExBCMethod = 1 : .ExCDMethod = 1 : .ExDEMethod = 1 : .PrABMethod = 3 : .PrBCMethod = 3 : .PrCDMethod = 3 : .PrDEMethod = 3
+        End With
+        drip.SaveCropDetailInfo(ids(1), crop)
+        Dim pcd As New PCDMeasure
+        pcd.PumpInputUnit = PCDMeasure.PumpInputTypes.HP
+        pcd.Site.ThermUnits = 4 : pcd.Site.ThermInputPower = 10 : pcd.Site.ThermAnnualOpHours = 2000 : pcd.Site.PumpUnits = 2 : pcd.Site.PumpInputPower = 2
+        pcd.SaveToDatabase(ids(2), GlobalVars.WorkingDatabase)
+        Dim chiller As New ProcessChillerMeasure.ProcessChillerInfo
+        chiller.Initialize()
+        chiller.AnnualUsage(1) = 120000 : chiller.PeakKW(1) = 50 : chiller.AnnualUsage(2) = 90000 : chiller.PeakKW(2) = 38
+        Call New ProcessChillerMeasure().SaveToDatabase(ids(3), chiller)
+        Dim ww As New WasteWaterMeasure, wwd As WasteWaterMeasure.WasteWaterInfo
+        ww.LoadFromDatabase(ids(4), wwd)
+        wwd.PEChecked = True : wwd.PEAnnualHours(1) = 1000 : wwd.PECapacity(1) = 100
+        For k As Integer = 1 To 2
+            wwd.PESystemHeadFT(k) = 100 : wwd.PEFlowrate(k) = 1000 : wwd.PEFluidGravity(k) = 1 : wwd.PEPumpEffcy(k) = 65 + 10 * k : wwd.PEMotorEffcy(k) = 85 + 5 * k
+        Next
+        ww.SaveToDatabase(ids(4), wwd)
+        Dim wet As New WetCleaningMeasure
+        wet.MonthlyKWh = 1000 : wet.MonthlyKW = 10
+        wet.SaveToDatabase(ids(5), GlobalVars.WorkingDatabase)
+        Dim ox As New ThermalOxidizerMeasure
+        ox.MeasureType = ThermalOxidizerMeasure.OxidizerMeasureTypes.HEAT_EXCHANGER_ADDITION
+        ox.Site.WasteGasFlow = 10000 : ox.Site.WasteGasTemp = 100 : ox.Site.AverageAmbientTemp = 60 : ox.Site.AnnualOpHoursFull = 4000
+        ox.HeatExchanger.CombustionChamberTemp = 1500 : ox.HeatExchanger.OxidizerExhaustTemp = 500 : ox.HeatExchanger.Effectiveness = 50
+        ox.SaveToDatabase(ids(6), GlobalVars.WorkingDatabase)
+        GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET BaselineKW=0, BaselineKWh=0, BaselineTherm=0, Incentive=0, SavedKWh=0, SavedTherm=0 WHERE ID>=" & ids(0))
+        GenMeasureFuncs.UpdateAllSavings(iProj)
+        For i As Integer = 0 To types.Length - 1
+            Dim sField As String = If(types(i) = GlobalVars.MeasureType.TYPE_THERMAL_OXIDIZER, "SavedTherm", "SavedKWh")
+            Assert.True(DatabaseFuncs.LookupFloatField(sField, "Measure", "ID=" & ids(i), 0, GlobalVars.WorkingDatabase) > 0, types(i).ToString())
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SubmitRefusesAViolationAndOtherwiseWritesTheFileAndReport()
+        Dim iProj As Short = TestProject.Make("Sub18", 5000, 700)
+        Dim sFile As String = GlobalVars.sDocDir & "Sub18-Application"
+        Dim iLevel As GlobalVars.SubmittalLevel = GlobalVars.iSubmitLevel
+        Dim iYear As Short = GlobalVars.iProjectYear
+        GlobalVars.iSubmitLevel = GlobalVars.SubmittalLevel.SUBMIT_APP
+        ' The user answers No to a rule's warning and cancels the e-mail dialog.
+        Dim t As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               For Each o As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not o.Modal Then Continue For
+                                   If TypeOf o Is frmAppEmail Then CType(o, frmAppEmail).cmdCancel.PerformClick() : Continue For
+                                   o.DialogResult = DialogResult.No
+                               Next
+                           End Sub
+        Dim sWritten As String = ""
+        Try
+            For Each iY As Short In New Short() {2001, iYear}
+                ' In 2001 the incentive (456) counts against the capital cost (none here): a violation.
+                File.Delete(sFile & ".mdx") : File.Delete(sFile & ".htm")
+                GlobalVars.iProjectYear = iY
+                Dim f As New frmAppExport
+                f.iProjID = iProj
+                f.Show()
+                f.optSubmitToUtility.Checked = True
+                f.cmdOK.PerformClick()
+                sWritten &= (File.Exists(sFile & ".mdx") And File.Exists(sFile & ".htm")) & " "
+            Next
+        Finally
+            ' A timer left running would answer the next tests' message boxes.
+            t.Dispose()
+            GlobalVars.iSubmitLevel = iLevel
+            GlobalVars.iProjectYear = iYear
+        End Try
+        Assert.Equal("False True ", sWritten)
+        Dim cn As New ADODB.Connection
+        DatabaseFuncs.OpenDatabase(cn, sFile & ".mdx")
+        Assert.Equal(456.0, CDbl(cn.Execute("SELECT AppIncentive FROM Project").Fields(0).Value))
+        cn.Close()
+    End Sub
 End Class

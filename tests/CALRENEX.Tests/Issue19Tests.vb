@@ -5,11 +5,63 @@ Imports CALRENEX
 Public Class Issue19Tests
     Implements IDisposable
     ' The calculator state these tests set is put back for the tests that follow.
-    Private ReadOnly m_AppState As GlobalVars.ApplicationState = GlobalVars.iAppState
+    Private ReadOnly m_AppState As GlobalVars.ApplicationState, m_Year As Short, m_File As String
+    Private ReadOnly m_Final As ADODB.Connection, m_Working As ADODB.Connection
+
+    Public Sub New()
+        TestDatabases.Start()
+        m_AppState = GlobalVars.iAppState
+        m_Final = GlobalVars.FinalDatabase
+        m_Working = GlobalVars.WorkingDatabase
+        m_Year = GlobalVars.iProjectYear
+        m_File = GlobalVars.sCurrentDatabaseFile
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         GlobalVars.iAppState = m_AppState
+        GlobalVars.FinalDatabase = m_Final
+        GlobalVars.WorkingDatabase = m_Working
+        GlobalVars.iProjectYear = m_Year
+        GlobalVars.sCurrentDatabaseFile = m_File
     End Sub
+
+    Private Shared Sub Run(ByVal o As Object, ByVal sName As String, ByVal e As EventArgs)
+        o.GetType().GetMethod(sName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {Nothing, e})
+    End Sub
+
+    Private Shared Function Field(ByVal o As Object, ByVal sName As String) As Object
+        Return GetType(FileDialog).GetField(sName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
+    End Function
+
+    ' Answers in turn, as a user would, the message boxes (a button's caption) and the open-file dialog dlg
+    ' (a file name to open, or "" to cancel) that the program shows; after 100 ticks it closes what is left.
+    Private Shared Function Answer(ByVal dlg As FileDialog, ParamArray sAnswers() As String) As Timer
+        Dim q As New Queue(Of String)(sAnswers)
+        Dim iTicks As Integer
+        Dim t As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               iTicks += 1
+                               If iTicks > 100 Then
+                                   q.Clear()
+                                   For Each o As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                       o.Close()
+                                   Next
+                               End If
+                               If q.Count = 0 Then Return
+                               Dim b As Button = Nothing
+                               If dlg IsNot Nothing AndAlso DirectCast(Field(dlg, "form"), Form).Visible Then
+                                   If q.Peek() <> "" Then DirectCast(Field(dlg, "fileNameComboBox"), ComboBox).Text = q.Peek()
+                                   b = DirectCast(Field(dlg, If(q.Peek() = "", "cancelButton", "openSaveButton")), Button)
+                               End If
+                               For Each o As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm")
+                                   b = o.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = q.Peek())
+                               Next
+                               If b Is Nothing Then Return
+                               q.Dequeue()
+                               b.BeginInvoke(New MethodInvoker(AddressOf b.PerformClick))
+                           End Sub
+        Return t
+    End Function
 
     ' A measure kept under project 0, made as frmMeasure.PerformCreateCalcMeasure makes it.
     Private Function NewCalcMeasure(ByVal sName As String) As Short
@@ -132,5 +184,84 @@ Public Class Issue19Tests
         Assert.True(DatabaseFuncs.OpenDatabase(cn, sDir & "/Calc A26.mdx"))
         Assert.Equal("Calc A26", CStr(cn.Execute("SELECT Name FROM Measure WHERE ID=" & id).Fields(0).Value))
         cn.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OpenedCalculatorMeasureIsChangedAndSaved()
+        TestDatabases.Start()
+        Dim id As Short = NewCalcMeasure("Calc A25")
+        ' The rest of what frmMeasure.PerformCreateCalcMeasure gives a drip irrigation measure.
+        DatabaseFuncs.CreateMeasureEntry(id, "DripIrrigationMeasure", GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        DatabaseFuncs.SetMeasureCalcMethod(id, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        DatabaseFuncs.SetMeasureIncentiveProgram(id, GlobalVars.iDefaultIncentiveProgram)
+        DatabaseFuncs.CopyFromWorkingDB()
+        Dim f As New frmMeasure
+        f.Show()
+        f.optEdit.Checked = True
+        f.lstMeasures.SelectedIndex = f.GetIndexForIDNum(CInt(id))
+        Run(f, "cmdNextPage_Click", EventArgs.Empty)
+        Dim d As frmDripIrrigation1 = frmDripIrrigation1.DefInstance
+        d.txtManufacturer.Text = "Maker A25"
+        d.txtManufacturer.DataBindings("Text").WriteValue() ' as leaving the box does
+        Run(d, "cmdSave_Click", EventArgs.Empty)
+        d.Close()
+        FormStack.PopForm()
+        f.Close()
+        Assert.Equal("Maker A25", Trim(DatabaseFuncs.LookupStringField("Manufacturer", "DripIrrigationMeasure", "ID=" & id, "", GlobalVars.Final2012)))
+    End Sub
+
+    <Fact>
+    Public Sub DeletedCalculatorMeasureLeavesTheList()
+        TestDatabases.Start()
+        Dim id As Short = NewCalcMeasure("Calc A28")
+        DatabaseFuncs.CopyFromWorkingDB()
+        Dim f As New frmMeasure
+        f.Show()
+        f.optEdit.Checked = True
+        f.lstMeasures.SelectedIndex = f.GetIndexForIDNum(CInt(id))
+        Using Answer(Nothing, "Yes")
+            Run(f, "lstMeasures_KeyUp", New KeyEventArgs(Keys.Delete))
+        End Using
+        Assert.DoesNotContain(f.lstMeasures.Items.Cast(Of String), Function(s) s.Contains("Calc A28"))
+        f.Close()
+        Assert.Equal(-1S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & id, -1, GlobalVars.Final2012))
+    End Sub
+
+    <Fact>
+    Public Sub FileOpenRefusesAnotherVersionAndUsesAGoodFile()
+        TestDatabases.Start()
+        Dim sOld As String = "/tmp/CALRENEX.Tests/DB/Old19.mdb", sGood As String = "/tmp/CALRENEX.Tests/DB/Good19.mdb"
+        File.Copy(TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB", sOld, True)
+        File.Copy(TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB", sGood, True)
+        Dim cn As New ADODB.Connection
+        DatabaseFuncs.OpenDatabase(cn, sOld)
+        DatabaseFuncs.SetStringField("Message", "Messages", "Code='DatabaseVersion'", "11.0.0", cn)
+        DatabaseFuncs.OpenDatabase(cn, sGood)
+        GlobalVars.FinalDatabase = cn
+        Dim id As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
+        DatabaseFuncs.SetStringField("Name", "Measure", "ID=" & id, "Opened A30", cn)
+        cn.Close()
+        Dim s As frmStartScreen = frmStartScreen.DefInstance
+        Dim cnOrig As ADODB.Connection = GlobalVars.Final2012, sFile As String = GlobalVars.sCurrentDatabaseFile, sTitle As String = s.Text
+        GlobalVars.FinalDatabase = cnOrig
+        Try
+            Using Answer(s.CommonDialog1, sOld, "OK", "")
+                s.mnuFileOpen_Click(Nothing, EventArgs.Empty)
+            End Using
+            Assert.Same(cnOrig, GlobalVars.Final2012)
+            Assert.Equal(sFile, GlobalVars.sCurrentDatabaseFile)
+            Using Answer(s.CommonDialog1, sGood)
+                s.mnuFileOpen_Click(Nothing, EventArgs.Empty)
+            End Using
+            Assert.Same(GlobalVars.Final2012, GlobalVars.FinalDatabase)
+            Assert.Equal("Opened A30", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & id, "", GlobalVars.Final2012))
+        Finally
+            If GlobalVars.Final2012 IsNot cnOrig Then
+                GlobalVars.Final2012.Close()
+                cnOrig.Open()
+                GlobalVars.Final2012 = cnOrig
+            End If
+            s.Text = sTitle
+        End Try
     End Sub
 End Class

@@ -156,4 +156,111 @@ Public Class Issue21Tests
         Assert.True(Saved(0) > 0)
         Assert.True(Saved(1) > Saved(0))
     End Sub
+
+    ' M29: a building-simulation measure made as frmMeasureData1 makes it, walked with the nav bar's Next
+    ' from the building specifications (first building type, vintage and HVAC system, 20000 ft2) to its
+    ' measure control, where the inputs are typed (a list takes an index; a unit grid opens its unit dialog,
+    ' filled from "name|value|..." and closed with OK), then to the results page; Save stores the results,
+    ' which the page shows; Finish opens the peak worksheet on the location's city and the savings.
+    Private Shared Sub Fill(ByVal Root As Control, ByVal Inp() As String)
+        For i As Integer = 0 To Inp.Length - 1 Step 2
+            Dim c As Control = Root.Controls.Find(Inp(i), True)(0), v As String = Inp(i + 1)
+            If TypeOf c Is DataGridView Then
+                Dim t As New Timer With {.Interval = 300, .Enabled = True}
+                AddHandler t.Tick, Sub()
+                                       t.Dispose()
+                                       Dim d As Form = Application.OpenForms.Cast(Of Form).First(Function(o) o.Modal)
+                                       Fill(d, v.Split("|"c))
+                                       CType(d.AcceptButton, Button).PerformClick()
+                                   End Sub
+                Dim p As Control = c.Parent
+                While p.GetType().GetMethod(c.Name & "_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) Is Nothing
+                    p = p.Parent
+                End While
+                p.GetType().GetMethod(c.Name & "_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p, New Object() {c, New DataGridViewCellEventArgs(0, 0)})
+            ElseIf TypeOf c Is ComboBox Then
+                CType(c, ComboBox).SelectedIndex = CInt(v)
+            Else
+                c.Text = v
+                c.DataBindings("Text").WriteValue()
+            End If
+        Next
+    End Sub
+
+    Private Shared Function Walk(ByVal iType As MeasureType, ByVal ParamArray Inputs() As String) As Short
+        TestDatabases.Start()
+        Dim iMeas As Short = CreateNewEmptyMeasure(0)
+        CreateMeasureEntry(iMeas, "EngageMeasure", iType, CalcMethod.METHOD_MEASURED_SAVINGS)
+        SetMeasureType(iMeas, iType)
+        Dim frm As New frmEngageMeasureContainer
+        frm.DoFormDisplay(0, 0, 0, iMeas)
+        Dim Page As String() = {"cmbBuildingType", "1", "cmbVintage", "1", "cmbHVACSystem", "1", "txtPrimaryBuildingSize", "20000"}
+        For Each Inp As String() In New String()() {Page, Inputs}
+            Fill(frm, Inp)
+            For i As Integer = 1 To If(Inp Is Page, 3, 1)
+                frm.SpcNavBar1.cmdNext.PerformClick()
+            Next
+        Next
+        Assert.Equal("Building Measure Results", frm.lblEquipDescp.Text)
+        frm.SpcNavBar1.cmdSave.PerformClick()
+        Assert.Equal(Format(Stored("SavedKWh", iMeas), "#,###,##0"), frm.Controls.Find("lblSaveKWh", True)(0).Text)
+        Dim iYear As Short = iProjectYear
+        iProjectYear = 2012
+        frm.SpcNavBar1.cmdFinish.PerformClick()
+        Assert.Equal("Sacramento", frmPeak.DefInstance.cmbCity.SelectedItem)
+        Assert.Contains("8/14 to 8/16/2012", frmPeak.DefInstance.lblPeak.Text)
+        Assert.Equal(Format(Stored("SavedKW", iMeas), "###,###,##0.0"), frmPeak.DefInstance.lblkWSavings.Text)
+        frmPeak.DefInstance.Close()
+        frm.Close()
+        iProjectYear = iYear
+        Return iMeas
+    End Function
+
+    ' M29 building envelope (cool roof): a less absorptive proposed roof saves more.
+    <Fact>
+    Public Sub EngageCoolRoofSavingsFollowTheAbsorptance()
+        Dim fDark As Double = Stored("SavedKWh", Walk(MeasureType.TYPE_COOLROOF_ENGAGE, "cbRoofColorProposed", "5", "tbAbsorptanceProposed", "0.5"))
+        Assert.True(fDark > 0)
+        Assert.True(Stored("SavedKWh", Walk(MeasureType.TYPE_COOLROOF_ENGAGE, "cbRoofColorProposed", "5", "tbAbsorptanceProposed", "0.3")) > fDark)
+    End Sub
+
+    ' M29 chillers (types 44 and 49): the year made is required; a proposed chiller of fewer kW/ton saves more.
+    <Fact>
+    Public Sub EngageChillerSavingsFollowTheEfficiency()
+        Dim Saved As New List(Of Double)
+        For Each sEff As String In New String() {"0.55", "0.45"}
+            Saved.Add(Stored("SavedKWh", Walk(MeasureType.TYPE_HVAC_ENGAGE, "tbBaseChlr_ManufacYr", "1990", "cbMsrChillerType", "1", "tbMsrChillerEff", sEff)))
+        Next
+        Assert.True(Saved(0) > 0)
+        Assert.True(Saved(1) > Saved(0))
+    End Sub
+
+    ' M29 glazing (low-SHGC windows): glass that lets in less sun saves more.
+    <Fact>
+    Public Sub EngageWindowSavingsFollowTheSHGC()
+        Dim fFair As Double = Stored("SavedKWh", Walk(MeasureType.TYPE_LOW_SHGC_WINDOWS_ENGAGE, "tbRSHGC1", "0.5"))
+        Assert.True(fFair > 0)
+        Assert.True(Stored("SavedKWh", Walk(MeasureType.TYPE_LOW_SHGC_WINDOWS_ENGAGE, "tbRSHGC1", "0.3")) > fFair)
+    End Sub
+
+    ' M29 HVAC miscellaneous (economizer, tower-fan VSD, VAV): the measure page's defaults give results.
+    <Fact>
+    Public Sub EngageTowerFanVSDGetsResults()
+        Dim iMeas As Short = Walk(MeasureType.TYPE_COOLING_TOWER_VSD_ENGAGE)
+        Assert.True(Stored("BaselineKWh", iMeas) > 0)
+        Assert.Equal(Stored("BaselineKWh", iMeas), Stored("ProposedKWh", iMeas) + Stored("SavedKWh", iMeas))
+    End Sub
+
+    ' M29 split systems (types 45, 51, 52): the unit dialogs describe the units; better replacement units save more.
+    <Fact>
+    Public Sub EngageSplitACSavingsFollowTheUnits()
+        Dim Saved As New List(Of Double)
+        For Each sEff As String In New String() {"11", "13"}
+            Saved.Add(Stored("SavedKWh", Walk(MeasureType.TYPE_HVAC_SPLIT_AC_ENGAGE, "txtIntPkg_MeasureArea", "20000",
+                "grdExisting", "txtFltXUnit_ClSize|5|txtIntXUnit_Count|4|cmbLstXUnit_Type|2|txtFltXUnit_ClEff|9",
+                "grdReplacement", "txtFltRUnit_ClSize|70|txtIntRUnit_Count|2|cmbLstRUnit_Type|2|txtFltRUnit_ClEff|" & sEff)))
+        Next
+        Assert.True(Saved(0) > 0)
+        Assert.True(Saved(1) > Saved(0))
+    End Sub
 End Class

@@ -8,6 +8,7 @@ Public Class Issue24Tests
         ' As the start-up menu commits the PG&E programme.
         GlobalVars.iDefaultProgramType = GlobalVars.ProgramType.PGE_SPC
         GlobalVars.iDefaultIncentiveProgram = 1
+        GlobalVars.iProjectYear = 2012
         Dim iProj As Short = DatabaseFuncs.CreateNewProject(sName, sName & " Sponsor", 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
         DatabaseFuncs.CreateNewEmptySite(iProj)
         Dim iMeas As Short = DatabaseFuncs.CreateNewEmptyMeasure(iProj)
@@ -171,9 +172,9 @@ Public Class Issue24Tests
         Assert.Equal(Format(200, "Currency"), sShown)
     End Sub
 
-    <Fact>
-    Public Sub M24_RapidCloseDoorResultsStoreAndShowTheDoorSavings()
-        Dim iMeas As Short = NewMeasure("RCD24", "RCDoorMeasure", GlobalVars.MeasureType.TYPE_RAPID_CLOSE_DOORS, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+    ' Two dock doors of one type, existing strip curtains against the proposed device, saved as RCDoors1-3 save them.
+    Private Function NewDoorMeasure(ByVal sName As String) As Short
+        Dim iMeas As Short = NewMeasure(sName, "RCDoorMeasure", GlobalVars.MeasureType.TYPE_RAPID_CLOSE_DOORS, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New RCDoorsMeasure.RapidCloseDoorMeasure
         m.City = "Fresno"
         m.DoorTypes(0).NumDoors = 2
@@ -187,6 +188,12 @@ Public Class Issue24Tests
             Next
         Next
         m.SaveToDB(iMeas, GlobalVars.WorkingDatabase)
+        Return iMeas
+    End Function
+
+    <Fact>
+    Public Sub M24_RapidCloseDoorResultsStoreAndShowTheDoorSavings()
+        Dim iMeas As Short = NewDoorMeasure("RCD24")
         RCDoors4.DefInstance.Show()
         RCDoors4.DefInstance.DoFormDisplay(1, 1, 1, iMeas)
         Dim sShown As String = RCDoors4.DefInstance.lblSaveKWh.Text
@@ -195,5 +202,21 @@ Public Class Issue24Tests
         Assert.True(dSaved > 0)
         Assert.Equal(Format(dSaved, "#,##0"), sShown)
         Assert.Equal(dSaved * IncentiveFuncs.getMeasureIncentiveRate(iMeas), WorkingValue("SELECT Incentive FROM Measure WHERE ID=" & iMeas), 2)
+    End Sub
+
+    <Fact>
+    Public Sub M24_ViewCalcsShowsTheMonthlySavingsThatMakeTheStoredTotal()
+        Dim iMeas As Short = NewDoorMeasure("RCD24a")
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, RCDoors4.DefInstance)
+        RCDoors4.DefInstance.Close()
+        RCDoors4a.DefInstance.Show()
+        RCDoors4a.DefInstance.DoFormDisplay(1, 1, 1, iMeas)
+        Dim dSum As Double
+        For Each r As DataGridViewRow In RCDoors4a.DefInstance.grdCalcs.Rows
+            dSum += CDbl(r.Cells(3).Value)
+        Next
+        RCDoors4a.DefInstance.Close()
+        Assert.True(dSum > 0)
+        Assert.Equal(WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas), dSum, 6.0) ' twelve months, each rounded to the kWh
     End Sub
 End Class
