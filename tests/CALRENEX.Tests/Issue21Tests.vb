@@ -243,12 +243,13 @@ Public Class Issue21Tests
         Assert.True(Stored("SavedKWh", Walk(MeasureType.TYPE_LOW_SHGC_WINDOWS_ENGAGE, "tbRSHGC1", "0.3")) > fFair)
     End Sub
 
-    ' M29 HVAC miscellaneous (economizer, tower-fan VSD, VAV): the measure page's defaults give results.
+    ' M29 HVAC miscellaneous (economizer, tower-fan VSD, VAV): the fan motors enable the tower settings;
+    ' a variable-speed tower fan saves more than a two-speed one.
     <Fact>
-    Public Sub EngageTowerFanVSDGetsResults()
-        Dim iMeas As Short = Walk(MeasureType.TYPE_COOLING_TOWER_VSD_ENGAGE)
-        Assert.True(Stored("BaselineKWh", iMeas) > 0)
-        Assert.Equal(Stored("BaselineKWh", iMeas), Stored("ProposedKWh", iMeas) + Stored("SavedKWh", iMeas))
+    Public Sub EngageTowerFanSavingsFollowTheControl()
+        Dim fTwo As Double = Stored("SavedKWh", Walk(MeasureType.TYPE_COOLING_TOWER_VSD_ENGAGE, "txtMotorHP", "20", "txtMotorCount", "1", "cmbCapContMsr", "1"))
+        Assert.True(fTwo > 0)
+        Assert.True(Stored("SavedKWh", Walk(MeasureType.TYPE_COOLING_TOWER_VSD_ENGAGE, "txtMotorHP", "20", "txtMotorCount", "1", "cmbCapContMsr", "2")) > fTwo)
     End Sub
 
     ' M29 split systems (types 45, 51, 52): the unit dialogs describe the units; better replacement units save more.
