@@ -85,6 +85,7 @@ Imports ADODB
             .Manufacturer = rs.Fields("Manufacturer").Value
             .Model = rs.Fields("ModelNum").Value
             .City = rs.Fields("CityZone").Value
+            .WeatherZone = LookupIntegerField("ZoneID", "WeatherZone", "ID=" & .City, -1) + 1
             .IsEconomy = rs.Fields("EconomyCycle").Value
             .Efficiency = rs.Fields("EquipmentEffcy").Value
             .BldgType = rs.Fields("BuildingType").Value

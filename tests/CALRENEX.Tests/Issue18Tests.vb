@@ -140,8 +140,8 @@ Public Class Issue18Tests
         TestDatabases.Start()
         Dim iProj As Short = DatabaseFuncs.CreateNewProject("All18", "All18 Sponsor", 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
         DatabaseFuncs.CreateNewEmptySite(iProj)
-        Dim types() As GlobalVars.MeasureType = {GlobalVars.MeasureType.TYPE_GARAGE_CO_SENSOR, GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.MeasureType.TYPE_PULSE_COOLING, GlobalVars.MeasureType.TYPE_PROCESS_CHILLER, GlobalVars.MeasureType.TYPE_WASTEWATER_RETRO, GlobalVars.MeasureType.TYPE_WET_CLEANING, GlobalVars.MeasureType.TYPE_THERMAL_OXIDIZER}
-        Dim tables() As String = {"COSensorMeasure", "DripIrrigationMeasure", "PCDMeasure", "ProcessChillerMeasure", "WastewaterMeasure", "WetCleaningMeasure", "ThermalOxidizerMeasure"}
+        Dim types() As GlobalVars.MeasureType = {GlobalVars.MeasureType.TYPE_GARAGE_CO_SENSOR, GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.MeasureType.TYPE_PULSE_COOLING, GlobalVars.MeasureType.TYPE_PROCESS_CHILLER, GlobalVars.MeasureType.TYPE_WASTEWATER_RETRO, GlobalVars.MeasureType.TYPE_WET_CLEANING, GlobalVars.MeasureType.TYPE_THERMAL_OXIDIZER, GlobalVars.MeasureType.TYPE_DEMAND_CONTROL_VENT}
+        Dim tables() As String = {"COSensorMeasure", "DripIrrigationMeasure", "PCDMeasure", "ProcessChillerMeasure", "WastewaterMeasure", "WetCleaningMeasure", "ThermalOxidizerMeasure", "DCVMeasure"}
         Dim ids(types.Length - 1) As Short
         For i As Integer = 0 To types.Length - 1 : ids(i) = DatabaseFuncs.CreateNewEmptyMeasure(iProj) : Next
         DatabaseFuncs.CopyToWorkingDB("All18")
@@ -188,6 +188,9 @@ Public Class Issue18Tests
         ox.Site.WasteGasFlow = 10000 : ox.Site.WasteGasTemp = 100 : ox.Site.AverageAmbientTemp = 60 : ox.Site.AnnualOpHoursFull = 4000
         ox.HeatExchanger.CombustionChamberTemp = 1500 : ox.HeatExchanger.OxidizerExhaustTemp = 500 : ox.HeatExchanger.Effectiveness = 50
         ox.SaveToDatabase(ids(6), GlobalVars.WorkingDatabase)
+        Dim dcv As New DCVMeasure
+        dcv.Site.Manufacturer = "Maker" : dcv.Site.Model = "M1" : dcv.Site.City = 2 : dcv.Site.BldgType = 1 : dcv.Site.BldgArea = 20000
+        dcv.SaveToDatabase(ids(7), GlobalVars.WorkingDatabase)
         GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET BaselineKW=0, BaselineKWh=0, BaselineTherm=0, Incentive=0, SavedKWh=0, SavedTherm=0 WHERE ID>=" & ids(0))
         GenMeasureFuncs.UpdateAllSavings(iProj)
         For i As Integer = 0 To types.Length - 1
