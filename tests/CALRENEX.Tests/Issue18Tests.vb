@@ -116,7 +116,7 @@ Public Class Issue18Tests
         GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET CalcMethodID=3, BaselineKWh=0, Incentive=0, SavedKWh=0 WHERE ID=" & iMeas)
         GlobalVars.WorkingDatabase.Execute("INSERT INTO GeneralMeasure (ID, LoadType, LoadUnits, BaseLoad, BaseHour, PropLoad, PropHour) VALUES (" & iMeas & ", " & GenMeasureFuncs.LoadTypeEnum.CONSTANT & ", " & GenMeasureFuncs.LoadUnitEnum.KW & ", 10, 1000, 4, 1000)")
         GenMeasureFuncs.UpdateAllSavings(iProj)
-        Assert.Equal(6000.0, CDbl(GlobalVars.WorkingDatabase.Execute("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas).Fields(0).Value))
+        Assert.Equal(6000.0, Stored("SavedKWh", iMeas))
         GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET MissingData='x' WHERE ID=" & iMeas)
         Dim sShown As String = ""
         Dim t As New Timer With {.Interval = 300, .Enabled = True}
@@ -195,7 +195,7 @@ Public Class Issue18Tests
         GenMeasureFuncs.UpdateAllSavings(iProj)
         For i As Integer = 0 To types.Length - 1
             Dim sField As String = If(types(i) = GlobalVars.MeasureType.TYPE_THERMAL_OXIDIZER, "SavedTherm", "SavedKWh")
-            Assert.True(DatabaseFuncs.LookupFloatField(sField, "Measure", "ID=" & ids(i), 0, GlobalVars.WorkingDatabase) > 0, types(i).ToString())
+            Assert.True(Stored(sField, ids(i)) > 0, types(i).ToString())
         Next
     End Sub
 

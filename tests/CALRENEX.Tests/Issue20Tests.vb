@@ -48,7 +48,7 @@ Public Class Issue20Tests
         Dim last As Integer = f.gridSummary.Rows - 1
         Assert.Equal("1.8", f.gridSummary.TextMatrix(last, 7))
         Assert.Equal("4,400", f.gridSummary.get_TextMatrix(last, 8))
-        Assert.Equal(4400.0, DatabaseFuncs.LookupFloatField("BaselineKWh - ProposedKWh", "Measure", "ID=" & id, 0, GlobalVars.WorkingDatabase))
+        Assert.Equal(4400.0, Stored("BaselineKWh - ProposedKWh", id))
         f.Close()
     End Sub
 
@@ -59,8 +59,8 @@ Public Class Issue20Tests
         Dim f As frmLightingControl3 = frmLightingControl3.DefInstance
         f.RecalcSavings(0, 0, 0, id, False)
         Assert.Equal("2,000", f.gridSummary.TextMatrix(f.gridSummary.Rows - 1, 7))
-        Assert.Equal(6000.0, DatabaseFuncs.LookupFloatField("BaselineKWh", "Measure", "ID=" & id, 0, GlobalVars.WorkingDatabase))
-        Assert.Equal(2000.0, DatabaseFuncs.LookupFloatField("BaselineKWh - ProposedKWh", "Measure", "ID=" & id, 0, GlobalVars.WorkingDatabase))
+        Assert.Equal(6000.0, Stored("BaselineKWh", id))
+        Assert.Equal(2000.0, Stored("BaselineKWh - ProposedKWh", id))
         f.Close()
     End Sub
     ' M3: summer peak lighting takes each line's kW before and after over the existing hours.
@@ -69,8 +69,8 @@ Public Class Issue20Tests
         Dim id As Short = NewMeasure(GlobalVars.MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING, "PeakLightingDetail", LIGHTING, New Object() {1, "A", 20, 100, 3000, 20, 60, 3000}, New Object() {1, "B", 10, 200, 2000, 10, 100, 2000})
         Dim f As frmPeakLighting3 = frmPeakLighting3.DefInstance
         f.RecalcSavings(0, 0, 0, id, False)
-        Assert.Equal(10000.0, DatabaseFuncs.LookupFloatField("BaselineKWh", "Measure", "ID=" & id, 0, GlobalVars.WorkingDatabase))
-        Assert.Equal(4400.0, DatabaseFuncs.LookupFloatField("BaselineKWh - ProposedKWh", "Measure", "ID=" & id, 0, GlobalVars.WorkingDatabase))
+        Assert.Equal(10000.0, Stored("BaselineKWh", id))
+        Assert.Equal(4400.0, Stored("BaselineKWh - ProposedKWh", id))
         f.Close()
     End Sub
 End Class

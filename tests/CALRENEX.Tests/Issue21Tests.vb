@@ -23,10 +23,6 @@ Public Class Issue21Tests
         WorkingDatabase.Execute("UPDATE StartStopTimes SET MondayOn=8, MondayOff=18, TuesdayOn=8, TuesdayOff=18, WednesdayOn=8, WednesdayOff=18, ThursdayOn=8, ThursdayOff=18, FridayOn=8, FridayOff=18 WHERE ID=" & LookupIntegerField("StartStopTimes", "BuildingDetail", "ID=" & iBldg))
     End Sub
 
-    Private Shared Function Stored(ByVal sField As String, ByVal iMeas As Short) As Double
-        Return CDbl(WorkingDatabase.Execute("SELECT " & sField & " FROM Measure WHERE ID=" & iMeas).Fields(0).Value)
-    End Function
-
     ' Issue 11: the engine run through RunEngage/EngageEngine follows the building it is given.
     <Fact>
     Public Sub EngageAnalysisFollowsTheBuilding()

@@ -13,9 +13,6 @@ Public Class Issue23Tests
         DatabaseFuncs.CopyToWorkingDB(sName)
     End Function
 
-    Private Shared Function Saved(ByVal sField As String, ByVal iMeas As Short) As Double
-        Return DatabaseFuncs.LookupFloatField(sField, "Measure", "ID=" & iMeas, 0, GlobalVars.WorkingDatabase)
-    End Function
     <Fact>
     Public Sub SteamTrapSavingsComeFromTheSteamPropertiesOfFlash67()
         TestDatabases.Start()
@@ -101,8 +98,8 @@ Public Class Issue23Tests
         modCSAirComp.SaveAirCompCSData(iMeas, info)
         frmCSAirComp2.DefInstance.RecalcSavings(0, 0, 0, iMeas, True)
         ' The 125 psig columns: 32.1 kW now, 26.9 kW proposed, 4500 h, for each unit.
-        Assert.Equal(10.4, Saved("SavedKW", iMeas), 6)
-        Assert.Equal(46800, Saved("SavedKWh", iMeas), 6)
+        Assert.Equal(10.4, Stored("SavedKW", iMeas), 6)
+        Assert.Equal(46800, Stored("SavedKWh", iMeas), 6)
     End Sub
 
     <Fact>
@@ -122,7 +119,7 @@ Public Class Issue23Tests
             m.SaveToDatabase(iMeas)
             m(0).SaveMonthlyPowerSavings(iMeas, 1)
             Tankins4.DefInstance.RecalcSavings(0, 0, 0, iMeas, True)
-            kWh(i) = Saved("SavedKWh", iMeas)
+            kWh(i) = Stored("SavedKWh", iMeas)
             Assert.Equal(m.GetExistingTotalPowerConsumption(iMeas, 1) - m.GetProposedTotalPowerConsumption(iMeas, 1), kWh(i), 1)
         Next
         Assert.True(kWh(1) > kWh(0) And kWh(0) > 0, kWh(0) & " " & kWh(1))

@@ -20,12 +20,6 @@ Public Class Issue24Tests
         Return iMeas
     End Function
 
-    Private Function WorkingValue(ByVal sSQL As String) As Double
-        Dim rs As ADODB.Recordset = GlobalVars.WorkingDatabase.Execute(sSQL)
-        WorkingValue = Utils.SafeCDbl(rs.Fields(0))
-        rs.Close()
-    End Function
-
     <Fact>
     Public Sub M15_COSensorSavingsFollowTheStoredFans()
         Dim iMeas As Short = NewMeasure("CO24", "COSensorMeasure", GlobalVars.MeasureType.TYPE_GARAGE_CO_SENSOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
@@ -50,8 +44,8 @@ Public Class Issue24Tests
         m2.IncentiveRate = 0.1
         m2.CalcSavings()
         m2.SaveToDatabase(iMeas, GlobalVars.WorkingDatabase)
-        Assert.Equal(2640.0, WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas))
-        Assert.Equal(264.0, WorkingValue("SELECT Incentive FROM Measure WHERE ID=" & iMeas), 3)
+        Assert.Equal(2640.0, Stored("SavedKWh", iMeas))
+        Assert.Equal(264.0, Stored("Incentive", iMeas), 3)
     End Sub
 
     <Fact>
@@ -91,7 +85,7 @@ Public Class Issue24Tests
         f.txtQualRed.Text = "12.5"
         GetType(PeakIncentive).GetMethod("cmdSave_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f, EventArgs.Empty})
         f.Close()
-        Assert.Equal(3125.0, WorkingValue("SELECT Incentive FROM MeasureDemandReduction WHERE ID=" & iMeas))
+        Assert.Equal(3125.0, DatabaseFuncs.LookupFloatField("Incentive", "MeasureDemandReduction", "ID=" & iMeas, 0, GlobalVars.WorkingDatabase))
     End Sub
 
     <Fact>
@@ -116,7 +110,7 @@ Public Class Issue24Tests
         frmDripIrrigation2.DefInstance.Close()
         Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmDripIrrigation3.DefInstance)
         frmDripIrrigation3.DefInstance.Close()
-        Assert.True(WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas) > 0)
+        Assert.True(Stored("SavedKWh", iMeas) > 0)
     End Sub
 
     <Fact>
@@ -132,8 +126,8 @@ Public Class Issue24Tests
         CalcSavingsFuncs.SaveCSMeasure(iMeas, d)
         Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmCalcSavings2.DefInstance)
         frmCalcSavings2.DefInstance.Close()
-        Assert.Equal(0.4, WorkingValue("SELECT SavedKW FROM Measure WHERE ID=" & iMeas), 6)
-        Assert.Equal(0.4 * 3400, WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas), 6)
+        Assert.Equal(0.4, Stored("SavedKW", iMeas), 6)
+        Assert.Equal(0.4 * 3400, Stored("SavedKWh", iMeas), 6)
     End Sub
 
     <Fact>
@@ -150,7 +144,7 @@ Public Class Issue24Tests
         Dim sShown As String = frmWasteWater3.DefInstance.lblSaveKWh.Text
         frmWasteWater3.DefInstance.Close()
         Dim dSaved As Double = Math.Round(100000000.0 / (5310 * 0.75 * 0.9)) - Math.Round(100000000.0 / (5310 * 0.85 * 0.95))
-        Assert.Equal(dSaved, WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas))
+        Assert.Equal(dSaved, Stored("SavedKWh", iMeas))
         Assert.Equal(Format(dSaved, "#,###,##0"), sShown)
     End Sub
 
@@ -166,9 +160,9 @@ Public Class Issue24Tests
         Utils2.CallDoFormDisplay(1, 1, 1, iMeas, f)
         Dim sShown As String = f.gridSummary.TextMatrix(f.gridSummary.Rows - 1, 4)
         f.Close()
-        Assert.Equal(760.0, WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas))
-        Assert.Equal(0.48, WorkingValue("SELECT SavedKW FROM Measure WHERE ID=" & iMeas), 6)
-        Assert.Equal(200.0, WorkingValue("SELECT Incentive FROM Measure WHERE ID=" & iMeas))
+        Assert.Equal(760.0, Stored("SavedKWh", iMeas))
+        Assert.Equal(0.48, Stored("SavedKW", iMeas), 6)
+        Assert.Equal(200.0, Stored("Incentive", iMeas))
         Assert.Equal(Format(200, "Currency"), sShown)
     End Sub
 
@@ -198,10 +192,10 @@ Public Class Issue24Tests
         RCDoors4.DefInstance.DoFormDisplay(1, 1, 1, iMeas)
         Dim sShown As String = RCDoors4.DefInstance.lblSaveKWh.Text
         RCDoors4.DefInstance.Close()
-        Dim dSaved As Double = WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas)
+        Dim dSaved As Double = Stored("SavedKWh", iMeas)
         Assert.True(dSaved > 0)
         Assert.Equal(Format(dSaved, "#,##0"), sShown)
-        Assert.Equal(dSaved * IncentiveFuncs.getMeasureIncentiveRate(iMeas), WorkingValue("SELECT Incentive FROM Measure WHERE ID=" & iMeas), 2)
+        Assert.Equal(dSaved * IncentiveFuncs.getMeasureIncentiveRate(iMeas), Stored("Incentive", iMeas), 2)
     End Sub
 
     <Fact>
@@ -217,6 +211,6 @@ Public Class Issue24Tests
         Next
         RCDoors4a.DefInstance.Close()
         Assert.True(dSum > 0)
-        Assert.Equal(WorkingValue("SELECT SavedKWh FROM Measure WHERE ID=" & iMeas), dSum, 6.0) ' twelve months, each rounded to the kWh
+        Assert.Equal(Stored("SavedKWh", iMeas), dSum, 6.0) ' twelve months, each rounded to the kWh
     End Sub
 End Class

@@ -32,4 +32,9 @@ Friend Module TestDatabases
         CALRENEX.GlobalVars.sManualDir = OutDir & "Manual2012/"
         m_Started = True
     End Sub
+
+    ''' <summary>A field (or expression) of a measure's row in the working database, where the result sheets store it.</summary>
+    Public Function Stored(ByVal sField As String, ByVal iMeas As Short) As Double
+        Return CALRENEX.DatabaseFuncs.LookupFloatField(sField, "Measure", "ID=" & iMeas, 0, CALRENEX.GlobalVars.WorkingDatabase)
+    End Function
 End Module
