@@ -84,15 +84,22 @@ static Val *find(Val *a, int n, const char *key, int occ, int inst)
 { for (int i = 0; i < n; i++) if ((a[i].occ == occ || a[i].occ < 0) && (a[i].inst == inst || a[i].inst < 0) && !strcmp(a[i].key, key)) return &a[i];
   return NULL; }
 static float num(const char *key, int occ, int inst);
+/* Over n table rows (side X or R, or V for the motors): sum of count * size (size 1 without one), and in *w the
+   same sum weighted by the weight column. */
+static float tally(char side, const char *count, const char *size, const char *weight, int n, float *w)
+{ char k[64]; float s = 0, t; *w = 0;
+  for (int i = 0; i < n; i++) { snprintf(k, 64, count, side); t = num(k, 0, i);
+    if (size) { snprintf(k, 64, size, side); t *= num(k, 0, i); }
+    snprintf(k, 64, weight, side); s += t; *w += t * num(k, 0, i); }
+  return s; }
+static Val *derived(const char *key, float f) { static Val all; cpy(all.key, key, 64); all.status = 4; fill(&all, 1, 0, f, ""); return &all; }
 static Val *value(const char *key, int occ, int inst) /* X/RAllU_OverallCap and _ClEff: summed from the units; VMtr_CountSum and _HPxCntSum: from the motor table */
-{ static Val all; char k[64]; float cap = 0, eff = 0;
-  if (!strncmp(key, "DEERProto:VMtr_", 15) && strstr(key, "Sum")) { for (int i = 0; i < 20; i++) { float n = num("DEERProto:VMtr_Count", 0, i); cap += n; eff += n * num("DEERProto:VMtr_HP", 0, i); }
-    cpy(all.key, key, 64); all.status = 4; fill(&all, 1, 0, key[15] == 'C' ? cap : eff, ""); return &all; }
+{ float sum, w;
+  if (!strncmp(key, "DEERProto:VMtr_", 15) && strstr(key, "Sum")) { sum = tally('V', "DEERProto:%cMtr_Count", NULL, "DEERProto:%cMtr_HP", 20, &w);
+    return derived(key, key[15] == 'C' ? sum : w); }
   if (!strncmp(key, "DEERProto:", 10) && strchr("XR", key[10]) && (!strcmp(key + 11, "AllU_OverallCap") || !strcmp(key + 11, "AllU_ClEff"))) {
-    for (int i = 0; i < 15; i++) { snprintf(k, 64, "DEERProto:%cUnit_Count", key[10]); float t = num(k, 0, i);
-      snprintf(k, 64, "DEERProto:%cUnit_ClSize", key[10]); t *= num(k, 0, i);
-      snprintf(k, 64, "DEERProto:%cUnit_ClEff", key[10]); cap += t; eff += t * num(k, 0, i); }
-    if (cap > 0) { cpy(all.key, key, 64); all.status = 4; fill(&all, 1, 0, key[16] == 'O' ? cap : eff / cap, ""); return &all; } }
+    sum = tally(key[10], "DEERProto:%cUnit_Count", "DEERProto:%cUnit_ClSize", "DEERProto:%cUnit_ClEff", 15, &w);
+    if (sum > 0) return derived(key, key[16] == 'O' ? sum : w / sum); }
   Val *v = find(store, nstore, key, occ, inst); if (v) return v;
   for (int i = 0; i < ndflt; i++) if (dflt[i].inst == inst && !strcmp(dflt[i].key, key)) return &dflt[i];
   return find(dflt, ndflt, key, -1, -1); }
