@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue18Tests
+Public Class ProjectReportAndSubmittalTests
     <Fact>
     Public Sub PeakWorksheetTakesThePumpMeasuresCity()
         TestProject.Make("Pk18", 5000, 700)
@@ -150,7 +150,7 @@ Public Class Issue18Tests
             DatabaseFuncs.SetMeasureCalcMethod(ids(i), GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
             DatabaseFuncs.CreateMeasureEntry(ids(i), tables(i), types(i), GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Next
-        ' Each calculator's input, as its input sheets save it (see Issue23Tests and Issue24Tests).
+        ' Each calculator's input, as its input sheets save it (see CompressedAirAndProcessTests and ResultSheetTests).
         Dim co As New COSensorMeasure
         co.Site = New COSensorData("Maker", "M1", 2, 10, 0.9, 4000)
         co.SaveToDatabase(ids(0), GlobalVars.WorkingDatabase)

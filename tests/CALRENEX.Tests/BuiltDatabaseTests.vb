@@ -1,6 +1,6 @@
 Imports Xunit
 
-Public Class Issue7Tests
+Public Class BuiltDatabaseTests
     <Fact>
     Public Sub LightingFixtureWattsComeFromTheBuiltDatabase()
         TestDatabases.Start()

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue8Tests
+Public Class ControlArrayTests
     <Fact>
     Public Sub TypingIntoTheSecondHoursBoxRunsTheFormsHandlerForIndex1()
         TestDatabases.Start()

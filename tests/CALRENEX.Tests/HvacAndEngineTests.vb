@@ -3,7 +3,7 @@ Imports CALRENEX
 Imports CALRENEX.DatabaseFuncs
 Imports CALRENEX.GlobalVars
 
-Public Class Issue21Tests
+Public Class HvacAndEngineTests
     ' An HVAC unit measure as frmHVACClgUnit1 and frmBuildingDef1 leave it: a building in Fresno
     ' of the given size, ten packaged units of the given EER replacing the standard.
     Private Shared Function HVACMeasure(ByVal Area As Single, ByVal EER As Single) As Short
@@ -23,7 +23,7 @@ Public Class Issue21Tests
         WorkingDatabase.Execute("UPDATE StartStopTimes SET MondayOn=8, MondayOff=18, TuesdayOn=8, TuesdayOff=18, WednesdayOn=8, WednesdayOff=18, ThursdayOn=8, ThursdayOff=18, FridayOn=8, FridayOff=18 WHERE ID=" & LookupIntegerField("StartStopTimes", "BuildingDetail", "ID=" & iBldg))
     End Sub
 
-    ' Issue 11: the engine run through RunEngage/EngageEngine follows the building it is given.
+    ' The engine run through RunEngage/EngageEngine follows the building it is given.
     <Fact>
     Public Sub EngageAnalysisFollowsTheBuilding()
         Dim Small As Short = HVACMeasure(20000, 12)
@@ -35,7 +35,7 @@ Public Class Issue21Tests
         Assert.NotEqual(fSmall, Stored("BaselineKWh", Large))
     End Sub
 
-    ' M4: the result sheet runs the engine, computes savings and incentive and stores them.
+    ' HVAC unit: the result sheet runs the engine, computes savings and incentive and stores them.
     <Fact>
     Public Sub HVACUnitSavingsFollowTheEfficiency()
         Dim Fair As Short = HVACMeasure(40000, 12)
@@ -55,7 +55,7 @@ Public Class Issue21Tests
         Return iMeas
     End Function
 
-    ' M13: the cool-roof result sheet saves more with a more reflective proposed roof.
+    ' Cool roof: the result sheet saves more with a more reflective proposed roof.
     <Fact>
     Public Sub CoolRoofSavingsFollowTheReflectance()
         Dim Saved As New List(Of Double)
@@ -71,7 +71,7 @@ Public Class Issue21Tests
         Assert.True(Saved(1) > Saved(0))
     End Sub
 
-    ' M5: the VSD result sheet runs the engine on the fan motors frmMotorDetails describes.
+    ' HVAC fan drives: the VSD result sheet runs the engine on the fan motors frmMotorDetails describes.
     <Fact>
     Public Sub HVACVSDSavingsFollowTheMotors()
         Dim Saved As New List(Of Double)
@@ -89,7 +89,7 @@ Public Class Issue21Tests
         Assert.True(Saved(1) > Saved(0))
     End Sub
 
-    ' M6: a space-heating boiler goes through the engine on frmNewBoiler3; a better boiler saves more gas.
+    ' Boilers: a space-heating boiler goes through the engine on frmNewBoiler3; a better boiler saves more gas.
     <Fact>
     Public Sub BoilerSavingsFollowTheEfficiency()
         Dim Saved As New List(Of Double)
@@ -107,7 +107,7 @@ Public Class Issue21Tests
         Assert.True(Saved(1) > Saved(0))
     End Sub
 
-    ' M26: frmBuildingDef1 runs the engine on the window groups; LowSHGCWindows2 stores the savings.
+    ' Low-SHGC windows: frmBuildingDef1 runs the engine on the window groups; LowSHGCWindows2 stores the savings.
     <Fact>
     Public Sub LowSHGCSavingsFollowTheGlass()
         Dim Saved As New List(Of Double)
@@ -128,7 +128,7 @@ Public Class Issue21Tests
         Assert.True(Saved(1) > Saved(0))
     End Sub
 
-    ' M14: sheet 1 takes the building, sheet 2 interpolates the DCV table and stores the savings.
+    ' Demand-controlled ventilation: sheet 1 takes the building, sheet 2 interpolates the DCV table and stores the savings.
     <Fact>
     Public Sub DCVSavingsFollowTheBuildingArea()
         Dim Saved As New List(Of Double)
@@ -153,7 +153,7 @@ Public Class Issue21Tests
         Assert.True(Saved(1) > Saved(0))
     End Sub
 
-    ' M29: a building-simulation measure made as frmMeasureData1 makes it, walked with the nav bar's Next
+    ' A building-simulation measure made as frmMeasureData1 makes it, walked with the nav bar's Next
     ' from the building specifications (first building type, vintage and HVAC system, 20000 ft2) to its
     ' measure control, where the inputs are typed (a list takes an index; a unit grid opens its unit dialog,
     ' filled from "name|value|..." and closed with OK), then to the results page; Save stores the results,
@@ -212,7 +212,7 @@ Public Class Issue21Tests
         Return iMeas
     End Function
 
-    ' M29 building envelope (cool roof): a less absorptive proposed roof saves more.
+    ' Building-simulation measures, building envelope (cool roof): a less absorptive proposed roof saves more.
     <Fact>
     Public Sub EngageCoolRoofSavingsFollowTheAbsorptance()
         Dim fDark As Double = Stored("SavedKWh", Walk(MeasureType.TYPE_COOLROOF_ENGAGE, "cbRoofColorProposed", "5", "tbAbsorptanceProposed", "0.5"))
@@ -220,7 +220,7 @@ Public Class Issue21Tests
         Assert.True(Stored("SavedKWh", Walk(MeasureType.TYPE_COOLROOF_ENGAGE, "cbRoofColorProposed", "5", "tbAbsorptanceProposed", "0.3")) > fDark)
     End Sub
 
-    ' M29 chillers (types 44 and 49): the year made is required; a proposed chiller of fewer kW/ton saves more.
+    ' Building-simulation chillers (types 44 and 49): the year made is required; a proposed chiller of fewer kW/ton saves more.
     <Fact>
     Public Sub EngageChillerSavingsFollowTheEfficiency()
         Dim Saved As New List(Of Double)
@@ -231,7 +231,7 @@ Public Class Issue21Tests
         Assert.True(Saved(1) > Saved(0))
     End Sub
 
-    ' M29 glazing (low-SHGC windows): glass that lets in less sun saves more.
+    ' Building-simulation glazing (low-SHGC windows): glass that lets in less sun saves more.
     <Fact>
     Public Sub EngageWindowSavingsFollowTheSHGC()
         Dim fFair As Double = Stored("SavedKWh", Walk(MeasureType.TYPE_LOW_SHGC_WINDOWS_ENGAGE, "tbRSHGC1", "0.5"))
@@ -239,7 +239,7 @@ Public Class Issue21Tests
         Assert.True(Stored("SavedKWh", Walk(MeasureType.TYPE_LOW_SHGC_WINDOWS_ENGAGE, "tbRSHGC1", "0.3")) > fFair)
     End Sub
 
-    ' M29 HVAC miscellaneous (economizer, tower-fan VSD, VAV): the fan motors enable the tower settings;
+    ' Building-simulation HVAC miscellaneous (economizer, tower-fan VSD, VAV): the fan motors enable the tower settings;
     ' a variable-speed tower fan saves more than a two-speed one.
     <Fact>
     Public Sub EngageTowerFanSavingsFollowTheControl()
@@ -248,7 +248,7 @@ Public Class Issue21Tests
         Assert.True(Stored("SavedKWh", Walk(MeasureType.TYPE_COOLING_TOWER_VSD_ENGAGE, "txtMotorHP", "20", "txtMotorCount", "1", "cmbCapContMsr", "2")) > fTwo)
     End Sub
 
-    ' M29 split systems (types 45, 51, 52): the unit dialogs describe the units; better replacement units save more.
+    ' Building-simulation split systems (types 45, 51, 52): the unit dialogs describe the units; better replacement units save more.
     <Fact>
     Public Sub EngageSplitACSavingsFollowTheUnits()
         Dim Saved As New List(Of Double)

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue17Tests
+Public Class WizardTests
     <Fact>
     Public Sub IncentiveProgramMenuSavesTheChosenUtilityAndItsProgramType()
         TestDatabases.Start()
@@ -30,10 +30,10 @@ Public Class Issue17Tests
         Assert.True(Utils.bHasIllegalChars("Bad/Name"))
         Assert.False(Utils.bHasIllegalChars("Good Name"))
         Dim sProg As String = DatabaseFuncs.ProgramTypeID2FullName("1")
-        Dim iA As Short = DatabaseFuncs.CreateNewProject("Issue17 A", "Issue17 New Sponsor", 0, sProg, GlobalVars.ApplicationType.NORMAL_SPC, 1)
-        Dim iB As Short = DatabaseFuncs.CreateNewProject("Issue17 B", "Issue17 New Sponsor", 0, sProg, GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        Dim iA As Short = DatabaseFuncs.CreateNewProject("Wizard A", "Wizard New Sponsor", 0, sProg, GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        Dim iB As Short = DatabaseFuncs.CreateNewProject("Wizard B", "Wizard New Sponsor", 0, sProg, GlobalVars.ApplicationType.NORMAL_SPC, 1)
         Dim iSponA As Short = DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "ID=" & iA, -1, GlobalVars.FinalDatabase)
-        Assert.Equal("Issue17 New Sponsor", DatabaseFuncs.LookupStringField("Name", "Sponsor", "ID=" & iSponA, "", GlobalVars.FinalDatabase))
+        Assert.Equal("Wizard New Sponsor", DatabaseFuncs.LookupStringField("Name", "Sponsor", "ID=" & iSponA, "", GlobalVars.FinalDatabase))
         ' The second project chose the sponsor the first one typed.
         Assert.Equal(iSponA, DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "ID=" & iB, -1, GlobalVars.FinalDatabase))
     End Sub
@@ -41,18 +41,18 @@ Public Class Issue17Tests
     <Fact>
     Public Sub CustomerPageSavesTheCustomerUnderTheSponsorIntoTheFinalDatabase()
         TestDatabases.Start()
-        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Wizard", "Issue17 Wizard Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Wizard Pages", "Wizard Pages Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
         DatabaseFuncs.ClearWorkingDB()
-        DatabaseFuncs.CopyToWorkingDB("Issue17 Wizard")
+        DatabaseFuncs.CopyToWorkingDB("Wizard Pages")
         DatabaseFuncs.CreateNewEmptyCustomer(iProj)
         Dim frm As frmCustomerData1 = frmCustomerData1.DefInstance
         frm.InitCustomerData()
         frm.DoFormDisplay(1)
-        frm.txtCustName.Text = "Issue17 Customer"
+        frm.txtCustName.Text = "Wizard Customer"
         frm.SpcNavBar1.cmdSave.PerformClick()
         frm.Close()
         Dim iSpon As Short = DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "ID=" & iProj, -1, GlobalVars.FinalDatabase)
-        Assert.Equal("Issue17 Customer", DatabaseFuncs.LookupStringField("Name", "Customer", "SponsorID=" & iSpon, "", GlobalVars.FinalDatabase))
+        Assert.Equal("Wizard Customer", DatabaseFuncs.LookupStringField("Name", "Customer", "SponsorID=" & iSpon, "", GlobalVars.FinalDatabase))
     End Sub
 
     <Fact>
@@ -68,8 +68,8 @@ Public Class Issue17Tests
                            End Sub
         t.Start()
         Dim sName As String = ""
-        Assert.Equal(1, CInt(InputBoxFuncs.GetTextInput("Name", "Issue17 Typed", owner, "", sName)))
-        Assert.Equal("Issue17 Typed", sName)
+        Assert.Equal(1, CInt(InputBoxFuncs.GetTextInput("Name", "Wizard Typed", owner, "", sName)))
+        Assert.Equal("Wizard Typed", sName)
         Assert.True(owner.Enabled)
         owner.Close()
     End Sub
@@ -81,16 +81,16 @@ Public Class Issue17Tests
         For Each sCat As String In Utils.ApplicationCategoryStrArr(GlobalVars.iDefaultUtility)
             For Each sType As String In Utils.MeasureNamesToStrArr(Utils.EndUseTypeStrToID(sCat), GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS, GlobalVars.InstallType.RETROFIT, GlobalVars.iDefaultUtility, GlobalVars.ApplicationType.NORMAL_SPC, True)
                 n += 1
-                Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Measures " & n, "Issue17 Meas Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+                Dim iProj As Short = DatabaseFuncs.CreateNewProject("Wizard Measures " & n, "Wizard Meas Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
                 DatabaseFuncs.ClearWorkingDB()
-                DatabaseFuncs.CopyToWorkingDB("Issue17 Measures " & n)
+                DatabaseFuncs.CopyToWorkingDB("Wizard Measures " & n)
                 DatabaseFuncs.CreateNewEmptyMeter(DatabaseFuncs.CreateNewEmptySite(iProj))
                 DatabaseFuncs.CreateNewEmptyMeasure(iProj)
                 Dim frm As frmMeasureData1 = frmMeasureData1.DefInstance
                 frm.InitMeasureData()
                 frm.DoFormDisplay(1)
                 frm.cmbSelSite.SelectedIndex = 0
-                frm.txtName.Text = "Issue17 Measure"
+                frm.txtName.Text = "Wizard Measure"
                 frm.cmbCategory.Text = sCat
                 frm.cmbCalcMethod.Text = Utils.CalcMethodID2Name(GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
                 frm.cmbNewInstall.SelectedIndex = 0
@@ -111,13 +111,13 @@ Public Class Issue17Tests
     <Fact>
     Public Sub ImportCopiesACalculatorMeasureIntoTheProjectUnderANewID()
         TestDatabases.Start()
-        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Import", "Issue17 Imp Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Wizard Import", "Wizard Imp Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
         Dim iCal As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
-        For Each f In {"Name='Issue17 Calc'", "ProgramTypeID=" & GlobalVars.iDefaultProgramType, "IncentiveProgramID=" & GlobalVars.iDefaultIncentiveProgram, "MeasureTypeID=1", "CalcMethodID=1"}
+        For Each f In {"Name='Wizard Calc'", "ProgramTypeID=" & GlobalVars.iDefaultProgramType, "IncentiveProgramID=" & GlobalVars.iDefaultIncentiveProgram, "MeasureTypeID=1", "CalcMethodID=1"}
             GlobalVars.FinalDatabase.Execute("UPDATE Measure SET " & f & " WHERE ID=" & iCal)
         Next
         DatabaseFuncs.ClearWorkingDB()
-        DatabaseFuncs.CopyToWorkingDB("Issue17 Import")
+        DatabaseFuncs.CopyToWorkingDB("Wizard Import")
         DatabaseFuncs.CreateNewEmptyCustomer(iProj)
         DatabaseFuncs.CreateNewEmptySite(iProj)
         Dim frm As frmApplicationScope = frmApplicationScope.DefInstance
@@ -128,7 +128,7 @@ Public Class Issue17Tests
                                    If Not p.Visible Then Continue For
                                    If TypeOf p Is frmComboInputPrompt Then
                                        Dim c = DirectCast(p, frmComboInputPrompt)
-                                       If c.cmbUserInput.Items.Contains("Issue17 Calc") Then c.cmbUserInput.Text = "Issue17 Calc"
+                                       If c.cmbUserInput.Items.Contains("Wizard Calc") Then c.cmbUserInput.Text = "Wizard Calc"
                                        c.cmdOK.PerformClick()
                                    ElseIf TypeOf p Is frmTextInputPrompt Then
                                        DirectCast(p, frmTextInputPrompt).txtUserInput.Text = "10"
@@ -144,7 +144,7 @@ Public Class Issue17Tests
         frm.Close()
         Dim iNew As Short = DatabaseFuncs.LookupIntegerField("MeasureID", "ProjectMeasure", "ProjectID=" & iProj, -1, GlobalVars.WorkingDatabase)
         Assert.NotEqual(iCal, iNew)
-        Assert.Equal("Issue17 Calc", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & iNew, "", GlobalVars.WorkingDatabase))
+        Assert.Equal("Wizard Calc", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & iNew, "", GlobalVars.WorkingDatabase))
         Assert.Equal(10.0, CDbl(DatabaseFuncs.LookupStringField("Cost", "Measure", "ID=" & iNew, "", GlobalVars.WorkingDatabase)))
         Assert.Equal(0S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & iCal, -1, GlobalVars.FinalDatabase))
     End Sub
@@ -152,12 +152,12 @@ Public Class Issue17Tests
     <Fact>
     Public Sub LoweringTheMeasureCountRemovesTheChosenMeasureFromTheProject()
         TestDatabases.Start()
-        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue17 Delete", "Issue17 Del Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Wizard Delete", "Wizard Del Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
         DatabaseFuncs.CreateNewEmptyCustomer(iProj)
         DatabaseFuncs.CreateNewEmptySite(iProj)
         Dim iKeep As Short = DatabaseFuncs.CreateNewEmptyMeasure(iProj), iGone As Short = DatabaseFuncs.CreateNewEmptyMeasure(iProj)
         DatabaseFuncs.ClearWorkingDB()
-        DatabaseFuncs.CopyToWorkingDB("Issue17 Delete")
+        DatabaseFuncs.CopyToWorkingDB("Wizard Delete")
         Dim frm As frmApplicationScope = frmApplicationScope.DefInstance
         frm.Show()
         Dim t As New Timer With {.Interval = 200}

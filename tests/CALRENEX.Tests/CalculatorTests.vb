@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue19Tests
+Public Class CalculatorTests
     Implements IDisposable
     ' The calculator state these tests set is put back for the tests that follow.
     Private ReadOnly m_AppState As GlobalVars.ApplicationState, m_Year As Short, m_File As String
@@ -80,9 +80,9 @@ Public Class Issue19Tests
     <Fact>
     Public Sub CalculatorMeasureIsKeptUnderProjectZeroWithItsName()
         TestDatabases.Start()
-        Dim id As Short = NewCalcMeasure("Calc A24")
+        Dim id As Short = NewCalcMeasure("Calc Kept")
         DatabaseFuncs.CopyFromWorkingDB()
-        Assert.Equal("Calc A24", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & id, "", GlobalVars.Final2012))
+        Assert.Equal("Calc Kept", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & id, "", GlobalVars.Final2012))
         Assert.Equal(0S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & id, -1, GlobalVars.Final2012))
     End Sub
 
@@ -95,31 +95,31 @@ Public Class Issue19Tests
         Assert.True(DatabaseFuncs.OpenDatabase(conn, src))
         GlobalVars.FinalDatabase = conn
         Dim orig As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
-        DatabaseFuncs.SetStringField("Name", "Measure", "ID=" & orig, "Imported A31", conn)
+        DatabaseFuncs.SetStringField("Name", "Measure", "ID=" & orig, "Imported Calc", conn)
         ' As frmImport.cmdOK_Click does for a measure row.
         Dim newId As Integer = Import.getNewID("Measure", GlobalVars.Final2012, "ID")
         Import.ImportMeasure(0, newId, GlobalVars.Final2012, CInt(orig), conn, False, True)
         conn.Close()
         GlobalVars.FinalDatabase = GlobalVars.Final2012
         Assert.NotEqual(CInt(orig), newId)
-        Assert.Equal("Imported A31", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & newId, "", GlobalVars.Final2012))
+        Assert.Equal("Imported Calc", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & newId, "", GlobalVars.Final2012))
         Assert.Equal(0S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & newId, -1, GlobalVars.Final2012))
     End Sub
 
     <Fact>
     Public Sub SavedMeasureBecomesANewProject()
         TestDatabases.Start()
-        Dim id As Short = NewCalcMeasure("Calc A27")
+        Dim id As Short = NewCalcMeasure("Calc To Project")
         DatabaseFuncs.CopyFromWorkingDB()
         ' As frmMeasure.cmdNewProject_Click does.
-        Dim proj As Short = DatabaseFuncs.CreateNewProject("Project A27", "", 0, "", 0, GlobalVars.iDefaultIncentiveProgram)
+        Dim proj As Short = DatabaseFuncs.CreateNewProject("Project From Calc", "", 0, "", 0, GlobalVars.iDefaultIncentiveProgram)
         DatabaseFuncs.LinkProjID2CalcMeasureID(proj, id)
         DatabaseFuncs.CreateNewEmptyCustomer(proj)
         DatabaseFuncs.CreateNewEmptySite(proj)
         DatabaseFuncs.ClearWorkingDB()
         Import.DoImport(CInt(proj), GlobalVars.FinalDatabase, GlobalVars.WorkingDatabase, Nothing, True)
         Assert.Equal(proj, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & id, -1, GlobalVars.WorkingDatabase))
-        Assert.Equal("Calc A27", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & id, "", GlobalVars.WorkingDatabase))
+        Assert.Equal("Calc To Project", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & id, "", GlobalVars.WorkingDatabase))
     End Sub
 
     <Fact>
@@ -138,17 +138,17 @@ Public Class Issue19Tests
     <Fact>
     Public Sub EndOfMeasureReportShowsTheCalculatorMeasure()
         TestDatabases.Start()
-        NewCalcMeasure("Calc A29")
+        NewCalcMeasure("Calc Reported")
         ' As FormStack.EndAppCalc asks for it through ShowSubmittal.
         Dim sFile As String = GlobalVars.sDocDir & "Report19.html"
         ReportFuncs.GenerateReport(sFile, 0, GlobalVars.ApplicationState.APP_CALC)
-        Assert.Contains("Calc A29", File.ReadAllText(sFile))
+        Assert.Contains("Calc Reported", File.ReadAllText(sFile))
     End Sub
 
     <Fact>
     Public Sub EmailedMeasureFileLandsInTheOutbox()
         TestDatabases.Start()
-        Dim id As Short = NewCalcMeasure("Calc A26")
+        Dim id As Short = NewCalcMeasure("Calc Mailed")
         DatabaseFuncs.CopyFromWorkingDB()
         Dim sBox As String = "/tmp/CALRENEX.Tests/Outbox19"
         If Directory.Exists(sBox) Then Directory.Delete(sBox, True)
@@ -169,7 +169,7 @@ Public Class Issue19Tests
                                    ElseIf TypeOf o Is frmAppEmail AndAlso o.Visible AndAlso iTicks < 100 Then
                                        iTicks = 100 ' once; clicked outside this handler, so a message box cannot stop the ticks
                                        DirectCast(o, frmAppEmail).txtTo.Text = "someone@example.com"
-                                       DirectCast(o, frmAppEmail).txtSubject.Text = "Measure A26" ' the mailer refuses a blank subject
+                                       DirectCast(o, frmAppEmail).txtSubject.Text = "Measure Mailed" ' the mailer refuses a blank subject
                                        o.BeginInvoke(New MethodInvoker(AddressOf DirectCast(o, frmAppEmail).cmdOK.PerformClick))
                                    ElseIf o.Modal AndAlso iTicks > 200 Then
                                        o.Close()
@@ -181,15 +181,15 @@ Public Class Issue19Tests
         f.Close()
         Dim sDir As String = Directory.GetDirectories(sBox).Single()
         Dim cn As New ADODB.Connection
-        Assert.True(DatabaseFuncs.OpenDatabase(cn, sDir & "/Calc A26.mdx"))
-        Assert.Equal("Calc A26", CStr(cn.Execute("SELECT Name FROM Measure WHERE ID=" & id).Fields(0).Value))
+        Assert.True(DatabaseFuncs.OpenDatabase(cn, sDir & "/Calc Mailed.mdx"))
+        Assert.Equal("Calc Mailed", CStr(cn.Execute("SELECT Name FROM Measure WHERE ID=" & id).Fields(0).Value))
         cn.Close()
     End Sub
 
     <Fact>
     Public Sub OpenedCalculatorMeasureIsChangedAndSaved()
         TestDatabases.Start()
-        Dim id As Short = NewCalcMeasure("Calc A25")
+        Dim id As Short = NewCalcMeasure("Calc Opened")
         ' The rest of what frmMeasure.PerformCreateCalcMeasure gives a drip irrigation measure.
         DatabaseFuncs.CreateMeasureEntry(id, "DripIrrigationMeasure", GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         DatabaseFuncs.SetMeasureCalcMethod(id, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
@@ -201,19 +201,19 @@ Public Class Issue19Tests
         f.lstMeasures.SelectedIndex = f.GetIndexForIDNum(CInt(id))
         Run(f, "cmdNextPage_Click", EventArgs.Empty)
         Dim d As frmDripIrrigation1 = frmDripIrrigation1.DefInstance
-        d.txtManufacturer.Text = "Maker A25"
+        d.txtManufacturer.Text = "Maker Changed"
         d.txtManufacturer.DataBindings("Text").WriteValue() ' as leaving the box does
         Run(d, "cmdSave_Click", EventArgs.Empty)
         d.Close()
         FormStack.PopForm()
         f.Close()
-        Assert.Equal("Maker A25", Trim(DatabaseFuncs.LookupStringField("Manufacturer", "DripIrrigationMeasure", "ID=" & id, "", GlobalVars.Final2012)))
+        Assert.Equal("Maker Changed", Trim(DatabaseFuncs.LookupStringField("Manufacturer", "DripIrrigationMeasure", "ID=" & id, "", GlobalVars.Final2012)))
     End Sub
 
     <Fact>
     Public Sub DeletedCalculatorMeasureLeavesTheList()
         TestDatabases.Start()
-        Dim id As Short = NewCalcMeasure("Calc A28")
+        Dim id As Short = NewCalcMeasure("Calc Deleted")
         DatabaseFuncs.CopyFromWorkingDB()
         Dim f As New frmMeasure
         f.Show()
@@ -222,7 +222,7 @@ Public Class Issue19Tests
         Using Answer(Nothing, "Yes")
             Run(f, "lstMeasures_KeyUp", New KeyEventArgs(Keys.Delete))
         End Using
-        Assert.DoesNotContain(f.lstMeasures.Items.Cast(Of String), Function(s) s.Contains("Calc A28"))
+        Assert.DoesNotContain(f.lstMeasures.Items.Cast(Of String), Function(s) s.Contains("Calc Deleted"))
         f.Close()
         Assert.Equal(-1S, DatabaseFuncs.LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & id, -1, GlobalVars.Final2012))
     End Sub
@@ -239,7 +239,7 @@ Public Class Issue19Tests
         DatabaseFuncs.OpenDatabase(cn, sGood)
         GlobalVars.FinalDatabase = cn
         Dim id As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
-        DatabaseFuncs.SetStringField("Name", "Measure", "ID=" & id, "Opened A30", cn)
+        DatabaseFuncs.SetStringField("Name", "Measure", "ID=" & id, "Opened File", cn)
         cn.Close()
         Dim s As frmStartScreen = frmStartScreen.DefInstance
         Dim cnOrig As ADODB.Connection = GlobalVars.Final2012, sFile As String = GlobalVars.sCurrentDatabaseFile, sTitle As String = s.Text
@@ -254,7 +254,7 @@ Public Class Issue19Tests
                 s.mnuFileOpen_Click(Nothing, EventArgs.Empty)
             End Using
             Assert.Same(GlobalVars.Final2012, GlobalVars.FinalDatabase)
-            Assert.Equal("Opened A30", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & id, "", GlobalVars.Final2012))
+            Assert.Equal("Opened File", DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & id, "", GlobalVars.Final2012))
         Finally
             If GlobalVars.Final2012 IsNot cnOrig Then
                 GlobalVars.Final2012.Close()

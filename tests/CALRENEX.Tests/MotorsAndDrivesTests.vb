@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue22Tests
+Public Class MotorsAndDrivesTests
     <Fact>
     Public Sub ProcessVSDEfficiencyCurvesLoadByStrategy()
         TestDatabases.Start()

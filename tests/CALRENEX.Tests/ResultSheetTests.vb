@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue24Tests
+Public Class ResultSheetTests
     ' A project with one measure of the given type and method, and its detail row, as the wizard makes them.
     Private Function NewMeasure(ByVal sName As String, ByVal sTable As String, ByVal iType As GlobalVars.MeasureType, ByVal iMethod As GlobalVars.CalcMethod) As Short
         TestDatabases.Start()
@@ -21,7 +21,7 @@ Public Class Issue24Tests
     End Function
 
     <Fact>
-    Public Sub M15_COSensorSavingsFollowTheStoredFans()
+    Public Sub COSensorSavingsFollowTheStoredFans()
         Dim iMeas As Short = NewMeasure("CO24", "COSensorMeasure", GlobalVars.MeasureType.TYPE_GARAGE_CO_SENSOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New COSensorMeasure
         m.Site = New COSensorData("Maker", "M1", 2, 10, 0.9, 4000)
@@ -34,7 +34,7 @@ Public Class Issue24Tests
     End Sub
 
     <Fact>
-    Public Sub M16_WetCleaningSavesItsSavingsToTheMeasure()
+    Public Sub WetCleaningSavesItsSavingsToTheMeasure()
         Dim iMeas As Short = NewMeasure("Wet24", "WetCleaningMeasure", GlobalVars.MeasureType.TYPE_WET_CLEANING, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New WetCleaningMeasure
         m.MonthlyKWh = 1000 : m.MonthlyKW = 10 : m.IncentiveRate = 0.1
@@ -49,7 +49,7 @@ Public Class Issue24Tests
     End Sub
 
     <Fact>
-    Public Sub M32_GeneralIncentiveIsSavedUsageTimesRate()
+    Public Sub GeneralIncentiveIsSavedUsageTimesRate()
         Dim iMeas As Short = NewMeasure("Gen24", "", GlobalVars.MeasureType.TYPE_GENERAL, GlobalVars.CalcMethod.METHOD_GENERAL)
         DatabaseFuncs.CreateGeneralMeasure(iMeas)
         Dim d As GenMeasureFuncs.GeneralMeasure
@@ -63,7 +63,7 @@ Public Class Issue24Tests
     End Sub
 
     <Fact>
-    Public Sub M33_MarketTransformationIncentiveIsSavedUsageTimesRate()
+    Public Sub MarketTransformationIncentiveIsSavedUsageTimesRate()
         Dim iMeas As Short = NewMeasure("MT24", "", GlobalVars.MeasureType.TYPE_RETRO_T5_LIGHTING, GlobalVars.CalcMethod.METHOD_GENERAL)
         DatabaseFuncs.CreateMarketTransformationMeasure(iMeas)
         Dim d As MarketTransformationFuncs.MarketTransformationMeasure
@@ -77,7 +77,7 @@ Public Class Issue24Tests
     End Sub
 
     <Fact>
-    Public Sub M34_PeakIncentiveIsTheDispatchableKWTimesTheRate()
+    Public Sub PeakIncentiveIsTheDispatchableKWTimesTheRate()
         Dim iMeas As Short = NewMeasure("DR24", "", GlobalVars.MeasureType.TYPE_PGE_DEMAND_RESPONSE, GlobalVars.CalcMethod.METHOD_GENERAL)
         Dim f As PeakIncentive = PeakIncentive.DefInstance
         f.Show()
@@ -89,7 +89,7 @@ Public Class Issue24Tests
     End Sub
 
     <Fact>
-    Public Sub M18_DripSheetsShowTheCropAndSaveTheSavings()
+    Public Sub DripSheetsShowTheCropAndSaveTheSavings()
         Dim iMeas As Short = NewMeasure("Drip24", "DripIrrigationMeasure", GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New DripIrrigationMeasure
         m.Site.ETZone = 1 : m.Site.WellDepth = 100 : m.Site.PumpLift = 50 : m.Site.Flow = 500 : m.Site.PressureHead = 30 : m.Site.OverallPumpEff = 70
@@ -114,7 +114,7 @@ Public Class Issue24Tests
     End Sub
 
     <Fact>
-    Public Sub M30_CalcSavingsStoresTheLineItemsSavings()
+    Public Sub CalcSavingsStoresTheLineItemsSavings()
         Dim iMeas As Short = NewMeasure("CS24", "", GlobalVars.MeasureType.TYPE_LIGHTING, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
         DatabaseFuncs.CreateCSEntry(iMeas)
         Dim d As CalcSavingsFuncs.CalcSavingsMeasure
@@ -131,7 +131,7 @@ Public Class Issue24Tests
     End Sub
 
     <Fact>
-    Public Sub M20_WasteWaterSheetStoresAndShowsThePumpSavings()
+    Public Sub WasteWaterSheetStoresAndShowsThePumpSavings()
         Dim iMeas As Short = NewMeasure("WW24", "WastewaterMeasure", GlobalVars.MeasureType.WASTE_WATER, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New WasteWaterMeasure, d As WasteWaterMeasure.WasteWaterInfo
         m.LoadFromDatabase(iMeas, d)
@@ -149,7 +149,7 @@ Public Class Issue24Tests
     End Sub
 
     <Fact>
-    Public Sub M31_PrescribedSummaryStoresAndShowsTheLineItems()
+    Public Sub PrescribedSummaryStoresAndShowsTheLineItems()
         Dim iMeas As Short = NewMeasure("PM24", "", CType(2, GlobalVars.MeasureType), GlobalVars.CalcMethod.METHOD_PRESCRIBED)
         Dim d As PrescribedMeasuresFuncs.PrescribedMeasure
         PrescribedMeasuresFuncs.LoadPMMeasure(iMeas, d)
@@ -186,7 +186,7 @@ Public Class Issue24Tests
     End Function
 
     <Fact>
-    Public Sub M24_RapidCloseDoorResultsStoreAndShowTheDoorSavings()
+    Public Sub RapidCloseDoorResultsStoreAndShowTheDoorSavings()
         Dim iMeas As Short = NewDoorMeasure("RCD24")
         RCDoors4.DefInstance.Show()
         RCDoors4.DefInstance.DoFormDisplay(1, 1, 1, iMeas)
@@ -199,7 +199,7 @@ Public Class Issue24Tests
     End Sub
 
     <Fact>
-    Public Sub M24_ViewCalcsShowsTheMonthlySavingsThatMakeTheStoredTotal()
+    Public Sub ViewCalcsShowsTheMonthlySavingsThatMakeTheStoredTotal()
         Dim iMeas As Short = NewDoorMeasure("RCD24a")
         Utils2.CallDoFormDisplay(1, 1, 1, iMeas, RCDoors4.DefInstance)
         RCDoors4.DefInstance.Close()

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue13Tests
+Public Class PumpAndFanSystemTests
     <Fact>
     Public Sub PumpSystemWithTwoOperatingModesSavesWithADrive()
         TestDatabases.Start()

@@ -30,7 +30,7 @@ Friend Module TestProject
     End Function
 End Module
 
-Public Class Issue15Tests
+Public Class ReportAndManualTests
     <Fact>
     Public Sub ReportHoldsTheMeasuresFigures()
         Dim iProj As Short = TestProject.Make("Rpt15", 12345, 6789)

@@ -2,27 +2,27 @@ Imports System.IO
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue6Tests
+Public Class ProjectDatabaseTests
     <Fact>
     Public Sub ProjectGoesToTheWorkingFileAndComesBackToTheFinalFile()
         TestDatabases.Start()
-        DatabaseFuncs.CreateNewProject("Issue6 Copy", "Issue6 Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        DatabaseFuncs.CreateNewProject("ProjectDB Copy", "ProjectDB Sponsor", 0, DatabaseFuncs.ProgramTypeID2FullName("1"), GlobalVars.ApplicationType.NORMAL_SPC, 1)
         DatabaseFuncs.ClearWorkingDB()
-        DatabaseFuncs.CopyToWorkingDB("Issue6 Copy")
-        Dim iProj As Short = DatabaseFuncs.LookupIntegerField("ID", "Project", "Name='Issue6 Copy'", -1, GlobalVars.WorkingDatabase)
+        DatabaseFuncs.CopyToWorkingDB("ProjectDB Copy")
+        Dim iProj As Short = DatabaseFuncs.LookupIntegerField("ID", "Project", "Name='ProjectDB Copy'", -1, GlobalVars.WorkingDatabase)
         Dim iSpon As Short = DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "ID=" & iProj, -1, GlobalVars.WorkingDatabase)
-        Assert.Equal("Issue6 Sponsor", DatabaseFuncs.LookupStringField("Name", "Sponsor", "ID=" & iSpon, "", GlobalVars.WorkingDatabase))
+        Assert.Equal("ProjectDB Sponsor", DatabaseFuncs.LookupStringField("Name", "Sponsor", "ID=" & iSpon, "", GlobalVars.WorkingDatabase))
         ' An edit in the working file reaches the final file on Save.
-        GlobalVars.WorkingDatabase.Execute("UPDATE Sponsor SET Name='Issue6 Renamed' WHERE ID=" & iSpon)
+        GlobalVars.WorkingDatabase.Execute("UPDATE Sponsor SET Name='ProjectDB Renamed' WHERE ID=" & iSpon)
         DatabaseFuncs.CopyFromWorkingDB()
-        Assert.Equal("Issue6 Renamed", DatabaseFuncs.LookupStringField("Name", "Sponsor", "ID=" & iSpon, "", GlobalVars.FinalDatabase))
-        Assert.Equal(iSpon, DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "Name='Issue6 Copy'", -1, GlobalVars.FinalDatabase))
+        Assert.Equal("ProjectDB Renamed", DatabaseFuncs.LookupStringField("Name", "Sponsor", "ID=" & iSpon, "", GlobalVars.FinalDatabase))
+        Assert.Equal(iSpon, DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "Name='ProjectDB Copy'", -1, GlobalVars.FinalDatabase))
     End Sub
 
     <Fact>
     Public Sub UpdateTablesBringsTheSchemaUpToTheModel()
         TestDatabases.Start()
-        Dim sDir As String = "/tmp/CALRENEX.Tests/Issue6/"
+        Dim sDir As String = "/tmp/CALRENEX.Tests/ProjectDB/"
         Directory.CreateDirectory(sDir)
         File.Copy(TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB", sDir & "old.mdb", True)
         Dim connDB As New ADODB.Connection, connModel As New ADODB.Connection

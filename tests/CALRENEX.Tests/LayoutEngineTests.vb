@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue10Tests
+Public Class LayoutEngineTests
     <Fact>
     Public Sub ResizingAFormMovesAndGrowsItsControlsByTheirModes()
         Using f As New frmPeak

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue20Tests
+Public Class LightingTests
     ' A measure of type iType in the working database with line items in sTable: each line gives the values of sFields.
     Private Shared Function NewMeasure(ByVal iType As Short, ByVal sTable As String, ByVal sFields As String, ByVal ParamArray Lines()() As Object) As Short
         TestDatabases.Start()
@@ -52,7 +52,7 @@ Public Class Issue20Tests
         f.Close()
     End Sub
 
-    ' M2: a timed control (type 2) cuts each line's hours from OpHoursE to OpHoursP.
+    ' Lighting controls: a timed control (type 2) cuts each line's hours from OpHoursE to OpHoursP.
     <Fact>
     Public Sub LightingControl3SavesTheHoursTheControlsCut()
         Dim id As Short = NewMeasure(GlobalVars.MeasureType.TYPE_LIGHTING_CONTROL, "LightingControlDetail", "ControlType NumFixtures WattsPerFix OpHoursE OpHoursP", New Object() {2, 10, 100, 4000, 3000}, New Object() {2, 5, 200, 2000, 1000})
@@ -63,7 +63,7 @@ Public Class Issue20Tests
         Assert.Equal(2000.0, Stored("BaselineKWh - ProposedKWh", id))
         f.Close()
     End Sub
-    ' M3: summer peak lighting takes each line's kW before and after over the existing hours.
+    ' Summer peak lighting takes each line's kW before and after over the existing hours.
     <Fact>
     Public Sub PeakLighting3ComputesTwoFixturesKWh()
         Dim id As Short = NewMeasure(GlobalVars.MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING, "PeakLightingDetail", LIGHTING, New Object() {1, "A", 20, 100, 3000, 20, 60, 3000}, New Object() {1, "B", 10, 200, 2000, 10, 100, 2000})

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue23Tests
+Public Class CompressedAirAndProcessTests
     ' A project with one measure of the given type, as the wizard makes it.
     Private Shared Function NewMeasure(ByVal sName As String, ByVal iType As GlobalVars.MeasureType, ByVal iMethod As GlobalVars.CalcMethod) As Short
         TestDatabases.Start()

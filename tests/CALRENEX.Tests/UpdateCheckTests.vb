@@ -1,7 +1,7 @@
 Imports System.Diagnostics
 Imports Xunit
 
-Public Class Issue16Tests
+Public Class UpdateCheckTests
     ' The start screen's version request (CheckForNewVersion -> UpdateCheckExt) against the stand-in service:
     ' a newer version is offered, the same version is not.
     <Fact>

@@ -1,15 +1,15 @@
 Imports Xunit
 Imports CALRENEX
 
-Public Class Issue14Tests
+Public Class PeakLightingTests
     ' A summer peak lighting project (ApplicationType 2, as the start screen's new application makes it): its
     ' measure list opens frmPeakLighting1, whose line item is saved to PeakLightingDetail on Next to sheet 3.
     <Fact>
     Public Sub PeakLighting1SavesItsLineItemAndGoesOnToSheet3()
         TestDatabases.Start()
-        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Issue14 Peak", "", 1, DatabaseFuncs.ProgramTypeID2FullName(GlobalVars.iDefaultProgramType), GlobalVars.ApplicationType.BELRAVEL_PEAK_LIGHTING, GlobalVars.iDefaultIncentiveProgram)
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("PeakLighting Peak", "", 1, DatabaseFuncs.ProgramTypeID2FullName(GlobalVars.iDefaultProgramType), GlobalVars.ApplicationType.BELRAVEL_PEAK_LIGHTING, GlobalVars.iDefaultIncentiveProgram)
         DatabaseFuncs.ClearWorkingDB()
-        DatabaseFuncs.CopyToWorkingDB("Issue14 Peak")
+        DatabaseFuncs.CopyToWorkingDB("PeakLighting Peak")
         Dim iYear As Short = GlobalVars.iProjectYear, iApp As GlobalVars.ApplicationType = GlobalVars.iApplicationType
         GlobalVars.iProjectYear = 2012 : GlobalVars.iApplicationType = GlobalVars.ApplicationType.BELRAVEL_PEAK_LIGHTING
         DatabaseFuncs.CreateNewEmptyMeter(DatabaseFuncs.CreateNewEmptySite(iProj))
@@ -18,7 +18,7 @@ Public Class Issue14Tests
         frm.InitMeasureData()
         frm.DoFormDisplay(1)
         frm.cmbSelSite.SelectedIndex = 0
-        frm.txtName.Text = "Issue14 Lighting"
+        frm.txtName.Text = "PeakLighting Lighting"
         ' A message box would stop the flow: it is closed, and the test fails.
         Dim t As New Timer With {.Interval = 300, .Enabled = True}
         AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal).ToList().ForEach(Sub(o) o.Close())
