@@ -354,10 +354,11 @@ INSERT INTO PeakLightingTable (LampTypeID, TubeLengthID, BallastTypeID, LampsPer
   (1, 10, 20, 32, 40, 1),
   (2, 10, 21, 31, 41, 2),
   (2, 10, 21, 32, 41, 2);
+-- MeasureType: the measure type numbers (1 lighting, 2 HVAC, 3 VSD) whose calculated-savings sheet lists the building
 INSERT INTO BuildingTypeCS (ID, Name, LetterCode, MeasureType, OriginalBldgType) VALUES
-  (1, 'Office', 'A', 'Lighting, HVAC, VSD', 1),
-  (2, 'Retail', 'B', 'Lighting, HVAC, VSD', 2),
-  (3, 'Warehouse', 'C', 'Lighting, HVAC, VSD', 3);
+  (1, 'Office', 'A', '1,2,3', 1),
+  (2, 'Retail', 'B', '1,2,3', 2),
+  (3, 'Warehouse', 'C', '1,2,3', 3);
 INSERT INTO LightingHoursCS (BldgType, AnnualHours) VALUES
   (1, 3400.0),
   (2, 4300.0),
