@@ -574,12 +574,29 @@ INSERT INTO CompressorLib (HP, IDCompType, IDControlType, RatedCapacity, RatedPr
   (100.0, 5, 3, 410, 100.0, 20.99),
   (50.0, 5, 4, 205, 100.0, 21.58),
   (100.0, 5, 4, 410, 100.0, 21.58);
--- ID = number of shifts
+-- ID = 8-hour shifts a week (frmCSAirComp1 offers 1-21); 21 shifts run all 8760 hours of the year
 INSERT INTO AnnOpHours (ID, AnnOpHours) VALUES
-  (1, 2250.0),
-  (2, 4500.0),
-  (3, 6750.0),
-  (4, 8760.0);
+  (1, 417.1),
+  (2, 834.3),
+  (3, 1251.4),
+  (4, 1668.6),
+  (5, 2085.7),
+  (6, 2502.9),
+  (7, 2920.0),
+  (8, 3337.1),
+  (9, 3754.3),
+  (10, 4171.4),
+  (11, 4588.6),
+  (12, 5005.7),
+  (13, 5422.9),
+  (14, 5840.0),
+  (15, 6257.1),
+  (16, 6674.3),
+  (17, 7091.4),
+  (18, 7508.6),
+  (19, 7925.7),
+  (20, 8342.9),
+  (21, 8760.0);
 -- kW per compressor: baseline control and proposed (with storage/controls) at 100 and 125 psig
 INSERT INTO AirCompCSRotary (ID, MotorSize, InValwO_Base_100, InValwO_Base_125, InValwO_Prop_100, InValwO_Prop_125, InValW_Base_100, InValW_Base_125, InValW_Prop_100, InValW_Prop_125, Geo_Base_100, Geo_Base_125, Geo_Prop_100, Geo_Prop_125, LdUn_Base_100, LdUn_Base_125, LdUn_Prop_100, LdUn_Prop_125) VALUES
   (1, 25.0, 17.4, 18.7, 14.2, 15.2, 16.2, 17.4, 13.4, 14.3, 15.8, 16.9, 13.0, 13.9, 15.0, 16.1, 12.6, 13.4),

@@ -97,9 +97,9 @@ Public Class Issue23Tests
         info.iNumUnits = 2 : info.iCompType = 1 : info.iCompControl = 4 : info.fMotorHP = 50 : info.fOpPressure = 120 : info.iShifts = 2
         modCSAirComp.SaveAirCompCSData(iMeas, info)
         frmCSAirComp2.DefInstance.RecalcSavings(0, 0, 0, iMeas, True)
-        ' The 125 psig columns: 32.1 kW now, 26.9 kW proposed, 4500 h, for each unit.
+        ' The 125 psig columns: 32.1 kW now, 26.9 kW proposed, 834.3 h (two 8-hour shifts a week), for each unit.
         Assert.Equal(10.4, Stored("SavedKW", iMeas), 6)
-        Assert.Equal(46800, Stored("SavedKWh", iMeas), 6)
+        Assert.Equal(10.4 * 834.3, Stored("SavedKWh", iMeas), 6)
     End Sub
 
     <Fact>
