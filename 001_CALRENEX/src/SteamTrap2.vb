@@ -140,6 +140,7 @@ Public Class SteamTrap2
         End With
 
         CurItem.SaveToDatabase(iCurMeasureID, iCurItemIdx)
+        bModified = True
     End Sub
 
     Public Sub UpdateFormDisplay()

@@ -121,6 +121,7 @@ Public Class SteamTrap3
         Next
         Call DisplayTotals()
         Call SaveData()
+        bModified = True
         Exit Sub
 
 ' Any error ends LoadData silently, so DisplayTotals and SaveData are skipped for that pass.
