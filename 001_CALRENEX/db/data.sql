@@ -354,10 +354,11 @@ INSERT INTO PeakLightingTable (LampTypeID, TubeLengthID, BallastTypeID, LampsPer
   (1, 10, 20, 32, 40, 1),
   (2, 10, 21, 31, 41, 2),
   (2, 10, 21, 32, 41, 2);
+-- MeasureType: the measure type numbers (1 lighting, 2 HVAC, 3 VSD) whose calculated-savings sheet lists the building
 INSERT INTO BuildingTypeCS (ID, Name, LetterCode, MeasureType, OriginalBldgType) VALUES
-  (1, 'Office', 'A', 'Lighting, HVAC, VSD', 1),
-  (2, 'Retail', 'B', 'Lighting, HVAC, VSD', 2),
-  (3, 'Warehouse', 'C', 'Lighting, HVAC, VSD', 3);
+  (1, 'Office', 'A', '1,2,3', 1),
+  (2, 'Retail', 'B', '1,2,3', 2),
+  (3, 'Warehouse', 'C', '1,2,3', 3);
 INSERT INTO LightingHoursCS (BldgType, AnnualHours) VALUES
   (1, 3400.0),
   (2, 4300.0),
@@ -573,12 +574,29 @@ INSERT INTO CompressorLib (HP, IDCompType, IDControlType, RatedCapacity, RatedPr
   (100.0, 5, 3, 410, 100.0, 20.99),
   (50.0, 5, 4, 205, 100.0, 21.58),
   (100.0, 5, 4, 410, 100.0, 21.58);
--- ID = number of shifts
+-- ID = 8-hour shifts a week (frmCSAirComp1 offers 1-21); 21 shifts run all 8760 hours of the year
 INSERT INTO AnnOpHours (ID, AnnOpHours) VALUES
-  (1, 2250.0),
-  (2, 4500.0),
-  (3, 6750.0),
-  (4, 8760.0);
+  (1, 417.1),
+  (2, 834.3),
+  (3, 1251.4),
+  (4, 1668.6),
+  (5, 2085.7),
+  (6, 2502.9),
+  (7, 2920.0),
+  (8, 3337.1),
+  (9, 3754.3),
+  (10, 4171.4),
+  (11, 4588.6),
+  (12, 5005.7),
+  (13, 5422.9),
+  (14, 5840.0),
+  (15, 6257.1),
+  (16, 6674.3),
+  (17, 7091.4),
+  (18, 7508.6),
+  (19, 7925.7),
+  (20, 8342.9),
+  (21, 8760.0);
 -- kW per compressor: baseline control and proposed (with storage/controls) at 100 and 125 psig
 INSERT INTO AirCompCSRotary (ID, MotorSize, InValwO_Base_100, InValwO_Base_125, InValwO_Prop_100, InValwO_Prop_125, InValW_Base_100, InValW_Base_125, InValW_Prop_100, InValW_Prop_125, Geo_Base_100, Geo_Base_125, Geo_Prop_100, Geo_Prop_125, LdUn_Base_100, LdUn_Base_125, LdUn_Prop_100, LdUn_Prop_125) VALUES
   (1, 25.0, 17.4, 18.7, 14.2, 15.2, 16.2, 17.4, 13.4, 14.3, 15.8, 16.9, 13.0, 13.9, 15.0, 16.1, 12.6, 13.4),
@@ -609,21 +627,21 @@ INSERT INTO DripIrrigationMethod (ID, "Irrigation Method", Ave) VALUES
   (1, 'Furrow', 0.65),
   (2, 'Sprinkler', 0.75),
   (3, 'Drip', 0.9);
--- EToID 1 reference ETo (in/month), 2 rainfall (in/month), 5-8 runoff by slope
+-- EToID 1 reference ETo (in/day), 2 rainfall (in/month), 5-8 runoff by slope
 INSERT INTO DripEToReferenceRainfallDef (EToID, ZoneID, January, February, March, April, May, June, July, August, September, October, November, December) VALUES
-  (1, 1, 1.5, 2.0, 3.3, 4.5, 5.5, 6.0, 6.3, 5.8, 4.5, 3.2, 1.9, 1.4),
+  (1, 1, 0.048, 0.071, 0.106, 0.150, 0.177, 0.200, 0.203, 0.187, 0.150, 0.103, 0.063, 0.045),
   (2, 1, 4.1, 3.8, 3.0, 1.3, 0.4, 0.1, 0.0, 0.1, 0.3, 1.1, 2.6, 3.6),
   (5, 1, 0.205, 0.19, 0.15, 0.065, 0.02, 0.005, 0.0, 0.005, 0.015, 0.055, 0.13, 0.18),
   (6, 1, 0.41, 0.38, 0.3, 0.13, 0.04, 0.01, 0.0, 0.01, 0.03, 0.11, 0.26, 0.36),
   (7, 1, 0.738, 0.684, 0.54, 0.234, 0.072, 0.018, 0.0, 0.018, 0.054, 0.198, 0.468, 0.648),
   (8, 1, 1.025, 0.95, 0.75, 0.325, 0.1, 0.025, 0.0, 0.025, 0.075, 0.275, 0.65, 0.9),
-  (1, 2, 1.2, 2.2, 3.7, 5.1, 6.8, 7.8, 8.3, 7.4, 5.6, 3.7, 1.8, 1.0),
+  (1, 2, 0.039, 0.079, 0.119, 0.170, 0.219, 0.260, 0.268, 0.239, 0.187, 0.119, 0.060, 0.032),
   (2, 2, 2.1, 2.0, 1.9, 0.9, 0.3, 0.1, 0.0, 0.0, 0.2, 0.5, 1.1, 1.6),
   (5, 2, 0.105, 0.1, 0.095, 0.045, 0.015, 0.005, 0.0, 0.0, 0.01, 0.025, 0.055, 0.08),
   (6, 2, 0.21, 0.2, 0.19, 0.09, 0.03, 0.01, 0.0, 0.0, 0.02, 0.05, 0.11, 0.16),
   (7, 2, 0.378, 0.36, 0.342, 0.162, 0.054, 0.018, 0.0, 0.0, 0.036, 0.09, 0.198, 0.288),
   (8, 2, 0.525, 0.5, 0.475, 0.225, 0.075, 0.025, 0.0, 0.0, 0.05, 0.125, 0.275, 0.4),
-  (1, 3, 2.2, 3.1, 4.9, 6.6, 8.3, 9.2, 9.4, 8.6, 7.0, 4.9, 2.9, 2.0),
+  (1, 3, 0.071, 0.111, 0.158, 0.220, 0.268, 0.307, 0.303, 0.277, 0.233, 0.158, 0.097, 0.065),
   (2, 3, 0.6, 0.6, 0.4, 0.1, 0.0, 0.0, 0.2, 0.4, 0.3, 0.2, 0.2, 0.5),
   (5, 3, 0.03, 0.03, 0.02, 0.005, 0.0, 0.0, 0.01, 0.02, 0.015, 0.01, 0.01, 0.025),
   (6, 3, 0.06, 0.06, 0.04, 0.01, 0.0, 0.0, 0.02, 0.04, 0.03, 0.02, 0.02, 0.05),
