@@ -293,6 +293,7 @@ Friend Class frmThirdPartyPayee
 		
 		rsPayee.Update()
 		rsPayee.Close()
+		Call SetMissingData(Me.Name, iPayeeID, FormType.FORM_PAYEE, GetMissingFields(Me) <> "")
 		
 	End Sub
 	
