@@ -20,7 +20,7 @@ void *smsInit(void) { return calloc(1, sizeof(Sms)); }
 int smsLogon(Sms *m, const char *profile, const char *password) { (void)profile; (void)password; m->logged = 1; return 0; }
 int smsLogoff(Sms *m) { m->logged = 0; return 0; }
 int smsSetTo(Sms *m, const char *to) { return set(m, &m->to, to); }
-int smsSetSubject(Sms *m, const char *subject) { return subject && *subject ? set(m, &m->subject, subject) : fail(m, "The subject cannot be blank."); }
+int smsSetSubject(Sms *m, const char *subject) { return set(m, &m->subject, subject); }
 int smsSetBody(Sms *m, const char *body) { return set(m, &m->body, body); }
 const char *smsGetTo(Sms *m) { return m->to; }
 const char *smsGetSubject(Sms *m) { return m->subject; }
