@@ -286,8 +286,8 @@ Public Class Recordset
     End Function
 
     Friend Sub SetValue(ByVal i As Integer, ByVal v As Object)
-        ' VB writes a ByRef argument such as SafeCInt(rs.Fields(0).Value) back: an unchanged value is no write.
-        If m_Table Is Nothing AndAlso Object.Equals(Current().Values(i), v) Then Exit Sub
+        ' VB writes a ByRef argument such as SafeCInt(rs.Fields(0).Value) back: an equal value (Short 7 for Integer 7) is no write.
+        If m_Table Is Nothing AndAlso Object.Equals(Current().Values(i), Jet.Coerce(v, Types(i))) Then Exit Sub
         CheckWrite()
         Dim r As Row = Current()
         If Not m_Editing Then
