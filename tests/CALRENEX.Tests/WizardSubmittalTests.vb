@@ -1,0 +1,121 @@
+Imports System.IO
+Imports Xunit
+Imports CALRENEX
+
+Public Class WizardSubmittalTests
+    Private Shared Sub Run(ByVal o As Object, ByVal sName As String)
+        o.GetType().GetMethod(sName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {Nothing, EventArgs.Empty})
+    End Sub
+
+    ' Answers as a user would: OK to each input prompt (its text noted), the mail dialog's OK, sAnswer(text)
+    ' to each message box (its text noted); closes any other modal form.
+    Private Shared Function Answer(ByVal seen As List(Of String), ByVal sAnswer As Func(Of String, String)) As Timer
+        Dim t As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               For Each o As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToList()
+                                   Dim sText As String = If(o.Controls.Find("lblPrompt", True).FirstOrDefault()?.Text, o.Text)
+                                   Dim b As Button = Nothing
+                                   If o.Name.EndsWith("InputPrompt") OrElse TypeOf o Is frmAppEmail Then
+                                       b = DirectCast(o.Controls.Find("cmdOK", True)(0), Button)
+                                   ElseIf o.GetType().Name = "MessageBoxForm" Then
+                                       sText = o.Controls.OfType(Of Label).FirstOrDefault()?.Text
+                                       If sText Is Nothing Then sText = String.Join(" ", o.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(o))))
+                                       b = If(o.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = sAnswer(sText)), o.Controls.OfType(Of Button).First())
+                                   ElseIf o.Modal Then
+                                       o.Close()
+                                   End If
+                                   If b Is Nothing OrElse Not b.Enabled Then Continue For
+                                   seen.Add(sText)
+                                   b.Enabled = False
+                                   b.BeginInvoke(Sub()
+                                                     b.Enabled = True
+                                                     b.PerformClick()
+                                                 End Sub)
+                               Next
+                           End Sub
+        Return t
+    End Function
+
+    ' An empty required field on the sponsor page is named there and marks the sponsor incomplete at Generate Submittal.
+    <Fact>
+    Public Sub EmptySponsorContactIsNamedAndListedAtGenerateSubmittal()
+        Dim iProj As Short = TestProject.Make("Wiz Sponsor", 100, 10)
+        Dim f As frmProjSponsor1 = frmProjSponsor1.DefInstance
+        f.Show()
+        Run(f, "cmdSave_Click")
+        Assert.Contains("Sponsor's Contact Name", Utils.GetMissingFields(f).Split(","c))
+        Dim seen As New List(Of String)
+        Using Answer(seen, Function(s) "No")
+            GenMeasureFuncs.CheckAllProjectData(iProj)
+        End Using
+        f.Hide()
+        Assert.Contains("Sponsor Information", seen.Single())
+    End Sub
+
+    ' Step-by-Step prompts for the sponsor page's fields, then the site page's, one at a time.
+    <Fact>
+    Public Sub StepByStepWalksTheSponsorAndSitePages()
+        TestProject.Make("Wiz Step", 100, 10)
+        Dim iMode As GlobalVars.DataEntryMode = GlobalVars.iEntryMode
+        GlobalVars.iEntryMode = GlobalVars.DataEntryMode.MODE_STEP
+        Dim seen As New List(Of String)
+        Try
+            ' Stays on each page ("continue working?" Yes) and leaves the meter data for later.
+            Using Answer(seen, Function(s) If(s.Contains("meter"), "No", "Yes"))
+                frmProjSponsor1.DefInstance.DoFormDisplay()
+                frmSiteData1.DefInstance.InitSiteData()
+                frmSiteData1.DefInstance.DoFormDisplay(1)
+            End Using
+        Finally
+            GlobalVars.iEntryMode = iMode
+            frmProjSponsor1.DefInstance.Hide()
+            frmSiteData1.DefInstance.Hide()
+        End Try
+        Assert.Equal({"Sponsor's Company Name", "Sponsor's Federal Tax ID #"}, seen.Take(2))
+        Assert.True(seen.IndexOf("Site Name") > seen.IndexOf("Sponsor's Contact Name"))
+        Assert.Contains("Building Area (sq ft of Total Facility)", seen)
+    End Sub
+
+    ' A third-party payee starts incomplete and is complete once its page is filled and saved.
+    <Fact>
+    Public Sub SavedPayeeIsComplete()
+        Dim iProj As Short = TestProject.Make("Wiz Payee", 100, 10)
+        Dim iPayee As Short = DatabaseFuncs.CreateNewEmptyPayee(CInt(iProj))
+        GlobalVars.WorkingDatabase.Execute("UPDATE Project SET PayeeTypeID=2, PayeeID=" & iPayee & " WHERE ID=" & iProj)
+        Dim f As New frmThirdPartyPayee
+        f.Show()
+        f.txtPayeeName.Text = "Wiz Payee Co" : f.txtFedTaxID.Text = "98-7654321" : f.txtContactName.Text = "Pat"
+        f.txtStreetAddress1.Text = "2 Elm St" : f.txtCity.Text = "Fresno" : f.txtZip.Text = "93702"
+        f.cmbTaxIDType.SelectedIndex = 0 : f.cmbTaxStatus.SelectedIndex = 0 : f.cmbState.SelectedIndex = 1
+        Run(f, "cmdSave_Click")
+        f.Close()
+        Assert.Equal("", DatabaseFuncs.GetMissingData(iPayee, GlobalVars.FormType.FORM_PAYEE))
+    End Sub
+
+    ' Submit To Utility leaves the subject blank for this program; the mail still lands in the outbox.
+    <Fact>
+    Public Sub SubmitToUtilityLandsAMailInTheOutbox()
+        Dim iProj As Short = TestProject.Make("Wiz Mail", 5000, 700)
+        Dim sBox As String = "/tmp/CALRENEX.Tests/OutboxWiz"
+        If Directory.Exists(sBox) Then Directory.Delete(sBox, True)
+        Environment.SetEnvironmentVariable("CALRENEX_OUTBOX", sBox)
+        Dim iLevel As GlobalVars.SubmittalLevel = GlobalVars.iSubmitLevel, iProgram As GlobalVars.IncentiveProgram = GlobalVars.iDefaultIncentiveProgram
+        GlobalVars.iSubmitLevel = GlobalVars.SubmittalLevel.SUBMIT_APP
+        GlobalVars.iDefaultIncentiveProgram = GlobalVars.IncentiveProgram.PGE_SPC ' a Statewide Customized Offering program
+        Try
+            Using Answer(New List(Of String), Function(s) "OK")
+                Dim f As New frmAppExport
+                f.iProjID = iProj
+                f.fParentForm = frmApplicationScope.DefInstance
+                f.Show()
+                f.optSubmitToUtility.Checked = True
+                f.cmdOK.PerformClick()
+            End Using
+        Finally
+            GlobalVars.iSubmitLevel = iLevel
+            GlobalVars.iDefaultIncentiveProgram = iProgram
+        End Try
+        Dim sMsg As String = File.ReadAllText(Directory.GetDirectories(sBox).Single() & "/message.txt")
+        Assert.Contains("Subject: " & vbLf, sMsg)
+    End Sub
+End Class
