@@ -169,7 +169,7 @@ Public Class CalculatorTests
                                    ElseIf TypeOf o Is frmAppEmail AndAlso o.Visible AndAlso iTicks < 100 Then
                                        iTicks = 100 ' once; clicked outside this handler, so a message box cannot stop the ticks
                                        DirectCast(o, frmAppEmail).txtTo.Text = "someone@example.com"
-                                       DirectCast(o, frmAppEmail).txtSubject.Text = "Measure Mailed" ' the mailer refuses a blank subject
+                                       DirectCast(o, frmAppEmail).txtSubject.Text = "Measure Mailed"
                                        o.BeginInvoke(New MethodInvoker(AddressOf DirectCast(o, frmAppEmail).cmdOK.PerformClick))
                                    ElseIf o.Modal AndAlso iTicks > 200 Then
                                        o.Close()
