@@ -375,6 +375,9 @@ Partial Friend Class frmMotorDetails
         End If
         ' Show the user's initial default choices ..
 
+        ' Mono raises SelectedIndexChanged with the shifted text on every removal below (.NET raises
+        ' none), so the handler is off while the small sizes are removed and the stored HP stays.
+        RemoveHandler cboHPsize.SelectedIndexChanged, AddressOf cboHPsize_SelectedIndexChanged
         If iProjectYear >= 2005 Then
             If EarlyRetQ.Type = MeasureType.TYPE_VSD Then
                 ' OK
@@ -408,6 +411,7 @@ Partial Friend Class frmMotorDetails
                 Loop
             End If
         End If
+        AddHandler cboHPsize.SelectedIndexChanged, AddressOf cboHPsize_SelectedIndexChanged
 
         bModifiedInit = False
         Me.Visible = True
