@@ -270,6 +270,7 @@ Partial Friend Module DatabaseFuncs
 			CopyCSMeasureData(CShort(iMeasureID), DestDB, SrcDB)
 			CopyGSMeasureData(CShort(iMeasureID), DestDB, SrcDB)
 			CopyEconoMeasureData(CShort(iMeasureID), DestDB, SrcDB)
+			CopyTableData("DairyPumpMeasure", CShort(iMeasureID), DestDB, SrcDB)
 			If iProjectYear > 2002 Then
 				CopyCoolRoofMeasureData(CShort(iMeasureID), DestDB, SrcDB)
 			End If

@@ -136,6 +136,9 @@ Partial Module DatabaseFuncs
         sSQL = "DELETE * FROM EconoCycleMeasure"
         WorkingDatabase.Execute(sSQL)
 
+        sSQL = "DELETE * FROM DairyPumpMeasure"
+        WorkingDatabase.Execute(sSQL)
+
         If GlobalVars.iProjectYear > 2002 Then
             sSQL = "DELETE * FROM CoolRoofMeasure"
             WorkingDatabase.Execute(sSQL)
