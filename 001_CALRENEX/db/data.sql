@@ -892,18 +892,19 @@ INSERT INTO PumpSystemEfficiency (FlowRate, Type0_Avg, Type1_Avg, Type2_Avg, Typ
   (1000.0, 66.0, 67.7, 68.8, 69.3, 69.2, 68.5, 67.2, 65.3, 62.8, 72.0, 73.7, 74.8, 75.3, 75.2, 74.5, 73.2, 71.3, 68.8),
   (2500.0, 68.8, 70.5, 71.6, 72.1, 72.0, 71.3, 70.0, 68.1, 65.6, 74.8, 76.5, 77.6, 78.1, 78.0, 77.3, 76.0, 74.1, 71.6),
   (5000.0, 70.9, 72.6, 73.7, 74.2, 74.1, 73.4, 72.1, 70.2, 67.7, 76.9, 78.6, 79.7, 80.2, 80.1, 79.4, 78.1, 76.2, 73.7);
--- SpeedFraction in percent; the 100 row is the full-load efficiency
+-- SpeedFraction and VSDEfficiency in percent (the 100 row is the suggested full-load efficiency, as the
+-- user enters it); NormalizedEfficiency a fraction of full load, which the code multiplies by that percent / 100
 INSERT INTO PumpSystemVSDPerformance (SpeedFraction, VSDEfficiency, NormalizedEfficiency) VALUES
-  (10.0, 0.772, 0.71),
-  (20.0, 0.817, 0.766),
-  (30.0, 0.856, 0.816),
-  (40.0, 0.889, 0.86),
-  (50.0, 0.916, 0.899),
-  (60.0, 0.937, 0.933),
-  (70.0, 0.952, 0.96),
-  (80.0, 0.963, 0.981),
-  (90.0, 0.968, 0.994),
-  (100.0, 0.97, 1.0);
+  (10.0, 77.2, 0.71),
+  (20.0, 81.7, 0.766),
+  (30.0, 85.6, 0.816),
+  (40.0, 88.9, 0.86),
+  (50.0, 91.6, 0.899),
+  (60.0, 93.7, 0.933),
+  (70.0, 95.2, 0.96),
+  (80.0, 96.3, 0.981),
+  (90.0, 96.8, 0.994),
+  (100.0, 97.0, 1.0);
 -- ID = FanProperties.FanTypes; System = FanSystemMeasure.FanSystemTypes; Efficiency = peak static efficiency, percent
 INSERT INTO FanSystemFanTypes (ID, Name, System, IsExhaust, Efficiency) VALUES
   (1, 'Centrifugal airfoil, single inlet', 1, 0, 84.0),

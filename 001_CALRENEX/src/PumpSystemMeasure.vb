@@ -754,8 +754,8 @@ Imports ADODB
             DebugMessages = "PositiveDisplacementKWBin - VSD Load=" & dLoad
 
             dNormalizedEfficiency = 0.0#
-            ' The table is keyed and valued in percent, so the fraction goes in ×100 and comes out
-            ' ÷100.
+            ' The table is keyed in percent, so the fraction goes in ×100; the ÷100 turns the
+            ' full-load efficiency it multiplies (entered in percent) into a fraction.
             dNormalizedEfficiency = VSDNormalizedEfficiency(dLoad * 100) / 100
             DebugMessages = "PositiveDisplacementKWBin - VSD Normalized Efficiency=" & dNormalizedEfficiency
 
