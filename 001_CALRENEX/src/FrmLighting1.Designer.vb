@@ -147,6 +147,9 @@
 		Me.gridSummary.Location = New System.Drawing.Point(8, 168)
 		Me.gridSummary.Name = "gridSummary"
 		Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+		Me.gridSummary.Rows = 3
+		Me.gridSummary.Cols = 10
+		Me.gridSummary.FixedRows = 2
 		Me.gridSummary.Size = New System.Drawing.Size(617, 201)
 		Me.gridSummary.TabIndex = 6
 		'

@@ -85,6 +85,9 @@ Partial Class SteamTrap3
         Me.gridSummary.Location = New System.Drawing.Point(4, 89)
         Me.gridSummary.Name = "gridSummary"
         Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.gridSummary.Rows = 3
+        Me.gridSummary.Cols = 8
+        Me.gridSummary.FixedRows = 2
         ' Two header rows and the Total row: trap rows go in before the Total row.
         Me.gridSummary.Rows = 3
         Me.gridSummary.Size = New System.Drawing.Size(617, 257)

@@ -318,6 +318,9 @@ Option Explicit On
       Me.gridSummary.Location = New System.Drawing.Point(8, 200)
       Me.gridSummary.Name = "gridSummary"
       Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+      Me.gridSummary.Rows = 3
+      Me.gridSummary.Cols = 6
+      Me.gridSummary.FixedRows = 2
       Me.gridSummary.Size = New System.Drawing.Size(600, 168)
       Me.gridSummary.TabIndex = 212
       '

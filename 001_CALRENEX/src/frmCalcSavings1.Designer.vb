@@ -206,6 +206,9 @@ Partial Class frmCalcSavings1
         Me.gridSummary.Location = New System.Drawing.Point(16, 248)
         Me.gridSummary.Name = "gridSummary"
         Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.gridSummary.Rows = 3
+        Me.gridSummary.Cols = 7
+        Me.gridSummary.FixedRows = 2
         Me.gridSummary.Size = New System.Drawing.Size(605, 121)
         Me.gridSummary.TabIndex = 14
         '

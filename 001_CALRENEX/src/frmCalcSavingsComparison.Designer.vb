@@ -175,6 +175,9 @@ Partial Class frmCalcSavingsComparison
 		Me.gridSummary.Location = New System.Drawing.Point(8, 96)
 		Me.gridSummary.Name = "gridSummary"
 		Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+		Me.gridSummary.Rows = 3
+		Me.gridSummary.Cols = 10
+		Me.gridSummary.FixedRows = 2
 		Me.gridSummary.Size = New System.Drawing.Size(617, 249)
 		Me.gridSummary.TabIndex = 0
 		'

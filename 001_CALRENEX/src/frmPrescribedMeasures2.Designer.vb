@@ -176,6 +176,9 @@ Partial Class frmPrescribedMeasures2
 		Me.gridSummary.Location = New System.Drawing.Point(8, 88)
 		Me.gridSummary.Name = "gridSummary"
 		Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+		Me.gridSummary.Rows = 3
+		Me.gridSummary.Cols = 8
+		Me.gridSummary.FixedRows = 2
 		Me.gridSummary.Size = New System.Drawing.Size(617, 236)
 		Me.gridSummary.TabIndex = 22
 		'

@@ -447,6 +447,9 @@ Partial Class frmPumpOffController1
         Me.gridSummary.Location = New System.Drawing.Point(6, 224)
         Me.gridSummary.Name = "gridSummary"
         Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.gridSummary.Rows = 3
+        Me.gridSummary.Cols = 8
+        Me.gridSummary.FixedRows = 2
         Me.gridSummary.Size = New System.Drawing.Size(617, 144)
         Me.gridSummary.TabIndex = 9
         '

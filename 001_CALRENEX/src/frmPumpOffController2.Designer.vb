@@ -156,6 +156,9 @@ Partial Class frmPumpOffController2
         Me.gridSummary.Location = New System.Drawing.Point(8, 89)
         Me.gridSummary.Name = "gridSummary"
         Me.gridSummary.OcxState = CType(resources.GetObject("gridSummary.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.gridSummary.Rows = 3
+        Me.gridSummary.Cols = 9
+        Me.gridSummary.FixedRows = 2
         Me.gridSummary.Size = New System.Drawing.Size(617, 222)
         Me.gridSummary.TabIndex = 18
         '

@@ -1,7 +1,8 @@
 // Stand-in for the MSFlexGrid ActiveX control's wrapper (AxMSFlexGridLib.AxMSFlexGrid, MSFlexGridLib.FillStyleSettings):
 // a grid that keeps its cells' text and formatting, draws them, moves its current cell with clicks and keys and
 // raises the grid's events. Column widths and row heights are in twips (15 to the pixel). The control's design-time
-// state (OcxState) is not kept, so a write to a cell, row or column beyond the grid's size grows the grid.
+// state (OcxState) is not kept: a designer sets the layout its form expects through Rows, Cols and FixedRows, and a
+// write to a cell, row or column beyond the grid's size grows the grid.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -55,7 +56,8 @@ namespace AxMSFlexGridLib
         readonly List<Column> cols = new List<Column>();
         readonly VScrollBar vScroll = new VScrollBar();
         readonly HScrollBar hScroll = new HScrollBar();
-        readonly int fixedRows = 1, fixedCols = 1;
+        int fixedRows = 1;
+        readonly int fixedCols = 1;
         int row = 1, col = 1, colSel = 1, topRow = 1, leftCol = 1;
         bool redraw = true, vNeeded, hNeeded;
         string formatString = "";
@@ -92,8 +94,9 @@ namespace AxMSFlexGridLib
 
         // ---- size ----
         public int Rows { get { return rows.Count; } set { SetRows(value); Changed(); } }
-        public int Cols { get { return cols.Count; } }
-        public int FixedRows { get { return fixedRows; } }
+        public int Cols { get { return cols.Count; } set { SetCols(value); Changed(); } }
+        // The first scrollable row becomes the current and top row, as in the grid.
+        public int FixedRows { get { return fixedRows; } set { Grow(value, 0); fixedRows = row = topRow = value; Changed(); } }
 
         void SetRows(int n)
         {
