@@ -47,6 +47,7 @@ Friend Class frmGeneral3
 		lblSiteName.Text = LookupStringField("Name", "Site", "ID=" & iCurSiteID, "", Nothing)
 		lblMeasureName.Text = LookupStringField("Name", "Measure", "ID=" & iCurMeasureID, "", Nothing)
 		Call LoadData()
+		Call SaveData()
 		bModifiedInit = False
 		Me.Visible = True
 		Me.Refresh()
