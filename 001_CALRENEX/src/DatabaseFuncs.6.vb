@@ -493,8 +493,14 @@ Partial Module DatabaseFuncs
             ' Prescribed measures start with no method-specific forms pending.
             sMD = ""
         Else
-            ' Any other calculation method falls back to the three general forms.
-            sMD = "frmGeneral1,frmGeneral2,frmGeneral3,"
+            ' Any other calculation method falls back to the three general forms; a market
+            ' transformation type has its own one.
+            Select Case iType
+                Case CALRENEX.MeasureType.TYPE_INT_BALLAST_CMH_LAMP, CALRENEX.MeasureType.TYPE_RETRO_T5_LIGHTING, CALRENEX.MeasureType.TYPE_ECM_CONDENSOR_FAN, CALRENEX.MeasureType.TYPE_HIGH_EFF_POOL_HEATER, CALRENEX.MeasureType.TYPE_COMMERCIAL_LAUNDRY
+                    sMD = "frmMarketTransformation,"
+                Case Else
+                    sMD = "frmGeneral1,frmGeneral2,frmGeneral3,"
+            End Select
         End If
 		
         ' The match ignores case. frmMeasureData1 is put back at the front so it stays first in

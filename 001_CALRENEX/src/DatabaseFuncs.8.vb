@@ -55,9 +55,8 @@ Partial Module DatabaseFuncs
             rs.Update()
             CreateMarketTransformationMeasure = iMeasID
             CopyTableData("MarketTransformationMeasure", iMeasID, WorkingDatabase, FinalDatabase)
-            ' Market transformation measures start with the same general type and method as
-            ' general measures.
-            SetInitialMeasureMissingData(iMeasID, MeasureType.TYPE_GENERAL, CalcMethod.METHOD_GENERAL)
+            ' The measure's type (stored before the row is made) gives its one form as missing.
+            SetInitialMeasureMissingData(iMeasID, LookupMeasureType(iMeasID), CalcMethod.METHOD_GENERAL)
         End If
         rs.Close()
     End Function
