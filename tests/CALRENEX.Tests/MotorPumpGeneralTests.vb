@@ -1,0 +1,133 @@
+Imports Xunit
+Imports CALRENEX
+
+Public Class MotorPumpGeneralTests
+    ' A PG&E project with one measure of the given type and method, as the wizard makes it.
+    Private Function NewMeasure(ByVal sName As String, ByVal iType As GlobalVars.MeasureType, ByVal iMethod As GlobalVars.CalcMethod) As Short
+        TestDatabases.Start()
+        GlobalVars.iDefaultProgramType = GlobalVars.ProgramType.PGE_SPC
+        GlobalVars.iDefaultIncentiveProgram = 1
+        GlobalVars.iProjectYear = 2012
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject(sName, sName & " Sponsor", 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        DatabaseFuncs.CreateNewEmptySite(iProj)
+        Dim iMeas As Short = DatabaseFuncs.CreateNewEmptyMeasure(iProj)
+        DatabaseFuncs.CopyToWorkingDB(sName)
+        DatabaseFuncs.SetMeasureType(iMeas, iType)
+        DatabaseFuncs.SetMeasureCalcMethod(iMeas, iMethod)
+        DatabaseFuncs.SetMeasureProgramType(iMeas, GlobalVars.iDefaultProgramType)
+        Return iMeas
+    End Function
+
+    <Fact>
+    Public Sub MotorDetailsKeepTheStoredHorsepowerWhenSmallSizesLeaveTheList()
+        Dim iMeas As Short = NewMeasure("Motor32", GlobalVars.MeasureType.TYPE_MOTOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        DatabaseFuncs.CreateMotorEntry(iMeas)
+        Dim iDet As Short = DatabaseFuncs.LookupIntegerField("DetailIDE", "MotorMeasure", "ID=" & iMeas, 0, GlobalVars.WorkingDatabase)
+        Dim iMsr As Short = DatabaseFuncs.LookupIntegerField("MeasurementID", "MotorMeasure", "ID=" & iMeas, 0, GlobalVars.WorkingDatabase)
+        GlobalVars.WorkingDatabase.Execute("UPDATE MotorDetails SET HP=25 WHERE ID=" & iDet)
+        Dim f As frmMotorDetails = frmMotorDetails.DefInstance
+        f.Show()
+        ' Sizes up to the programme's 10 hp cap leave the list as the page is shown.
+        f.DoFormDisplay(1, 1, iMeas, iDet, iDet, iMsr, True, "Motors", "Sheet 2", frmCMMotors1.DefInstance)
+        f.SaveData()
+        f.Close()
+        Assert.Equal(25.0, DatabaseFuncs.LookupFloatField("HP", "MotorDetails", "ID=" & iDet, 0, GlobalVars.WorkingDatabase))
+    End Sub
+
+    <Fact>
+    Public Sub DairyPumpInputsGoToTheProjectAndLeaveTheWorkingDatabase()
+        Dim iMeas As Short = NewMeasure("Dairy32", GlobalVars.MeasureType.TYPE_DAIRY_PUMP, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
+        DatabaseFuncs.CreateDairyPumpEntry(iMeas)
+        ' As the measure list does when a measure's type or method changes: the working database holds one project.
+        DatabaseFuncs.ClearWorkingDB()
+        DatabaseFuncs.CopyToWorkingDB("Dairy32")
+        GlobalVars.WorkingDatabase.Execute("UPDATE DairyPumpMeasure SET PrimPumpSizeE=15 WHERE ID=" & iMeas)
+        DatabaseFuncs.CopyFromWorkingDB(Nothing)
+        DatabaseFuncs.ClearWorkingDB()
+        Assert.Equal(0, DatabaseFuncs.LookupIntegerField("COUNT(*)", "DairyPumpMeasure", "ID=" & iMeas, -1, GlobalVars.WorkingDatabase))
+        DatabaseFuncs.CopyToWorkingDB("Dairy32")
+        Assert.Equal(15, DatabaseFuncs.LookupIntegerField("PrimPumpSizeE", "DairyPumpMeasure", "ID=" & iMeas, 0, GlobalVars.WorkingDatabase))
+    End Sub
+
+    <Fact>
+    Public Sub PumpSystemWithTheSuggestedDriveEfficiencyUsesLessThanBaseline()
+        Dim iMeas As Short = NewMeasure("Pump32", GlobalVars.MeasureType.TYPE_PUMPING_SYSTEM, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim m As New PumpSystemMeasure
+        m.Site.NumPumps = 1 : m.Site.City = 1
+        m.Site.Flow = 1000 : m.Site.TotalDevelopedHead = 100 : m.Site.StaticHead = 40
+        With m.BaselinePumps(0)
+            .ControlType = PumpSystem.ControlTypes.THROTTLING
+            .Flow = 1000 : .TotalDevelopedHead = 100 : .Efficiency = 75
+            .DriveMotor.HP = 40 : .DriveMotor.Efficiency = 93 : .DriveMotor.Speed = 1780
+        End With
+        m.ProposedPumps(0) = CType(m(0).Clone, PumpSystem)
+        m.HasVSD = True
+        m.VSDInfo.MinOperatingSpeed = 20
+        m.NumOperModes = 1
+        m.OperModes(0).AvgFlowRate = 600 : m.OperModes(0).HoursPerYear = 4000
+        m.SaveToDB(iMeas, GlobalVars.WorkingDatabase)
+        ' The user takes the typical full-load efficiency the drive page suggests.
+        PumpSystem6.DefInstance.DoFormDisplay(1, 1, 1, iMeas)
+        Dim sTypical As String = PumpSystem6.DefInstance.lblFullLoadEfficiency.Text
+        PumpSystem6.DefInstance.Close()
+        m.VSDInfo.FullLoadEfficiency = CDbl(sTypical.Substring(0, sTypical.IndexOf("%")))
+        m.SaveToDB(iMeas, GlobalVars.WorkingDatabase)
+        Dim l As New PumpSystemMeasure
+        l.LoadFromDB(iMeas, GlobalVars.WorkingDatabase)
+        l.CalcSavings()
+        Assert.True(l.Results.dProposedKWH > 0 And l.Results.dProposedKWH < l.Results.dBaselineKWH)
+    End Sub
+
+    <Fact>
+    Public Sub PumpOffControllerResultsKeepTheirCaptionRows()
+        Dim iMeas As Short = NewMeasure("POC32", GlobalVars.MeasureType.TYPE_PUMP_OFF_CONTROL, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        DatabaseFuncs.CreateMeasureEntry(iMeas, "PumpOffControllerMeasure", GlobalVars.MeasureType.TYPE_PUMP_OFF_CONTROL, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim d As PumpOffControllerFuncs.PumpOffControllerMeasure
+        PumpOffControllerFuncs.LoadPOCMeasure(iMeas, d)
+        d.Initialize()
+        d.WellsPerField = 1
+        With d.LineItems(1)
+            .ProdWellID = "W1" : .AvgDailyProd = 50 : .AnnualHours = 8760 : .Diameter = 2 : .StrokeLength = 100 : .StrokesPerMinute = 10 : .MotorHP = 10
+        End With
+        PumpOffControllerFuncs.SavePOCMeasure(iMeas, d)
+        Dim f As frmPumpOffController2 = frmPumpOffController2.DefInstance
+        f.Show()
+        f.DoFormDisplay(1, 1, 1, iMeas)
+        Dim g As AxMSFlexGridLib.AxMSFlexGrid = f.gridSummary
+        Dim s() As String = {g.TextMatrix(1, 7), g.TextMatrix(2, 0), g.TextMatrix(3, 0), CStr(g.Rows)}
+        f.Close()
+        Assert.Equal(New String() {"kWh Saved", "1", "Total", "4"}, s)
+    End Sub
+
+    <Fact>
+    Public Sub GeneralMeasureStoresItsResultWhenShown()
+        Dim iMeas As Short = NewMeasure("Gen32", GlobalVars.MeasureType.TYPE_GENERAL, GlobalVars.CalcMethod.METHOD_GENERAL)
+        DatabaseFuncs.CreateGeneralMeasure(iMeas)
+        Dim d As GenMeasureFuncs.GeneralMeasure
+        GenMeasureFuncs.LoadGenMeasure(iMeas, d)
+        d.EndUseId = GlobalVars.EndUseType.LIGHTING
+        d.LoadUnits = LoadUnitEnum.KW : d.LoadType = LoadTypeEnum.CONSTANT
+        d.BaseLoadValue = 10 : d.BaseHourValue = 1000 : d.PropLoadValue = 6 : d.PropHourValue = 1000
+        GenMeasureFuncs.SaveGenMeasure(iMeas, d, 2)
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmGeneral3.DefInstance)
+        Dim sShown As String = frmGeneral3.DefInstance.lblIncentive.Text
+        frmGeneral3.DefInstance.Close()
+        Dim dIncentive As Double = 4000 * GenMeasureFuncs.getGenMeasureIncentiveRate(iMeas, d.EndUseId)
+        Assert.Equal(4000.0, Stored("SavedKWh", iMeas))
+        Assert.Equal(dIncentive, Stored("Incentive", iMeas), 6)
+        Assert.Equal(Format(dIncentive, "$#,##0.00"), sShown)
+    End Sub
+
+    <Fact>
+    Public Sub MarketTransformationMeasureIsCompleteOnceItsPageIsSaved()
+        Dim iMeas As Short = NewMeasure("MT32", GlobalVars.MeasureType.TYPE_RETRO_T5_LIGHTING, GlobalVars.CalcMethod.METHOD_GENERAL)
+        DatabaseFuncs.CreateMarketTransformationMeasure(iMeas)
+        Dim f As frmMarketTransformation = frmMarketTransformation.DefInstance
+        f.Show()
+        f.DoFormDisplay(1, 1, 1, iMeas)
+        f.SaveData()
+        f.Close()
+        ' Only the measure list's own page, which the wizard completes, is left.
+        Assert.Equal("frmMeasureData1,", Trim(DatabaseFuncs.LookupStringField("MissingData", "Measure", "ID=" & iMeas, "x", GlobalVars.WorkingDatabase)))
+    End Sub
+End Class
