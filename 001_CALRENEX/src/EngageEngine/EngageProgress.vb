@@ -16,10 +16,11 @@ Public Class EngageProgress
 
  Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-  ' Checked first, so the final tick stops polling and hides the dialog.
+  ' Checked first, so the final tick stops polling and closes the dialog with a result (under Mono
+  ' only that enables the forms ShowDialog disabled).
   If engine.MsrAnalysisComplete() Then
    Timer1.Stop()
-   Me.Visible = False
+   Me.DialogResult = DialogResult.OK
    Exit Sub
   End If
 
