@@ -272,7 +272,7 @@ CREATE TABLE BuildingDetail (
     NumFloors         INTEGER,
     StartStopTimes    INTEGER, -- read via LookupIntegerField (must be numeric)
     TotalArea         REAL,
-    VintageID         INTEGER,
+    VintageID         INTEGER DEFAULT 0, -- CreateBuildingDetailEntry leaves it unset (Jet held 0); frmBuildingDef1 reads it into an Integer
     WeatherCorrection REAL
 );
 CREATE INDEX ix_BuildingDetail_key ON BuildingDetail (ID);
