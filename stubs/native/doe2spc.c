@@ -209,15 +209,20 @@ int SPCAPI_MeasureResults(MsrResults *res, ResultDetails *det)
 { if (!res || !det) return 1; if (!have_results) return 2; *res = summary; *det = details; return 0; }
 
 /* Program path (EngageEngine): results per common unit (ton of cooling of the modelled building);
-   energy in kWh, demand in W, gas in kBtu. */
-static void unit_run(const MsrAnalInps *a, const SPCAnalInps *s, float eff, float heff, int econ, float out[3])
-{ float area = s->fBuildingSize + s->fSecBuildingSize, hours = 0, c = .7f + .04f * a->iRegion;
+   energy in kWh, demand in W, gas in kBtu. The cooling runs at the climate's average part load. drive: the
+   run has the measure's speed drive: 1 on the chiller (measures 48, 49), whose kW/ton then falls with the
+   part load; 2 on the tower fans (measure 64: NumUnits fans of UnitSize hp), which then turn at the part
+   load's speed (power as its cube, less the drive's loss) instead of cycling at full speed. */
+static void unit_run(const MsrAnalInps *a, const SPCAnalInps *s, float eff, float heff, int econ, int drive, float out[3])
+{ float area = s->fBuildingSize + s->fSecBuildingSize, hours = 0, c = .7f + .04f * a->iRegion, load = .4f * c;
   if (area <= 0) area = s->fAreaServed;
   for (int d = 0; d < 7; d++) { int on = s->iOnTime[d], off = s->iOffTime[d]; hours += 52 * (off > on ? off - on : off < on ? off + 24 - on : 0); }
   float kwton = eff <= 0 ? 1.2f : eff < 3 ? eff : 12 / eff, fan = .35f * (s->fStaticPressure > 0 ? s->fStaticPressure / 1.5f : 1);
   float heat = 350 * 25 * (1.6f - c) / (heff > 10 ? heff / 100 : heff > 0 ? heff : .8f); /* kBtu per ton */
-  out[0] = kwton * hours * .4f * c * (econ > 0 ? .85f : 1) + fan * hours + (s->iElecResistHeat ? heat / 3.412f : 0);
-  out[1] = s->iElecResistHeat ? 0 : heat; out[2] = (kwton * .9f * c + fan) * 1000; (void)area; }
+  float tower = a->iMeasure == 64 ? s->iNumUnits * s->fUnitSize * .746f / .9f / (area > 0 ? area / 350 : 1) : 0; /* kW per ton */
+  out[0] = kwton * hours * load * (econ > 0 ? .85f : 1) * (drive == 1 ? .5f + .5f * load : 1) + fan * hours + (s->iElecResistHeat ? heat / 3.412f : 0)
+    + tower * hours * (drive == 2 ? load * load * load / .95f : load);
+  out[1] = s->iElecResistHeat ? 0 : heat; out[2] = (kwton * .9f * c + fan + tower) * 1000; }
 
 /* Supply-fan speed drive (measure 51): results per motor horsepower at 75% load and the motor's efficiency;
    without a drive the fan runs at full speed, with one its speed follows the cooling load and its power the
@@ -248,9 +253,9 @@ int D2LVB_PerformMeasureAnalysis(MsrAnalInps *a, SPCAnalInps *s)
     cpy((char *)progress.sCurrentStep, steps[i / 10], 80); usleep(20000); }
   if (a->iMeasure == 51) { fan_run(a, s, 0, x); fan_run(a, s, 0, c); fan_run(a, s, 1, p); }
   else if (a->iMeasure == 505 && s->pAdditionalData) { window_run(a, s, 0, x); window_run(a, s, 0, c); window_run(a, s, 1, p); } else {
-  unit_run(a, s, s->fBaselineEff, s->fBaselineHeatEff, s->iBaselineEconType, x);
-  unit_run(a, s, (s->fBaselineEff + s->fProposedEff) / 2, (s->fBaselineHeatEff + s->fProposedHeatEff) / 2, s->iProposedEconType, c);
-  unit_run(a, s, s->fProposedEff, s->fProposedHeatEff, s->iProposedEconType, p); }
+  unit_run(a, s, s->fBaselineEff, s->fBaselineHeatEff, s->iBaselineEconType, 0, x);
+  unit_run(a, s, (s->fBaselineEff + s->fProposedEff) / 2, (s->fBaselineHeatEff + s->fProposedHeatEff) / 2, s->iProposedEconType, 0, c);
+  unit_run(a, s, s->fProposedEff, s->fProposedHeatEff, s->iProposedEconType, a->iMeasure == 48 || a->iMeasure == 49 ? 1 : a->iMeasure == 64 ? 2 : 0, p); }
   area = s->fBuildingSize + s->fSecBuildingSize; if (area <= 0) area = s->fAreaServed;
   memset(r, 0, sizeof *r); cpy(r->sRunAcronym, a->sRunAcronym, 20); cpy(r->sCommonUnit, "tons", 64); cpy(r->sMeasureFuel, "E", 4);
   r->fReportArea = area; r->fCommonUnitDiv = area / 350;
