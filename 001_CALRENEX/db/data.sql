@@ -882,6 +882,15 @@ INSERT INTO DCVDef (WeatherZone, "Economy Cycle", "Equip Efficiency", "Bldg Type
   (14, 1, 2, 1, 50000.0, 29.9, 24.52, 62790, 48976),
   (14, 1, 2, 2, 5000.0, 3.45, 2.83, 7245, 5651),
   (14, 1, 2, 2, 50000.0, 34.5, 28.29, 72450, 56511);
+-- The rest of what frmDCV1 offers: Small Office (Bldg Types 3) as the school scaled by 0.8 in both zones, then
+-- San Diego (8) and Riverside (11) as Oakland (4) scaled by their climate, 1.05 and 1.1
+INSERT INTO DCVDef (WeatherZone, "Economy Cycle", "Equip Efficiency", "Bldg Types", "Bldg Area", "Before kW", "After kW", "Before kWh", "After kWh")
+  SELECT WeatherZone, "Economy Cycle", "Equip Efficiency", 3, "Bldg Area", ROUND("Before kW" * 0.8, 2), ROUND("After kW" * 0.8, 2), ROUND("Before kWh" * 0.8), ROUND("After kWh" * 0.8)
+  FROM DCVDef WHERE "Bldg Types" = 0;
+INSERT INTO DCVDef (WeatherZone, "Economy Cycle", "Equip Efficiency", "Bldg Types", "Bldg Area", "Before kW", "After kW", "Before kWh", "After kWh")
+  WITH z(Zone, f) AS (VALUES (8, 1.05), (11, 1.1))
+  SELECT z.Zone, "Economy Cycle", "Equip Efficiency", "Bldg Types", "Bldg Area", ROUND("Before kW" * z.f, 2), ROUND("After kW" * z.f, 2), ROUND("Before kWh" * z.f), ROUND("After kWh" * z.f)
+  FROM DCVDef, z WHERE WeatherZone = 4;
 -- average pump efficiency by flow (gpm) and pump type
 -- Pump efficiency in percent by flow (gpm) and PumpSystem.PumpTypes (0-8): average and best in class
 INSERT INTO PumpSystemEfficiency (FlowRate, Type0_Avg, Type1_Avg, Type2_Avg, Type3_Avg, Type4_Avg, Type5_Avg, Type6_Avg, Type7_Avg, Type8_Avg, Type0_Max, Type1_Max, Type2_Max, Type3_Max, Type4_Max, Type5_Max, Type6_Max, Type7_Max, Type8_Max) VALUES
@@ -950,9 +959,9 @@ INSERT INTO EngageSymbols (ID, Type, Description) VALUES
   (4, 'Vintage', '2002 - 2005'),
   (5, 'Vintage', '2006 and later');
 -- MeasureID = EngageEngine.EngageMeasure: HVAC unit types (CoolSystemType.ID), their economizer/VSD codes
--- (MeasureIDEconomizer, MeasureIDVSD, default 58), 51 fan VSD, 505 low-SHGC windows
+-- (MeasureIDEconomizer, MeasureIDVSD, default 58), 51 fan VSD, 64 tower-fan VSD, 66-68 space-heat boilers, 505 low-SHGC windows
 INSERT INTO EngageMsrBldgVint (MeasureID, BuildingID, VintageID)
-  WITH m(ID) AS (VALUES (1), (2), (3), (4), (5), (46), (48), (49), (51), (58), (505)),
+  WITH m(ID) AS (VALUES (1), (2), (3), (4), (5), (46), (48), (49), (51), (58), (64), (66), (67), (68), (505)),
        b(ID) AS (VALUES (9), (12), (13), (17), (18))
   SELECT m.ID, b.ID, v.ID FROM m, b, EngageSymbols v WHERE v.Type = 'Vintage' ORDER BY 1, 2, 3;
 INSERT INTO EngageBldgSizes (BuildingID, MinArea, MaxArea, MinFloors, MaxFloors) VALUES
