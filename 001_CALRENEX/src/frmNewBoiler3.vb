@@ -99,11 +99,14 @@ Friend Class frmNewBoiler3
 					Results.BaselineTherms = dHeat / (dEffE / 100) / 100000
 					Results.ProposedTherms = dHeat / (dEffP / 100) / 100000
 				End If
-			ElseIf iApplication = BoilerApplication.ADD_PROCESS_ECONOMIZER And dEffE > 0 Then
-				' The economizer's recovered heat no longer has to be fired in the existing boilers.
+			ElseIf iApplication = BoilerApplication.ADD_PROCESS_ECONOMIZER And SafeCDbl(rs.Fields("OutputBtuE")) > 0 Then
+				' Page 1 saves no efficiency or count for the economizer's one existing boiler: its
+				' efficiency is its rated output over its input, whose fuel it burns at the average
+				' load. The economizer's recovered heat (page 2b) no longer has to be fired in it.
+				dEffE = SafeCDbl(rs.Fields("OutputBtuE")) / SafeCDbl(rs.Fields("InputBtuE")) * 100
 				dHeat = SafeCDbl(rs.Fields("EnergyTransferred"))
 				If SafeCInt(rs.Fields("EnergyTransferredType")) = 2 Then dHeat = ConvertBHP2BTU(dHeat)
-				Results.BaselineTherms = SafeCDbl(rs.Fields("OutputBtuE")) * SafeCInt(rs.Fields("NumOfBoilerE")) * dLoadHours / (dEffE / 100) / 100000
+				Results.BaselineTherms = SafeCDbl(rs.Fields("InputBtuE")) * dLoadHours / 100000
 				Results.ProposedTherms = Results.BaselineTherms - dHeat * dLoadHours / (dEffE / 100) / 100000
 			End If
 		End If
