@@ -2,25 +2,9 @@ Imports Xunit
 Imports CALRENEX
 
 Public Class MotorPumpGeneralTests
-    ' A PG&E project with one measure of the given type and method, as the wizard makes it.
-    Private Function NewMeasure(ByVal sName As String, ByVal iType As GlobalVars.MeasureType, ByVal iMethod As GlobalVars.CalcMethod) As Short
-        TestDatabases.Start()
-        GlobalVars.iDefaultProgramType = GlobalVars.ProgramType.PGE_SPC
-        GlobalVars.iDefaultIncentiveProgram = 1
-        GlobalVars.iProjectYear = 2012
-        Dim iProj As Short = DatabaseFuncs.CreateNewProject(sName, sName & " Sponsor", 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
-        DatabaseFuncs.CreateNewEmptySite(iProj)
-        Dim iMeas As Short = DatabaseFuncs.CreateNewEmptyMeasure(iProj)
-        DatabaseFuncs.CopyToWorkingDB(sName)
-        DatabaseFuncs.SetMeasureType(iMeas, iType)
-        DatabaseFuncs.SetMeasureCalcMethod(iMeas, iMethod)
-        DatabaseFuncs.SetMeasureProgramType(iMeas, GlobalVars.iDefaultProgramType)
-        Return iMeas
-    End Function
-
     <Fact>
     Public Sub MotorDetailsKeepTheStoredHorsepowerWhenSmallSizesLeaveTheList()
-        Dim iMeas As Short = NewMeasure("Motor32", GlobalVars.MeasureType.TYPE_MOTOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim iMeas As Short = ResultSheetTests.NewMeasure("Motor Details", "", GlobalVars.MeasureType.TYPE_MOTOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         DatabaseFuncs.CreateMotorEntry(iMeas)
         Dim iDet As Short = DatabaseFuncs.LookupIntegerField("DetailIDE", "MotorMeasure", "ID=" & iMeas, 0, GlobalVars.WorkingDatabase)
         Dim iMsr As Short = DatabaseFuncs.LookupIntegerField("MeasurementID", "MotorMeasure", "ID=" & iMeas, 0, GlobalVars.WorkingDatabase)
@@ -36,22 +20,22 @@ Public Class MotorPumpGeneralTests
 
     <Fact>
     Public Sub DairyPumpInputsGoToTheProjectAndLeaveTheWorkingDatabase()
-        Dim iMeas As Short = NewMeasure("Dairy32", GlobalVars.MeasureType.TYPE_DAIRY_PUMP, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
+        Dim iMeas As Short = ResultSheetTests.NewMeasure("Dairy Pump", "", GlobalVars.MeasureType.TYPE_DAIRY_PUMP, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
         DatabaseFuncs.CreateDairyPumpEntry(iMeas)
         ' As the measure list does when a measure's type or method changes: the working database holds one project.
         DatabaseFuncs.ClearWorkingDB()
-        DatabaseFuncs.CopyToWorkingDB("Dairy32")
+        DatabaseFuncs.CopyToWorkingDB("Dairy Pump")
         GlobalVars.WorkingDatabase.Execute("UPDATE DairyPumpMeasure SET PrimPumpSizeE=15 WHERE ID=" & iMeas)
         DatabaseFuncs.CopyFromWorkingDB(Nothing)
         DatabaseFuncs.ClearWorkingDB()
         Assert.Equal(0, DatabaseFuncs.LookupIntegerField("COUNT(*)", "DairyPumpMeasure", "ID=" & iMeas, -1, GlobalVars.WorkingDatabase))
-        DatabaseFuncs.CopyToWorkingDB("Dairy32")
+        DatabaseFuncs.CopyToWorkingDB("Dairy Pump")
         Assert.Equal(15, DatabaseFuncs.LookupIntegerField("PrimPumpSizeE", "DairyPumpMeasure", "ID=" & iMeas, 0, GlobalVars.WorkingDatabase))
     End Sub
 
     <Fact>
     Public Sub PumpSystemWithTheSuggestedDriveEfficiencyUsesLessThanBaseline()
-        Dim iMeas As Short = NewMeasure("Pump32", GlobalVars.MeasureType.TYPE_PUMPING_SYSTEM, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim iMeas As Short = ResultSheetTests.NewMeasure("Pump System", "", GlobalVars.MeasureType.TYPE_PUMPING_SYSTEM, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New PumpSystemMeasure
         m.Site.NumPumps = 1 : m.Site.City = 1
         m.Site.Flow = 1000 : m.Site.TotalDevelopedHead = 100 : m.Site.StaticHead = 40
@@ -80,7 +64,7 @@ Public Class MotorPumpGeneralTests
 
     <Fact>
     Public Sub PumpOffControllerResultsKeepTheirCaptionRows()
-        Dim iMeas As Short = NewMeasure("POC32", GlobalVars.MeasureType.TYPE_PUMP_OFF_CONTROL, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim iMeas As Short = ResultSheetTests.NewMeasure("Pump Off Controller", "", GlobalVars.MeasureType.TYPE_PUMP_OFF_CONTROL, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         DatabaseFuncs.CreateMeasureEntry(iMeas, "PumpOffControllerMeasure", GlobalVars.MeasureType.TYPE_PUMP_OFF_CONTROL, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim d As PumpOffControllerFuncs.PumpOffControllerMeasure
         PumpOffControllerFuncs.LoadPOCMeasure(iMeas, d)
@@ -101,7 +85,7 @@ Public Class MotorPumpGeneralTests
 
     <Fact>
     Public Sub GeneralMeasureStoresItsResultWhenShown()
-        Dim iMeas As Short = NewMeasure("Gen32", GlobalVars.MeasureType.TYPE_GENERAL, GlobalVars.CalcMethod.METHOD_GENERAL)
+        Dim iMeas As Short = ResultSheetTests.NewMeasure("General Measure", "", GlobalVars.MeasureType.TYPE_GENERAL, GlobalVars.CalcMethod.METHOD_GENERAL)
         DatabaseFuncs.CreateGeneralMeasure(iMeas)
         Dim d As GenMeasureFuncs.GeneralMeasure
         GenMeasureFuncs.LoadGenMeasure(iMeas, d)
@@ -120,7 +104,7 @@ Public Class MotorPumpGeneralTests
 
     <Fact>
     Public Sub MarketTransformationMeasureIsCompleteOnceItsPageIsSaved()
-        Dim iMeas As Short = NewMeasure("MT32", GlobalVars.MeasureType.TYPE_RETRO_T5_LIGHTING, GlobalVars.CalcMethod.METHOD_GENERAL)
+        Dim iMeas As Short = ResultSheetTests.NewMeasure("Market Transformation", "", GlobalVars.MeasureType.TYPE_RETRO_T5_LIGHTING, GlobalVars.CalcMethod.METHOD_GENERAL)
         DatabaseFuncs.CreateMarketTransformationMeasure(iMeas)
         Dim f As frmMarketTransformation = frmMarketTransformation.DefInstance
         f.Show()

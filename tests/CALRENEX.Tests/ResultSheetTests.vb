@@ -3,7 +3,7 @@ Imports CALRENEX
 
 Public Class ResultSheetTests
     ' A project with one measure of the given type and method, and its detail row, as the wizard makes them.
-    Private Function NewMeasure(ByVal sName As String, ByVal sTable As String, ByVal iType As GlobalVars.MeasureType, ByVal iMethod As GlobalVars.CalcMethod) As Short
+    Friend Shared Function NewMeasure(ByVal sName As String, ByVal sTable As String, ByVal iType As GlobalVars.MeasureType, ByVal iMethod As GlobalVars.CalcMethod) As Short
         TestDatabases.Start()
         ' As the start-up menu commits the PG&E programme.
         GlobalVars.iDefaultProgramType = GlobalVars.ProgramType.PGE_SPC

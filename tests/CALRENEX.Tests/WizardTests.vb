@@ -103,7 +103,8 @@ Public Class WizardTests
                 Dim dlg As Form = FormStack.getMeasureForm(iType, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
                 Assert.False(frm.Visible, sType)
                 Assert.True(dlg IsNot Nothing AndAlso dlg.Visible, sType)
-                dlg.Hide()
+                ' Closed, not hidden: a hidden page keeps the focus, and the prompts later tests answer would not get it.
+                dlg.Close()
             Next
         Next
     End Sub
