@@ -67,7 +67,7 @@ Friend Class FanSystem1
         _MeasureInfo.SaveToDB(iCurMeasureID, WorkingDatabase)
     End Sub
 
-    Private Sub FanSystem1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+    Private Sub FanSystem1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         PositionForm(Me, False)
         ' After moving to the next sheet _MeasureInfo is cleared, so coming back reloads from the
         ' database.

@@ -176,7 +176,7 @@ Public Class FanSystem2
         _MeasureInfo.SaveToDB(iCurMeasureID, WorkingDatabase)
     End Sub
 
-    Private Sub FanSystem2_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub FanSystem2_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         'All positioning code is in this function
         PositionForm(Me, False)
 

@@ -147,7 +147,7 @@ Friend Class FanSystem4
         SetToolTips(Me)
     End Sub
 
-    Private Sub FanSystem4_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub FanSystem4_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         PositionForm(Me, False)
         If _MeasureInfo Is Nothing Then LoadData()
     End Sub

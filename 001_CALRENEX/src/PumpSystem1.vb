@@ -90,7 +90,7 @@ Friend Class PumpSystem1
         m_MeasureInfo.SaveToDB(iCurMeasureID, WorkingDatabase)
         RebindControls()
     End Sub
-    Private Sub PumpSystem1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub PumpSystem1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         PositionForm(Me, False)
         ' cmdNextPage_Click clears m_MeasureInfo, so coming back to this form reloads the measure
         ' from the database.

@@ -213,7 +213,7 @@ Partial Class PumpSystem2
         m_MeasureInfo.SaveToDB(iCurMeasureID, WorkingDatabase)
     End Sub
 
-    Private Sub PumpSystem2_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub PumpSystem2_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         PositionForm(Me, False)
         ' This reloads only after the data was released on leaving the page. Otherwise the edits
         ' held in memory are kept.

@@ -176,7 +176,7 @@ Friend Class PumpSystem3
         End If
     End Sub
 
-    Private Sub PumpSystem3_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub PumpSystem3_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         PositionForm(Me, False)
         ' Data is loaded only on first activation. Later activations keep the current bindings.
         If m_MeasureInfo Is Nothing Then LoadData()

@@ -256,7 +256,7 @@ Friend Class PumpSystem4
         m_MeasureInfo.SaveToDB(iCurMeasureID, WorkingDatabase)
     End Sub
 
-    Private Sub PumpSystem4_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub PumpSystem4_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         PositionForm(Me, False)
 
         ' m_MeasureInfo is Nothing after moving to another sheet, so returning reloads from the

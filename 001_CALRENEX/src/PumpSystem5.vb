@@ -121,7 +121,7 @@ Friend Class PumpSystem5
 
     End Sub
 
-    Private Sub PumpSystem5_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub PumpSystem5_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         Call PositionForm(Me, False)
         ' Reloads only after the measure has been cleared, so reactivating the form keeps unsaved
         ' edits in memory.

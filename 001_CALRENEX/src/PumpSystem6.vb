@@ -108,7 +108,7 @@ Partial Friend Class PumpSystem6
         m_MeasureInfo.SaveToDB(iCurMeasureID, GlobalVars.WorkingDatabase)
     End Sub
 
-    Private Sub PumpSystem6_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub PumpSystem6_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
         'Move the form to the position it was saved in (from previous run)
         Utils.PositionForm(Me, False)
