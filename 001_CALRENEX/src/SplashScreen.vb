@@ -33,7 +33,8 @@ Partial Public Class SplashScreen
     End Sub
 
     Private Sub Timer1_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles Timer1.Elapsed
-        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+        ' Disposed: Mono ignores Close while the update prompt, a modal box shown at start-up, holds this form disabled.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
 End Class

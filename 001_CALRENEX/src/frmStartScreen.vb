@@ -1023,6 +1023,8 @@ Restore_Year:
 
         Dim hyperMessageBox As New HyperlinkMessageBox
 
+        ' Not run again from the message loop of its own prompts: added back at the end until it is done.
+        RemoveHandler System.Windows.Forms.Application.Idle, AddressOf Application_Idle
         bEndSub = False
         If m_VerDownloading Then        'we are in the middle of downloading the new version 
             If m_DownloadProc.HasExited Then
@@ -1192,8 +1194,8 @@ Restore_Year:
         End If
 
         ' Added to simplify checking for a waiting download on every idle.
-        If bEndSub Then
-            RemoveHandler System.Windows.Forms.Application.Idle, AddressOf Application_Idle
+        If Not bEndSub Then
+            AddHandler System.Windows.Forms.Application.Idle, AddressOf Application_Idle
         End If
     End Sub
 
