@@ -1502,6 +1502,8 @@ Except:
             GotoMainPage(CurForm)
             If Not bModified Then
                 frmStartScreen.DefInstance.Close()
+                ' GotoMainPage has closed the page: the caller must not pass the close on to it (disposed under Mono, it throws).
+                HandleQueryUnload = False
             Else
                 HandleQueryUnload = False
             End If
