@@ -234,6 +234,8 @@ Module FormStack
 
         ' With an empty stack, this returns to the start screen.
         frm = CType(PopForm(), Form)
+		' Mono still counts a page active when it hid itself right after a prompt, so showing it raised no Activated (which reloads it).
+		frm.WindowTarget.OnMessage(Message.Create(frm.Handle, 6, IntPtr.Zero, IntPtr.Zero)) ' WM_ACTIVATE, inactive
 		frm.Show()
 		CurPage.Visible = False
 
