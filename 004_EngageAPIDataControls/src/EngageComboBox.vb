@@ -51,14 +51,17 @@ Public Class EngageComboBox
         End Set
     End Property
     ''' <summary>
-    ''' Disabling blanks the selection. Enabling restores the item's SelectedIndex.
+    ''' Disabling blanks the selection. Enabling restores the item's SelectedIndex. Neither is
+    ''' written back to the item, so a form disabled under a message box keeps its selections.
     ''' </summary>
     Protected Sub OnEnableChanged(ByVal Sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
+        m_EngageChanging = True
         If Me.Enabled Then
             Me.SelectedIndex = m_EngageData.SelectedIndex
         Else
             Me.SelectedIndex = -1
         End If
+        m_EngageChanging = False
     End Sub
 
     Public Overridable Sub OnEngagePropertyChanged(ByVal sender As Object, ByVal e As PropertyChangedEventArgs) Handles m_EngageData.PropertyChanged
