@@ -30,6 +30,9 @@ Public Class EngageTextBox
                     Case Else
                         m_Format = String.Empty
                 End Select
+                ' Mono's DataBindings.Clear leaves the old bindings writing on Validating; suspended,
+                ' they write nothing into the item bound before.
+                If Not (m_EngageBindingSource Is Nothing) Then m_EngageBindingSource.SuspendBinding()
                 m_EngageBindingSource = New System.Windows.Forms.BindingSource(components)
                 CType(m_EngageBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
                 DataBindings.Clear()

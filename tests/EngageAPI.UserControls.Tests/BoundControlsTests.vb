@@ -3,7 +3,7 @@ Imports EngageAPI.DataControls
 
 Public Class BoundControlsTests
     ' A project opened in the engine in a fresh folder.
-    Private Shared Function NewProject() As EngageAPI.BuildingProject
+    Friend Shared Function NewProject() As EngageAPI.BuildingProject
         Dim Root As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         IO.Directory.CreateDirectory(IO.Path.Combine(Root, "Projects", "Bound"))
         Dim Project As New EngageAPI.BuildingProject("Engage-SPC 2008", Root, IO.Path.Combine(Root, "Projects"))
@@ -12,7 +12,7 @@ Public Class BoundControlsTests
     End Function
 
     ' Types into the named text box on the form and presses Enter, the box's own commit path.
-    Private Shared Sub TypeInto(ByVal Host As Control, ByVal Name As String, ByVal Text As String)
+    Friend Shared Sub TypeInto(ByVal Host As Control, ByVal Name As String, ByVal Text As String)
         Dim Box As EngageTextBox = DirectCast(Host.Controls.Find(Name, True)(0), EngageTextBox)
         Box.Text = Text
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _

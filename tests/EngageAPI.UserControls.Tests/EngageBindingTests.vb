@@ -1,0 +1,42 @@
+Imports Xunit
+Imports EngageAPI.DataControls
+
+' The engine holds one project at a time, so the classes here take turns with it.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class EngageBindingTests
+    ' A message box (Mono disables the form under it) leaves the drop-downs' items as they were.
+    <Fact>
+    Public Sub DropDownsKeepTheirItemsUnderAMessageBox()
+        Dim Project As EngageAPI.BuildingProject = BoundControlsTests.NewProject()
+        Using Host As New Form
+            Dim Specs As New EngageAPI.UserControls.Ctrl_BuildingSpecifications(Project)
+            Host.Controls.Add(Specs)
+            Host.Show()
+            DirectCast(Specs.Controls.Find("cmbLocation", True)(0), EngageComboBox).SelectedIndex = 3
+            ' What Mono does to the form while a message box is up.
+            Host.Enabled = False
+            Host.Enabled = True
+            Assert.Equal(3, Project.Specifications.ListLocation.SelectedIndex)
+        End Using
+    End Sub
+
+    ' Each tower-fan motor picked in the list keeps the horsepower and count typed for it.
+    <Fact>
+    Public Sub TowerFanMotorsKeepTheirOwnEntries()
+        BoundControlsTests.NewProject()
+        Using Host As New Form
+            Dim Fans As New EngageAPI.UserControls.Ctrl_HVM_VSDTowerFans()
+            Host.Controls.Add(Fans)
+            Host.Show()
+            Dim Motor As ComboBox = DirectCast(Fans.Controls.Find("cmbMotorIndex", True)(0), ComboBox)
+            Dim HP As EngageTextBox = DirectCast(Fans.Controls.Find("txtMotorHP", True)(0), EngageTextBox)
+            BoundControlsTests.TypeInto(Fans, "txtMotorHP", "25")
+            Dim First As EngageAPI.Data.DataItem = HP.EngageDataSource
+            Motor.SelectedIndex = 1
+            BoundControlsTests.TypeInto(Fans, "txtMotorHP", "15")
+            Assert.Equal(25.0!, CSng(First.Value))
+            Assert.Equal(15.0!, CSng(HP.EngageDataSource.Value))
+        End Using
+    End Sub
+End Class
