@@ -924,26 +924,27 @@ INSERT INTO FanSystemFanTypes (ID, Name, System, IsExhaust, Efficiency) VALUES
   (16, 'Propeller', 2, 0, 55.0),
   (17, 'Axial exhaust', 2, -1, 58.0);
 -- Building-type and vintage IDs are the simulation engine's DEERProto:BldgType and DEERProto:Vintage values
+-- (a building type's ID is the number BuildingSpecifications.Validate checks for its area rule; 6, 8 and 22-25 have none)
 INSERT INTO EngageSymbols (ID, Type, Description) VALUES
-  (1, 'BuildingType', 'Assembly'),
-  (2, 'BuildingType', 'Education - Primary School'),
-  (3, 'BuildingType', 'Education - Secondary School'),
-  (4, 'BuildingType', 'Education - Community College'),
-  (5, 'BuildingType', 'Education - University'),
-  (6, 'BuildingType', 'Grocery'),
-  (7, 'BuildingType', 'Health/Medical - Hospital'),
-  (8, 'BuildingType', 'Health/Medical - Nursing Home'),
-  (9, 'BuildingType', 'Lodging - Hotel'),
-  (10, 'BuildingType', 'Lodging - Motel'),
-  (11, 'BuildingType', 'Manufacturing - Light Industrial'),
-  (12, 'BuildingType', 'Office - Large'),
-  (13, 'BuildingType', 'Office - Small'),
-  (14, 'BuildingType', 'Restaurant - Sit-Down'),
-  (15, 'BuildingType', 'Restaurant - Fast-Food'),
-  (16, 'BuildingType', 'Retail - Multistory Large'),
-  (17, 'BuildingType', 'Retail - Single-Story Large'),
-  (18, 'BuildingType', 'Retail - Small'),
-  (19, 'BuildingType', 'Storage - Conditioned'),
+  (19, 'BuildingType', 'Assembly'),
+  (1, 'BuildingType', 'Education - Primary School'),
+  (2, 'BuildingType', 'Education - Secondary School'),
+  (3, 'BuildingType', 'Education - Community College'),
+  (4, 'BuildingType', 'Education - University'),
+  (17, 'BuildingType', 'Grocery'),
+  (9, 'BuildingType', 'Health/Medical - Hospital'),
+  (6, 'BuildingType', 'Health/Medical - Nursing Home'),
+  (11, 'BuildingType', 'Lodging - Hotel'),
+  (8, 'BuildingType', 'Lodging - Motel'),
+  (22, 'BuildingType', 'Manufacturing - Light Industrial'),
+  (13, 'BuildingType', 'Office - Large'),
+  (14, 'BuildingType', 'Office - Small'),
+  (15, 'BuildingType', 'Restaurant - Sit-Down'),
+  (23, 'BuildingType', 'Restaurant - Fast-Food'),
+  (24, 'BuildingType', 'Retail - Multistory Large'),
+  (25, 'BuildingType', 'Retail - Single-Story Large'),
+  (16, 'BuildingType', 'Retail - Small'),
+  (12, 'BuildingType', 'Storage - Conditioned'),
   (1, 'Vintage', 'Before 1978'),
   (2, 'Vintage', '1978 - 1992'),
   (3, 'Vintage', '1993 - 2001'),
@@ -953,14 +954,14 @@ INSERT INTO EngageSymbols (ID, Type, Description) VALUES
 -- (MeasureIDEconomizer, MeasureIDVSD, default 58), 51 fan VSD, 505 low-SHGC windows
 INSERT INTO EngageMsrBldgVint (MeasureID, BuildingID, VintageID)
   WITH m(ID) AS (VALUES (1), (2), (3), (4), (5), (46), (48), (49), (51), (58), (505)),
-       b(ID) AS (VALUES (9), (12), (13), (17), (18))
+       b(ID) AS (VALUES (11), (13), (14), (16), (25))
   SELECT m.ID, b.ID, v.ID FROM m, b, EngageSymbols v WHERE v.Type = 'Vintage' ORDER BY 1, 2, 3;
 INSERT INTO EngageBldgSizes (BuildingID, MinArea, MaxArea, MinFloors, MaxFloors) VALUES
-  (9, 20000.0, 400000.0, 2, 20),
-  (12, 50000.0, 1000000.0, 3, 40),
-  (13, 1000.0, 50000.0, 1, 3),
-  (17, 20000.0, 200000.0, 1, 1),
-  (18, 1000.0, 20000.0, 1, 2);
+  (11, 20000.0, 400000.0, 2, 20),
+  (13, 50000.0, 1000000.0, 3, 40),
+  (14, 1000.0, 50000.0, 1, 3),
+  (25, 20000.0, 200000.0, 1, 1),
+  (16, 1000.0, 20000.0, 1, 2);
 INSERT INTO EngageLookupBuildingType (ID, BuildingType)
   SELECT ID, Description FROM EngageSymbols WHERE Type = 'BuildingType' ORDER BY ID;
 INSERT INTO EngageLookupVintage (ID, Vintage)
@@ -976,17 +977,17 @@ INSERT INTO EngageLookupHVACPrototype (ID, HVACPrototype) VALUES
 INSERT INTO EngageLookupMeasureCompatibility (ID, BuildingTypeID, VintageID, HVACPrototypeID)
   WITH m(ID, Proto) AS (VALUES (505, 1), (505, 3), (512, 1), (512, 3), (516, 4), (518, 1), (518, 3), (520, 2),
                                (521, 1), (521, 3), (525, 4), (527, 3), (527, 4), (528, 5)),
-       b(ID) AS (VALUES (9), (12), (13), (17), (18))
+       b(ID) AS (VALUES (11), (13), (14), (16), (25))
   SELECT m.ID, b.ID, v.ID, m.Proto FROM m, b, EngageLookupVintage v ORDER BY 1, 2, 3, 4;
 -- HVAC system types offered per EngageSymbols building type (BuildingID)
 INSERT INTO EngageLowSHGCWindows (ID, BuildingID, Description) VALUES
-  (1, 9, 'Packaged single zone'),
-  (2, 9, 'Packaged VAV'),
-  (3, 12, 'Packaged VAV'),
-  (4, 12, 'Built-up VAV with chiller'),
-  (5, 13, 'Packaged single zone'),
-  (6, 17, 'Packaged single zone'),
-  (7, 18, 'Packaged single zone');
+  (1, 11, 'Packaged single zone'),
+  (2, 11, 'Packaged VAV'),
+  (3, 13, 'Packaged VAV'),
+  (4, 13, 'Built-up VAV with chiller'),
+  (5, 14, 'Packaged single zone'),
+  (6, 25, 'Packaged single zone'),
+  (7, 16, 'Packaged single zone');
 INSERT INTO PrescribedMeasureInformation (ID, MeasureID, MeasureName, MeasureDescription, MeasureTypeID, Unit, Units, Incentive, kWhSavings, ThermsSavings, PeakDemandReduction, LightingMeasure, IROnly, AllowPGE, AllowSDGE, AllowBELRAVEL) VALUES
   (1, 'L101', 'T8 2-lamp fixture replacing T12', 'Replace a 2-lamp T12 magnetic fixture with a 2-lamp T8 electronic fixture', 1, 'fixture', 'fixtures', 15.0, 105.0, -0.5, 0.025, 1, 0, -1, -1, -1),
   (2, 'L102', 'Occupancy sensor, wall mount', 'Wall-mounted occupancy sensor controlling up to 500 W', 11, 'sensor', 'sensors', 30.0, 280.0, 0.0, 0.0, 1, 0, -1, -1, -1),

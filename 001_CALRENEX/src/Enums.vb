@@ -61,8 +61,8 @@ End Enum
 ''' window measure (EngageEngine.LoadLowSHGCWindowInputs).
 ''' </summary>
 Public Enum CCT_BldgType
-    OFFICE_PUBLIC_AREA = 9
-    CONVENIENCE_STORE = 18
+    OFFICE_PUBLIC_AREA = 11
+    CONVENIENCE_STORE = 16
     LOW_SHGC_WINDOWS = 505
 End Enum
 

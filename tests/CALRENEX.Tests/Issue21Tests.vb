@@ -154,7 +154,7 @@ Public Class Issue21Tests
     End Sub
 
     ' M29: a building-simulation measure made as frmMeasureData1 makes it, walked with the nav bar's Next
-    ' from the building specifications (first building type, vintage and HVAC system, 20000 ft2) to its
+    ' from the building specifications (first building type, vintage and HVAC system, 60000 ft2) to its
     ' measure control, where the inputs are typed (a list takes an index; a unit grid opens its unit dialog,
     ' filled from "name|value|..." and closed with OK), then to the results page; Save stores the results,
     ' which the page shows; Finish opens the peak worksheet on the location's city and the savings.
@@ -190,7 +190,7 @@ Public Class Issue21Tests
         SetMeasureType(iMeas, iType)
         Dim frm As New frmEngageMeasureContainer
         frm.DoFormDisplay(0, 0, 0, iMeas)
-        Dim Page As String() = {"cmbBuildingType", "1", "cmbVintage", "1", "cmbHVACSystem", "1", "txtPrimaryBuildingSize", "20000"}
+        Dim Page As String() = {"cmbBuildingType", "1", "cmbVintage", "1", "cmbHVACSystem", "1", "txtPrimaryBuildingSize", "60000"}
         For Each Inp As String() In New String()() {Page, Inputs}
             Fill(frm, Inp)
             For i As Integer = 1 To If(Inp Is Page, 3, 1)
