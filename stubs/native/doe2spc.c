@@ -93,8 +93,9 @@ static float tally(char side, const char *count, const char *size, const char *w
     snprintf(k, 64, weight, side); s += t; *w += t * num(k, 0, i); }
   return s; }
 static Val *derived(const char *key, float f) { static Val all; cpy(all.key, key, 64); all.status = 4; fill(&all, 1, 0, f, ""); return &all; }
-static Val *value(const char *key, int occ, int inst) /* X/RAllU_OverallCap and _ClEff: summed from the units; VMtr_CountSum and _HPxCntSum: from the motor table */
+static Val *value(const char *key, int occ, int inst) /* X/RAllU_OverallCap and _ClEff: summed from the units; VMtr_CountSum and _HPxCntSum: from the motor table; MaxMeasureArea: the building's area */
 { float sum, w;
+  if (!strcmp(key, "DEERProto:MaxMeasureArea")) return derived(key, num("DEERProto:SPCInp_BldgSize", 0, 0) + num("DEERProto:SPCInp_SecBldgSize", 0, 0));
   if (!strncmp(key, "DEERProto:VMtr_", 15) && strstr(key, "Sum")) { sum = tally('V', "DEERProto:%cMtr_Count", NULL, "DEERProto:%cMtr_HP", 20, &w);
     return derived(key, key[15] == 'C' ? sum : w); }
   if (!strncmp(key, "DEERProto:", 10) && strchr("XR", key[10]) && (!strcmp(key + 11, "AllU_OverallCap") || !strcmp(key + 11, "AllU_ClEff"))) {
