@@ -606,7 +606,7 @@ CREATE TABLE EngageHVACProperties (
     Compressor      TEXT COLLATE NOCASE,
     CondensorType   TEXT COLLATE NOCASE,
     Condition       INTEGER,
-    Efficiency      INTEGER,
+    Efficiency      REAL,
     EfficiencyUnits TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_EngageHVACProperties_key ON EngageHVACProperties (ID);
@@ -634,10 +634,10 @@ CREATE TABLE EngageLowSHGCWindowsProperties (
     East                 INTEGER,
     North                INTEGER,
     PerformanceDataIndex TEXT COLLATE NOCASE,
-    SHGC                 INTEGER,
+    SHGC                 REAL,
     South                INTEGER,
     Type                 INTEGER,
-    Ufactor              INTEGER,
+    Ufactor              REAL,
     West                 INTEGER
 );
 CREATE INDEX ix_EngageLowSHGCWindowsProperties_key ON EngageLowSHGCWindowsProperties (ID);
