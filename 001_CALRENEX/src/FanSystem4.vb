@@ -191,9 +191,11 @@ Friend Class FanSystem4
         SavePosition(Me, False)
         PushForm(Me)
         _MeasureInfo = Nothing
-        FanSystem2.DefInstance.IsExisting = False
-        FanSystem2.DefInstance.FanNum = 1
-        FanSystem2.DefInstance.DoFormDisplay(iCurProjID, iCurSponID, iCurSiteID, iCurMeasureID)
+        ' The proposed fans get their own page, as PumpSystem6 does: the shared one stays on the stack for the existing fan.
+        Dim form2 As New FanSystem2
+        form2.IsExisting = False
+        form2.FanNum = 1
+        form2.DoFormDisplay(iCurProjID, iCurSponID, iCurSiteID, iCurMeasureID)
         Me.Visible = False
     End Sub
 
