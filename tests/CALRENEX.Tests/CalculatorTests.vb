@@ -150,7 +150,7 @@ Public Class CalculatorTests
         TestDatabases.Start()
         Dim id As Short = NewCalcMeasure("Calc Mailed")
         DatabaseFuncs.CopyFromWorkingDB()
-        Dim sBox As String = "/tmp/CALRENEX.Tests/Outbox19"
+        Dim sBox As String = "/tmp/CALRENEX.Tests/OutboxCalculator"
         If Directory.Exists(sBox) Then Directory.Delete(sBox, True)
         Environment.SetEnvironmentVariable("CALRENEX_OUTBOX", sBox)
         Dim f As New frmMeasure

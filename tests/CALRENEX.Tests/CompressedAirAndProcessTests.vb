@@ -91,7 +91,7 @@ Public Class CompressedAirAndProcessTests
     End Sub
     <Fact>
     Public Sub CalculatedAirCompressorReadsTheTypesTableAtTheClosestPressure()
-        Dim iMeas As Short = NewMeasure("AC23", GlobalVars.MeasureType.TYPE_AIR_COMP, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
+        Dim iMeas As Short = NewMeasure("Calculated Compressor", GlobalVars.MeasureType.TYPE_AIR_COMP, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
         ' As frmCSAirComp1 saves: two 50 hp lubricated rotary screws, load/unload, 120 psig, two shifts.
         Dim info As New modCSAirComp.AirCompCSInfo
         info.iNumUnits = 2 : info.iCompType = 1 : info.iCompControl = 4 : info.fMotorHP = 50 : info.fOpPressure = 120 : info.iShifts = 2
@@ -104,7 +104,7 @@ Public Class CompressedAirAndProcessTests
 
     <Fact>
     Public Sub TankInsulationTotalsTheStoredMonthsAndSavesMoreWithMoreInsulation()
-        Dim iMeas As Short = NewMeasure("Tank23", GlobalVars.MeasureType.TYPE_REFRIGERATED_TANK, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim iMeas As Short = NewMeasure("Tank Insulation", GlobalVars.MeasureType.TYPE_REFRIGERATED_TANK, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim kWh(1) As Double
         For i As Integer = 0 To 1
             ' As Tankins2 and Tankins1 save one outdoor tank type; then Tankins4 totals it.

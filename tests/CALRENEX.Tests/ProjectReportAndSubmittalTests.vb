@@ -5,7 +5,7 @@ Imports CALRENEX
 Public Class ProjectReportAndSubmittalTests
     <Fact>
     Public Sub PeakWorksheetTakesThePumpMeasuresCity()
-        TestProject.Make("Pk18", 5000, 700)
+        TestProject.Make("Peak Sheet", 5000, 700)
         Dim iMeas As Short = CShort(GlobalVars.WorkingDatabase.Execute("SELECT MAX(ID) FROM Measure").Fields(0).Value)
         GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET MeasureTypeID=37 WHERE ID=" & iMeas)
         GlobalVars.WorkingDatabase.Execute("INSERT INTO PumpSystemMeasure (ID, City) VALUES (" & iMeas & ", 2)")
@@ -21,7 +21,7 @@ Public Class ProjectReportAndSubmittalTests
     <Fact>
     Public Sub EmailLandsInTheOutboxWithItsAttachment()
         TestDatabases.Start()
-        Dim sBox As String = "/tmp/CALRENEX.Tests/Outbox18"
+        Dim sBox As String = "/tmp/CALRENEX.Tests/OutboxProject"
         If Directory.Exists(sBox) Then Directory.Delete(sBox, True)
         Environment.SetEnvironmentVariable("CALRENEX_OUTBOX", sBox)
         File.WriteAllText("/tmp/CALRENEX.Tests/att18.txt", "attached")
@@ -39,21 +39,21 @@ Public Class ProjectReportAndSubmittalTests
         t.Dispose()
         Assert.False(Directory.Exists(sBox))
         f.txtTo.Text = "someone@example.com"
-        f.txtSubject.Text = "Submittal 18"
-        f.txtBody.Text = "Body 18"
+        f.txtSubject.Text = "Mailed Submittal"
+        f.txtBody.Text = "Mail Body"
         f.txtAttachment.Text = "/tmp/CALRENEX.Tests/att18.txt;"
         f.cmdOK.PerformClick()
         Dim sDir As String = Directory.GetDirectories(sBox).Single()
         Dim sMsg As String = File.ReadAllText(sDir & "/message.txt")
         Assert.Contains("To: someone@example.com", sMsg)
-        Assert.Contains("Subject: Submittal 18", sMsg)
-        Assert.Contains("Body 18", sMsg)
+        Assert.Contains("Subject: Mailed Submittal", sMsg)
+        Assert.Contains("Mail Body", sMsg)
         Assert.Equal("attached", File.ReadAllText(sDir & "/att18.txt"))
     End Sub
 
     <Fact>
     Public Sub ExportSavesTheProjectIntoACopyOfTheBlankDatabase()
-        Dim iProj As Short = TestProject.Make("Exp18", 5000, 700)
+        Dim iProj As Short = TestProject.Make("Exported", 5000, 700)
         Dim sFile As String = "/tmp/CALRENEX.Tests/Exp18.mdb"
         If File.Exists(sFile) Then File.Delete(sFile)
         Dim f As New frmAppExport
@@ -65,13 +65,13 @@ Public Class ProjectReportAndSubmittalTests
         Dim cn As New ADODB.Connection
         DatabaseFuncs.OpenDatabase(cn, sFile)
         Assert.Equal(5700.0, CDbl(cn.Execute("SELECT SUM(SavedKWh) FROM Measure").Fields(0).Value))
-        Assert.Equal("Exp18", CStr(cn.Execute("SELECT Name FROM Project").Fields(0).Value))
+        Assert.Equal("Exported", CStr(cn.Execute("SELECT Name FROM Project").Fields(0).Value))
         cn.Close()
     End Sub
 
     <Fact>
     Public Sub InstallReportShowsTheMeasuresIncentiveAndSavesIt()
-        Dim iProj As Short = TestProject.Make("Ins18", 5000, 700)
+        Dim iProj As Short = TestProject.Make("Installation", 5000, 700)
         Dim f As frmInstallScope = frmInstallScope.DefInstance
         f.Show()
         f.cmdMeasure.PerformClick()
@@ -90,7 +90,7 @@ Public Class ProjectReportAndSubmittalTests
 
     <Fact>
     Public Sub Year1ReportTotalsTheMeasuresIncentive()
-        Dim iProj As Short = TestProject.Make("Yr18", 5000, 700)
+        Dim iProj As Short = TestProject.Make("Year One", 5000, 700)
         GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET Cost=100000")
         Dim f As frmYear1Scope = frmYear1Scope.DefInstance
         f.Show()
@@ -111,7 +111,7 @@ Public Class ProjectReportAndSubmittalTests
 
     <Fact>
     Public Sub RecalcAllRunsEachMeasuresFormAndCheckListsTheMissingSections()
-        Dim iProj As Short = TestProject.Make("Chk18", 5000, 700)
+        Dim iProj As Short = TestProject.Make("Checked", 5000, 700)
         Dim iMeas As Short = CShort(GlobalVars.WorkingDatabase.Execute("SELECT MAX(ID) FROM Measure").Fields(0).Value)
         GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET CalcMethodID=3, BaselineKWh=0, Incentive=0, SavedKWh=0 WHERE ID=" & iMeas)
         GlobalVars.WorkingDatabase.Execute("INSERT INTO GeneralMeasure (ID, LoadType, LoadUnits, BaseLoad, BaseHour, PropLoad, PropHour) VALUES (" & iMeas & ", " & GenMeasureFuncs.LoadTypeEnum.CONSTANT & ", " & GenMeasureFuncs.LoadUnitEnum.KW & ", 10, 1000, 4, 1000)")
@@ -138,13 +138,13 @@ Public Class ProjectReportAndSubmittalTests
     <Fact>
     Public Sub RecalcAllSavesTheSavingsOfEachCalculatorsResultForm()
         TestDatabases.Start()
-        Dim iProj As Short = DatabaseFuncs.CreateNewProject("All18", "All18 Sponsor", 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
+        Dim iProj As Short = DatabaseFuncs.CreateNewProject("Recalculated", "Recalculated Sponsor", 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
         DatabaseFuncs.CreateNewEmptySite(iProj)
         Dim types() As GlobalVars.MeasureType = {GlobalVars.MeasureType.TYPE_GARAGE_CO_SENSOR, GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.MeasureType.TYPE_PULSE_COOLING, GlobalVars.MeasureType.TYPE_PROCESS_CHILLER, GlobalVars.MeasureType.TYPE_WASTEWATER_RETRO, GlobalVars.MeasureType.TYPE_WET_CLEANING, GlobalVars.MeasureType.TYPE_THERMAL_OXIDIZER, GlobalVars.MeasureType.TYPE_DEMAND_CONTROL_VENT}
         Dim tables() As String = {"COSensorMeasure", "DripIrrigationMeasure", "PCDMeasure", "ProcessChillerMeasure", "WastewaterMeasure", "WetCleaningMeasure", "ThermalOxidizerMeasure", "DCVMeasure"}
         Dim ids(types.Length - 1) As Short
         For i As Integer = 0 To types.Length - 1 : ids(i) = DatabaseFuncs.CreateNewEmptyMeasure(iProj) : Next
-        DatabaseFuncs.CopyToWorkingDB("All18")
+        DatabaseFuncs.CopyToWorkingDB("Recalculated")
         For i As Integer = 0 To types.Length - 1
             DatabaseFuncs.SetMeasureType(ids(i), types(i))
             DatabaseFuncs.SetMeasureCalcMethod(ids(i), GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
@@ -201,8 +201,8 @@ Public Class ProjectReportAndSubmittalTests
 
     <Fact>
     Public Sub SubmitRefusesAViolationAndOtherwiseWritesTheFileAndReport()
-        Dim iProj As Short = TestProject.Make("Sub18", 5000, 700)
-        Dim sFile As String = GlobalVars.sDocDir & "Sub18-Application"
+        Dim iProj As Short = TestProject.Make("Submitted", 5000, 700)
+        Dim sFile As String = GlobalVars.sDocDir & "Submitted-Application"
         Dim iLevel As GlobalVars.SubmittalLevel = GlobalVars.iSubmitLevel
         Dim iYear As Short = GlobalVars.iProjectYear
         GlobalVars.iSubmitLevel = GlobalVars.SubmittalLevel.SUBMIT_APP

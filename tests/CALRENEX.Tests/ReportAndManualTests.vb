@@ -33,11 +33,11 @@ End Module
 Public Class ReportAndManualTests
     <Fact>
     Public Sub ReportHoldsTheMeasuresFigures()
-        Dim iProj As Short = TestProject.Make("Rpt15", 12345, 6789)
-        Dim sFile As String = "/tmp/CALRENEX.Tests/Rpt15.html"
+        Dim iProj As Short = TestProject.Make("Reported", 12345, 6789)
+        Dim sFile As String = "/tmp/CALRENEX.Tests/Reported.html"
         ReportFuncs.GenerateReport(sFile, iProj)
         Dim sHtml As String = File.ReadAllText(sFile)
-        Assert.Contains("Rpt15 Sponsor", sHtml)
+        Assert.Contains("Reported Sponsor", sHtml)
         Assert.Contains("12,345", sHtml)
         Assert.Contains("6,789", sHtml)
         Assert.Contains("$987.60", sHtml)

@@ -22,7 +22,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub COSensorSavingsFollowTheStoredFans()
-        Dim iMeas As Short = NewMeasure("CO24", "COSensorMeasure", GlobalVars.MeasureType.TYPE_GARAGE_CO_SENSOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim iMeas As Short = NewMeasure("CO Sensor", "COSensorMeasure", GlobalVars.MeasureType.TYPE_GARAGE_CO_SENSOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New COSensorMeasure
         m.Site = New COSensorData("Maker", "M1", 2, 10, 0.9, 4000)
         m.SaveToDatabase(iMeas, GlobalVars.WorkingDatabase)
@@ -35,7 +35,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub WetCleaningSavesItsSavingsToTheMeasure()
-        Dim iMeas As Short = NewMeasure("Wet24", "WetCleaningMeasure", GlobalVars.MeasureType.TYPE_WET_CLEANING, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim iMeas As Short = NewMeasure("Wet Cleaning", "WetCleaningMeasure", GlobalVars.MeasureType.TYPE_WET_CLEANING, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New WetCleaningMeasure
         m.MonthlyKWh = 1000 : m.MonthlyKW = 10 : m.IncentiveRate = 0.1
         m.SaveToDatabase(iMeas, GlobalVars.WorkingDatabase)
@@ -50,7 +50,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub GeneralIncentiveIsSavedUsageTimesRate()
-        Dim iMeas As Short = NewMeasure("Gen24", "", GlobalVars.MeasureType.TYPE_GENERAL, GlobalVars.CalcMethod.METHOD_GENERAL)
+        Dim iMeas As Short = NewMeasure("General", "", GlobalVars.MeasureType.TYPE_GENERAL, GlobalVars.CalcMethod.METHOD_GENERAL)
         DatabaseFuncs.CreateGeneralMeasure(iMeas)
         Dim d As GenMeasureFuncs.GeneralMeasure
         GenMeasureFuncs.LoadGenMeasure(iMeas, d)
@@ -64,7 +64,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub MarketTransformationIncentiveIsSavedUsageTimesRate()
-        Dim iMeas As Short = NewMeasure("MT24", "", GlobalVars.MeasureType.TYPE_RETRO_T5_LIGHTING, GlobalVars.CalcMethod.METHOD_GENERAL)
+        Dim iMeas As Short = NewMeasure("Market Transformed", "", GlobalVars.MeasureType.TYPE_RETRO_T5_LIGHTING, GlobalVars.CalcMethod.METHOD_GENERAL)
         DatabaseFuncs.CreateMarketTransformationMeasure(iMeas)
         Dim d As MarketTransformationFuncs.MarketTransformationMeasure
         MarketTransformationFuncs.LoadMarketTransformationMeasure(iMeas, d)
@@ -78,7 +78,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub PeakIncentiveIsTheDispatchableKWTimesTheRate()
-        Dim iMeas As Short = NewMeasure("DR24", "", GlobalVars.MeasureType.TYPE_PGE_DEMAND_RESPONSE, GlobalVars.CalcMethod.METHOD_GENERAL)
+        Dim iMeas As Short = NewMeasure("Demand Response", "", GlobalVars.MeasureType.TYPE_PGE_DEMAND_RESPONSE, GlobalVars.CalcMethod.METHOD_GENERAL)
         Dim f As PeakIncentive = PeakIncentive.DefInstance
         f.Show()
         Utils2.CallDoFormDisplay(1, 1, 1, iMeas, f)
@@ -90,7 +90,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub DripSheetsShowTheCropAndSaveTheSavings()
-        Dim iMeas As Short = NewMeasure("Drip24", "DripIrrigationMeasure", GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim iMeas As Short = NewMeasure("Drip Sheets", "DripIrrigationMeasure", GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New DripIrrigationMeasure
         m.Site.ETZone = 1 : m.Site.WellDepth = 100 : m.Site.PumpLift = 50 : m.Site.Flow = 500 : m.Site.PressureHead = 30 : m.Site.OverallPumpEff = 70
         m.Site.PipeDiameter = 6 : m.Site.DistanceWellPump = 100
@@ -110,12 +110,13 @@ Public Class ResultSheetTests
         frmDripIrrigation2.DefInstance.Close()
         Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmDripIrrigation3.DefInstance)
         frmDripIrrigation3.DefInstance.Close()
-        Assert.True(Stored("SavedKWh", iMeas) > 0)
+        ' Some 40 acre-feet less water pumped 220 ft at 70 %, about 320 kWh each: the reference ETo rows are daily.
+        Assert.InRange(Stored("SavedKWh", iMeas), 10000, 25000)
     End Sub
 
     <Fact>
     Public Sub CalcSavingsStoresTheLineItemsSavings()
-        Dim iMeas As Short = NewMeasure("CS24", "", GlobalVars.MeasureType.TYPE_LIGHTING, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
+        Dim iMeas As Short = NewMeasure("Calculated Savings", "", GlobalVars.MeasureType.TYPE_LIGHTING, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
         DatabaseFuncs.CreateCSEntry(iMeas)
         Dim d As CalcSavingsFuncs.CalcSavingsMeasure
         d.MeasType = GlobalVars.MeasureType.TYPE_LIGHTING
@@ -132,7 +133,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub WasteWaterSheetStoresAndShowsThePumpSavings()
-        Dim iMeas As Short = NewMeasure("WW24", "WastewaterMeasure", GlobalVars.MeasureType.WASTE_WATER, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim iMeas As Short = NewMeasure("Wastewater", "WastewaterMeasure", GlobalVars.MeasureType.WASTE_WATER, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New WasteWaterMeasure, d As WasteWaterMeasure.WasteWaterInfo
         m.LoadFromDatabase(iMeas, d)
         d.PEChecked = True
@@ -150,7 +151,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub PrescribedSummaryStoresAndShowsTheLineItems()
-        Dim iMeas As Short = NewMeasure("PM24", "", CType(2, GlobalVars.MeasureType), GlobalVars.CalcMethod.METHOD_PRESCRIBED)
+        Dim iMeas As Short = NewMeasure("Prescribed", "", CType(2, GlobalVars.MeasureType), GlobalVars.CalcMethod.METHOD_PRESCRIBED)
         Dim d As PrescribedMeasuresFuncs.PrescribedMeasure
         PrescribedMeasuresFuncs.LoadPMMeasure(iMeas, d)
         d.LineItems(1).MeasureTypeID = 2 : d.LineItems(1).MeasureIndex = 3 : d.LineItems(1).Quantity = 4 : d.LineItems(1).TotalCost = 1000
@@ -187,7 +188,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub RapidCloseDoorResultsStoreAndShowTheDoorSavings()
-        Dim iMeas As Short = NewDoorMeasure("RCD24")
+        Dim iMeas As Short = NewDoorMeasure("Rapid Doors")
         RCDoors4.DefInstance.Show()
         RCDoors4.DefInstance.DoFormDisplay(1, 1, 1, iMeas)
         Dim sShown As String = RCDoors4.DefInstance.lblSaveKWh.Text
@@ -200,7 +201,7 @@ Public Class ResultSheetTests
 
     <Fact>
     Public Sub ViewCalcsShowsTheMonthlySavingsThatMakeTheStoredTotal()
-        Dim iMeas As Short = NewDoorMeasure("RCD24a")
+        Dim iMeas As Short = NewDoorMeasure("Rapid Doors Monthly")
         Utils2.CallDoFormDisplay(1, 1, 1, iMeas, RCDoors4.DefInstance)
         RCDoors4.DefInstance.Close()
         RCDoors4a.DefInstance.Show()
