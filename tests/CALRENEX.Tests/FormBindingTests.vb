@@ -57,4 +57,23 @@ Public Class FormBindingTests
         f.Close()
         Assert.Equal("First", sShown)
     End Sub
+
+    ' Measured air compressors: the operating-mode name typed for each day type stays with it when the user switches day types.
+    <Fact>
+    Public Sub DayTypesKeepTheirOwnModeNames()
+        Dim iMeas As Short = NewMeasure("AirCompressorMeasure", MeasureType.TYPE_AIR_COMP)
+        Dim m As New AirCompressorMeasure
+        m.NumDayTypes = 2
+        m.SaveToDB(iMeas, WorkingDatabase)
+        Dim f As frmAirComp04_4 = frmAirComp04_4.DefInstance
+        f.Show()
+        f.DoFormDisplay(1, 1, 1, iMeas)
+        TypeInto(f.txtModeName, "Weekday")
+        f.cmbCurDay.SelectedIndex = 1
+        TypeInto(f.txtModeName, "Weekend")
+        f.cmbCurDay.SelectedIndex = 0
+        Dim sShown As String = f.txtModeName.Text
+        f.Close()
+        Assert.Equal("Weekday", sShown)
+    End Sub
 End Class
