@@ -365,8 +365,9 @@ Friend Class RCDoors2
             ' Combos are set directly, not bound. Once bLoading is False, as when switching line
             ' items, these assignments run the SelectedIndexChanged handlers, which set bModified
             ' and write the same value back.
-            cmbDoorDevice.SelectedValue = CurDoorDef.DoorDevice
-            cmbOpenDoorDevice.SelectedValue = CurDoorDef.OpenDoorDevice
+            ' The lists' IDs are Integer: a Short value matches none of them under Mono.
+            cmbDoorDevice.SelectedValue = CInt(CurDoorDef.DoorDevice)
+            cmbOpenDoorDevice.SelectedValue = CInt(CurDoorDef.OpenDoorDevice)
             cmbOpensTo.SelectedItem = fmt.Format("enum", CurDoorDef.OpensTo, Nothing)
             ' Units are stored 1-based against the designer list COP, EER, SEER, kW/Ton. A stored
             ' 2 selects index 1, "EER"; a stored 0 gives -1, no selection.

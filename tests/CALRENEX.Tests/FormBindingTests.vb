@@ -19,7 +19,7 @@ Public Class FormBindingTests
         Return iMeas
     End Function
 
-    ' Rapid-close doors: the width typed for each doorway type stays with it when the user switches between them.
+    ' Rapid-close doors: the width typed and the device chosen for each doorway type stay with it when the user switches between them.
     <Fact>
     Public Sub DoorwayTypesKeepTheirOwnEntries()
         Dim iMeas As Short = NewMeasure("RCDoorMeasure", MeasureType.TYPE_RAPID_CLOSE_DOORS)
@@ -30,12 +30,13 @@ Public Class FormBindingTests
         f.Show()
         f.DoFormDisplay(1, 1, 1, iMeas, True)
         TypeInto(f.txtWidth, "8")
+        f.cmbDoorDevice.SelectedIndex = 1
         f.cmbLineItem.SelectedIndex = 1
         TypeInto(f.txtWidth, "12")
         f.cmbLineItem.SelectedIndex = 0
-        Dim sShown As String = f.txtWidth.Text
+        Dim sShown As String = f.txtWidth.Text & " " & f.cmbDoorDevice.SelectedIndex
         f.Close()
-        Assert.Equal("8", sShown)
+        Assert.Equal("8 1", sShown)
     End Sub
 
     ' Measured air compressors: the nameplate data typed for each compressor stays with it when the page moves to the next.
