@@ -327,15 +327,9 @@ Friend Class PumpSystem4
             DayInfo = m_MeasureInfo.OperModes(CurDayType)
         End If
         ' Each control is cleared before adding. Binding the same property twice throws.
-        ' Under Mono a cleared binding still writes back on Validating, so the old mode's are stopped first.
-        For Each ctl As Control In New Control() {txtModeName, chkHasWeekdayOps, txtAvgFlowRate}
-            For Each b As Binding In ctl.DataBindings
-                b.DataSourceUpdateMode = DataSourceUpdateMode.Never
-            Next
-        Next
-        txtModeName.DataBindings.Clear()
-        chkHasWeekdayOps.DataBindings.Clear()
-        txtAvgFlowRate.DataBindings.Clear()
+        ClearBindings(txtModeName)
+        ClearBindings(chkHasWeekdayOps)
+        ClearBindings(txtAvgFlowRate)
 
         txtModeName.DataBindings.Add("Text", DayInfo, "ModeName")
         chkHasWeekdayOps.DataBindings.Add("Checked", DayInfo, "IsOnPeak")

@@ -399,12 +399,7 @@ Friend Class RCDoors2
         '
         ' ** First, unbind any types
         For Each ctl In Controls
-            ' Under Mono a cleared binding still writes on Validating; Never stops it writing into the
-            ' object bound before.
-            For Each OldBinding As Binding In ctl.DataBindings
-                OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never
-            Next
-            ctl.DataBindings.Clear()
+            ClearBindings(ctl)
         Next ctl
         '
         ' ** Now, copy any control back to the PropDoorDef

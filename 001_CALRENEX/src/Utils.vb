@@ -1247,6 +1247,18 @@ Except:
         End If
 	End Function
 
+    ''' <summary>
+    ''' Clears a control's bindings before it is bound to another object. Under Mono a cleared
+    ''' binding still writes on Validating, so each is first set never to write into the object
+    ''' bound before.
+    ''' </summary>
+    Public Sub ClearBindings(ByVal ctl As System.Windows.Forms.Control)
+        For Each OldBinding As Binding In ctl.DataBindings
+            OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never
+        Next
+        ctl.DataBindings.Clear()
+    End Sub
+
 	Public Function IsControlEmpty(ByRef ctrl As System.Windows.Forms.Control) As Boolean
 		IsControlEmpty = False
 		If TypeOf ctrl Is System.Windows.Forms.ComboBox Then

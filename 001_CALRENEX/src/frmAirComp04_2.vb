@@ -243,12 +243,7 @@ Friend Class frmAirComp04_2
     ''' </summary>
     Private Sub UnbindControls()
         For Each ctl As Windows.Forms.Control In Me.Controls
-            ' Under Mono a cleared binding still writes on Validating; Never stops it writing into the
-            ' object bound before.
-            For Each OldBinding As Binding In ctl.DataBindings
-                OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never
-            Next
-            ctl.DataBindings.Clear()
+            ClearBindings(ctl)
         Next
     End Sub
 

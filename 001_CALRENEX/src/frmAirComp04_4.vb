@@ -253,21 +253,15 @@ Friend Class frmAirComp04_4
         End If
 
         ' Each property may be bound once per control, so old bindings are cleared before
-        ' rebinding to another day type. Under Mono a cleared binding still writes back on
-        ' Validating, so the old day type's are stopped first.
-        For Each ctl As Control In New Control() {txtModeName, chkHasWeekdayOps, txtDaysPerWeek, txtWeeksPerYear, txtAverageFlow, txtPeakFlow, txtHoursPerDay}
-            For Each b As Binding In ctl.DataBindings
-                b.DataSourceUpdateMode = DataSourceUpdateMode.Never
-            Next
-        Next
-        txtModeName.DataBindings.Clear()
-        chkHasWeekdayOps.DataBindings.Clear()
-        txtDaysPerWeek.DataBindings.Clear()
-        txtWeeksPerYear.DataBindings.Clear()
+        ' rebinding to another day type.
+        ClearBindings(txtModeName)
+        ClearBindings(chkHasWeekdayOps)
+        ClearBindings(txtDaysPerWeek)
+        ClearBindings(txtWeeksPerYear)
 
-        txtAverageFlow.DataBindings.Clear()
-        txtPeakFlow.DataBindings.Clear()
-        txtHoursPerDay.DataBindings.Clear()
+        ClearBindings(txtAverageFlow)
+        ClearBindings(txtPeakFlow)
+        ClearBindings(txtHoursPerDay)
 
         txtModeName.DataBindings.Add("Text", DayType, "ModeName")
         chkHasWeekdayOps.DataBindings.Add("Checked", DayType, "HasWeekdayOps")
