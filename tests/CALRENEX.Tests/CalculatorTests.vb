@@ -63,6 +63,17 @@ Public Class CalculatorTests
         Return t
     End Function
 
+    ' A copy of the blank database at sFile, open as conn and the final database, holding one measure named sName
+    ' under project 0.
+    Private Shared Function MeasureFile(ByVal sFile As String, ByVal sName As String, ByRef conn As ADODB.Connection) As Short
+        File.Copy(TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB", sFile, True)
+        conn = New ADODB.Connection
+        Assert.True(DatabaseFuncs.OpenDatabase(conn, sFile))
+        GlobalVars.FinalDatabase = conn
+        MeasureFile = DatabaseFuncs.CreateNewEmptyMeasure(0)
+        DatabaseFuncs.SetStringField("Name", "Measure", "ID=" & MeasureFile, sName, conn)
+    End Function
+
     ' A measure kept under project 0, made as frmMeasure.PerformCreateCalcMeasure makes it.
     Private Function NewCalcMeasure(ByVal sName As String) As Short
         GlobalVars.FinalDatabase = GlobalVars.Final2012
@@ -89,13 +100,8 @@ Public Class CalculatorTests
     <Fact>
     Public Sub ImportedMeasureGetsANewIdUnderProjectZero()
         TestDatabases.Start()
-        Dim src As String = "/tmp/CALRENEX.Tests/DB/Import19.mdb"
-        File.Copy(TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB", src, True)
-        Dim conn As New ADODB.Connection
-        Assert.True(DatabaseFuncs.OpenDatabase(conn, src))
-        GlobalVars.FinalDatabase = conn
-        Dim orig As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
-        DatabaseFuncs.SetStringField("Name", "Measure", "ID=" & orig, "Imported Calc", conn)
+        Dim conn As ADODB.Connection = Nothing
+        Dim orig As Short = MeasureFile("/tmp/CALRENEX.Tests/DB/ImportSource.mdb", "Imported Calc", conn)
         ' As frmImport.cmdOK_Click does for a measure row.
         Dim newId As Integer = Import.getNewID("Measure", GlobalVars.Final2012, "ID")
         Import.ImportMeasure(0, newId, GlobalVars.Final2012, CInt(orig), conn, False, True)
@@ -140,7 +146,7 @@ Public Class CalculatorTests
         TestDatabases.Start()
         NewCalcMeasure("Calc Reported")
         ' As FormStack.EndAppCalc asks for it through ShowSubmittal.
-        Dim sFile As String = GlobalVars.sDocDir & "Report19.html"
+        Dim sFile As String = GlobalVars.sDocDir & "CalcReport.html"
         ReportFuncs.GenerateReport(sFile, 0, GlobalVars.ApplicationState.APP_CALC)
         Assert.Contains("Calc Reported", File.ReadAllText(sFile))
     End Sub
@@ -230,16 +236,13 @@ Public Class CalculatorTests
     <Fact>
     Public Sub FileOpenRefusesAnotherVersionAndUsesAGoodFile()
         TestDatabases.Start()
-        Dim sOld As String = "/tmp/CALRENEX.Tests/DB/Old19.mdb", sGood As String = "/tmp/CALRENEX.Tests/DB/Good19.mdb"
+        Dim sOld As String = "/tmp/CALRENEX.Tests/DB/OldVersion.mdb", sGood As String = "/tmp/CALRENEX.Tests/DB/GoodVersion.mdb"
         File.Copy(TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB", sOld, True)
-        File.Copy(TestDatabases.OutDir & "CCT2012/DB/Blank2012.MDB", sGood, True)
         Dim cn As New ADODB.Connection
         DatabaseFuncs.OpenDatabase(cn, sOld)
         DatabaseFuncs.SetStringField("Message", "Messages", "Code='DatabaseVersion'", "11.0.0", cn)
-        DatabaseFuncs.OpenDatabase(cn, sGood)
-        GlobalVars.FinalDatabase = cn
-        Dim id As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
-        DatabaseFuncs.SetStringField("Name", "Measure", "ID=" & id, "Opened File", cn)
+        cn.Close()
+        Dim id As Short = MeasureFile(sGood, "Opened File", cn)
         cn.Close()
         Dim s As frmStartScreen = frmStartScreen.DefInstance
         Dim cnOrig As ADODB.Connection = GlobalVars.Final2012, sFile As String = GlobalVars.sCurrentDatabaseFile, sTitle As String = s.Text
@@ -263,5 +266,22 @@ Public Class CalculatorTests
             End If
             s.Text = sTitle
         End Try
+    End Sub
+
+    ' File > Import lists a file's calculator measures (kept under project 0) with their type.
+    <Fact>
+    Public Sub ImportListsTheFilesCalculatorMeasures()
+        Dim sFile As String = "/tmp/CALRENEX.Tests/DB/ImportList.mdb"
+        Dim conn As ADODB.Connection = Nothing
+        Dim id As Short = MeasureFile(sFile, "Listed Calc", conn)
+        GlobalVars.FinalDatabase = m_Final
+        conn.Execute("UPDATE Measure SET MeasureTypeID=" & CInt(GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION) & " WHERE ID=" & id)
+        conn.Close()
+        Dim f As New frmImport
+        ' The user picks the file in the open-file dialog.
+        Using Answer(f.CD, sFile)
+            Assert.True(f.getImportFile())
+        End Using
+        Assert.Contains("Listed Calc - " & DatabaseFuncs.MeasureTypeIDToStr(GlobalVars.MeasureType.TYPE_DRIP_IRRIGATION) & " - 2012", f.lstImport.Items.Cast(Of String))
     End Sub
 End Class

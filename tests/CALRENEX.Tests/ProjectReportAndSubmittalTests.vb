@@ -24,7 +24,7 @@ Public Class ProjectReportAndSubmittalTests
         Dim sBox As String = "/tmp/CALRENEX.Tests/OutboxProject"
         If Directory.Exists(sBox) Then Directory.Delete(sBox, True)
         Environment.SetEnvironmentVariable("CALRENEX_OUTBOX", sBox)
-        File.WriteAllText("/tmp/CALRENEX.Tests/att18.txt", "attached")
+        File.WriteAllText("/tmp/CALRENEX.Tests/attachment.txt", "attached")
         Dim f As frmAppEmail = frmAppEmail.DefInstance
         f.Show()
         ' An empty To is refused with a message box (closed here as the user would) and nothing is sent.
@@ -41,20 +41,20 @@ Public Class ProjectReportAndSubmittalTests
         f.txtTo.Text = "someone@example.com"
         f.txtSubject.Text = "Mailed Submittal"
         f.txtBody.Text = "Mail Body"
-        f.txtAttachment.Text = "/tmp/CALRENEX.Tests/att18.txt;"
+        f.txtAttachment.Text = "/tmp/CALRENEX.Tests/attachment.txt;"
         f.cmdOK.PerformClick()
         Dim sDir As String = Directory.GetDirectories(sBox).Single()
         Dim sMsg As String = File.ReadAllText(sDir & "/message.txt")
         Assert.Contains("To: someone@example.com", sMsg)
         Assert.Contains("Subject: Mailed Submittal", sMsg)
         Assert.Contains("Mail Body", sMsg)
-        Assert.Equal("attached", File.ReadAllText(sDir & "/att18.txt"))
+        Assert.Equal("attached", File.ReadAllText(sDir & "/attachment.txt"))
     End Sub
 
     <Fact>
     Public Sub ExportSavesTheProjectIntoACopyOfTheBlankDatabase()
         Dim iProj As Short = TestProject.Make("Exported", 5000, 700)
-        Dim sFile As String = "/tmp/CALRENEX.Tests/Exp18.mdb"
+        Dim sFile As String = "/tmp/CALRENEX.Tests/Exported.mdb"
         If File.Exists(sFile) Then File.Delete(sFile)
         Dim f As New frmAppExport
         f.iProjID = iProj
