@@ -36,16 +36,7 @@ Public Class MotorPumpGeneralTests
     <Fact>
     Public Sub PumpSystemWithTheSuggestedDriveEfficiencyUsesLessThanBaseline()
         Dim iMeas As Short = ResultSheetTests.NewMeasure("Pump System", "", GlobalVars.MeasureType.TYPE_PUMPING_SYSTEM, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
-        Dim m As New PumpSystemMeasure
-        m.Site.NumPumps = 1 : m.Site.City = 1
-        m.Site.Flow = 1000 : m.Site.TotalDevelopedHead = 100 : m.Site.StaticHead = 40
-        With m.BaselinePumps(0)
-            .ControlType = PumpSystem.ControlTypes.THROTTLING
-            .Flow = 1000 : .TotalDevelopedHead = 100 : .Efficiency = 75
-            .DriveMotor.HP = 40 : .DriveMotor.Efficiency = 93 : .DriveMotor.Speed = 1780
-        End With
-        m.ProposedPumps(0) = CType(m(0).Clone, PumpSystem)
-        m.HasVSD = True
+        Dim m As PumpSystemMeasure = PumpAndFanSystemTests.ThrottledPumpWithADrive()
         m.VSDInfo.MinOperatingSpeed = 20
         m.NumOperModes = 1
         m.OperModes(0).AvgFlowRate = 600 : m.OperModes(0).HoursPerYear = 4000

@@ -2,23 +2,28 @@ Imports Xunit
 Imports CALRENEX
 
 Public Class PumpAndFanSystemTests
-    <Fact>
-    Public Sub PumpSystemWithTwoOperatingModesSavesWithADrive()
-        TestDatabases.Start()
-        GlobalVars.iProjectYear = 2012
+    ' One throttled 1000 gpm pump on a 40 hp motor, to get a drive; PumpSystem6 makes the proposed pump a copy of it.
+    Friend Shared Function ThrottledPumpWithADrive() As PumpSystemMeasure
         Dim m As New PumpSystemMeasure
         m.Site.NumPumps = 1
         m.Site.City = 1
         m.Site.Flow = 1000 : m.Site.TotalDevelopedHead = 100 : m.Site.StaticHead = 40
-        m.VSDInfo.FullLoadEfficiency = 97 : m.VSDInfo.MinOperatingSpeed = 20 : m.VSDInfo.EfficiencyMinSpeed = 90
         With m.BaselinePumps(0)
             .ControlType = PumpSystem.ControlTypes.THROTTLING
             .Flow = 1000 : .TotalDevelopedHead = 100 : .Efficiency = 75
             .DriveMotor.HP = 40 : .DriveMotor.Efficiency = 93 : .DriveMotor.Speed = 1780
         End With
-        ' PumpSystem6 makes the proposed pump a copy of the baseline one.
         m.ProposedPumps(0) = CType(m(0).Clone, PumpSystem)
         m.HasVSD = True
+        Return m
+    End Function
+
+    <Fact>
+    Public Sub PumpSystemWithTwoOperatingModesSavesWithADrive()
+        TestDatabases.Start()
+        GlobalVars.iProjectYear = 2012
+        Dim m As PumpSystemMeasure = ThrottledPumpWithADrive()
+        m.VSDInfo.FullLoadEfficiency = 97 : m.VSDInfo.MinOperatingSpeed = 20 : m.VSDInfo.EfficiencyMinSpeed = 90
         m.NumOperModes = 2
         m.OperModes(0).AvgFlowRate = 900 : m.OperModes(0).HoursPerYear = 3000 : m.OperModes(0).IsOnPeak = True
         m.OperModes(1).AvgFlowRate = 500 : m.OperModes(1).HoursPerYear = 2000
