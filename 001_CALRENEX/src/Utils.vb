@@ -1523,7 +1523,19 @@ Except:
         Else
             HandleQueryUnload = False
         End If
+        ' Under Mono the window manager's close comes as SC_CLOSE and then WM_CLOSE: a page left open drops that WM_CLOSE too.
+        If Not CurForm.IsDisposed Then Application.AddMessageFilter(New DropNextClose With {.hWnd = CurForm.Handle})
     End Function
+
+    ' Takes the next message off the loop if it is a WM_CLOSE to hWnd; looks at that one message only.
+    Private Class DropNextClose
+        Implements IMessageFilter
+        Public hWnd As IntPtr
+        Public Function PreFilterMessage(ByRef m As System.Windows.Forms.Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            Application.RemoveMessageFilter(Me)
+            Return m.HWnd = hWnd AndAlso m.Msg = &H10
+        End Function
+    End Class
 
     Public Sub PositionForm(ByRef Frm As System.Windows.Forms.Form, Optional ByRef bPrompt As Boolean = False)
         If Frm.WindowState = System.Windows.Forms.FormWindowState.Minimized Then

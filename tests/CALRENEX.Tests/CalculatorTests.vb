@@ -35,7 +35,7 @@ Public Class CalculatorTests
 
     ' Answers in turn, as a user would, the message boxes (a button's caption) and the open-file dialog dlg
     ' (a file name to open, or "" to cancel) that the program shows; after 100 ticks it closes what is left.
-    Private Shared Function Answer(ByVal dlg As FileDialog, ParamArray sAnswers() As String) As Timer
+    Friend Shared Function Answer(ByVal dlg As FileDialog, ParamArray sAnswers() As String) As Timer
         Dim q As New Queue(Of String)(sAnswers)
         Dim iTicks As Integer
         Dim t As New Timer With {.Interval = 300, .Enabled = True}

@@ -39,4 +39,25 @@ Public Class PageCloseBoxTests
         Assert.True(f.IsDisposed)
         Assert.Equal(1, iClosing)
     End Sub
+
+    ' Cancel keeps the page open. Under Mono the window manager's close comes as SC_CLOSE and then, from the message
+    ' loop, WM_CLOSE: the loop runs the message filters on it and, unless one takes it, hands it to the page.
+    <Fact>
+    Public Sub CloseBoxCancelledKeepsThePageOpen()
+        TestDatabases.Start()
+        GlobalVars.bModified = False
+        Dim f As New frmMeasure
+        f.Show()
+        Dim wndProc As Reflection.MethodInfo = GetType(Form).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            Using CalculatorTests.Answer(Nothing, "Cancel")
+                wndProc.Invoke(f, New Object() {Message.Create(f.Handle, &H112, New IntPtr(&HF060), IntPtr.Zero)})
+            End Using
+            Dim m As Message = Message.Create(f.Handle, &H10, IntPtr.Zero, IntPtr.Zero)
+            If Not Application.FilterMessage(m) Then wndProc.Invoke(f, New Object() {m})
+            Assert.False(f.IsDisposed)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
 End Class
