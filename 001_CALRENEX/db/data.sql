@@ -532,7 +532,7 @@ INSERT INTO StepByStep (ID, FormID, FieldType, Name, Prompt, Description, Requir
   (440, 48, 3, 'txtNumUnits', 'Number of Units', 'Number of Units', -1),
   (441, 48, 3, 'txtRatedCap', 'Rated Capacity (tons)', 'Rated Capacity (tons)', -1),
   (442, 48, 3, 'txtEfficiency', 'Efficiency', 'Efficiency', -1),
-  (443, 48, 1, 'cmbEffType', 'Efficiency', 'Efficiency', -1),
+  (443, 48, 1, 'cmbEffType', 'Efficiency Units', 'Efficiency Units', -1),
   (444, 48, 1, 'cmbEconomizer', 'Economizer', 'Economizer', -1),
   (445, 49, 3, 'txtManufacturer', 'Manufacturer', 'Manufacturer', 0),
   (446, 49, 3, 'txtModelNum', 'Model Number', 'Model Number', 0),
@@ -588,10 +588,10 @@ INSERT INTO StepByStep (ID, FormID, FieldType, Name, Prompt, Description, Requir
   (496, 55, 3, 'txtBallastType', 'Ballast Type (3)', 'Ballast Type (3)', -1),
   (497, 55, 3, 'txtLength', 'Tube Length (2)', 'Tube Length (2)', -1),
   (498, 55, 3, 'txtLampType', 'Lamp Type (1)', 'Lamp Type (1)', -1),
-  (499, 56, 3, 'txtBaseDemand', 'Baseline', 'Baseline', -1),
-  (500, 56, 3, 'txtPropDemand', 'Proposed', 'Proposed', -1),
-  (501, 56, 3, 'txtBaseUsage', 'Peak kW', 'Peak kW', -1),
-  (502, 56, 3, 'txtPropUsage', 'Peak kW', 'Peak kW', -1),
+  (499, 56, 3, 'txtBaseDemand', 'Baseline Demand', 'Baseline Demand', -1),
+  (500, 56, 3, 'txtPropDemand', 'Proposed Demand', 'Proposed Demand', -1),
+  (501, 56, 3, 'txtBaseUsage', 'Baseline Energy Usage', 'Baseline Energy Usage', -1),
+  (502, 56, 3, 'txtPropUsage', 'Proposed Energy Usage', 'Proposed Energy Usage', -1),
   (503, 57, 3, 'txtMeasureName', 'Measure Name', 'Measure Name', -1),
   (504, 57, 1, 'cmbCategory', 'Category', 'Category', -1),
   (505, 57, 1, 'cmbCalcMethod', 'Calculation Method', 'Calculation Method', -1),
@@ -1737,7 +1737,7 @@ INSERT INTO RCDHeatRatio (ColdTemp, ColdRH, WarmTemp, WarmRH, HeatRatio) VALUES
   (35.0, 90.0, 90.0, 40.0, 0.605),
   (35.0, 90.0, 90.0, 60.0, 0.469),
   (35.0, 90.0, 90.0, 80.0, 0.383);
--- Bldg Types = building type - 1; two areas per case for interpolation
+-- Bldg Types = building type - 1; four areas per case, as DCVMeasure.GetArea brackets the area among them
 -- WeatherZone = WeatherZone.ZoneID + 1, as frmDCV1 looks it up
 INSERT INTO DCVDef (WeatherZone, "Economy Cycle", "Equip Efficiency", "Bldg Types", "Bldg Area", "Before kW", "After kW", "Before kWh", "After kWh") VALUES
   (4, 0, 0, 0, 5000.0, 2.75, 2.25, 7150, 5577),
@@ -1812,6 +1812,11 @@ INSERT INTO DCVDef (WeatherZone, "Economy Cycle", "Equip Efficiency", "Bldg Type
   (14, 1, 2, 1, 50000.0, 29.9, 24.52, 62790, 48976),
   (14, 1, 2, 2, 5000.0, 3.45, 2.83, 7245, 5651),
   (14, 1, 2, 2, 50000.0, 34.5, 28.29, 72450, 56511);
+-- The middle and top areas, 25,000 and 100,000 ft2, as the 50,000 ft2 row scaled by the area
+INSERT INTO DCVDef (WeatherZone, "Economy Cycle", "Equip Efficiency", "Bldg Types", "Bldg Area", "Before kW", "After kW", "Before kWh", "After kWh")
+  WITH a(Area, f) AS (VALUES (25000.0, 0.5), (100000.0, 2))
+  SELECT WeatherZone, "Economy Cycle", "Equip Efficiency", "Bldg Types", a.Area, ROUND("Before kW" * a.f, 2), ROUND("After kW" * a.f, 2), ROUND("Before kWh" * a.f), ROUND("After kWh" * a.f)
+  FROM DCVDef, a WHERE "Bldg Area" = 50000;
 -- The rest of what frmDCV1 offers: Small Office (Bldg Types 3) as the school scaled by 0.8 in both zones, then
 -- San Diego (8) and Riverside (11) as Oakland (4) scaled by their climate, 1.05 and 1.1
 INSERT INTO DCVDef (WeatherZone, "Economy Cycle", "Equip Efficiency", "Bldg Types", "Bldg Area", "Before kW", "After kW", "Before kWh", "After kWh")

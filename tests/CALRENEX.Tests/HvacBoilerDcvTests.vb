@@ -78,21 +78,36 @@ Public Class HvacBoilerDcvTests
         Assert.Equal(1800.0, Stored("SavedTherm", iMeas))
     End Sub
 
-    ' DCV in the default utility's city (San Diego) for a small office.
-    <Fact>
-    Public Sub DCVSavesForSanDiegoSmallOffice()
+    ' The kWh a new DCV measure saves once its first page is filled in with city, building type and area, and Next clicked.
+    Private Shared Function DCVSavedKWh(ByVal sCity As String, ByVal sBldgType As String, ByVal sArea As String) As Double
         Dim iMeas As Short = NewMeasure(MeasureType.TYPE_DEMAND_CONTROL_VENT)
         Dim frm As frmDCV1 = frmDCV1.DefInstance
         frm.DoFormDisplay(0, 0, 0, iMeas)
-        frm.cmbCity.Text = "San Diego"
-        frm.cmbBldgType.Text = "Small Office"
-        frm.txtBldgArea.Text = "20000"
+        frm.cmbCity.Text = sCity
+        frm.cmbBldgType.Text = sBldgType
+        frm.txtBldgArea.Text = sArea
         frm.txtBldgArea.DataBindings("Text").WriteValue()
         frm.txtManufacturer.Text = "Maker"
         frm.txtModel.Text = "M1"
         GetType(frmDCV1).GetMethod("cmdNextPage_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {frm, EventArgs.Empty})
-        Assert.InRange(Stored("SavedKWh", iMeas), 1, 1000000)
         frmDCV2.DefInstance.Close()
         frm.Close()
+        Return Stored("SavedKWh", iMeas)
+    End Function
+
+    ' DCV in the default utility's city (San Diego) for a small office.
+    <Fact>
+    Public Sub DCVSavesForSanDiegoSmallOffice()
+        Assert.InRange(DCVSavedKWh("San Diego", "Small Office", "20000"), 1, 1000000)
+    End Sub
+
+    ' Above 50,000 ft2 the savings go on growing with the area (Fresno retail).
+    <Fact>
+    Public Sub DCVSavingsGrowWithTheAreaAbove50000()
+        Dim d50 As Double = DCVSavedKWh("Fresno", "Retail", "50000")
+        Dim d51 As Double = DCVSavedKWh("Fresno", "Retail", "51000")
+        Dim d80 As Double = DCVSavedKWh("Fresno", "Retail", "80000")
+        Assert.InRange(d51, d50 + 1, d80 - 1)
+        Assert.InRange(d80, d51 + 1, 2 * d50)
     End Sub
 End Class

@@ -14,4 +14,25 @@ Public Class RequiredFieldTests
         Assert.Contains("Location", sMissing)
         Assert.DoesNotContain("Steam Temp. (DegF)", sMissing)
     End Sub
+
+    ' The market-transformation and HVAC unit pages name their empty boxes as the labels show them.
+    <Fact>
+    Public Sub EmptyMarketTransformationAndHvacUnitBoxesAreNamedByTheirLabels()
+        Dim id As Short = ResultSheetTests.NewMeasure("Req Market", "", GlobalVars.MeasureType.TYPE_RETRO_T5_LIGHTING, GlobalVars.CalcMethod.METHOD_GENERAL)
+        DatabaseFuncs.CreateMarketTransformationMeasure(id)
+        Dim f As frmMarketTransformation = frmMarketTransformation.DefInstance
+        f.Show()
+        f.DoFormDisplay(1, 1, 1, id)
+        f.txtBaseDemand.Text = "" : f.txtPropDemand.Text = "" : f.txtBaseUsage.Text = "" : f.txtPropUsage.Text = ""
+        Assert.Equal("Baseline Demand,Proposed Demand,Baseline Energy Usage,Proposed Energy Usage", Utils.GetMissingFields(f))
+        f.Close()
+        id = ResultSheetTests.NewMeasure("Req Unit", "", GlobalVars.MeasureType.TYPE_HVAC, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        DatabaseFuncs.CreateHVACEntry(id)
+        Dim u As frmHVACClgUnit1 = frmHVACClgUnit1.DefInstance
+        u.DoFormDisplay(1, 1, 1, id)
+        Dim sMissing() As String = Utils.GetMissingFields(u).Split(","c)
+        u.Close()
+        Assert.Single(sMissing, "Efficiency")
+        Assert.Contains("Efficiency Units", sMissing)
+    End Sub
 End Class
