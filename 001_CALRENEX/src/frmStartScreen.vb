@@ -320,7 +320,8 @@ Fix_Exit:
             Dim result As DialogResult = startScreenMenu.ShowDialog()
             If result <> Windows.Forms.DialogResult.OK Then
                 Application.Exit()
-                Exit Sub
+                ' Under Mono, Application.Run goes on to show the form Exit has closed, and throws.
+                End
             End If
         End If
         bRestarting = False

@@ -119,6 +119,20 @@ Partial Public Class JALRATONavBar
     End Property
 #End Region
 
+    Private Const WM_SETFOCUS As Integer = &H7
+
+    ''' <summary>
+    ''' Under Mono, a page's control that fails its validation while a button of the bar is being
+    ''' selected is left as the bar's ActiveControl, and focus coming into the bar selects it again
+    ''' and throws. The bar then has no active control of its own.
+    ''' </summary>
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        If m.Msg = WM_SETFOCUS AndAlso Me.ActiveControl IsNot Nothing AndAlso Not Me.Contains(Me.ActiveControl) Then
+            GetType(ContainerControl).GetField("active_control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Me, Nothing)
+        End If
+        MyBase.WndProc(m)
+    End Sub
+
     Private Sub JALRATONavBar_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles Me.Layout
         UpdateLayout()
     End Sub

@@ -29,4 +29,21 @@ Public Class NavBarTests
             Assert.Equal({"cmdHome", "cmdNext", "cmdFinish", "cmdHelp"}, page.Clicked)
         End Using
     End Sub
+
+    ' A page's box that fails its validation while a button of the bar is being selected keeps the focus; once
+    ' filled, the focus goes on into the bar.
+    <Fact>
+    Public Sub FocusComesBackIntoTheBarAfterAPageBoxFailedItsValidation()
+        Using page As New WizardPage()
+            Dim box As New TextBox()
+            page.Controls.Add(box)
+            AddHandler box.Validating, Sub(s, e) e.Cancel = box.Text = ""
+            page.Show()
+            box.Focus()
+            page.SpcNavBar1.cmdHome.Select()
+            box.Text = "12"
+            page.SpcNavBar1.Select()
+            Assert.True(page.SpcNavBar1.ContainsFocus)
+        End Using
+    End Sub
 End Class
