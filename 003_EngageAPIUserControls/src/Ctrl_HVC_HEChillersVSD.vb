@@ -184,13 +184,13 @@ Public Class Ctrl_HVC_HEChillersVSD
 
     ''' <summary>
     ''' Runs whenever the baseline chiller type changes, so the measure side only ever offers the
-    ''' single type picked for the baseline. It reads the current baseline selection, so a baseline
-    ''' item must already be selected when it runs.
+    ''' single type picked for the baseline. It reads the baseline selection from the measure data,
+    ''' not from the box, whose selection passes through the old position while its list reloads.
     ''' </summary>
     Private Sub LoadMeasureChillerType(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbBaseChillerType.SelectedIndexChanged
         Dim ChillerTypes As New DataValuesList
         ChillerTypes.Clear()
-        ChillerTypes.Add(New DataValues(CInt(Me.cbBaseChillerType.SelectedItem.iValue), CStr(Me.cbBaseChillerType.SelectedItem.sValue)))
+        ChillerTypes.Add(New DataValues(m_HECData.LstBaseChillerType.SelectedItem.iValue, m_HECData.LstBaseChillerType.SelectedItem.sValue))
         Me.AllowedMeasureChillerTypes = ChillerTypes
     End Sub
 

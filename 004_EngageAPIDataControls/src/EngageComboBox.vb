@@ -83,6 +83,13 @@ Public Class EngageComboBox
         m_EngageChanging = False
     End Sub
 
+    ' On a reload the list's binding puts the box back at its old position, which is no pick of the user's
+    ' (this handler runs first: it is hooked before DataSource is set). The item's SelectedIndexChanged that
+    ' follows the reload sets the box from the item and lets picks be written again.
+    Private Sub OnEngageListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs) Handles m_EngageData.ListChanged
+        m_EngageChanging = True
+    End Sub
+
     Private Sub OnControlSelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.SelectedIndexChanged
         If Not m_LoadingDataSource And Not m_EngageChanging Then
             ' With no selection, Nothing is written as the item's SelectedItem.

@@ -46,7 +46,7 @@ _Static_assert(sizeof(MsrAnalInps) == 4956 && sizeof(SPCAnalInps) == 232 + sizeo
 /* One value (stored, or a default when occ/inst is -1 = any), one symbol, one result-input line. */
 typedef struct { char key[64]; int occ, inst, type, status, l; float f; char s[256]; } Val;
 typedef struct { char key[64]; int v; char t[96]; } SymE;
-typedef struct { char key[64]; int inst, run; char dir; float ref; char area[64]; float scale; } Eff;
+typedef struct { char key[64]; int inst, run; char dir; float ref; char area[64]; float scale; int msr; } Eff;
 static Val *store, *dflt; static SymE *syms, *names; static Eff *effs;
 static int nstore, ndflt, nsyms, nnames, neffs, loaded, initialised;
 static ProjectData project; static ResultDetails details; static MsrResults summary; static int have_results;
@@ -69,15 +69,15 @@ static void load_data(void)
   cpy(path, info.dli_fname, sizeof path); char *sl = strrchr(path, '/'); strcpy(sl ? sl + 1 : path, "doe2spc.dat");
   if (!(f = fopen(path, "r"))) return;
   while (fgets(line, sizeof line, f)) {
-    char *p[8] = {0}; int n = 0; line[strcspn(line, "\r\n")] = 0;
-    for (char *c = line; n < 8 && c; n++) { p[n] = c; c = strchr(c, '|'); if (c) *c++ = 0; }
+    char *p[9] = {0}; int n = 0; line[strcspn(line, "\r\n")] = 0;
+    for (char *c = line; n < 9 && c; n++) { p[n] = c; c = strchr(c, '|'); if (c) *c++ = 0; }
     if (n < 4 || line[1]) continue;
     if (*line == 'D' && n >= 5) { Val *v = GROW(dflt, ndflt); memset(v, 0, sizeof *v); cpy(v->key, p[1], 64);
       v->occ = -1; v->inst = *p[2] == '*' ? -1 : atoi(p[2]); v->status = 2; fill(v, atoi(p[3]), atoi(p[4]), (float)atof(p[4]), p[4]); }
     else if (*line == 'S' || *line == 'N') { SymE *s = *line == 'S' ? GROW(syms, nsyms) : GROW(names, nnames);
       cpy(s->key, p[1], 64); s->v = atoi(p[2]); cpy(s->t, p[3], 96); }
     else if (*line == 'E' && n >= 6) { Eff *e = GROW(effs, neffs); cpy(e->key, p[1], 64); e->inst = atoi(p[2]);
-      e->run = atoi(p[3]); e->dir = *p[4]; e->ref = (float)atof(p[5]); cpy(e->area, p[6], 64); e->scale = p[7] ? (float)atof(p[7]) : 1; } }
+      e->run = atoi(p[3]); e->dir = *p[4]; e->ref = (float)atof(p[5]); cpy(e->area, p[6], 64); e->scale = p[7] ? (float)atof(p[7]) : 1; e->msr = p[8] ? atoi(p[8]) : 0; } }
   fclose(f); }
 
 static Val *find(Val *a, int n, const char *key, int occ, int inst)
@@ -176,14 +176,15 @@ int SPCBDB_GetNameArray(SymArray *a)
 
 /* Library path: per run, the end uses of a building of the stored size, open the stored hours, scaled for
    the location; HVAC end uses follow the run's inputs (data-file 'E' lines: value/ref or ref/value, applied
-   to the share of the building that an area key names, if any, times its ft2 per unit). */
+   to the share of the building that an area key names, if any, times its ft2 per unit; a line that names a
+   measure applies only when DEERProto:Measure holds that measure). */
 static void building_run(int run, RunDetails *r)
 { static const float kwh[13] = {0, 3.6f, .2f, 3, .2f, 3, .3f, .5f, 1.5f, .3f, .05f, .2f, .4f}, hvac[13] = {0,0,0,0,1,1,1,1,1,0,1,0,0};
   float area = num("DEERProto:SPCInp_BldgSize", 0, 0) + num("DEERProto:SPCInp_SecBldgSize", 0, 0), hours = 0, g = 1;
   float c = .7f + .04f * (num("DEERProto:Location", 0, 0) - 16 * (int)(num("DEERProto:Location", 0, 0) / 16));
   for (int d = 0; d < 7; d++) { float o = num("ShellWiz:OpenSeas1", 0, d), s = num("ShellWiz:CloseSeas1", 0, d);
     if (o > 0 && (s > o || o == 25)) hours += (o == 25 ? 24 : s - o) * 52; }
-  for (int i = 0; i < neffs; i++) if (effs[i].run == run) { float v = num(effs[i].key, 0, effs[i].inst);
+  for (int i = 0; i < neffs; i++) if (effs[i].run == run && (!effs[i].msr || effs[i].msr == (int)num("DEERProto:Measure", 0, 0))) { float v = num(effs[i].key, 0, effs[i].inst);
     float w = *effs[i].area && area > 0 ? num(effs[i].area, 0, 0) * effs[i].scale / area : 1; if (w > 1) w = 1; /* share of the building the measure covers */
     if (v > 0 && effs[i].ref > 0) g *= 1 + w * ((effs[i].dir == '+' ? v / effs[i].ref : effs[i].ref / v) - 1); }
   memset(r, 0, sizeof *r);

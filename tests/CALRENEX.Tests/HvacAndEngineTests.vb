@@ -248,6 +248,12 @@ Public Class HvacAndEngineTests
         Assert.True(Stored("SavedKWh", Walk(MeasureType.TYPE_COOLING_TOWER_VSD_ENGAGE, "txtMotorHP", "20", "txtMotorCount", "1", "cmbCapContMsr", "2")) > fTwo)
     End Sub
 
+    ' Building-simulation VAV retrofit: measure flows equal to the baseline's save nothing (the tower fans are another measure's).
+    <Fact>
+    Public Sub EngageVAVWithTheBaselineFlowsSavesNothing()
+        Assert.Equal(0.0, Stored("SavedKWh", Walk(MeasureType.TYPE_VAV_RETROFIT_ENGAGE, "txtMotorHP", "50", "txtMotorCount", "2")))
+    End Sub
+
     ' Building-simulation split systems (types 45, 51, 52): the unit dialogs describe the units; better replacement units save more.
     <Fact>
     Public Sub EngageSplitACSavingsFollowTheUnits()

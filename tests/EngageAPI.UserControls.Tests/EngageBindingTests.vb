@@ -39,4 +39,21 @@ Public Class EngageBindingTests
             Assert.Equal(15.0!, CSng(HP.EngageDataSource.Value))
         End Using
     End Sub
+
+    ' The chiller-drive page built again (Back from the results) keeps the chillers entered on it.
+    <Fact>
+    Public Sub ChillerDrivePageBuiltAgainKeepsItsChillers()
+        Dim Project As EngageAPI.BuildingProject = BoundControlsTests.NewProject()
+        Using Host As New Form
+            Dim Page As New EngageAPI.UserControls.Ctrl_HVC_HEChillersVSD(Project)
+            Host.Controls.Add(Page)
+            Host.Show()
+            BoundControlsTests.TypeInto(Page, "tbMsrChillerCount", "2")
+            Host.Controls.Remove(Page)
+            Host.Controls.Add(New EngageAPI.UserControls.Ctrl_HVC_HEChillersVSD(Project))
+        End Using
+        Dim Chillers As New EngageAPI.Measures.HVC_HEChillersVSD(Project)
+        Assert.Equal(1, Chillers.LstBaseChillerType.SelectedItem.iValue)
+        Assert.Equal(2, CInt(Chillers.IntMsrChillerCount.Value))
+    End Sub
 End Class

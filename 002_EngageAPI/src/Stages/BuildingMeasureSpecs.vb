@@ -39,6 +39,8 @@ Public Class BuildingMeasureSpecs
 
     Public Overrides Sub LoadDataSource()
         m_MeasureCategory.LoadDataSource(True)
+        ' The engine analyses the measure the project is opened for.
+        m_ListMeasure.SelectedIValue = m_BuildingProject.ActiveMeasureID
         RefreshEnabledStatus(Nothing)
     End Sub
 
