@@ -283,6 +283,8 @@ Partial Friend Class frmMotorDetails
         iExistingDetailID = iExistID
         iCurMeasurementID = iMeasurementID
         frmParent = frmPar
+        ' The panel shows for the existing motor only, as DoFormDisplay shows it; SaveData keys the missing-data entry by it.
+        fraMeasurement.Visible = (iDetailID = iExistID)
 
         bEarlyRetirement = False
         If iProjectYear >= 2005 Then

@@ -338,11 +338,11 @@ Friend Class frmSiteData1
 		' be returned to.
 		SaveSiteData()
 		SavePosition(Me, False)
+		FormStack.PushForm(Me)
+		Me.Visible = False
 		' Passes the IDs from the arrays, not combo indexes.
 		frmSiteData2.DefInstance.DoFormDisplay(iProjID, iSponID, iCustIDs(iCustNum), iSiteIDs(iSiteNum), iSiteNum, _
 											   iProjNumSites)
-		FormStack.PushForm(Me)
-		Me.Visible = False
     End Sub
 
 	Private Sub frmSiteData1_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated

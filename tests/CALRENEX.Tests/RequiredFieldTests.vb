@@ -14,4 +14,28 @@ Public Class RequiredFieldTests
         Assert.Contains("Location", sMissing)
         Assert.DoesNotContain("Steam Temp. (DegF)", sMissing)
     End Sub
+
+    ' A motor measured in kW alone: neither motor page names a missing input once the calculation has its inputs,
+    ' and the walked measure keeps neither page among its missing data.
+    <Fact>
+    Public Sub WalkedMotorMeasuredInKWLeavesNoMotorPageMissing()
+        Dim id As Short = ResultSheetTests.NewMeasure("Req Motor", "", GlobalVars.MeasureType.TYPE_MOTOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        DatabaseFuncs.CreateMotorEntry(id)
+        FormStack.InitFormStack()
+        GlobalVars.iEntryMode = GlobalVars.DataEntryMode.MODE_PAGE
+        Dim m As frmCMMotors1 = frmCMMotors1.DefInstance
+        m.DoFormDisplay(0, 0, 0, id)
+        For Each b As Button In {m.cmdMotorE, m.cmdMotorP}
+            b.PerformClick()
+            Dim f As frmMotorDetails = frmMotorDetails.DefInstance
+            f.cboHPsize.SelectedIndex = f.cboHPsize.FindStringExact("25")
+            f.txtFLRPM.Text = "1800" : f.cboVolts.SelectedIndex = 2 : f.cboLeterCode.SelectedIndex = 0 : f.txtFLEffcy.Text = "91"
+            f.cboNemaClass.SelectedIndex = 0 : f.cboEnclosure.SelectedIndex = 0
+            If b Is m.cmdMotorE Then f.cboRewound.SelectedIndex = 0 : f.cboNormalLoad.SelectedIndex = 0 : f.txtkW.Text = "12"
+            Assert.Equal("", Utils.GetMissingFields(f))
+            f.SpcNavBar1.cmdNext.PerformClick()
+        Next
+        m.Close()
+        Assert.DoesNotContain("frmMotorDetails", DatabaseFuncs.GetMissingData(id, GlobalVars.FormType.FORM_MEASURE))
+    End Sub
 End Class

@@ -76,6 +76,31 @@ Public Class WizardSubmittalTests
         Assert.Contains("Building Area (sq ft of Total Facility)", seen)
     End Sub
 
+    ' No to "continue working on this meter data?" goes back to the site page, which then asks about its site.
+    <Fact>
+    Public Sub StepByStepMeterPageReturnsToTheSitePage()
+        TestProject.Make("Wiz Meter", 100, 10)
+        FormStack.InitFormStack()
+        Dim scope As New Form ' the page that opened the site page, under it on the stack
+        FormStack.PushForm(scope)
+        Dim iMode As GlobalVars.DataEntryMode = GlobalVars.iEntryMode
+        GlobalVars.iEntryMode = GlobalVars.DataEntryMode.MODE_STEP
+        Dim seen As New List(Of String)
+        Dim f As frmSiteData1 = frmSiteData1.DefInstance
+        Try
+            Using Answer(seen, Function(s) If(s.Contains("this meter data"), "No", "Yes"))
+                f.InitSiteData()
+                f.DoFormDisplay(1)
+            End Using
+            Assert.True(f.Visible)
+        Finally
+            GlobalVars.iEntryMode = iMode
+            f.Hide()
+            scope.Close()
+        End Try
+        Assert.StartsWith("Would you like to continue working on this site?", seen.Last())
+    End Sub
+
     ' A third-party payee starts incomplete and is complete once its page is filled and saved.
     <Fact>
     Public Sub SavedPayeeIsComplete()
