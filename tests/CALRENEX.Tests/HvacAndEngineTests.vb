@@ -133,21 +133,7 @@ Public Class HvacAndEngineTests
     Public Sub DCVSavingsFollowTheBuildingArea()
         Dim Saved As New List(Of Double)
         For Each sArea As String In New String() {"10000", "30000"}
-            Dim iMeas As Short = NewMeasure(MeasureType.TYPE_DEMAND_CONTROL_VENT)
-            Dim frm As frmDCV1 = frmDCV1.DefInstance
-            frm.DoFormDisplay(0, 0, 0, iMeas)
-            frm.cmbCity.SelectedIndex = 1
-            frm.cmbBldgType.SelectedIndex = 0
-            frm.OpNo.Checked = True
-            frm.OpLow.Checked = True
-            frm.txtBldgArea.Text = sArea
-            frm.txtBldgArea.DataBindings("Text").WriteValue()
-            frm.txtManufacturer.Text = "Maker"
-            frm.txtModel.Text = "M1"
-            GetType(frmDCV1).GetMethod("cmdNextPage_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {frm, EventArgs.Empty})
-            Saved.Add(Stored("SavedKWh", iMeas))
-            frmDCV2.DefInstance.Close()
-            frm.Close()
+            Saved.Add(HvacBoilerDcvTests.DCVSavedKWh("Fresno", "School", sArea))
         Next
         Assert.True(Saved(0) > 0)
         Assert.True(Saved(1) > Saved(0))

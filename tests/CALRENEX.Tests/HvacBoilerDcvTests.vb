@@ -79,7 +79,7 @@ Public Class HvacBoilerDcvTests
     End Sub
 
     ' The kWh a new DCV measure saves once its first page is filled in with city, building type and area, and Next clicked.
-    Private Shared Function DCVSavedKWh(ByVal sCity As String, ByVal sBldgType As String, ByVal sArea As String) As Double
+    Friend Shared Function DCVSavedKWh(ByVal sCity As String, ByVal sBldgType As String, ByVal sArea As String) As Double
         Dim iMeas As Short = NewMeasure(MeasureType.TYPE_DEMAND_CONTROL_VENT)
         Dim frm As frmDCV1 = frmDCV1.DefInstance
         frm.DoFormDisplay(0, 0, 0, iMeas)
