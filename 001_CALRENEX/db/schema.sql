@@ -575,7 +575,7 @@ CREATE TABLE EngageEconoCycleDetail (
     Condition      INTEGER,
     EconomizerType TEXT COLLATE NOCASE,
     HighLimitUnits TEXT COLLATE NOCASE,
-    HighLimitValue INTEGER,
+    HighLimitValue REAL,
     StandardVAV    TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_EngageEconoCycleDetail_key ON EngageEconoCycleDetail (ID);
@@ -583,14 +583,14 @@ CREATE INDEX ix_EngageEconoCycleDetail_key ON EngageEconoCycleDetail (ID);
 -- EngageEconoCycleMeasure   key: (ID)
 CREATE TABLE EngageEconoCycleMeasure (
     ID                 INTEGER,
-    CoolingEquipServed INTEGER
+    CoolingEquipServed REAL
 );
 CREATE INDEX ix_EngageEconoCycleMeasure_key ON EngageEconoCycleMeasure (ID);
 
 -- EngageHVACMeasure   key: (ID)
 CREATE TABLE EngageHVACMeasure (
     ID               INTEGER,
-    AreaServed       INTEGER,
+    AreaServed       REAL,
     Overhauled       INTEGER,
     YearManufactured INTEGER,
     YearOverhauled   INTEGER
@@ -615,15 +615,15 @@ CREATE INDEX ix_EngageHVACProperties_key ON EngageHVACProperties (ID);
 CREATE TABLE EngageLowSHGCWindowsMeasure (
     ID              INTEGER,
     InputType       TEXT COLLATE NOCASE,
-    TotalWindowArea INTEGER,
-    Type1East       INTEGER,
-    Type1North      INTEGER,
-    Type1South      INTEGER,
-    Type1West       INTEGER,
-    Type2East       INTEGER,
-    Type2North      INTEGER,
-    Type2South      INTEGER,
-    Type2West       INTEGER
+    TotalWindowArea REAL,
+    Type1East       REAL,
+    Type1North      REAL,
+    Type1South      REAL,
+    Type1West       REAL,
+    Type2East       REAL,
+    Type2North      REAL,
+    Type2South      REAL,
+    Type2West       REAL
 );
 CREATE INDEX ix_EngageLowSHGCWindowsMeasure_key ON EngageLowSHGCWindowsMeasure (ID);
 
@@ -657,10 +657,10 @@ CREATE TABLE EngageSpecifications (
     HVACSystem            TEXT COLLATE NOCASE,
     Location              TEXT COLLATE NOCASE,
     LocationType          TEXT COLLATE NOCASE,
-    PrimaryBuildingSize   INTEGER,
+    PrimaryBuildingSize   REAL,
     PrimaryNumFloors      INTEGER,
     ProjectName           TEXT COLLATE NOCASE,
-    SecondaryBuildingSize INTEGER,
+    SecondaryBuildingSize REAL,
     SecondaryNumFloors    INTEGER,
     Vintage               TEXT COLLATE NOCASE
 );
@@ -670,16 +670,16 @@ CREATE INDEX ix_EngageSpecifications_key ON EngageSpecifications (ID);
 CREATE TABLE EngageSplitPackageMeasure (
     ID                  INTEGER,
     AreaServed          INTEGER,
-    BaseAvgCoolEff      INTEGER,
-    BaseAvgHeatEff      INTEGER,
+    BaseAvgCoolEff      REAL,
+    BaseAvgHeatEff      REAL,
     BaseLoopFlow        TEXT COLLATE NOCASE,
-    BaseOverallCapacity INTEGER,
+    BaseOverallCapacity REAL,
     BasePumpControl     TEXT COLLATE NOCASE,
     BaseSfTon           TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    MsrAvgCoolEff       INTEGER,
-    MsrAvgHeatEff       INTEGER,
+    MsrAvgCoolEff       REAL,
+    MsrAvgHeatEff       REAL,
     MsrLoopFlow         TEXT COLLATE NOCASE,
-    MsrOverallCapacity  INTEGER,
+    MsrOverallCapacity  REAL,
     MsrPumpControl      TEXT COLLATE NOCASE,
     MsrSfTon            TEXT COLLATE NOCASE -- no usage evidence; type from name
 );
@@ -689,14 +689,14 @@ CREATE INDEX ix_EngageSplitPackageMeasure_key ON EngageSplitPackageMeasure (ID);
 CREATE TABLE EngageSplitPackageProperties (
     ID               INTEGER,
     Condition        INTEGER,
-    CoolEff          INTEGER,
-    CoolingCapacity  INTEGER,
+    CoolEff          REAL,
+    CoolingCapacity  REAL,
     EquipmentID      INTEGER,
-    HeatEff          INTEGER,
+    HeatEff          REAL,
     NumberUnits      INTEGER,
     Overhauled       INTEGER,
-    StaticPressure   INTEGER,
-    SupplyFlow       INTEGER,
+    StaticPressure   REAL,
+    SupplyFlow       REAL,
     UnitType         TEXT COLLATE NOCASE,
     YearManufactured INTEGER,
     YearOverhauled   INTEGER
@@ -706,11 +706,11 @@ CREATE INDEX ix_EngageSplitPackageProperties_key ON EngageSplitPackageProperties
 -- EngageVavRetrofitMeasure   key: (ID)
 CREATE TABLE EngageVavRetrofitMeasure (
     ID                 INTEGER,
-    BaseCoreZones      INTEGER,
-    BasePerimeterZones INTEGER,
+    BaseCoreZones      REAL,
+    BasePerimeterZones REAL,
     BaseSupplyFanType  TEXT COLLATE NOCASE,
-    MsrCoreZones       INTEGER,
-    MsrPerimeterZones  INTEGER,
+    MsrCoreZones       REAL,
+    MsrPerimeterZones  REAL,
     MsrSupplyFanType   TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_EngageVavRetrofitMeasure_key ON EngageVavRetrofitMeasure (ID);
@@ -728,10 +728,10 @@ CREATE INDEX ix_EngageVavRetrofitProperties_key ON EngageVavRetrofitProperties (
 CREATE TABLE EngageVSDTowerFansMeasure (
     ID                     INTEGER,
     BaseControlCapacity    TEXT COLLATE NOCASE,
-    BaseTemperature        INTEGER,
+    BaseTemperature        REAL,
     BaseTemperatureControl TEXT COLLATE NOCASE,
     MsrControlCapacity     TEXT COLLATE NOCASE,
-    MsrTemperature         INTEGER,
+    MsrTemperature         REAL,
     MsrTemperatureControl  TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_EngageVSDTowerFansMeasure_key ON EngageVSDTowerFansMeasure (ID);

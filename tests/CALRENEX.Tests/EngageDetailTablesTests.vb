@@ -4,35 +4,39 @@ Imports CALRENEX.GlobalVars
 Imports CALRENEX.DatabaseFuncs
 
 Public Class EngageDetailTablesTests
-    ' Sets a list by index or a box by text on the page shown, as a user picks and types.
-    Private Shared Sub Enter(ByVal frm As Form, ByVal ParamArray Inp() As String)
-        For i As Integer = 0 To Inp.Length - 1 Step 2
-            Dim c As Control = frm.Controls.Find(Inp(i), True)(0)
-            If TypeOf c Is ComboBox Then
-                CType(c, ComboBox).SelectedIndex = CInt(Inp(i + 1))
-            Else
-                c.Text = Inp(i + 1)
-                c.DataBindings("Text").WriteValue()
-            End If
+    ' A building-simulation measure walked from its building page to its measure page, where the inputs are
+    ' entered as HvacAndEngineTests.Fill enters them; Next stores the measure's rows.
+    Private Shared Function Entered(ByVal iType As MeasureType, ByVal ParamArray Inputs() As String) As Short
+        TestDatabases.Start()
+        Dim iMeas As Short = CreateNewEmptyMeasure(0)
+        CreateMeasureEntry(iMeas, "EngageMeasure", iType, CalcMethod.METHOD_MEASURED_SAVINGS)
+        SetMeasureType(iMeas, iType)
+        Dim frm As New frmEngageMeasureContainer
+        frm.DoFormDisplay(0, 0, 0, iMeas)
+        HvacAndEngineTests.Fill(frm, {"cmbBuildingType", "1", "cmbVintage", "1", "cmbHVACSystem", "1", "txtPrimaryBuildingSize", "60000"})
+        For i As Integer = 1 To 3
+            frm.SpcNavBar1.cmdNext.PerformClick()
         Next
-    End Sub
+        HvacAndEngineTests.Fill(frm, Inputs)
+        frm.SpcNavBar1.cmdNext.PerformClick()
+        frm.Close()
+        Return iMeas
+    End Function
 
     ' Building-simulation chillers: the measure chiller's kW/ton, typed with decimals, is stored with them.
     <Fact>
     Public Sub ChillerEfficiencyKeepsItsDecimals()
-        TestDatabases.Start()
-        Dim iMeas As Short = CreateNewEmptyMeasure(0)
-        CreateMeasureEntry(iMeas, "EngageMeasure", MeasureType.TYPE_HVAC_ENGAGE, CalcMethod.METHOD_MEASURED_SAVINGS)
-        SetMeasureType(iMeas, MeasureType.TYPE_HVAC_ENGAGE)
-        Dim frm As New frmEngageMeasureContainer
-        frm.DoFormDisplay(0, 0, 0, iMeas)
-        Enter(frm, "cmbBuildingType", "1", "cmbVintage", "1", "cmbHVACSystem", "1", "txtPrimaryBuildingSize", "60000")
-        For i As Integer = 1 To 3
-            frm.SpcNavBar1.cmdNext.PerformClick()
-        Next
-        Enter(frm, "tbBaseChlr_ManufacYr", "1990", "cbMsrChillerType", "1", "tbMsrChillerEff", "0.45")
-        frm.SpcNavBar1.cmdNext.PerformClick()
-        frm.Close()
+        Dim iMeas As Short = Entered(MeasureType.TYPE_HVAC_ENGAGE, "tbBaseChlr_ManufacYr", "1990", "cbMsrChillerType", "1", "tbMsrChillerEff", "0.45")
         Assert.Equal(0.45, LookupFloatField("Efficiency", "EngageHVACProperties", "Condition=1 AND ID=" & iMeas, 0, Working2012), 6)
+    End Sub
+
+    ' Building-simulation split units: an existing unit's EER and fan static pressure, typed with decimals, are stored with them.
+    <Fact>
+    Public Sub SplitUnitEfficiencyAndStaticKeepTheirDecimals()
+        Dim sUnit As String = "Condition=0 AND ID=" & Entered(MeasureType.TYPE_HVAC_SPLIT_AC_ENGAGE, "txtIntPkg_MeasureArea", "20000",
+            "grdExisting", "txtFltXUnit_ClSize|5|txtIntXUnit_Count|4|cmbLstXUnit_Type|2|txtFltXUnit_ClEff|8.5|txtFltXUnit_FanStatic|0.8",
+            "grdReplacement", "txtFltRUnit_ClSize|70|txtIntRUnit_Count|2|cmbLstRUnit_Type|2|txtFltRUnit_ClEff|11")
+        Assert.Equal(8.5, LookupFloatField("CoolEff", "EngageSplitPackageProperties", sUnit, 0, Working2012), 6)
+        Assert.Equal(0.8, LookupFloatField("StaticPressure", "EngageSplitPackageProperties", sUnit, 0, Working2012), 6)
     End Sub
 End Class

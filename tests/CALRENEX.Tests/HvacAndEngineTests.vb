@@ -144,7 +144,7 @@ Public Class HvacAndEngineTests
     ' measure control, where the inputs are typed (a list takes an index; a unit grid opens its unit dialog,
     ' filled from "name|value|..." and closed with OK), then to the results page; Save stores the results,
     ' which the page shows; Finish opens the peak worksheet on the location's city and the savings.
-    Private Shared Sub Fill(ByVal Root As Control, ByVal Inp() As String)
+    Friend Shared Sub Fill(ByVal Root As Control, ByVal Inp() As String)
         For i As Integer = 0 To Inp.Length - 1 Step 2
             Dim c As Control = Root.Controls.Find(Inp(i), True)(0), v As String = Inp(i + 1)
             If TypeOf c Is DataGridView Then
