@@ -169,7 +169,10 @@ Friend Module Jet
                 Case DataTypeEnum.adSmallInt, DataTypeEnum.adUnsignedSmallInt : Return CShort(v)
                 Case DataTypeEnum.adTinyInt, DataTypeEnum.adUnsignedTinyInt : Return CByte(v)
                 Case DataTypeEnum.adBigInt, DataTypeEnum.adUnsignedBigInt : Return CLng(v)
-                Case DataTypeEnum.adDouble, DataTypeEnum.adDecimal, DataTypeEnum.adNumeric, DataTypeEnum.adVarNumeric : Return CDbl(v)
+                Case DataTypeEnum.adDouble, DataTypeEnum.adDecimal, DataTypeEnum.adNumeric, DataTypeEnum.adVarNumeric
+                    ' A Single keeps the digits it shows (0.8, not 0.800000011920929).
+                    If TypeOf v Is Single Then Return CDbl(CDec(v))
+                    Return CDbl(v)
                 Case DataTypeEnum.adSingle : Return CSng(v)
                 Case DataTypeEnum.adCurrency : Return CDec(v)
                 Case DataTypeEnum.adBSTR, DataTypeEnum.adChar, DataTypeEnum.adWChar, DataTypeEnum.adVarChar, DataTypeEnum.adVarWChar, DataTypeEnum.adLongVarChar, DataTypeEnum.adLongVarWChar

@@ -37,6 +37,6 @@ Public Class EngageDetailTablesTests
             "grdExisting", "txtFltXUnit_ClSize|5|txtIntXUnit_Count|4|cmbLstXUnit_Type|2|txtFltXUnit_ClEff|8.5|txtFltXUnit_FanStatic|0.8",
             "grdReplacement", "txtFltRUnit_ClSize|70|txtIntRUnit_Count|2|cmbLstRUnit_Type|2|txtFltRUnit_ClEff|11")
         Assert.Equal(8.5, LookupFloatField("CoolEff", "EngageSplitPackageProperties", sUnit, 0, Working2012), 6)
-        Assert.Equal(0.8, LookupFloatField("StaticPressure", "EngageSplitPackageProperties", sUnit, 0, Working2012), 6)
+        Assert.Equal(0.8, LookupFloatField("StaticPressure", "EngageSplitPackageProperties", sUnit, 0, Working2012))
     End Sub
 End Class
