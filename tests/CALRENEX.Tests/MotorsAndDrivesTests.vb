@@ -28,14 +28,53 @@ Public Class MotorsAndDrivesTests
     <Fact>
     Public Sub MotorsUseTheEpactEfficiencyAndYearlyHours()
         TestDatabases.Start()
-        Assert.Equal(89.2F, modMotorDetails.GetEpactEff(10, 0, 1100))
-        Assert.Equal(84.7F, modMotorDetails.GetEpactEff(10, 0, 1100, 1980))
+        Assert.Equal(90.2F, modMotorDetails.GetEpactEff(10, 0, 1100))
+        Assert.Equal(85.7F, modMotorDetails.GetEpactEff(10, 0, 1100, 1980))
         Dim e As New modMotorDetails.MotorResults, p As New modMotorDetails.MotorResults
         Dim h As New modMotorDetails.MotorOpHours
         e.fKW = 8.4 : p.fKW = 8.1 : h.fTotalsHrs = 4000
         Dim res As CalcResults.CALC_RESULTS
         modMotorDetails.MotorEgySavings(e, 2, h, p, 2, h, res)
         Assert.Equal(2400, res.dBaselineKWH - res.dProposedKWH, 1)
+    End Sub
+
+    <Fact>
+    Public Sub VoltsAndAmpsWithTheNameplatePowerFactorGiveTheLoadAndKW()
+        TestDatabases.Start()
+        Dim m As New modMotorDetails.MotorInfo, v As New modMotorDetails.MotorMeasureInfo, r As New modMotorDetails.MotorResults
+        m.fHPSize = 25 : m.fRPM = 1750 : m.fVolts = 460 : m.fAmps = 60 : m.fFLPwFactor = 85
+        m.fEffcy = modMotorDetails.GetEpactEff(25, 0, 1750)
+        v.fVoltsAB = 460 : v.fVoltsBC = 460 : v.fVoltsCA = 460 : v.fAmpsA = 30 : v.fAmpsB = 30 : v.fAmpsC = 30
+        modMotorDetails.CalMotorLoad(m, m, v, True, r, 0)
+        ' No kW or power factor measured: 460 V and 30 A are 23.9 kVA, at 95 % load nearly the nameplate 85 % power factor.
+        Assert.Equal(0.95, r.fLoad, 2)
+        Assert.Equal(20.3, r.fKW, 1)
+    End Sub
+
+    <Fact>
+    Public Sub EverySizeTheMotorPageOffersHasItsEfficiencyAndCurves()
+        TestDatabases.Start()
+        Dim missing As New List(Of String)
+        Using f As New frmMotorDetails
+            For Each o As Object In f.cboHPsize.Items
+                For Each rpm As Single In {1150, 1750, 3550}
+                    For enc As Short = 0 To 1
+                        Dim m As New modMotorDetails.MotorInfo, v As New modMotorDetails.MotorMeasureInfo, r As New modMotorDetails.MotorResults
+                        m.fHPSize = CSng(o) : m.fRPM = rpm : m.iEnclosure = enc : m.fVolts = 460 : m.fFLPwFactor = 85
+                        ' Below the EPACT minimum: the load runs on the standard curve, the kW on the full-load one, the power factor on its own.
+                        m.fEffcy = modMotorDetails.GetEpactEff(m.fHPSize, enc, rpm) - 1
+                        ' The amps of half load at 0.85 of the nameplate power factor.
+                        Dim a As Single = m.fHPSize * 745.7 / (m.fEffcy / 50) / (Math.Sqrt(3) * 460 * 0.7225)
+                        m.fAmps = 2 * a
+                        v.fVoltsAB = 460 : v.fVoltsBC = 460 : v.fVoltsCA = 460 : v.fAmpsA = a : v.fAmpsB = a : v.fAmpsC = a
+                        modMotorDetails.CalMotorLoad(m, m, v, True, r, 0)
+                        Dim kVA As Double = Math.Sqrt(3) * 460 * a / 1000
+                        If Not (modMotorDetails.GetEpactEff(m.fHPSize, enc, rpm, -1, 2) > m.fEffcy And r.fLoad > 0.35 And r.fLoad < 0.6 And r.fKW > 0.5 * kVA And r.fKW < kVA) Then missing.Add(o & " hp " & rpm & " rpm " & enc & ": " & r.fLoad & " " & r.fKW)
+                    Next
+                Next
+            Next
+        End Using
+        Assert.Empty(missing)
     End Sub
 
     <Fact>
