@@ -36,8 +36,8 @@ Public Class RequiredFieldTests
         Assert.Contains("Efficiency Units", sMissing)
     End Sub
 
-    ' A motor measured in kW alone: neither motor page names a missing input once the calculation has its inputs,
-    ' and the walked measure keeps neither page among its missing data.
+    ' A motor measured in kW alone: each motor page names its empty nameplate FL amps and FL power factor, not the
+    ' measured power factor; once they are filled, the walked measure keeps neither page among its missing data.
     <Fact>
     Public Sub WalkedMotorMeasuredInKWLeavesNoMotorPageMissing()
         Dim id As Short = ResultSheetTests.NewMeasure("Req Motor", "", GlobalVars.MeasureType.TYPE_MOTOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
@@ -53,6 +53,8 @@ Public Class RequiredFieldTests
             f.txtFLRPM.Text = "1800" : f.cboVolts.SelectedIndex = 2 : f.cboLeterCode.SelectedIndex = 0 : f.txtFLEffcy.Text = "91"
             f.cboNemaClass.SelectedIndex = 0 : f.cboEnclosure.SelectedIndex = 0
             If b Is m.cmdMotorE Then f.cboRewound.SelectedIndex = 0 : f.cboNormalLoad.SelectedIndex = 0 : f.txtkW.Text = "12"
+            Assert.Equal("FL AMPS,FL Power Factor (%)", Utils.GetMissingFields(f))
+            f.txtFlamps.Text = "30" : f.txtPwFactor.Text = "85"
             Assert.Equal("", Utils.GetMissingFields(f))
             f.SpcNavBar1.cmdNext.PerformClick()
         Next

@@ -101,6 +101,29 @@ Public Class WizardSubmittalTests
         Assert.StartsWith("Would you like to continue working on this site?", seen.Last())
     End Sub
 
+    ' Step-by-Step on the measure page asks which of the project's sites the measure is at, then that site's meter.
+    <Fact>
+    Public Sub StepByStepAsksTheMeasuresSiteThenItsMeter()
+        Dim iProj As Short = TestProject.Make("Wiz Measure Site", 100, 10)
+        Dim iSite As Short = DatabaseFuncs.LookupIntegerField("SiteID", "ProjectSite", "ProjectID=" & iProj, 0, GlobalVars.WorkingDatabase)
+        DatabaseFuncs.CreateNewEmptyMeter(iSite) : DatabaseFuncs.CreateNewEmptyMeter(iSite)
+        DatabaseFuncs.CreateNewEmptySite(iProj)
+        Dim iMode As GlobalVars.DataEntryMode = GlobalVars.iEntryMode
+        GlobalVars.iEntryMode = GlobalVars.DataEntryMode.MODE_STEP
+        Dim seen As New List(Of String)
+        Dim f As New frmMeasureData1
+        Try
+            Using Answer(seen, Function(s) If(s.Contains("details"), "No", "Yes"))
+                f.InitMeasureData()
+                f.DoFormDisplay(1)
+            End Using
+        Finally
+            GlobalVars.iEntryMode = iMode
+            f.Close()
+        End Try
+        Assert.Equal({"Measure Name", "Customer Site for this Measure", "Meter ID"}, seen.Take(3))
+    End Sub
+
     ' A third-party payee starts incomplete and is complete once its page is filled and saved.
     <Fact>
     Public Sub SavedPayeeIsComplete()
