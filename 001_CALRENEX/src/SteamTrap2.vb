@@ -202,6 +202,12 @@ Public Class SteamTrap2
 
     End Sub
 
+    Private Sub cmdMainPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.HomeClicked
+        SaveData()
+        SavePosition(Me, False)
+        GotoMainPage(Me)
+    End Sub
+
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
         If CheckUserInputs = False Then Exit Sub
         SaveData()

@@ -1357,6 +1357,7 @@ Except:
 		'Gather the missing input and report as string
 		Public Function GetMissingFields(ByRef Frm As System.Windows.Forms.Form) As String
 			Dim bVisible As Boolean
+			Dim eState As System.Windows.Forms.FormWindowState
 			Dim bEnabled, bRequired As Boolean
 			Dim rs As ADODB.Recordset
             Dim sField As String
@@ -1373,10 +1374,14 @@ Except:
 			
 			GetMissingFields = ""
 			' Control.Visible reads False for every control while its form is hidden. A hidden
-			' form is therefore shown minimized for the scan and its visibility restored at the
-			' end. Without this, no required field would ever be reported.
+			' form is therefore shown minimized for the scan and its state and visibility restored
+			' at the end. Without this, no required field would ever be reported. Its window is
+			' made before it is minimized: under Mono a window made minimized opens iconic at every
+			' later show.
 			bVisible = Frm.Visible
+			eState = Frm.WindowState
 			If Not bVisible Then
+				Frm.Handle.ToInt32()
 				Frm.WindowState = System.Windows.Forms.FormWindowState.Minimized
 				Frm.Visible = True
 			End If
@@ -1416,6 +1421,7 @@ Except:
 			rs.Close()
 			
 			Frm.Visible = bVisible
+			Frm.WindowState = eState
 			If GetMissingFields <> String.Empty Then
 				' Entries are built as ",A,B,C", so dropping the first character leaves "A,B,C".
 				GetMissingFields = Mid(GetMissingFields, 2)

@@ -19,6 +19,26 @@ Public Class ProcessMeasureTests
         Assert.True(Stored("SavedTherm", iMeas) > 0)
     End Sub
 
+    ' Home on the trap details page goes to the main page, as on the trap list and the savings sheet.
+    <Fact>
+    Public Sub HomeOnTheSteamTrapDetailsGoesToTheMainPage()
+        Dim iMeas As Short = ResultSheetTests.NewMeasure("Trap Home", "SteamTrapMeasure", GlobalVars.MeasureType.TYPE_STEAM_TRAP, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        FormStack.InitFormStack()
+        ' The start screen may be shown here for the first time: its Load asks neither for the utility nor the service.
+        GlobalVars.bRestarting = True
+        DatabaseFuncs.SetStringField("Message", "Messages", "Code='LastVersionCheck'", Format(Now, "MM/dd/yy"), GlobalVars.Final2012)
+        Dim f As SteamTrap2 = SteamTrap2.DefInstance
+        f.Show()
+        f.DoFormDisplay(1, 1, iMeas, 1)
+        Using CalculatorTests.Answer(Nothing, "No")
+            f.SpcNavBar1.cmdHome.PerformClick()
+        End Using
+        Dim bShown As Boolean = frmStartScreen.DefInstance.Visible
+        frmStartScreen.DefInstance.Hide()
+        If Not f.IsDisposed Then f.Close()
+        Assert.True(bShown)
+    End Sub
+
     <Fact>
     Public Sub CalculatedAirCompressorHoursFollowEveryShiftCount()
         TestDatabases.Start()

@@ -59,4 +59,28 @@ Public Class RequiredFieldTests
         m.Close()
         Assert.DoesNotContain("frmMotorDetails", DatabaseFuncs.GetMissingData(id, GlobalVars.FormType.FORM_MEASURE))
     End Sub
+
+    ' The year built re-saves the existing-motor page while it is hidden and not yet made, which is scanned
+    ' minimized; Edit Motor Details then shows it as it was (not iconic), so the window manager activates it.
+    <Fact>
+    Public Sub MotorDetailsScannedWhileHiddenOpenNormal()
+        Dim id As Short = ResultSheetTests.NewMeasure("Req Motor Year", "", GlobalVars.MeasureType.TYPE_MOTOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        DatabaseFuncs.CreateMotorEntry(id)
+        FormStack.InitFormStack()
+        GlobalVars.iEntryMode = GlobalVars.DataEntryMode.MODE_PAGE
+        frmMotorDetails.DefInstance = Nothing
+        Dim m As frmCMMotors1 = frmCMMotors1.DefInstance
+        m.DoFormDisplay(0, 0, 0, id)
+        m.txtYearBuilt.Text = "1990"
+        Dim f As frmMotorDetails = frmMotorDetails.DefInstance
+        Dim bActive As Boolean, t As Date = Now.AddSeconds(5)
+        AddHandler f.Activated, Sub(o, e) bActive = True
+        m.cmdMotorE.PerformClick()
+        While Not bActive AndAlso Now < t
+            Application.DoEvents()
+        End While
+        f.Close()
+        m.Close()
+        Assert.True(bActive)
+    End Sub
 End Class
