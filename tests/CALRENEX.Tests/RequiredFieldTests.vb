@@ -40,12 +40,8 @@ Public Class RequiredFieldTests
     ' measured power factor; once they are filled, the walked measure keeps neither page among its missing data.
     <Fact>
     Public Sub WalkedMotorMeasuredInKWLeavesNoMotorPageMissing()
-        Dim id As Short = ResultSheetTests.NewMeasure("Req Motor", "", GlobalVars.MeasureType.TYPE_MOTOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
-        DatabaseFuncs.CreateMotorEntry(id)
-        FormStack.InitFormStack()
-        GlobalVars.iEntryMode = GlobalVars.DataEntryMode.MODE_PAGE
-        Dim m As frmCMMotors1 = frmCMMotors1.DefInstance
-        m.DoFormDisplay(0, 0, 0, id)
+        Dim id As Short
+        Dim m As frmCMMotors1 = OpenMotorMeasure("Req Motor", id)
         For Each b As Button In {m.cmdMotorE, m.cmdMotorP}
             b.PerformClick()
             Dim f As frmMotorDetails = frmMotorDetails.DefInstance
@@ -66,13 +62,8 @@ Public Class RequiredFieldTests
     ' minimized; Edit Motor Details then shows it as it was (not iconic), so the window manager activates it.
     <Fact>
     Public Sub MotorDetailsScannedWhileHiddenOpenNormal()
-        Dim id As Short = ResultSheetTests.NewMeasure("Req Motor Year", "", GlobalVars.MeasureType.TYPE_MOTOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
-        DatabaseFuncs.CreateMotorEntry(id)
-        FormStack.InitFormStack()
-        GlobalVars.iEntryMode = GlobalVars.DataEntryMode.MODE_PAGE
         frmMotorDetails.DefInstance = Nothing
-        Dim m As frmCMMotors1 = frmCMMotors1.DefInstance
-        m.DoFormDisplay(0, 0, 0, id)
+        Dim m As frmCMMotors1 = OpenMotorMeasure("Req Motor Year", 0)
         m.txtYearBuilt.Text = "1990"
         Dim f As frmMotorDetails = frmMotorDetails.DefInstance
         Dim bActive As Boolean, t As Date = Now.AddSeconds(5)
@@ -85,4 +76,14 @@ Public Class RequiredFieldTests
         m.Close()
         Assert.True(bActive)
     End Sub
+
+    ' A new motor measure's page, shown as the measure list opens it in page mode.
+    Private Function OpenMotorMeasure(ByVal sName As String, ByRef id As Short) As frmCMMotors1
+        id = ResultSheetTests.NewMeasure(sName, "", GlobalVars.MeasureType.TYPE_MOTOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        DatabaseFuncs.CreateMotorEntry(id)
+        FormStack.InitFormStack()
+        GlobalVars.iEntryMode = GlobalVars.DataEntryMode.MODE_PAGE
+        OpenMotorMeasure = frmCMMotors1.DefInstance
+        OpenMotorMeasure.DoFormDisplay(0, 0, 0, id)
+    End Function
 End Class
