@@ -71,6 +71,9 @@ Public Class EngageTextBox
 
     End Sub
     Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
+        ' Text the user has not changed is left alone, so a value with more decimals than the box
+        ' shows is not overwritten by its rounded text when focus passes through.
+        If Text = m_EngageData.Text Then Exit Sub
         Try
             ' Only DataValidationException is caught; any other failure from Validate propagates
             ' to the caller.
@@ -90,10 +93,12 @@ Public Class EngageTextBox
         If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             Dim ce As New System.ComponentModel.CancelEventArgs
+            ' The check may show the value again rounded, so the typed text is kept to be stored.
+            Dim Typed As String = Text
             OnValidating(ce)
             If Not ce.Cancel Then
                 ' On rejection the typed text stays in the box for correction after the message.
-                m_EngageData.Text = Text
+                m_EngageData.Text = Typed
             End If
         Else
             MyBase.OnKeyPress(e)

@@ -56,4 +56,24 @@ Public Class EngageBindingTests
         Assert.Equal(1, Chillers.LstBaseChillerType.SelectedItem.iValue)
         Assert.Equal(2, CInt(Chillers.IntMsrChillerCount.Value))
     End Sub
+
+    ' A box that shows fewer decimals than its value keeps the value when focus passes through it
+    ' untouched, and still writes what the user types.
+    <Fact>
+    Public Sub UntouchedBoxKeepsItsDecimalsAndTypedTextIsWritten()
+        BoundControlsTests.NewProject()
+        Using Host As New Form
+            Dim Econ As New EngageAPI.UserControls.Ctrl_HVM_AirSideEcon()
+            Host.Controls.Add(Econ)
+            Host.Show()
+            Dim Tons As EngageTextBox = DirectCast(Econ.Controls.Find("tbAreaServed", True)(0), EngageTextBox)
+            Dim Validating As Reflection.MethodInfo = GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            BoundControlsTests.TypeInto(Econ, "tbAreaServed", "12.5")
+            Validating.Invoke(Tons, New Object() {New System.ComponentModel.CancelEventArgs})
+            Assert.Equal(12.5!, CSng(Tons.EngageDataSource.Value))
+            Tons.Text = "14.5"
+            Validating.Invoke(Tons, New Object() {New System.ComponentModel.CancelEventArgs})
+            Assert.Equal(14.5!, CSng(Tons.EngageDataSource.Value))
+        End Using
+    End Sub
 End Class
