@@ -90,6 +90,27 @@ Public Class CompressedAirAndProcessTests
         Assert.Equal(0.96 * baseKWH, loaded.Results.dProposedKWH, 3)
     End Sub
     <Fact>
+    Public Sub NewInstallAirCompressorBaselineFollowsEveryMotorSize()
+        TestDatabases.Start()
+        ' As frmAirComp04_3 enters a new lubricated rotary screw at 110 psig, 4.3 cfm per hp; the baseline
+        ' is the library's inlet-modulation unit of the same size.
+        Dim kW As New List(Of Double)
+        For Each hp As Integer In New Integer() {30, 40, 50}
+            Dim m As New AirCompressorMeasure
+            m.NumDayTypes = 1 : m.Site.NumCompressors = 1 : m.Site.NominalSupplyPressure = 100
+            With m.ProposedCompressors(0)
+                .CompressorType = AirCompressor.CompressorTypes.ROTARY_SCREW_LUB_INJECT : .DriveMotor.HP = hp
+                .RatedCapacity = hp * 43 / 10 : .FullLoadPressure = 110
+            End With
+            m.CalcSavings(GlobalVars.InstallType.NEW_INSTALL)
+            kW.Add(m.BaselineCompressors(0).FullLoadKW)
+        Next
+        ' 19.42 kW per 100 cfm at 50 hp; 19.50 at 30 and 40 hp, whose motors are 94.1 % to the 50 hp's 94.5 %.
+        Assert.Equal(19.5 * 1.29, kW(0), 6)
+        Assert.Equal(19.5 * 1.72, kW(1), 6)
+        Assert.Equal(19.42 * 2.15, kW(2), 6)
+    End Sub
+    <Fact>
     Public Sub CalculatedAirCompressorReadsTheTypesTableAtTheClosestPressure()
         Dim iMeas As Short = NewMeasure("Calculated Compressor", GlobalVars.MeasureType.TYPE_AIR_COMP, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
         ' As frmCSAirComp1 saves: two 50 hp lubricated rotary screws, load/unload, 120 psig, two shifts.
