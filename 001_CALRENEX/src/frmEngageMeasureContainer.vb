@@ -244,6 +244,7 @@ Public Class frmEngageMeasureContainer
 			' This also removes lblStatus, so each case adds it again when it needs it.
 			pnlContainer.Controls.Clear()
 
+			If Not (m_ActiveControl Is Nothing) Then m_ActiveControl.Dispose()
 			m_ActiveControl = Nothing
 			lblEquipDescp.Text = ""
 

@@ -5,6 +5,11 @@ Partial Class EngageComboBox
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            ' A list on a page that is gone no longer follows its item, or the list position the
+            ' next page's box shares, and writes nothing to the item.
+            m_LoadingDataSource = True
+            m_EngageData = Nothing
+            DataSource = Nothing
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If

@@ -71,9 +71,10 @@ Public Class EngageTextBox
 
     End Sub
     Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
-        ' Text the user has not changed is left alone, so a value with more decimals than the box
-        ' shows is not overwritten by its rounded text when focus passes through.
-        If Text = m_EngageData.Text Then Exit Sub
+        ' Text the user has not edited is left alone, so a value with more decimals than the box
+        ' shows is not overwritten by its rounded text when focus passes through. Text that differs
+        ' from the item's (pasted from the menu, which Mono does not mark) is still checked.
+        If Not Modified AndAlso Text = m_EngageData.Text Then Exit Sub
         Try
             ' Only DataValidationException is caught; any other failure from Validate propagates
             ' to the caller.
@@ -85,6 +86,8 @@ Public Class EngageTextBox
         ' Base handlers and Validating subscribers run only for accepted text.
         If Not e.Cancel Then
             MyBase.OnValidating(e)
+            ' Once written, the text counts as unedited again.
+            Modified = False
         End If
     End Sub
     Protected Overrides Sub OnKeyPress(ByVal e As System.Windows.Forms.KeyPressEventArgs)

@@ -7,13 +7,8 @@ Public Class EngageDetailTablesTests
     ' A building-simulation measure walked from its building page to its measure page, where the inputs are
     ' entered as HvacAndEngineTests.Fill enters them; Next stores the measure's rows.
     Private Shared Function Entered(ByVal iType As MeasureType, ByVal ParamArray Inputs() As String) As Short
-        TestDatabases.Start()
-        Dim iMeas As Short = CreateNewEmptyMeasure(0)
-        CreateMeasureEntry(iMeas, "EngageMeasure", iType, CalcMethod.METHOD_MEASURED_SAVINGS)
-        SetMeasureType(iMeas, iType)
-        Dim frm As New frmEngageMeasureContainer
-        frm.DoFormDisplay(0, 0, 0, iMeas)
-        HvacAndEngineTests.Fill(frm, {"cmbBuildingType", "1", "cmbVintage", "1", "cmbHVACSystem", "1", "txtPrimaryBuildingSize", "60000"})
+        Dim iMeas As Short
+        Dim frm As frmEngageMeasureContainer = HvacAndEngineTests.Opened(iType, iMeas)
         For i As Integer = 1 To 3
             frm.SpcNavBar1.cmdNext.PerformClick()
         Next

@@ -169,20 +169,26 @@ Public Class HvacAndEngineTests
         Next
     End Sub
 
-    Private Shared Function Walk(ByVal iType As MeasureType, ByVal ParamArray Inputs() As String) As Short
+    ' The measure opened on its building specifications page, with the building entered.
+    Friend Shared Function Opened(ByVal iType As MeasureType, Optional ByRef iMeas As Short = 0) As frmEngageMeasureContainer
         TestDatabases.Start()
-        Dim iMeas As Short = CreateNewEmptyMeasure(0)
+        iMeas = CreateNewEmptyMeasure(0)
         CreateMeasureEntry(iMeas, "EngageMeasure", iType, CalcMethod.METHOD_MEASURED_SAVINGS)
         SetMeasureType(iMeas, iType)
         Dim frm As New frmEngageMeasureContainer
         frm.DoFormDisplay(0, 0, 0, iMeas)
-        Dim Page As String() = {"cmbBuildingType", "1", "cmbVintage", "1", "cmbHVACSystem", "1", "txtPrimaryBuildingSize", "60000"}
-        For Each Inp As String() In New String()() {Page, Inputs}
-            Fill(frm, Inp)
-            For i As Integer = 1 To If(Inp Is Page, 3, 1)
-                frm.SpcNavBar1.cmdNext.PerformClick()
-            Next
+        Fill(frm, {"cmbBuildingType", "1", "cmbVintage", "1", "cmbHVACSystem", "1", "txtPrimaryBuildingSize", "60000"})
+        Return frm
+    End Function
+
+    Private Shared Function Walk(ByVal iType As MeasureType, ByVal ParamArray Inputs() As String) As Short
+        Dim iMeas As Short
+        Dim frm As frmEngageMeasureContainer = Opened(iType, iMeas)
+        For i As Integer = 1 To 3
+            frm.SpcNavBar1.cmdNext.PerformClick()
         Next
+        Fill(frm, Inputs)
+        frm.SpcNavBar1.cmdNext.PerformClick()
         Assert.Equal("Building Measure Results", frm.lblEquipDescp.Text)
         frm.SpcNavBar1.cmdSave.PerformClick()
         Assert.Equal(Format(Stored("SavedKWh", iMeas), "#,###,##0"), frm.Controls.Find("lblSaveKWh", True)(0).Text)
@@ -197,6 +203,21 @@ Public Class HvacAndEngineTests
         iProjectYear = iYear
         Return iMeas
     End Function
+
+    ' The building page built again after Next and Back keeps its building while a message box is up
+    ' (Mono disables the form under it).
+    <Fact>
+    Public Sub EngageBuildingPageAfterBackKeepsItsBuildingUnderAMessageBox()
+        Dim frm As frmEngageMeasureContainer = Opened(MeasureType.TYPE_ECONO_CYCLE_ENGAGE)
+        frm.SpcNavBar1.cmdNext.PerformClick()
+        frm.SpcNavBar1.cmdBack.PerformClick()
+        frm.Enabled = False
+        frm.Enabled = True
+        For Each Name As String In New String() {"cmbBuildingType", "cmbVintage", "cmbHVACSystem"}
+            Assert.Equal(1, CType(frm.Controls.Find(Name, True)(0), ComboBox).SelectedIndex)
+        Next
+        frm.Close()
+    End Sub
 
     ' Building-simulation measures, building envelope (cool roof): a less absorptive proposed roof saves more.
     <Fact>

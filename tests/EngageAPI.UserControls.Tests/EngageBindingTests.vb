@@ -58,7 +58,7 @@ Public Class EngageBindingTests
     End Sub
 
     ' A box that shows fewer decimals than its value keeps the value when focus passes through it
-    ' untouched, and still writes what the user types.
+    ' untouched, and still writes what the user types, even the text it shows.
     <Fact>
     Public Sub UntouchedBoxKeepsItsDecimalsAndTypedTextIsWritten()
         BoundControlsTests.NewProject()
@@ -71,9 +71,10 @@ Public Class EngageBindingTests
             BoundControlsTests.TypeInto(Econ, "tbAreaServed", "12.5")
             Validating.Invoke(Tons, New Object() {New System.ComponentModel.CancelEventArgs})
             Assert.Equal(12.5!, CSng(Tons.EngageDataSource.Value))
-            Tons.Text = "14.5"
+            Tons.Text = "13"
+            Tons.Modified = True
             Validating.Invoke(Tons, New Object() {New System.ComponentModel.CancelEventArgs})
-            Assert.Equal(14.5!, CSng(Tons.EngageDataSource.Value))
+            Assert.Equal(13.0!, CSng(Tons.EngageDataSource.Value))
         End Using
     End Sub
 End Class
