@@ -203,23 +203,38 @@ Partial Public Class JALRATONavBar
     Public Event NextClicked(ByVal sender As Object, ByVal e As EventArgs)
 
 
+    ''' <summary>
+    ''' An access key (Alt+N) clicks its button while focus is still in the form's control, and
+    ''' Mono, unlike .NET, does not validate that control first. Selecting the button validates it,
+    ''' as a mouse click does, and the click goes on only when the button took the focus.
+    ''' </summary>
+    Private Function FocusedControlValidates(ByVal Button As Button) As Boolean
+        Button.Select()
+        Return Me.ActiveControl Is Button
+    End Function
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
+        If Not FocusedControlValidates(cmdHelp) Then Exit Sub
         ' Handlers receive the clicked Button as sender, not this control.
         RaiseEvent HelpClicked(sender, e)
     End Sub
     Private Sub cmdHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHome.Click
+        If Not FocusedControlValidates(cmdHome) Then Exit Sub
         RaiseEvent HomeClicked(sender, e)
     End Sub
     Private Sub cmdFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFinish.Click
+        If Not FocusedControlValidates(cmdFinish) Then Exit Sub
         RaiseEvent FinishClicked(sender, e)
     End Sub
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+        If Not FocusedControlValidates(cmdSave) Then Exit Sub
         RaiseEvent SaveClicked(sender, e)
     End Sub
     Private Sub cmdBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBack.Click
+        If Not FocusedControlValidates(cmdBack) Then Exit Sub
         RaiseEvent BackClicked(sender, e)
     End Sub
     Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
+        If Not FocusedControlValidates(cmdNext) Then Exit Sub
         RaiseEvent NextClicked(sender, e)
     End Sub
 #End Region

@@ -219,6 +219,26 @@ Public Class HvacAndEngineTests
         frm.Close()
     End Sub
 
+    ' Next's access key (a click with focus still in the box) leaves the page only when the box holds a number,
+    ' and the letters are not stored.
+    <Fact>
+    Public Sub EngageAccessKeyMovesOnOnlyFromAValidBox()
+        Dim frm As frmEngageMeasureContainer = Opened(MeasureType.TYPE_ECONO_CYCLE_ENGAGE)
+        Dim Box As EngageAPI.DataControls.EngageTextBox = CType(frm.Controls.Find("txtPrimaryBuildingSize", True)(0), EngageAPI.DataControls.EngageTextBox)
+        Dim t As Timer = CalculatorTests.Answer(Nothing, "OK", "OK")
+        For Each sTyped As String In New String() {"abc", "70000"}
+            Box.Focus()
+            Box.Text = sTyped
+            Box.Modified = True
+            frm.SpcNavBar1.cmdNext.PerformClick()
+        Next
+        t.Dispose()
+        Assert.Equal("Building Seasons", frm.lblEquipDescp.Text)
+        frm.SpcNavBar1.cmdBack.PerformClick()
+        Assert.Equal("70,000", frm.Controls.Find("txtPrimaryBuildingSize", True)(0).Text)
+        frm.Close()
+    End Sub
+
     ' Building-simulation measures, building envelope (cool roof): a less absorptive proposed roof saves more.
     <Fact>
     Public Sub EngageCoolRoofSavingsFollowTheAbsorptance()
