@@ -96,7 +96,7 @@ Public Class ACProfileTable
     If Not m_DayType Is Nothing And e.Column.Ordinal > 2 Then
       Index = CInt(e.Row.Item(0))
       ' Ordinal 3 maps to hour 0 of the profile.
-      m_CurProf(Index).Item(e.Column.Ordinal - 3) = CDbl(e.ProposedValue)
+      m_CurProf(Index).Item(e.Column.Ordinal - 3) = If(IsDBNull(e.ProposedValue), 0, CDbl(e.ProposedValue))
       MyBase.OnColumnChanged(e)
     End If
   End Sub
