@@ -477,6 +477,7 @@ Imports ADODB
 
                 rsAirComp.MoveNext()
             Loop
+            rsAirComp.Close()
 
             ' A value still at 300000 means no row was read, and the result stays 0.
             If slPressureDelta <> 300000 Then
@@ -602,7 +603,9 @@ Imports ADODB
                                 Else
                                     slPowerRatio = slUnloadCapacity * (dCapRatio - slNoLoadPower) / (slUnloadPower - slNoLoadPower)
                                 End If
-                                If m_ControlType = ControlTypes.LOAD_UNLOAD Then
+                                If m_ShutdownTimer > 0 AndAlso dTemp >= m_ShutdownTimer Then
+                                    ' The shutdown-timer result above stands.
+                                ElseIf m_ControlType = ControlTypes.LOAD_UNLOAD Then
                                     slPowerRatio = (dCapRatio - slNoLoadPower) / (1 - slNoLoadPower)
                                 Else
                                     slPowerRatio = slUnloadCapacity * (dCapRatio - slNoLoadPower) / (slUnloadPower - slNoLoadPower)
