@@ -985,7 +985,7 @@ Imports CALRENEX.Utils
 				End Select
 
 			Catch ex As System.Exception
-
+				Throw
 			End Try
 
 			mSubNode = mSubNode.NextSibling
@@ -999,7 +999,7 @@ Imports CALRENEX.Utils
 		Dim mWriter As XmlTextWriter
 		Dim mStream As New System.IO.MemoryStream
 		Dim mFormatter As New SoapFormatter
-		Dim mASCII As New System.Text.ASCIIEncoding
+		Dim mASCII As New System.Text.UTF8Encoding
 		Dim idx As Integer
 
 		' Create a new writer
@@ -1111,7 +1111,10 @@ Imports CALRENEX.Utils
 		RS = Conn.Execute(sSQL)
 
 		' Just make sure
-		If RS.EOF Then Exit Sub
+		If RS.EOF Then
+			RS.Close()
+			Exit Sub
+		End If
 
 		' Get the master record from the DB
 		m_NumDayTypes = SafeCInt(RS.Fields("NumDayTypes"))
