@@ -44,7 +44,7 @@ Public Class AppConfig
             ' The XPath searches the whole document. RemoveChild throws if no key matches or if
             ' the match is not a direct child of applicationSettings.
             node.RemoveChild(node.SelectSingleNode("//add[@key='" & elementKey & "']"))
-            ' Save errors are caught inside saveConfigDoc, so True is returned even if the write
+            ' Save errors propagate from saveConfigDoc, so False is returned if the write
             ' fails.
             saveConfigDoc(doc, docName)
             Return True
@@ -76,12 +76,14 @@ Public Class AppConfig
 
     Private Sub saveConfigDoc(ByVal cfgDoc As XmlDocument, ByVal cfgDocPath As String)
         Try
-            Dim writer As New XmlTextWriter(cfgDocPath, Nothing)
-            writer.Formatting = Formatting.Indented
-            cfgDoc.WriteTo(writer)
-            writer.Flush()
-            writer.Close()
+            Using writer As New XmlTextWriter(cfgDocPath, Nothing)
+                writer.Formatting = Formatting.Indented
+                cfgDoc.WriteTo(writer)
+                writer.Flush()
+                writer.Close()
+            End Using
         Catch e As Exception
+            Throw
         End Try
 
     End Sub
