@@ -133,9 +133,9 @@ Class AutoUpdater
         Dim bytesTransferred As Integer
         Dim Success As Boolean = True
         Dim req As WebRequest
-        Dim resp As WebResponse
+        Dim resp As WebResponse = Nothing
         Dim instream As IO.Stream
-        Dim DownloadedFile As IO.FileStream
+        Dim DownloadedFile As IO.FileStream = Nothing
 
         Try
             req = WebRequest.Create(m_UpdaterURL)
@@ -171,6 +171,12 @@ Class AutoUpdater
 
         Catch
             Success = False
+            If Not DownloadedFile Is Nothing Then
+                DownloadedFile.Close()
+            End If
+            If Not resp Is Nothing Then
+                resp.Close()
+            End If
         End Try
 
         Return Success
