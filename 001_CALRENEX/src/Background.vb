@@ -50,8 +50,9 @@ Public Module Background
             If mRunning Then
                 Throw New Exception("Background process already running")
             End If
+            If Worker IsNot Nothing Then mWorker = Worker
+            If mWorker Is Nothing Then Throw New ArgumentNullException("Worker")
             mRunning = True
-            mWorker = Worker
             mWorker.Initialize(Me)
             Dim WorkerThread As New Threading.Thread(AddressOf mWorker.Start)
             WorkerThread.Start()
