@@ -121,6 +121,9 @@ Public Class BidirHashtable
     ' Throws:      ArgumentException if key is already there
     '              ArgumentException if value is already there
     Public Sub Add(ByVal key As Object, ByVal val As Object)
+        If m_htBkwd.ContainsKey(val) Then
+            Throw New ArgumentException("Value already exists in the table.")
+        End If
         m_htFwd.Add(key, val)
         m_htBkwd.Add(val, key)
     End Sub
@@ -135,8 +138,10 @@ Public Class BidirHashtable
         Dim val As Object
         val = m_htFwd(key)
 
-        m_htFwd.Remove(key)
-        m_htBkwd.Remove(val)
+        If m_htFwd.ContainsKey(key) Then
+            m_htFwd.Remove(key)
+            m_htBkwd.Remove(val)
+        End If
     End Sub
     ' End of Remove implementation
 
@@ -163,6 +168,9 @@ Public Class BidirHashtable
             ' If key exists, then delete the key/value pair in the bkwd hashtable.
             If m_htFwd.ContainsKey(key) Then
                 m_htBkwd.Remove(m_htFwd(key))
+            End If
+            If m_htBkwd.ContainsKey(value) Then
+                m_htFwd.Remove(m_htBkwd(value))
             End If
             m_htFwd(key) = value
             m_htBkwd(value) = key
