@@ -226,7 +226,7 @@ Module CoolRoofFuncs
         RS.Open(SQL, WorkingDatabase, ADODB.CursorTypeEnum.adOpenDynamic, _
             ADODB.LockTypeEnum.adLockPessimistic)
         With RS
-            If .EOF Then Exit Sub
+            If .EOF Then .Close() : Exit Sub
             CurData.City = .Fields("City").Value
             CurData.RValue = .Fields("RValue").Value
             CurData.SolarReflectanceEx = .Fields("SolarReflectanceEx").Value
