@@ -103,7 +103,7 @@ Public Class CalcLightingInfo
 		LoadStdFromRS(rs)
 		rs.Close()
 		
-		rs = WorkingDatabase.Execute("SELECT * FROM " & tblCustom & " WHERE ID=" & SafeCStr(ID) & " AND LineItem=" & SafeCStr(LineItem))
+		rs = Conn.Execute("SELECT * FROM " & tblCustom & " WHERE ID=" & SafeCStr(ID) & " AND LineItem=" & SafeCStr(LineItem))
 		LoadCustFromRS(rs)
 		rs.Close()
 	End Sub
@@ -178,6 +178,7 @@ Public Class CalcLightingInfo
 		LightingType = CShort(rs.Fields("MeasureType").Value - 1)
 		AreaDesc = Trim(SafeCStr(rs.Fields("AreaDescription")))
 		UsageGroup = Trim(SafeCStr(rs.Fields("UsageGroup")))
+		MaybeItemized = (SafeCInt(rs.Fields("MaybeItemized")) <> 0)
 		For i = 0 To 1
 			NumFixtures(i) = SafeCInt(rs.Fields("NumFixtures" & IIf(i = 0, "E", "P")))
 			LampType(i) = SafeCInt(rs.Fields("LampTypeID" & IIf(i = 0, "E", "P")))
