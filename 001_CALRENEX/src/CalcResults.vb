@@ -441,6 +441,7 @@ Public Module CalcResults
             rec.Open("SELECT * FROM Measure WHERE ID=" & CInt(iID), CurDB, ADODB.CursorTypeEnum.adOpenDynamic, _
                      ADODB.LockTypeEnum.adLockPessimistic)
 
+            Try
             If Not rec.EOF Then
 
                 m_ProjectName = rec.Fields("Name").Value
@@ -499,7 +500,9 @@ Public Module CalcResults
                 m_BaseResults.dInteractiveTherms = SafeCDbl(rec.Fields("InteractiveTherm"))
             End If
 
-            rec.Close()
+            Finally
+                rec.Close()
+            End Try
         End Sub
 
         ''' <summary>
@@ -532,8 +535,8 @@ Public Module CalcResults
                 If m_HasEarlyRetirement Then
                     ' The early-retirement amounts are added back so the stored savings are
                     ' totals. They are clamped at zero after the addition.
-                    rec.Fields("SavedKWh").Value = Math.Max(0, Me.SavedKWH + m_EarlyRetirementKWH)
-                    rec.Fields("SavedTherm").Value = Math.Max(0, Me.SavedTherms + m_EarlyRetirementTherms)
+                    rec.Fields("SavedKWh").Value = Math.Max(0, Math.Round(m_SavedKWH) + m_EarlyRetirementKWH)
+                    rec.Fields("SavedTherm").Value = Math.Max(0, Math.Round(m_SavedTherms, 1) + m_EarlyRetirementTherms)
                     ' m_Incentive is read directly, bypassing the Incentive getter, so the BELRAVEL
                     ' super-project rule is applied again here.
                     rec.Fields("Incentive").Value = IIf(bBELRAVELSuper And iDefaultUtility = Utility.BELRAVEL, 0, _
