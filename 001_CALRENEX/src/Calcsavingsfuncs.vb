@@ -252,6 +252,7 @@ Module CalcSavingsFuncs
         rs.Open(sSQL, WorkingDatabase, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockPessimistic)
         If rs.EOF Then
             rs.AddNew()
+            rs.Fields("ID").Value = iID
         End If
         rs.Fields("BuildingType").Value = MeasureData.BldgType
         rs.Fields("City").Value = MeasureData.City
@@ -338,6 +339,8 @@ Module CalcSavingsFuncs
         Else
             sTmp = ""
         End If
+
+        rs.Close()
 
         LookupBldgLetter = sTmp
 
