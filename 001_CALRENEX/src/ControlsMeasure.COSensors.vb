@@ -60,6 +60,7 @@
         With RS
             ' If no row has this ID, m_Site keeps its current values.
             If .EOF Then
+                .Close()
                 Exit Sub
             End If
             With m_Site
@@ -104,9 +105,14 @@
             .dProposedTherms = 0.0
             .dBaselineHourMod = m_Site.AnnualOpHours
             ' kW is annual kWh divided by annual hours, rounded to one decimal.
-            .dBaselineKW = Math.Round(BaseAnnKW / m_Site.AnnualOpHours, 1)
+            If m_Site.AnnualOpHours > 0 Then
+                .dBaselineKW = Math.Round(BaseAnnKW / m_Site.AnnualOpHours, 1)
+                .dProposedKW = Math.Round(ProAnnKW / m_Site.AnnualOpHours, 1)
+            Else
+                .dBaselineKW = 0
+                .dProposedKW = 0
+            End If
             .dBaselineKWH = Math.Round(BaseAnnKW)
-            .dProposedKW = Math.Round(ProAnnKW / m_Site.AnnualOpHours, 1)
             .dProposedKWH = Math.Round(ProAnnKW)
         End With
     End Sub
@@ -221,10 +227,10 @@ Public Class COSensorData
             If Value < 0 Or Value > 8760 Then
                 MsgBox("Annual Operating Hours must be between 0 and 8760", MsgBoxStyle.Exclamation, _
                         "CALRENEX")
+            Else
+                m_AnnualOpHours = Value
+                RaiseEvent AnnualOpHoursChanged(Me, New System.EventArgs)
             End If
-
-            m_AnnualOpHours = Value
-            RaiseEvent AnnualOpHoursChanged(Me, New System.EventArgs)
         End Set
     End Property
 End Class
