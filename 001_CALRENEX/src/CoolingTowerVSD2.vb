@@ -291,6 +291,7 @@ Partial Friend Class CoolingTowerVSD2
             cmbHP.Items.Add(rs.Fields("HP").Value)
             rs.MoveNext()
         Loop
+        rs.Close()
 
     End Sub
     Private Sub ReloadSpeed()
@@ -304,11 +305,12 @@ Partial Friend Class CoolingTowerVSD2
 
         cmbSpeed.Items.Clear()
         dbs = GlobalVars.WorkingDatabase
-        rs = dbs.Execute("SELECT DISTINCT RPM FROM EPACTEfficiency WHERE HP=" & CurHP & " ORDER BY RPM")
+        rs = dbs.Execute("SELECT DISTINCT RPM FROM EPACTEfficiency WHERE HP=" & CurHP.ToString(System.Globalization.CultureInfo.InvariantCulture) & " ORDER BY RPM")
         Do Until rs.EOF
             cmbSpeed.Items.Add(rs.Fields("RPM").Value)
             rs.MoveNext()
         Loop
+        rs.Close()
 
         ' The previous speed is restored after the rebuild. If the new HP has no such RPM, the
         ' drop-down list stays unselected.
