@@ -136,7 +136,7 @@ Partial Module DatabaseFuncs
     Function LookupMeasureCalcMethodStr(ByRef iMeasureID As Short) As String
         If iProjectYear >= 2004 Then
             ' Early Retirement will show as Install Type
-            If LookupIntegerField("EarlyRetirement", "Measure", "ID=" & iMeasureID, 0) > 0 Then
+            If LookupIntegerField("EarlyRetirement", "Measure", "ID=" & iMeasureID, 0) <> 0 Then
                 LookupMeasureCalcMethodStr = "Early Retirement"
             Else
                 LookupMeasureCalcMethodStr = CalcMethodID2Name(LookupIntegerField("CalcMethodID", "Measure", "ID=" & iMeasureID, -1))
@@ -459,8 +459,8 @@ Partial Module DatabaseFuncs
             End If
         Else
             ' Removes the "name," form first, then any bare name that has no trailing comma.
-            missing = VB.Replace(missing, sFormName & ",", "")
-            missing = VB.Replace(missing, sFormName, "")
+            missing = VB.Mid(VB.Replace("," & missing, "," & sFormName & ",", ","), 2)
+            If VB.Right("," & missing, VB.Len(sFormName) + 1) = "," & sFormName Then missing = VB.Left(missing, VB.Len(missing) - VB.Len(sFormName))
         End If
 
         ' Single quotes are doubled so the stored list survives being embedded in the SQL literal.
