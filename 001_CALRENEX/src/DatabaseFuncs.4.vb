@@ -659,7 +659,7 @@ Partial Module DatabaseFuncs
         Dim SQLstring As String
 
         ' Call SQL deleted statement
-        SQLstring = "DELETE m.*, pm.* FROM Measure m, ProjectMeasure pm WHERE m.ID = pm.MeasureID AND pm.ProjectID = " & CStr(0) & " AND m.Name = "
+        SQLstring = "DELETE m.*, pm.* FROM Measure m, ProjectMeasure pm WHERE m.ID = pm.MeasureID AND pm.ProjectID = " & CStr(0) & " AND (m.Name IS NULL OR m.Name = '')"
 
         With FinalDatabase
             .Execute(SQLstring)
