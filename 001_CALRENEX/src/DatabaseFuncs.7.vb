@@ -199,6 +199,7 @@ Partial Module DatabaseFuncs
 			If Not objBoilerEntry.EOF Then
 				'Data already exists
 				CreateBoilerEntry = -1
+				objBoilerEntry.Close()
 				Exit Function
 			End If
 			objBoilerEntry.AddNew()
@@ -517,6 +518,7 @@ Partial Module DatabaseFuncs
         If Not objMeasureEntry.EOF Then
             'Data already exists
             CreateMeasureEntry = -1
+            objMeasureEntry.Close()
             Exit Function
         End If
         objMeasureEntry.AddNew()
@@ -540,6 +542,7 @@ Partial Module DatabaseFuncs
 
         'Set defaults in the table
         SetInitialMeasureMissingData(iMeasID, iMeasType, iCalcMethod)
+        objMeasureEntry.Close()
 
         CreateMeasureEntry = iMeasID
     End Function
