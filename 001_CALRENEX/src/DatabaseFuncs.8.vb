@@ -96,7 +96,7 @@ Partial Module DatabaseFuncs
         iCustomBldgType = LookupIntegerField("ID", "BuildingType", "Name='Custom'", -1, Nothing)
         rs = New Recordset
         'BuildingDef
-        rs.Open("SELECT * FROM BuildingDef", FinalDatabase, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
+        rs.Open("SELECT * FROM BuildingDef ORDER BY ID", FinalDatabase, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
         ' The base building is read from WorkingDatabase, while the new row is written to
         ' FinalDatabase.
         rsTemp = WorkingDatabase.Execute("SELECT * FROM BuildingDef WHERE ID=" & iBaseBldg)
