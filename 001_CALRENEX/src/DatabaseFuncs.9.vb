@@ -87,6 +87,8 @@ Partial Module DatabaseFuncs
 			Next oField
 			rs.Update()
 		End If
+		rs.Close()
+		rs = Nothing
 		
 	End Sub
 	
