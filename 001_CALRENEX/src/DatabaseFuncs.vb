@@ -56,6 +56,7 @@ Partial Module DatabaseFuncs
 		Else
 			Dim tmpConn As New ADODB.Connection
 			'Open the DB, copied from ConnectToDB
+			On Error Resume Next
 			tmpConn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sDbFile & ";Mode=Share Deny Read|Share Deny Write;Persist Security Info=False")
 			If Err.Number Then
 				tmpConn.Open("Provider=Microsoft.Jet.OLEDB.3.51;Data Source=" & sDbFile & ";Mode=Share Deny Read|Share Deny Write;Persist Security Info=False")
@@ -326,12 +327,12 @@ Partial Module DatabaseFuncs
 			Else
 				rsSql = DBConn.Execute(sSql)
 			End If
-			If rsSql.EOF Then
+			If rsSql.EOF OrElse IsDBNull(rsSql.Fields(0).Value) Then
 				LookupStringField = sDefault
 			Else
 				If IsStringType(rsSql.Fields(0).Type) Then
 					' The value is converted to String whatever the column type. A Null value
-					' fails that conversion and ends in the Catch, so Null returns sDefault.
+					' is caught before that conversion, so Null returns sDefault.
 					LookupStringField = rsSql.Fields(0).Value
 				Else
 					LookupStringField = rsSql.Fields(0).Value
