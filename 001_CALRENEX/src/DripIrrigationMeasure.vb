@@ -90,7 +90,7 @@ Public Class DripIrrigationMeasure
 
         strQuery = "SELECT * FROM DripIrrigationMeasure WHERE ID =" & iID
         RsCust.Open(strQuery, WorkingDatabase, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
-        If RsCust.EOF Then Exit Sub
+        If RsCust.EOF Then RsCust.Close() : Exit Sub
 
         With m_Site
             .Manufacturer = Trim(RsCust.Fields("Manufacturer").Value)
@@ -160,9 +160,9 @@ Public Class DripIrrigationMeasure
                 .CropType = RsCust.Fields("CropType").Value
                 .CropName = RsCust.Fields("CropName").Value
                 .CropArea = RsCust.Fields("CropArea").Value
-                ' Formatting to a short date and converting back drops any time of day.
-                .PlantingDate = Format(CDate(RsCust.Fields("PlantingDate").Value), "M/d/yy")
-                .HarvestDate = Format(CDate(RsCust.Fields("HarvestDate").Value), "M/d/yy")
+                ' Taking only the date part drops any time of day.
+                .PlantingDate = CDate(RsCust.Fields("PlantingDate").Value).Date
+                .HarvestDate = CDate(RsCust.Fields("HarvestDate").Value).Date
                 .SoilType = RsCust.Fields("SoilType").Value
                 .ExABMethod = RsCust.Fields("ExInitalAB").Value
                 .ExBCMethod = RsCust.Fields("ExRapidBC").Value
@@ -268,13 +268,13 @@ Public Class DripIrrigationMeasure
 
         dbl = 0.0#
         ' One NaN phase makes the whole sum NaN, so the entire total is reported as 0.
-        If Double.IsNaN(dblExKWH) Then
+        If Double.IsNaN(dblExKWH) OrElse Double.IsInfinity(dblExKWH) Then
             dblExKW = 0.0#
         Else
             dblExKW = dblExKWH
         End If
         dbl = 0.0#
-        If Double.IsNaN(dblPrKWH) Then
+        If Double.IsNaN(dblPrKWH) OrElse Double.IsInfinity(dblPrKWH) Then
             dblPrKW = 0.0#
         Else
             dblPrKW = dblPrKWH
