@@ -357,6 +357,9 @@ Module EarlyRetirement
 							End Select
 
 							MsgResult = GetTextInput("What year was the existing unit last overhauled or rebuilt?", CStr(m_YearRebuilt), Nothing, "", Reply, 0)
+							If MsgResult <> MsgBoxResult.Ok Then
+								Exit Select
+							End If
 
 							m_YearRebuilt = SafeCInt(Reply)
 						Else
@@ -469,6 +472,9 @@ Module EarlyRetirement
 						End Select
 
 						MsgResult = GetTextInput("What year was the existing unit last overhauled or rebuilt?", CStr(m_YearRebuilt), Nothing, "", Reply, 0)
+						If MsgResult <> MsgBoxResult.Ok Then
+							Exit Select
+						End If
 						m_YearRebuilt = SafeCInt(Reply)
 
 					Else
