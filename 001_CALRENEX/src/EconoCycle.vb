@@ -41,6 +41,9 @@ Module EconoCycle
 		
 		Rs = WorkingDatabase.Execute(sSQL)
 		
+		If Rs.EOF Then
+			CurData = New EconoCycleInfo
+		Else
         CurData.Size = SafeCDbl(Rs.Fields("RatedCap"))
         CurData.NumUnits = SafeCInt(Rs.Fields("NumUnits"))
         CurData.Efficiency = SafeCDbl(Rs.Fields("Efficiency"))
@@ -48,6 +51,7 @@ Module EconoCycle
         CurData.SysType = SafeCInt(Rs.Fields("SysType"))
         CurData.Modulating = SafeCInt(Rs.Fields("Modulating"))
         CurData.EconoType = SafeCInt(Rs.Fields("EconoType"))
+		End If
 		Rs.Close()
 	End Sub
 	
