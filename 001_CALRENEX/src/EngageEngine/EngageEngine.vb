@@ -1018,7 +1018,7 @@ Namespace EngageEngine
 
 					btuFactor = SafeCDbl(rs.Fields("Efficiency"))
 					newUnits = CType(SafeCInt(rs.Fields("EffType")), GlobalVars.EfficiencyUnits)
-					newEffUnits = CType(LookupIntegerField("EffUnits", "CoolSystemType", "ID=" & EngageMeasure.ToString, 0, Nothing), GlobalVars.EfficiencyUnits)
+					newEffUnits = CType(LookupIntegerField("EffUnits", "CoolSystemType", "ID=" & BaselineHVACType.ToString, 0, Nothing), GlobalVars.EfficiencyUnits)
 					BaselineEfficiency = CSng(ConvertEff(btuFactor, newUnits, newEffUnits))
 					BaselineHeatEfficiency = CSng(SafeCDbl(rs.Fields("HeatEff")))
 					ProposedEfficiency = BaselineEfficiency
@@ -1279,6 +1279,7 @@ Namespace EngageEngine
 
 				rs.MoveNext()
 			Loop
+			rs.Close()
 
 			' get the building level info
 			If ldata > 0 Then
