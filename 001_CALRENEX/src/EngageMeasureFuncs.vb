@@ -9,8 +9,8 @@ Module EngageMeasureFuncs
     ''' </summary>
     Private SPCMeasID As Integer
     ''' <summary>
-    ''' Set by the split-system saves and read by SaveMeasureResults and UpdateMeasureYrBuilt; they
-    ''' keep their values between calls.
+    ''' Cleared by SaveEngageMeasure, set by the split-system and chiller saves, and read by
+    ''' SaveMeasureResults and UpdateMeasureYrBuilt; they keep their values between calls.
     ''' </summary>
     Private yrManufactured As Integer = 0
     Private bOverhauled As Boolean = False
@@ -24,7 +24,7 @@ Module EngageMeasureFuncs
         Dim oBWPrototype As System.IO.BinaryWriter
         Dim oFSPrototype As System.IO.FileStream
         Dim arr() As Byte
-        Dim AccessRecordset As Recordset
+        Dim AccessRecordset As Recordset = Nothing
 
         ' FileMode.Create replaces any existing file. The project folder under ProjectPath must
         ' already exist, as made by CreateProjectDirectory.
@@ -40,7 +40,7 @@ Module EngageMeasureFuncs
                 arr = AccessRecordset.Fields("ProjectData").Value
             End If
             'write the bytes from the database to disk
-            oBWPrototype.Write(arr)
+            If arr IsNot Nothing Then oBWPrototype.Write(arr)
             'close 
             AccessRecordset.Close()
             AccessRecordset = Nothing
@@ -49,6 +49,11 @@ Module EngageMeasureFuncs
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If AccessRecordset IsNot Nothing AndAlso AccessRecordset.State = ObjectStateEnum.adStateOpen Then AccessRecordset.Close()
+            oBWPrototype.Close()
+            oFSPrototype.Close()
+            If arr Is Nothing Then IO.File.Delete(ProjectPath & "\" & ProjectName & "\" & ProjectName & ".spc08")
         End Try
     End Sub
 
@@ -57,6 +62,9 @@ Module EngageMeasureFuncs
     ''' </summary>
     Public Sub SaveEngageMeasure(ByRef Project As BuildingProject)
 
+        yrManufactured = 0
+        bOverhauled = False
+        iYearRebuilt = 0
         ' A measure type not listed here saves nothing in this routine.
         Select Case DatabaseFuncs.LookupMeasureType(SPCMeasureID)
             Case GlobalVars.MeasureType.TYPE_COOLING_TOWER_VSD_ENGAGE
@@ -288,7 +296,7 @@ Module EngageMeasureFuncs
 
     ''' <summary>
     ''' Builds the result record from the building results and the years left by the last
-    ''' split-system save, then saves it under the current measure.
+    ''' SaveEngageMeasure call, then saves it under the current measure.
     ''' </summary>
     Private Sub SaveMeasureResults(ByRef Project As BuildingProject)
         Dim CalcRes As New CalcResults.CALC_RESULTS2
@@ -302,8 +310,8 @@ Module EngageMeasureFuncs
         CalcRes.BaselineKWH = BldRes.SPCBaselineKWh
         CalcRes.BaselineTherms = BldRes.SPCBaselineTherms
 
-        ' These hold whatever the last split-system save in this session left, and they stay 0
-        ' until one has run.
+        ' These hold the years set by the last SaveEngageMeasure call, and they stay 0 for
+        ' measures without years.
         CalcRes.YearBuilt = yrManufactured
         CalcRes.YearRebuilt = iYearRebuilt
 
@@ -447,6 +455,8 @@ Module EngageMeasureFuncs
         rs.Close()
 
         ' save the conditions to the calc results
+        yrManufactured = lsv.IntChlr_ManufacYr.Value
+        iYearRebuilt = lsv.IntChlr_OverhaulYr.Value
         res.YearBuilt = lsv.IntChlr_ManufacYr.Value
         res.YearRebuilt = lsv.IntChlr_OverhaulYr.Value
         res.SaveMeasureResults(SPCMeasureID, WorkingDatabase)
