@@ -183,7 +183,7 @@ Friend Class FanSystem1
             sTmp = Mid(sTmp, 2)
             sTmp = vbCrLf & vbTab & Replace(sTmp, ",", vbCrLf & vbTab)
             ' These are warnings only: "Yes" goes on with the values as entered.
-            iResult = MsgBox(sErrText & sTmp & sContinueText, MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, "CALRENEX")
+            iResult = MsgBox(sErrText & sTmp & sContinueText, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "CALRENEX")
             CheckFields = (iResult = MsgBoxResult.Yes)
         Else
             CheckFields = True
