@@ -255,7 +255,7 @@ Public Class FanSystem2
 
         lblSystemMaxFlow.Text = Format(_MeasureInfo.DesignMaxFlow, "#,000") & IIf(_MeasureInfo.Exhaust, " (System Exhaust Flow)", " (System Design Flow)")
         ' Left blank when the measure has no design flow above zero.
-        lblSystemMaxFlow.Text = IIf(_MeasureInfo.DesignMaxFlow > 0, Format(_MeasureInfo.DesignMaxFlow, "#,000") & " (System Design Flow)", "")
+        lblSystemMaxFlow.Text = IIf(_MeasureInfo.DesignMaxFlow > 0, Format(_MeasureInfo.DesignMaxFlow, "#,000") & IIf(_MeasureInfo.Exhaust, " (System Exhaust Flow)", " (System Design Flow)"), "")
         lblDriveMotorHP.Text = IIf(_FanInfo.DriveMotor.Size = 0, "", Format(_FanInfo.DriveMotor.Size, "#,##0"))
     End Sub
 
@@ -522,6 +522,8 @@ Public Class FanSystem2
                 ' _FanNum = i. For example, finishing fan 0 gives i = 1, FanNum = 2 and _FanNum =
                 ' 1. The setter only swaps _FanInfo and the header text.
                 FanNum = i + 1 'FanNum handles conversion to/from nth-based array
+                txtTotalStaticPressure.Text = ""
+                FanSysMeasure = _MeasureInfo
 
             Else
 
