@@ -133,7 +133,7 @@ Public Class FanSystemFormatter
                 ' again for its own format info.
                 Return CType(arg, IFormattable).ToString(formatStr, formatProvider)
             Else
-                Return arg.ToString
+                If arg IsNot Nothing Then Return arg.ToString
             End If
         End If
         Return ""
