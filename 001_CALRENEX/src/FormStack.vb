@@ -40,6 +40,8 @@ Module FormStack
 						
 				    Case SubmittalLevel.SUBMIT_1YEAR
 					sMsg = sMsg & "a detailed operational analysis of the equipment as specified in the M&V plan and as required "
+				    Case Else
+					Exit Sub
 			End Select
 			
 			sMsg = sMsg & "in Section 3. Measurement & Verification of the California's " & CStr(iProjectYear) & " Statewide Customized Offering Procedures Manual."
