@@ -63,17 +63,9 @@ Partial Friend Class frmLighting1
 
         'Save selection:
         iCurItem = CShort(cmbLineItem.SelectedIndex + 1)
-        ' There is no earlier item before item 1 and no later item after item 20.
-        If iCurItem = 1 Then
-            SpcNavBar1.BackEnabled = False
-        Else
-            SpcNavBar1.BackEnabled = True
-        End If
-        If iCurItem = 20 Then
-            SpcNavBar1.NextEnabled = False
-        Else
-            SpcNavBar1.NextEnabled = True
-        End If
+        ' Back and Next move between pages, so they stay available for every line item.
+        SpcNavBar1.BackEnabled = True
+        SpcNavBar1.NextEnabled = True
 
         'Display current info:
         If iCurItem > 0 Then
