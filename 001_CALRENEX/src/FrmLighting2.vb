@@ -213,12 +213,12 @@ Friend Class frmLighting2
     End Sub
 
     ''' <summary>
-    ''' Switches the current line item between standard and custom entry. sLampType is Static, so a
-    ''' single saved lamp type is shared by all line items for the life of the form.
+    ''' Switches the current line item between standard and custom entry. sLampType is Static and
+    ''' keeps one saved lamp type per line item for the life of the form.
     ''' </summary>
     Private Sub cmbFixType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbFixType.SelectedIndexChanged
         ' Event handler for cmbFixType control
-        Static sLampType As Short
+        Static sLampType(20) As Short
 
         If iFixType <> cmbFixType.SelectedIndex Then
             iFixType = cmbFixType.SelectedIndex
@@ -231,7 +231,7 @@ Friend Class frmLighting2
                 If bLoading = False Then
                     ' The restore is skipped while loading, so refilling the controls cannot
                     ' overwrite the stored lamp type with the saved one.
-                    CurInfo(iCurItem).LampType(iExisting) = sLampType
+                    CurInfo(iCurItem).LampType(iExisting) = sLampType(iCurItem)
                 End If
                 'Shut off the text-boxes, display the drop-down boxes
                 cmbLampType.Visible = True
@@ -254,7 +254,7 @@ Friend Class frmLighting2
             Case 1      'Custom fixture
                 'Set LampType to special "custom fixture" code and save current
                 'Lamp Type
-                If CurInfo(iCurItem).LampType(iExisting) <> 999 Then sLampType = CurInfo(iCurItem).LampType(iExisting)
+                If CurInfo(iCurItem).LampType(iExisting) <> 999 Then sLampType(iCurItem) = CurInfo(iCurItem).LampType(iExisting)
                 ' 999 is the custom-fixture code. cmbLineItem_SelectedIndexChanged and DisplayRow
                 ' use it to take the Custom values instead of the lookup tables.
                 CurInfo(iCurItem).LampType(iExisting) = 999   'Error return from LookupLampType
@@ -1152,9 +1152,9 @@ Friend Class frmLighting2
             MsgBox("There has been an internal error.  It is strongly recommended that you restart the program.", vbCritical, "CALRENEX")
         Else
             ' Only a real change marks the form modified.
-            If CurInfo(iCurItem).WattsPerFix(iExisting) <> SafeCInt(lblWattsPerFix.Text) Then
+            If CurInfo(iCurItem).WattsPerFix(iExisting) <> SafeCDbl(lblWattsPerFix.Text) Then
                 bModified = True
-                CurInfo(iCurItem).WattsPerFix(iExisting) = SafeCInt(lblWattsPerFix.Text)
+                CurInfo(iCurItem).WattsPerFix(iExisting) = SafeCDbl(lblWattsPerFix.Text)
             End If
             gridSummary.set_TextMatrix(iCurItem, 7, SafeCStr(CurInfo(iCurItem).WattsPerFix(iExisting)))
         End If
@@ -1270,9 +1270,9 @@ Friend Class frmLighting2
         If iCurItem <= 0 Then
             MsgBox("There has been an internal error.  It is strongly recommended that you restart the program.", vbCritical, "CALRENEX")
         Else
-            If SafeCInt(txtOpHours.Text) <> CurInfo(iCurItem).OpHours(iExisting) Then
+            If SafeCDbl(txtOpHours.Text) <> CurInfo(iCurItem).OpHours(iExisting) Then
                 bModified = True
-                CurInfo(iCurItem).OpHours(iExisting) = SafeCInt(txtOpHours.Text)
+                CurInfo(iCurItem).OpHours(iExisting) = SafeCDbl(txtOpHours.Text)
             End If
             gridSummary.set_TextMatrix(iCurItem, 8, SafeCStr(CurInfo(iCurItem).OpHours(iExisting)))
         End If
