@@ -307,6 +307,8 @@ Module GenMeasureFuncs
 
                 rsProjMeasures.MoveNext()
             Loop
+            rsProjMeasures.Close()
+            rsProjMeasures = Nothing
 
 
         End With
