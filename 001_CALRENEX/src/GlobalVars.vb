@@ -28,7 +28,7 @@ Public Module GlobalVars
     Public LabelBackColor() As Color = {Color.FromArgb(255, 192, 255, 255), Color.FromArgb(255, 7, 121, 141), Color.FromArgb(255, 192, 255, 255), Color.FromArgb(255, 238, 225, 193)}
     Public LabelForeColor() As Color = {Color.FromArgb(255, 0, 0, 0), Color.FromArgb(255, 255, 255, 255), Color.FromArgb(255, 0, 0, 0), Color.FromArgb(255, 0, 0, 0)}
     Public LabelResultBackColor() As Color = {Color.FromArgb(255, 224, 224, 224), Color.FromArgb(255, 224, 224, 224), Color.FromArgb(255, 224, 224, 224), Color.FromArgb(255, 189, 187, 133)}
-    Public HeaderFooterBackColor() As Color = {Color.FromArgb(225, 0, 192, 192), Color.FromArgb(255, 255, 182, 25), Color.FromArgb(255, 0, 192, 192), Color.FromArgb(255, 173, 149, 0)}
+    Public HeaderFooterBackColor() As Color = {Color.FromArgb(255, 0, 192, 192), Color.FromArgb(255, 255, 182, 25), Color.FromArgb(255, 0, 192, 192), Color.FromArgb(255, 173, 149, 0)}
     ''' <summary>
     ''' These are embedded resource names, including the namespace prefix and spaces, and must match
     ''' exactly. This array has six entries while the colour arrays have four.
