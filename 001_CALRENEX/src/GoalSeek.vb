@@ -94,11 +94,11 @@ Class GoalSeek
 
         'CCT Modificaiton ****
         If isFanVSD Then
-            dPrevY = FanVSDGoalCalc(oDummy)
+            dPrevY = FanVSDGoalCalc(dPrevX)
         ElseIf isEstFlow Then
-            dPrevY = EstFanFlowGoalCalc(oChangeCell, oDummy, oResultCell)
+            dPrevY = EstFanFlowGoalCalc(oChangeCell, dPrevX, oResultCell)
         ElseIf isFanMeasure Then
-            dPrevY = FanFlowGoalCalc(oChangeCell, oDummy, oResultCell)
+            dPrevY = FanFlowGoalCalc(oChangeCell, dPrevX, oResultCell)
         ElseIf bIsVSD = True Then
             dPrevY = vsdGoalCalc(oChangeCell, dPrevX, oResultCell)
         Else
