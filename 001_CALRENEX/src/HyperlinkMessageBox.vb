@@ -20,7 +20,7 @@ Public Class HyperlinkMessageBox
         Me.Icon = frmStartScreen.DefInstance.Icon
 
         If Not (par Is Nothing) Then
-            Me.Parent = par
+            Me.Owner = par
             Me.CenterToParent()
         Else
             Utils.PositionForm(Me, True)
