@@ -155,6 +155,8 @@ Module Import
         ' Leaves 100% visible briefly before returning.
         Sleep(0.25)
 
+        DoImport = True
+
 ExitImport: 
 
     End Function
@@ -165,13 +167,16 @@ ExitImport:
     '---------------------------------------------------------------------------------------
     '
     Public Function Sleep(ByRef dNumSeconds As Double)
-        ' Busy-waits on Timer seconds while DoEvents keeps the form responsive. Example: Timer
+        ' Polls Timer seconds while DoEvents keeps the form responsive. Example: Timer
         ' 100.0 with 0.25 loops until 100.25.
         Dim dStart As Double
+        Dim dBegin As Double
         
-        dStart = DateAndTime.Timer + dNumSeconds
-        Do While DateAndTime.Timer < dStart
+        dBegin = DateAndTime.Timer
+        dStart = dBegin + dNumSeconds
+        Do While DateAndTime.Timer < dStart And DateAndTime.Timer >= dBegin
             System.Windows.Forms.Application.DoEvents()
+            System.Threading.Thread.Sleep(10)
         Loop
         
     End Function
@@ -370,7 +375,7 @@ SkipIncrement:
         ' references that have a BuildingDetail row. Calls passing True clear the array first;
         ' calls passing False append without duplicates.
         Call ImpLoadIDsMulti(iID.BuildingDetail, "BoilerMeasure bm, BuildingDetail bd", ImportConn, iID.Measure, "BuildingDetail", "(bm.BuildingDetail = bd.ID) AND bm.ID", True)
-        Call ImpLoadIDsMulti(iID.BuildingDetail, "BoilerDetail bm, BuildingDetail bd", ImportConn, iID.Measure, "BuildingDetail", "(bm.BuildingDetail = bd.ID) AND bm.ID", True)
+        Call ImpLoadIDsMulti(iID.BuildingDetail, "BoilerDetail bm, BuildingDetail bd", ImportConn, iID.Measure, "BuildingDetail", "(bm.BuildingDetail = bd.ID) AND bm.ID", False)
         Call ImpLoadIDsMulti(iID.BuildingDetail, "HVACMeasure hm, BuildingDetail bd", ImportConn, iID.Measure, "BuildingDetail", "(hm.BuildingDetail = bd.ID) AND hm.ID", False)
         Call ImpLoadIDsMulti(iID.BuildingDetail, "EconoCycleMeasure em, BuildingDetail bd", ImportConn, iID.Measure, "BuildingDetail", "(em.BuildingDetail = bd.ID) AND em.ID", False)
         Call ImpLoadIDsMulti(iID.BuildingDetail, "VSDMeasure vm, BuildingDetail bd", ImportConn, iID.Measure, "BuildingDetail", "(vm.BuildingDetail = bd.ID) AND vm.ID", False)
@@ -436,6 +441,7 @@ SkipIncrement:
                 i = i + 1
                 rsImp.MoveNext()
             Loop
+            rsImp.Close()
         Else
             NewBuildingID = getNewID("BuildingDef", ExportConn)
             ' Only building types with an ID above 17 get a new ID and a name from the import
@@ -1562,6 +1568,7 @@ ExitFalse:
             rsMeasure.Fields("MeasureID").Value = NewMeasureID
             rsMeasure.Update()
         End If
+        rsMeasure.Close()
 
     End Function
     
