@@ -793,10 +793,10 @@ Friend Module IncentiveFuncs
 
                         If EndUseType1 = EndUseType.PEAK_LIGHTING Then
                             ' BELRAVEL 2004 peak lighting has only 15% incentive , 100% cap
-                            If Incentive > Cost Then TotalAdjustment = TotalAdjustment + (Incentive - Cost)
+                            If Incentive + ItemizedIncentive > Cost Then TotalAdjustment = TotalAdjustment + (Incentive + ItemizedIncentive - Cost)
                         Else
                             ' Other measures have 100% incentive, some% cap
-                            If Incentive > Cost * CostCap Then TotalAdjustment = TotalAdjustment + (Incentive - (Cost * CostCap))
+                            If Incentive + ItemizedIncentive > Cost * CostCap Then TotalAdjustment = TotalAdjustment + (Incentive + ItemizedIncentive - (Cost * CostCap))
                         End If
 
                         oRs.MoveNext()
@@ -1123,7 +1123,7 @@ Friend Module IncentiveFuncs
             ' Get lighting savings that expirced in 2003 (and on, but not sure if that happens, make sure such a situation is addressed).
             If bIsValidPeakLighting(iProjID) Then
                 sSQL = "SELECT SUM(m.SavedKWh) FROM Measure m, ProjectMeasure pm, LightingDetail ld, ComprehensiveLightingTest clt "
-                sSQL = sSQL & "WHERE m.ID = pm.MeasureID AND (m.MeasureTypeID=" & MeasureType.TYPE_LIGHTING & " OR m.MeasureTypeID<>" & MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING & ") AND pm.ProjectID =" & iProjID
+                sSQL = sSQL & "WHERE m.ID = pm.MeasureID AND (m.MeasureTypeID=" & MeasureType.TYPE_LIGHTING & " OR m.MeasureTypeID=" & MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING & ") AND pm.ProjectID =" & iProjID
                 sSQL = sSQL & " AND ld.ID = m.ID AND ld.LineItem=1 AND ld.LampTypeIDE=clt.LampTypeIDE AND ld.LampTypeIDP=clt.LampTypeIDP"
                 sSQL = sSQL & " AND m.CalcMethodID <> " & CalcMethod.METHOD_PRESCRIBED
             Else
@@ -1280,7 +1280,7 @@ Friend Module IncentiveFuncs
         sSQL = "SELECT ym.SavedKWh as ActSavings, m.SavedKWh as EstSavings"
         ' The rate per kWh comes from the estimated measure, so actual Year 1 savings are paid
         ' at the estimated price.
-        sSQL = sSQL & ", (m.Incentive/m.SavedKWh) as IncentRate"
+        sSQL = sSQL & ", m.Incentive as EstIncentive"
         sSQL = sSQL & " FROM Year1Measure ym, Measure m, ProjectMeasure pm "
         sSQL = sSQL & " WHERE pm.ProjectID = " & iProjID & " AND m.ID = pm.MeasureID AND ym.ID = m.ID"
         RecordSet = WorkingDatabase.Execute(sSQL)
@@ -1289,7 +1289,7 @@ Friend Module IncentiveFuncs
         While Not RecordSet.EOF
             curYear1kWhSavings = SafeCDbl(RecordSet.Fields("ActSavings"))
             curEstkWhSavings = SafeCDbl(RecordSet.Fields("EstSavings"))
-            curIncentRate = SafeCDbl(RecordSet.Fields("IncentRate"))
+            If curEstkWhSavings <> 0 Then curIncentRate = SafeCDbl(RecordSet.Fields("EstIncentive")) / curEstkWhSavings Else curIncentRate = 0
 
             ' Year 1 savings above 110% of the estimate earn no extra incentive. For example,
             ' an estimate of 1000 kWh, actual savings of 1200 kWh and a rate of 0.1 pay for
