@@ -176,9 +176,14 @@ Public Class LowSHGCWindows1
             ' The building ID is found by its description. A quote inside the description is
             ' doubled so the SQL literal stays intact.
             .BuildingTypeID = LookupIntegerField("ID", "EngageSymbols", "Description='" & Replace(CStr(cboBuildingType.SelectedItem), "'", "''") & "'")
-            ' An HVAC item must be selected and must expose ID. CheckFatal enforces the selection
-            ' only on the Next path; Home, Save and Finish call this directly.
-            .HVACSystemTypeID = cmbHVACSystemType.SelectedItem.ID
+            ' A selected HVAC item must expose ID; with none selected, 0 is stored, which LoadData
+            ' shows as unselected. CheckFatal enforces the selection only on the Next path; Home,
+            ' Save and Finish call this directly.
+            If cmbHVACSystemType.SelectedItem IsNot Nothing Then
+                .HVACSystemTypeID = cmbHVACSystemType.SelectedItem.ID
+            Else
+                .HVACSystemTypeID = 0
+            End If
             .WindowProperties(0, 0)(LowSHGCWindowsMeasureFuncs.DirectionType.NORTH) = IIf(cbxExisting1North.Checked, 1, 0)
             .WindowProperties(0, 0)(LowSHGCWindowsMeasureFuncs.DirectionType.SOUTH) = IIf(cbxExisting1South.Checked, 1, 0)
             .WindowProperties(0, 0)(LowSHGCWindowsMeasureFuncs.DirectionType.EAST) = IIf(cbxExisting1East.Checked, 1, 0)
