@@ -184,9 +184,9 @@ Public Class LowSHGCWindows2
 
     Private Sub SaveData()
         ' The saved incentive is recomputed from SavingsRes rather than read from the labels, and
-        ' these differences are not floored at zero as they are in CalcSavings. Therms zeroed in
+        ' these differences are floored at zero as they are in CalcSavings. Therms zeroed in
         ' CalcSavings for BELRAVEL are already zero here, so that utility saves no gas incentive.
-        SaveMeasureResults(iCurMeasureID, SavingsRes, fKWhIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH) + fThermIncentRate * (SavingsRes.dBaselineTherms - SavingsRes.dProposedTherms))
+        SaveMeasureResults(iCurMeasureID, SavingsRes, fKWhIncentRate * System.Math.Max(SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH, 0) + fThermIncentRate * System.Math.Max(SavingsRes.dBaselineTherms - SavingsRes.dProposedTherms, 0))
 
     End Sub
 
