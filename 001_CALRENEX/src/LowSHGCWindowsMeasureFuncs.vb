@@ -102,6 +102,7 @@ Public Class LowSHGCWindowsMeasure
             'Perform additional actions related to loading from the class measure table
             BuildingTypeID = SavedSimpleField
             HVACSystemTypeID = CInt(GetSavedClassField("HVAC_SYS_TYPE_ID"))
+            TotalWindowArea = CDbl(GetSavedClassField("TOT_WINDOW_AREA"))
 
             ' Detail field layout: 0 is the performance data index, 1 the Ufactor, 2 the SHGC, and
             ' 3 to 6 the direction flags. SaveToDatabase writes the same layout, so change both
@@ -160,7 +161,7 @@ Public Class LowSHGCWindowsMeasure
     Public Overrides Function LoadList(ByVal iProjSponID As Integer, ByVal iSiteID As Integer) As XArray.ItemInfo()
         Dim sAllowedMeasTypes(0) As String
         Dim typeItems() As ItemInfo
-        sAllowedMeasTypes(0) = "CLASS MEASURE NAME"
+        sAllowedMeasTypes(0) = CLASS_MEASURE_NAME
         typeItems = AllowableShells(CLASS_MEASURE_NAME, iProjSponID, iSiteID, sAllowedMeasTypes)
 
         Return (typeItems)
