@@ -93,7 +93,7 @@ Public Module MarketTransformationFuncs
 
         'Return incentive
         Return LookupFloatField("(Incentive + IncentiveAdder) as Incentive", " IncentiveRates, IncentiveProgram", _
-                                "IncentiveRates.IncentiveProgramID = IncentiveProgram.ID and ProgramTypeID = " & iProgramTypeID & " and EndUseTypeID =" & EndUseId & " and IncentiveProgramID='" & iDefaultIncentiveProgram, 0, Nothing)
+                                "IncentiveRates.IncentiveProgramID = IncentiveProgram.ID and ProgramTypeID = " & iProgramTypeID & " and EndUseTypeID =" & EndUseId & " and IncentiveProgramID=" & iDefaultIncentiveProgram, 0, Nothing)
 
     End Function
 
