@@ -101,13 +101,14 @@ Module MnVFuncs
 				sNumList = "0"
 			End With
 		End If
+		rs.Close()
 		For J = 1 To UBound(CurInfo.PopSizes)
 			CurInfo.PopSizes(J) = 0
 		Next J
 		' Token J goes to PopSizes(J + 1). Non-numeric tokens, including the blank last token
-		' SaveMnVInfo writes, load as 0. Values must fit in a Short.
+		' SaveMnVInfo writes, load as 0; tokens past slot 25 are dropped. Values must fit in a Short.
 		vTokens = Split(sNumList, ",")
-		For J = 0 To UBound(vTokens)
+		For J = 0 To Math.Min(UBound(vTokens), UBound(CurInfo.PopSizes) - 1)
 			If IsNumeric(vTokens(J)) Then
 				CurInfo.PopSizes(J + 1) = CShort(vTokens(J))
 			Else
@@ -133,6 +134,7 @@ Module MnVFuncs
 		rs.Open(sQuery, WorkingDatabase, 2, 2)
 		If rs.EOF Then
 			rs.AddNew()
+			rs.Fields("ID").Value = iMeasureID
 		End If
 		
 		' A space is appended to every text field and stripped again by Trim on load.
@@ -191,6 +193,7 @@ Module MnVFuncs
 		Else
 			LookupMVDetailText = ""
 		End If
+		rs.Close()
 	End Function
 	
 	''' <summary>
