@@ -260,7 +260,7 @@ Public Class PeakIncentive
 	End Sub
 	Private Sub txtQualRed_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtQualRed.TextChanged
 		
-		GlobalVars.bModified = True
+		If Not GlobalVars.bModifiedInit Then GlobalVars.bModified = True
 		
 		Call UpdateTotalIncentive()
 		
@@ -291,7 +291,7 @@ Public Class PeakIncentive
     End Sub
 	
 	Private Sub txtIncrementalCost_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIncrementalCost.TextChanged
-		GlobalVars.bModified = True
+		If Not GlobalVars.bModifiedInit Then GlobalVars.bModified = True
 		Call UpdateTotalIncentive()
 	End Sub
 	
