@@ -421,7 +421,7 @@ Public Class PeakLightingInfo
                 IILightingInfo.UnitPrice += Utils.SafeCDbl(rs.Fields("Incentive")) * NumTubesRemoved / NumFixtures(1)
                 IILightingInfo.EnergySavings += Utils.SafeCDbl(rs.Fields("kWhSavings")) * NumTubesRemoved / NumFixtures(1)
                 IILightingInfo.DemandReduction += Utils.SafeCDbl(rs.Fields("PeakDemandReduction")) * NumTubesRemoved / NumFixtures(1)
-                IILightingInfo.Incentive += Utils.SafeCDbl(rs.Fields("Incentive")) * NumTubesRemoved / NumFixtures(1)
+                IILightingInfo.Incentive += Utils.SafeCDbl(rs.Fields("Incentive")) * NumTubesRemoved
 
                 rs.Close()
 
@@ -527,7 +527,7 @@ Public Class PeakLightingInfo
         rs.Close()
 
         ' Then the custom data
-        rs = WorkingDatabase.Execute("SELECT * FROM PeakLightingDetailCustom WHERE ID=" & Utils.SafeCStr(ID) & " AND LineItem=" & Utils.SafeCStr(LineItem))
+        rs = Conn.Execute("SELECT * FROM PeakLightingDetailCustom WHERE ID=" & Utils.SafeCStr(ID) & " AND LineItem=" & Utils.SafeCStr(LineItem))
 
         LoadCustFromRS(rs)
         rs.Close()
