@@ -131,13 +131,12 @@ Module PrescribedMeasuresFuncs
                 If Not rsTemp.EOF Then rsTemp.Delete()
             Else
                 If rsTemp.EOF Then
-                    ' A new row takes the running count of saved items as its LineItem, not the
-                    ' slot number. With only slots 2 and 5 filled and no rows yet, they are stored
-                    ' as 1 and 2.
+                    ' A new row takes the slot number as its LineItem. With only slots 2 and 5
+                    ' filled and no rows yet, they are stored as 2 and 5.
                     rsTemp.AddNew()
 
                     rsTemp.Fields("ID").Value = iID
-                    rsTemp.Fields("LineItem").Value = liID
+                    rsTemp.Fields("LineItem").Value = i
                 End If
 
                 rsTemp.Fields("MeasureTypeID").Value = MeasureData.LineItems(i).MeasureTypeID
