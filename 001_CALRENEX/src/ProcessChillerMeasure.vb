@@ -102,8 +102,8 @@ Friend Class ProcessChillerMeasure
 
                     rs.MoveNext()
                 End If
-                rs.Close()
             End If
+            rs.Close()
         End With
     End Sub
 
