@@ -47,7 +47,7 @@ Public Class PSProfileTable
             ' Only the hours column is written back, and only its edits reach the base handler
             ' that raises ColumnChanged.
             Case 2
-                m_MeasureInfo.OperModes(RecIndex).HoursPerYear = CType(e.ProposedValue, Integer)
+                m_MeasureInfo.OperModes(RecIndex).HoursPerYear = If(IsDBNull(e.ProposedValue), 0, CType(e.ProposedValue, Integer))
                 MyBase.OnColumnChanged(e)
         End Select
 
@@ -143,7 +143,7 @@ Public Class PSDailyTable
             ' This check also stops the handler's own writes to the total rows from re-entering
             ' this branch.
             If RecIndex >= 0 AndAlso RecIndex < m_MeasureInfo.NumOperModes Then
-                m_MeasureInfo.OperModes(RecIndex).Profile(IntMonth) = CType(e.ProposedValue, Integer)
+                m_MeasureInfo.OperModes(RecIndex).Profile(IntMonth) = If(IsDBNull(e.ProposedValue), 0, CType(e.ProposedValue, Integer))
                 MyBase.OnColumnChanged(e)
                 ' Totals are recomputed only once both total rows have been added.
                 If Me.Rows.Count = m_MeasureInfo.NumOperModes + 2 Then
