@@ -209,7 +209,7 @@ Friend Class PumpSystem1
             sWarning = Mid(sWarning, 2)
             ' Convert commas into carriage returns
             sWarning = vbCrLf & vbTab & Replace(sWarning, ",", vbCrLf & vbTab)
-            iResult = MsgBox(sMsg & sWarning & sQuery, MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, "CALRENEX")
+            iResult = MsgBox(sMsg & sWarning & sQuery, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "CALRENEX")
             ' Choosing No keeps the user on this page, and nothing is saved.
             bFormOK = iResult = MsgBoxResult.Yes
         Else
