@@ -131,6 +131,8 @@ Partial Class PumpSystem2
                     m_PumpInfo = m_MeasureInfo(m_PumpNum)
                 Else
                     m_PumpInfo = m_MeasureInfo.ProposedPumps(m_PumpNum)
+                    EnableInputs()
+                    If m_MeasureInfo.HasVSD Then cmbControlType.Enabled = False
                 End If
                 RebindControls()
             End If
@@ -508,12 +510,14 @@ Partial Class PumpSystem2
                     myFields = rsTemp.Fields(0)
                     iLowerBound = SafeCInt(myFields)
                 End If
+                rsTemp.Close()
                 sMsg = "SELECT MAX(FlowRate) FROM PumpSystemEfficiency WHERE Type" & iPumpType & "_Avg > 0"
                 rsTemp = WorkingDatabase.Execute(sMsg)
                 If Not rsTemp.EOF Then
                     myFields = rsTemp.Fields(0)
                     iUpperBound = SafeCInt(myFields)
                 End If
+                rsTemp.Close()
 
                 If txtFlow.Enabled Then
                     ' Type 8 gets no flow range check at all, even though its bounds were queried.
