@@ -53,6 +53,7 @@ Friend Class PumpSystem3
                 ' Bindings must be cleared before RebindControls runs. WinForms throws if a second
                 ' binding is added to the same control property.
                 UnbindControls()
+                m_PumpMotor = Nothing
                 If m_IsExisting Then
                     m_PumpInfo = m_MeasureInfo.ExisitingPumps(m_PumpNum)
                 Else
@@ -74,6 +75,7 @@ Friend Class PumpSystem3
             m_IsExisting = Value
             If m_MeasureInfo IsNot Nothing Then
                 UnbindControls()
+                m_PumpMotor = Nothing
                 If m_IsExisting Then
                     m_PumpInfo = m_MeasureInfo.ExisitingPumps(m_PumpNum)
                 Else
@@ -104,6 +106,7 @@ Friend Class PumpSystem3
             m_PumpNum = Value - 1
             If m_MeasureInfo IsNot Nothing Then
                 UnbindControls()
+                m_PumpMotor = Nothing
                 If m_IsExisting Then
                     m_PumpInfo = m_MeasureInfo.ExisitingPumps(m_PumpNum)
                 Else
@@ -237,20 +240,24 @@ Friend Class PumpSystem3
     End Sub
 
     Private Sub cmbHP_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbHP.SelectedIndexChanged
+        If m_PumpMotor Is Nothing Then Exit Sub
         m_PumpMotor.HP = SafeCDbl(cmbHP.Text)
         SetEpactEff()
     End Sub
 
     Private Sub cmbSpeed_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbSpeed.SelectedIndexChanged
+        If m_PumpMotor Is Nothing Then Exit Sub
         m_PumpMotor.Speed = SafeCDbl(cmbSpeed.Text)
         SetEpactEff()
     End Sub
 
     Private Sub cmbServiceFactor_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbServiceFactor.SelectedIndexChanged
+        If m_PumpMotor Is Nothing Then Exit Sub
         m_PumpMotor.ServiceFactor = SafeCDbl(cmbServiceFactor.Text)
     End Sub
 
     Private Sub cmbEnclosureType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbEnclosureType.SelectedIndexChanged
+        If m_PumpMotor Is Nothing Then Exit Sub
         m_PumpMotor.EnclosureType = cmbEnclosureType.SelectedIndex
         SetEpactEff()
     End Sub
