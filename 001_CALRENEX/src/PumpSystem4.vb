@@ -369,7 +369,7 @@ Friend Class PumpSystem4
             Warning = Mid(Warning, 2)
             Warning = vbCrLf & vbTab & Replace(Warning, ",", vbCrLf & vbTab)
             Response = MsgBox(Mess & Warning & Mess2, _
-                MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "CALRENEX")
+                MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "CALRENEX")
             CheckFields = Response = MsgBoxResult.Yes
         Else
             CheckFields = True
