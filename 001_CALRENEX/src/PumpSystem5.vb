@@ -100,6 +100,9 @@ Friend Class PumpSystem5
                 If IsDaily Then
                     m_DailyTable = New PSDailyTable(m_MeasureInfo)
                     m_MonthlyTable = New PSMonthlyTable(m_MeasureInfo)
+                Else
+                    m_DailyTable = Nothing
+                    m_MonthlyTable = Nothing
                 End If
                 Call RebindControls()
             End If
@@ -172,7 +175,7 @@ Friend Class PumpSystem5
 
         If Not m_MonthlyTable Is Nothing Then
             DataGrid3.DataSource = m_MonthlyTable
-            bc = Me.BindingContext(DataGrid3.DataSource, DataGrid2.DataMember)
+            bc = Me.BindingContext(DataGrid3.DataSource, DataGrid3.DataMember)
             dv = bc.List
             dv.AllowNew = False
             dv.AllowDelete = False
@@ -200,6 +203,7 @@ Friend Class PumpSystem5
             MyBase.New()
         End Sub
         Protected Overrides Sub Paint(ByVal g As System.Drawing.Graphics, ByVal bounds As System.Drawing.Rectangle, ByVal source As System.Windows.Forms.CurrencyManager, ByVal rowNum As Integer, ByVal backBrush As System.Drawing.Brush, ByVal foreBrush As System.Drawing.Brush, ByVal alignToRight As Boolean)
+            Dim bOwnBrushes As Boolean = False
             Try
                 ' The last two rows hold the computed totals, so they keep the grid's normal
                 ' brushes; the check applies only when there are more than two rows, so a grid
@@ -208,9 +212,14 @@ Friend Class PumpSystem5
                 If Not Me.ReadOnly AndAlso Not bIsReadOnly Then
                     backBrush = New Drawing2D.LinearGradientBrush(bounds, Color.FromArgb(255, 200, 200), Color.FromArgb(128, 20, 20), Drawing2D.LinearGradientMode.BackwardDiagonal)
                     foreBrush = New SolidBrush(Color.White)
+                    bOwnBrushes = True
                 End If
             Finally
                 MyBase.Paint(g, bounds, source, rowNum, backBrush, foreBrush, alignToRight)
+                If bOwnBrushes Then
+                    backBrush.Dispose()
+                    foreBrush.Dispose()
+                End If
             End Try
         End Sub
         Protected Overrides Sub Edit(ByVal theSource As CurrencyManager, ByVal theRowNum As Integer, ByVal theBounds As Rectangle, ByVal theReadOnlyFlag As Boolean, ByVal theInstantText As String, ByVal theCellIsVisibleFlag As Boolean)
@@ -233,13 +242,19 @@ Friend Class PumpSystem5
             MyBase.New()
         End Sub
         Protected Overrides Sub Paint(ByVal g As System.Drawing.Graphics, ByVal bounds As System.Drawing.Rectangle, ByVal source As System.Windows.Forms.CurrencyManager, ByVal rowNum As Integer, ByVal backBrush As System.Drawing.Brush, ByVal foreBrush As System.Drawing.Brush, ByVal alignToRight As Boolean)
+            Dim bOwnBrushes As Boolean = False
             Try
                 If Not Me.ReadOnly Then
                     backBrush = New Drawing2D.LinearGradientBrush(bounds, Color.FromArgb(255, 200, 200), Color.FromArgb(128, 20, 20), Drawing2D.LinearGradientMode.BackwardDiagonal)
                     foreBrush = New SolidBrush(Color.White)
+                    bOwnBrushes = True
                 End If
             Finally
                 MyBase.Paint(g, bounds, source, rowNum, backBrush, foreBrush, alignToRight)
+                If bOwnBrushes Then
+                    backBrush.Dispose()
+                    foreBrush.Dispose()
+                End If
             End Try
         End Sub
     End Class
