@@ -13,6 +13,7 @@ Partial Friend Class PumpSystem6
 
     Dim curHasReplacement As Boolean
     Dim curReplacement As PumpSystemReplacement.ReplacementTypes
+    Dim curReplacements() As PumpSystemReplacement.ReplacementTypes
 
 #Region " Windows Form Designer generated code "
     Shared m_vb6FormDefInstance As PumpSystem6
@@ -54,9 +55,13 @@ Partial Friend Class PumpSystem6
             m_MeasureInfo = Value
 
             curHasReplacement = m_MeasureInfo.HasReplacement
-            ' Snapshot of the first pump's replacement type at load time; the copy loop in
+            ' Snapshot of each pump's replacement type at load time; the copy loop in
             ' cmdNextPage_Click compares against it.
             curReplacement = m_MeasureInfo.ReplacementInfo(0).Replacement
+            ReDim curReplacements(m_MeasureInfo.Site.NumPumps - 1)
+            For i As Integer = 0 To m_MeasureInfo.Site.NumPumps - 1
+                curReplacements(i) = m_MeasureInfo.ReplacementInfo(i).Replacement
+            Next
 
             If Not m_MeasureInfo Is Nothing Then
                 RebindControls()
@@ -354,15 +359,15 @@ Partial Friend Class PumpSystem6
         Dim bCopyPump As Boolean
         Dim iReplacementType As PumpSystemReplacement.ReplacementTypes
 
-        bCopyMotor = False
-        bCopyPump = False
-
         For iPump = 0 To m_MeasureInfo.Site.NumPumps - 1
+            bCopyMotor = False
+            bCopyPump = False
             iReplacementType = m_MeasureInfo.ReplacementInfo(iPump).Replacement
+            curReplacement = curReplacements(iPump)
 
 
-            ' Each pump's current choice is compared with curReplacement, which is the first
-            ' pump's type as loaded, so every pump is judged against pump 0's stored choice. A
+            ' Each pump's current choice is compared with curReplacement, which is that
+            ' pump's type as loaded, so every pump is judged against its own stored choice. A
             ' missing proposed pump, or no replacement at all, copies the whole existing pump.
             If (m_MeasureInfo.ProposedPumps(iPump) Is Nothing) Or Not m_MeasureInfo.HasReplacement Then
                 bCopyMotor = True
