@@ -32,6 +32,8 @@ Public Class PumpSystemFormatter
                 'if you use any other formatting specialized formatters that
                 'you use .. or use use standard
                 Return CType(arg, IFormattable).ToString(formatStr, formatProvider)
+            ElseIf arg Is Nothing Then
+                Return String.Empty
             Else
                 Return arg.ToString
             End If
