@@ -386,6 +386,7 @@ Imports ADODB
                 ReturnValue = Utils.SafeCDbl(rs.Fields("VSDEfficiency"))
                 rs.MoveNext()
             End If
+            rs.Close()
             VSDEfficiency = ReturnValue
         End Get
     End Property
@@ -407,6 +408,7 @@ Imports ADODB
                 ReturnValue = Utils.SafeCDbl(rs.Fields("NormalizedEfficiency"))
                 rs.MoveNext()
             End If
+            rs.Close()
             VSDNormalizedEfficiency = ReturnValue
         End Get
     End Property
@@ -578,13 +580,13 @@ Imports ADODB
         'Calculate the demand profile start and determine the two demand months
         WeatherZone = CShort(DatabaseFuncs.LookupWeatherIDZone(Site.City) + 1)
         dateStart = getStartDate(WeatherZone)
-        ' Month numbers are used as 1–12 in this routine. The throttling, on/off and VSD routines
-        ' subtract 1 before indexing Profile with them.
-        iMonth1 = DatePart("m", dateStart)                  'Calculate the coincident profile position
+        ' The subtracted 1 shifts the month numbers to 0–11 before they index Profile, as in the
+        ' throttling, on/off and VSD routines.
+        iMonth1 = DatePart("m", dateStart) - 1                  'Calculate the coincident profile position
         ' The second month is the month two days after the profile start, so it differs from the
         ' first only when the start falls in the last two days of a month. For example, a start of
         ' 7/30 gives month 7 and month 8.
-        iMonth2 = DatePart("m", DateAdd("d", 2, dateStart))
+        iMonth2 = DatePart("m", DateAdd("d", 2, dateStart)) - 1
         '****************************************************************************************************
         'MAIN CODE
         '****************************************************************************************************
@@ -1754,6 +1756,7 @@ Imports ADODB
         Dim rs As ADODB.Recordset
         rs = Conn.Execute("SELECT * FROM PumpSystemMeasure WHERE ID=" & ID)
         If rs.EOF Then
+            rs.Close()
             Return
         End If
         ' Fields are set directly, so no change events fire during the load, except for
