@@ -143,8 +143,8 @@ Option Explicit On
                 ' The row must match HP, speed and enclosure exactly. CoeffType 0 is chosen when
                 ' efficiency is below the value from GetEpactEff, otherwise 1.
                 With GlobalVars.WorkingDatabase
-                    rs = .Execute("SELECT * FROM MotorCoefficients WHERE (HP = " & m_HP _
-                    & ") AND (RPM = " & m_Speed _
+                    rs = .Execute("SELECT * FROM MotorCoefficients WHERE (HP = " & m_HP.ToString(System.Globalization.CultureInfo.InvariantCulture) _
+                    & ") AND (RPM = " & m_Speed.ToString(System.Globalization.CultureInfo.InvariantCulture) _
                     & ") AND (Enclosure = " & CStr(m_EnclosureType) _
                     & ") AND (CoeffType = " & CStr(i) & ")")
                 End With
@@ -194,8 +194,8 @@ Option Explicit On
                 i = IIf(m_Efficiency < epactEff, 0, 1)
                 curLoad = load
                 With GlobalVars.WorkingDatabase
-                    rs = .Execute("SELECT * FROM MotorCoefficients WHERE (HP = " & m_HP _
-                    & ") AND (RPM = " & m_Speed _
+                    rs = .Execute("SELECT * FROM MotorCoefficients WHERE (HP = " & m_HP.ToString(System.Globalization.CultureInfo.InvariantCulture) _
+                    & ") AND (RPM = " & m_Speed.ToString(System.Globalization.CultureInfo.InvariantCulture) _
                     & ") AND (Enclosure = " & CStr(m_EnclosureType) _
                     & ") AND (CoeffType = " & CStr(i) & ")")
                 End With
