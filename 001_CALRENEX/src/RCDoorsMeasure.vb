@@ -1,4 +1,6 @@
 Imports System.IO
+Imports System.Globalization
+Imports System.Runtime.Serialization
 Imports System.Runtime.Serialization.Formatters.Soap
 Imports System.Xml
 Imports ADODB
@@ -98,6 +100,7 @@ Module RCDoorsMeasure
             Dim objTemp As Object
 
             Writer = New StreamWriter(Stream)
+            formatSoap.Binder = New DoorTypeBinder
             docXML.Load(sFile)
             rootNode = docXML.FirstChild
             m_NumDoorTypes = rootNode.Attributes.Item("NumDoorTypes").Value
@@ -121,7 +124,7 @@ Module RCDoorsMeasure
                             m_DoorTypes(Idx).ProposedDoor.m_Parent = m_DoorTypes(Idx)
                     End Select
                 Catch ex As Exception
-
+                    Throw
                 End Try
                 DoorNode = DoorNode.NextSibling
             Loop
@@ -131,7 +134,7 @@ Module RCDoorsMeasure
         Public Sub SaveToFile(ByVal sFile As String)
             Dim docXML As New XmlDocument
             Dim Stream As New MemoryStream
-            Dim Encoding As New System.Text.ASCIIEncoding
+            Dim Encoding As New System.Text.UTF8Encoding
             Dim formatSoap As New SoapFormatter
             Dim Writer As XmlTextWriter
             Dim Idx As Integer
@@ -256,6 +259,25 @@ Module RCDoorsMeasure
                 End If
             Next
         End Sub
+
+        Private Class DoorTypeBinder
+            Inherits SerializationBinder
+
+            Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+                Dim t As Type = Type.GetType(typeName & ", " & assemblyName)
+                If t IsNot Nothing Then
+                    Dim et As Type = If(t.IsArray, t.GetElementType(), t)
+                    If et.IsPrimitive OrElse et Is GetType(String) _
+                        OrElse et Is GetType(DoorType) _
+                        OrElse et Is GetType(DoorDefinition) _
+                        OrElse et Is GetType(DoorOperation) _
+                        OrElse (et.IsEnum AndAlso et.DeclaringType Is GetType(DoorDefinition)) Then
+                        Return t
+                    End If
+                End If
+                Throw New SerializationException("Unexpected type in door data: " & typeName)
+            End Function
+        End Class
     End Class
 
     <Serializable()> Public Class DoorType
@@ -986,7 +1008,7 @@ Module RCDoorsMeasure
                 idx = WkDaySatSun
             End If
 
-            PeakKW = UsageKWh(idx) / Operation.OpHours(idx)
+            PeakKW = If(Operation.OpHours(idx) > 0, UsageKWh(idx) / Operation.OpHours(idx), 0)
 
             Return System.Math.Max(PeakKW, 0)
         End Function
@@ -1223,10 +1245,10 @@ Module RCDoorsMeasure
 
         Private Function Join(ByVal dArray() As Double, Optional ByVal Delimiter As String = " ") As String
             Dim i As Integer
-            Dim sResult As String = CStr(dArray(dArray.GetLowerBound(0)))
+            Dim sResult As String = dArray(dArray.GetLowerBound(0)).ToString(CultureInfo.InvariantCulture)
 
             For i = dArray.GetLowerBound(0) + 1 To dArray.GetUpperBound(0)
-                sResult = sResult & Delimiter & CStr(dArray(i))
+                sResult = sResult & Delimiter & dArray(i).ToString(CultureInfo.InvariantCulture)
             Next
 
             Join = sResult
@@ -1300,7 +1322,7 @@ Module RCDoorsMeasure
                 Dim dt As DateTime
                 If Idx >= 0 And Idx < 12 Then
                     dt = New DateTime(1999, Idx + 1, 1)
-                    Month = Format(dt, "MMMM")
+                    Month = dt.ToString("MMMM", CultureInfo.InvariantCulture)
                 Else
                     Throw New ArgumentOutOfRangeException("Idx", Idx, "Idx must be between 0 and 11")
                 End If
