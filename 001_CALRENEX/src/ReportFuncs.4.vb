@@ -107,7 +107,7 @@ Partial Module ReportFuncs
         '******************************************
         Dim SQLStr As String
         Dim rs As Recordset
-        Dim myRes As String
+        Dim myRes As String = "False"
 
         SQLStr = "SELECT m.DEEREligible FROM Measure m WHERE m.ID = " & CStr(iMeasID)
 
@@ -119,7 +119,7 @@ Partial Module ReportFuncs
                 ' CBool accepts, such as True/False or a number.
                 myRes = CStr(rs.Fields(0).Value)
             Catch ex As Exception
-                myRes = ex.ToString
+                myRes = "False"
             End Try
         End If
         rs.Close()
@@ -289,9 +289,9 @@ Partial Module ReportFuncs
         myRecordset = New ADODB.Recordset
         myRecordset.Open(SQLStr, GlobalVars.WorkingDatabase, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockPessimistic)
 
-        ' The first row whose City field equals the parsed city supplies the zone.
+        ' The first row whose City field equals the parsed city, ignoring case, supplies the zone.
         While Not myRecordset.EOF
-            If myRecordset.Fields(CriteriaName).Value = CriteriaValue Then
+            If StrComp(Utils.SafeCStr(myRecordset.Fields(CriteriaName)), CriteriaValue, CompareMethod.Text) = 0 Then
                 myZone = CStr(myRecordset.Fields("Zone").Value)
                 Exit While
             End If
@@ -299,6 +299,7 @@ Partial Module ReportFuncs
         End While
 
         myRecordset.Close()
+        If String.IsNullOrEmpty(myZone) Then Return String.Empty
         myPeriod = DatabaseFuncs.GetDemandHours(CShort(myZone))
 
         Return myPeriod
