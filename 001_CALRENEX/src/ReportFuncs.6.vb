@@ -29,6 +29,7 @@ Partial Module ReportFuncs
 
 		Template = FreeFile
 		FileOpen(Template, sTemplateDir & TemplFile, OpenMode.Input)
+		Try
 
 		' Skip until start of template is found
 		Do While Not EOF(Template)
@@ -120,7 +121,9 @@ Partial Module ReportFuncs
 
 		Loop
 
-		FileClose(Template)
+		Finally
+			FileClose(Template)
+		End Try
 
 	End Sub
 
@@ -184,7 +187,7 @@ Partial Module ReportFuncs
 						QryType = TmpSub(1)
 
 						If QryType = "UnderlineSize" Then ' Regional Report Specific Code
-							Test = EscapeHTML(Trim(rs.Fields(0).Value))
+							Test = EscapeHTML(Trim(SafeCStr(rs.Fields(0))))
 							If SafeCInt(TmpSub(2)) > 0 And Test = "" Then
 								' Runs from 0 to n, so a size of 5 gives 6 underscores.
 								For K3 = Len(Test) To CShort(TmpSub(2))
@@ -199,7 +202,7 @@ Partial Module ReportFuncs
 							' A numeric value n picks part n+1. With "@@q|No|Yes@@", 0 gives "No"
 							' and 1 gives "Yes". Out-of-range values print the raw number.
 							TestCtr = SafeCInt(rs.Fields(0)) + 1
-							If TestCtr <= UBound(TmpSub) Then
+							If TestCtr >= 1 AndAlso TestCtr <= UBound(TmpSub) Then
 								NewLine = NewLine & Trim(TmpSub(TestCtr))
 							Else
 								NewLine = NewLine & Trim(SafeCStr(rs.Fields(0)))
@@ -213,6 +216,9 @@ Partial Module ReportFuncs
 					End If
 
 				End If
+
+				rs.Close()
+				rs = Nothing
 
 			Else
 				' Unmatched marker: keep the rest of the line as it is
