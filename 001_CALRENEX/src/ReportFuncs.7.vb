@@ -231,7 +231,7 @@ Partial Module ReportFuncs
                     ElseIf sSpecial(0) = "GETCOMPREHENSIVEADJUSTMENTPRE" Then
                         ID = RptCrit2ID(sCriteria)
                         If bIsValidPeakLighting(ID) Then
-                            sTemp = sTemp & VB6.Format(BELRAVELPeakLightingApp.getPostComprehensiveAdjustment(ID), "$###,###,##0.00")
+                            sTemp = sTemp & VB6.Format(BELRAVELPeakLightingApp.getPreComprehensiveAdjustment(ID), "$###,###,##0.00")
                         Else
                             sTemp = sTemp & VB6.Format(getComprehensiveAdjustment(ID), "$###,###,##0.00")
                         End If
@@ -264,10 +264,13 @@ Partial Module ReportFuncs
                         sColumn = "DEERIncentive"
                         sSQL = "SELECT " & sColumn & " FROM " & sTable & " WHERE " & sCriteria
                         On Error Resume Next
+                        rs = Nothing
                         rs = WorkingDatabase.Execute(sSQL)
-                        If Not rs.EOF Then
+                        If rs IsNot Nothing AndAlso Not rs.EOF Then
                             sTemp = sTemp & VB6.Format(EscapeHTML(Trim(SafeCStr(rs.Fields(0)))), "$###,###,##0.00")
                         End If
+                        If rs IsNot Nothing Then rs.Close()
+                        On Error GoTo 0
                     ElseIf sSpecial(0) = "GETDEERTOTAL" Then
                         ID = RptCrit2ID(sCriteria)
                         sTemp = sTemp & VB6.Format(getDEERTotals(ID), "$###,###,##0.00")
@@ -298,6 +301,7 @@ Partial Module ReportFuncs
                                 sTemp = sTemp & VB6.Format(EscapeHTML(Trim(SafeCStr(rs.Fields(0)))), "#,##0.00") & " %"
                             End If
                         End If
+                        rs.Close()
                     End If
                 Else
                     ' In a multi-part tag the first part names the table and the second names the
@@ -314,10 +318,11 @@ Partial Module ReportFuncs
                     End If
 
                     On Error Resume Next
+                    rs = Nothing
                     rs = WorkingDatabase.Execute(sSQL)
 
                     ' Only the first row is used. With no rows, the tag adds nothing.
-                    If Not rs.EOF Then
+                    If rs IsNot Nothing AndAlso Not rs.EOF Then
                         If UBound(sSpecial) = 1 Then
                             sTemp = sTemp & EscapeHTML(Trim(SafeCStr(rs.Fields(0))))
                         ElseIf UBound(sSpecial) = 2 Then
@@ -347,7 +352,7 @@ Partial Module ReportFuncs
                                     ' value of 1 prints "On". A value past the last choice prints
                                     ' the raw number. Choice text comes from the template and is
                                     ' not passed through EscapeHTML.
-                                    If i <= UBound(sSpecial) Then
+                                    If i >= 2 And i <= UBound(sSpecial) Then
                                         sTemp = sTemp & Trim(sSpecial(i))
                                     Else
                                         sTemp = sTemp & Trim(SafeCStr(rs.Fields(0)))
@@ -371,9 +376,9 @@ Partial Module ReportFuncs
                                 sTemp = sTemp & sColumn
                             End If
                         End If
-
-                        rs.Close()
                     End If
+
+                    If rs IsNot Nothing Then rs.Close()
                 End If
             Else
                 ' An unclosed "**" ends the scan. Setting iEnd back to the marker makes the final
