@@ -247,7 +247,7 @@ Partial Module ReportFuncs
         sID = ""
         ' Widens the suffix one character at a time and keeps the last form that was still
         ' numeric. For "Site12" this tries "2", then "12", and stops at "e12".
-        While IsNumeric(Right(sCrit, i))
+        While i <= Len(sCrit) AndAlso IsNumeric(Right(sCrit, i))
             sID = Right(sCrit, i)
             i = i + 1
         End While
