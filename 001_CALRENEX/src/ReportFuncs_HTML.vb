@@ -54,6 +54,7 @@ Partial Module ReportFuncs
         ' An empty body never runs the query.
         If NumLines > 0 Then
             rs = WorkingDatabase.Execute(SQL) 'ADO
+            Try
             If rs.EOF Then
                 ' With ForceRow, the body is written once with rs at EOF, so ReplaceLoopTags takes
                 ' its no-value branch.
@@ -65,7 +66,9 @@ Partial Module ReportFuncs
                     rs.MoveNext()
                 Loop
             End If
-            rs.Close()
+            Finally
+                rs.Close()
+            End Try
         End If
     End Sub
 
@@ -187,7 +190,7 @@ Partial Module ReportFuncs
                             ' "No" for 0 and "Yes" for 1. Values past the last label print the raw
                             ' value.
                             F = SafeCInt(RecSet.Fields(s)) + 1
-                            If F <= UBound(sFieldParts) Then
+                            If F >= 1 AndAlso F <= UBound(sFieldParts) Then
                                 ReplaceLoopTags = ReplaceLoopTags & Trim(sFieldParts(F))
                             Else
                                 ReplaceLoopTags = ReplaceLoopTags & Trim(SafeCStr(RecSet.Fields(s)))
@@ -206,6 +209,7 @@ Partial Module ReportFuncs
                         ElseIf FFormat = "PopTable" Then
                         ElseIf FFormat = "Message" Then
                             'Do Nothing
+                        ElseIf FFormat = "Percentage" OrElse FFormat.StartsWith("Eval(") Then
                         Else
                             ' A missing value with a number format prints the format of 0, so
                             ' population tables show zeros instead of blanks.
