@@ -416,7 +416,8 @@ Public Class SPCBuildingResults
 
     Private Sub btnShowAllResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowAllResults.Click
         ' The dialog receives the same m_Data instance this panel uses.
-        Dim frmBuildingResults As New frmEngageDetailedResults(m_Data)
-        frmBuildingResults.ShowDialog()
+        Using frmBuildingResults As New frmEngageDetailedResults(m_Data)
+            frmBuildingResults.ShowDialog()
+        End Using
     End Sub
 End Class
