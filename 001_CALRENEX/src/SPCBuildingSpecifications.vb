@@ -95,6 +95,7 @@ Public Class SPCBuildingSpecifications
                 .Add(New Data.DataValues(CInt(BuildingTypeRS.Fields("ID").Value), CStr(BuildingTypeRS.Fields("BuildingType").Value)))
                 BuildingTypeRS.MoveNext()
             End While
+            BuildingTypeRS.Close()
         End With
         ' The list is assigned back to itself so the shadowed setter runs LoadDataSource(True).
         ' Refilling the list alone never calls it.
@@ -119,6 +120,7 @@ Public Class SPCBuildingSpecifications
                 .Add(New Data.DataValues(CInt(VintageRS.Fields("ID").Value), CStr(VintageRS.Fields("Vintage").Value)))
                 VintageRS.MoveNext()
             End While
+            VintageRS.Close()
         End With
         Me.AllowedVintages = m_Stage.ListVintage.AllowedDataValuesList
     End Sub
@@ -135,11 +137,15 @@ Public Class SPCBuildingSpecifications
                                 " ORDER BY hp.ID"
 
             Dim HVACRS As ADODB.Recordset = GlobalVars.WorkingDatabase.Execute(querystring)
-            .Add(New Data.DataValues(0, "--- Select HVAC Prototype ---"))
-            While Not HVACRS.EOF
-                .Add(New Data.DataValues(CInt(HVACRS.Fields("ID").Value), CStr(HVACRS.Fields("HVACPrototype").Value)))
-                HVACRS.MoveNext()
-            End While
+            Try
+                .Add(New Data.DataValues(0, "--- Select HVAC Prototype ---"))
+                While Not HVACRS.EOF
+                    .Add(New Data.DataValues(CInt(HVACRS.Fields("ID").Value), CStr(HVACRS.Fields("HVACPrototype").Value)))
+                    HVACRS.MoveNext()
+                End While
+            Finally
+                HVACRS.Close()
+            End Try
         End With
         Me.AllowedHVACSystems = m_Stage.ListHVACSystem.AllowedDataValuesList
     End Sub
