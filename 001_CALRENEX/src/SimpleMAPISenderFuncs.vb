@@ -109,6 +109,20 @@ Friend Module SimpleMAPISenderFuncs
             o = smsInit()
         End Sub
 
+        Protected Overrides Sub Finalize()
+            Try
+                ' The instance is logged off before it is destroyed, as the library requires;
+                ' logging off an instance that never logged on returns success.
+                If Not o.Equals(IntPtr.Zero) Then
+                    smsLogoff(o)
+                    smsDeinit(o)
+                    o = IntPtr.Zero
+                End If
+            Finally
+                MyBase.Finalize()
+            End Try
+        End Sub
+
         Public Sub Logon(ByVal sProfile As String, ByVal sPassword As String)
             Dim res As Integer = smsLogon(o, sProfile, sPassword)
             If (res <> 0) Then
