@@ -194,6 +194,7 @@ Public Class StartScreenMenu
             coll.Add(New ComboItem(rs.Fields("ID").Value, rs.Fields("FullName").Value))
             rs.MoveNext()
         End While
+        rs.Close()
 
         ' set the default value for utility to the typical choice if it isn't set
         If (m_GV_iDefaultUtility = GlobalVars.Utility.UNKNOWN) Then
@@ -236,6 +237,7 @@ Public Class StartScreenMenu
             coll.Add(New ComboItem(rs.Fields("ID").Value, rs.Fields("FullName").Value))
             rs.MoveNext()
         End While
+        rs.Close()
 
         For Each comboItem As ComboItem In coll
             If (comboItem.iValue = m_GV_iDefaultProgramType) Then
@@ -286,6 +288,7 @@ Public Class StartScreenMenu
             End If
             rs.MoveNext()
         End While 'while loop
+        rs.Close()
 
         ' actually loop over and add all the name/ID pairs to the combo box
         Dim coll As ComboBox.ObjectCollection = cbIncentiveProgram.Items
