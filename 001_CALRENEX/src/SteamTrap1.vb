@@ -129,6 +129,10 @@ Public Class SteamTrap1
     Dim recData As ADODB.Recordset
 
     ' CInt throws if the text is not numeric.
+    If Not IsNumeric(Trim(txtSteamTrapTypes.Text)) Then
+      txtSteamTrapTypes.Text = CStr(MeasInfo.NumSteamTrapTypes)
+      Exit Sub
+    End If
     iNum = CInt(Trim(txtSteamTrapTypes.Text))
     ' A positive delta means the count shrank. For example, 5 items and a new count of 3 give 2,
     ' and line items 4 and 5 are deleted from the table.
@@ -164,8 +168,10 @@ Public Class SteamTrap1
       Call DisplayRow(i)
     Next
 
-    cmbLineItem.SelectedIndex = 0
-    gridSummary.Col = 2
+    If cmbLineItem.Items.Count > 0 Then
+      cmbLineItem.SelectedIndex = 0
+      gridSummary.Col = 2
+    End If
   End Sub
 
   Private Sub DisplayRow(ByRef iRow As Short)
@@ -305,13 +311,13 @@ Public Class SteamTrap1
     ' the one fixed header row.
     iCurItemIdx = cmbLineItem.SelectedIndex
 
-    If iCurItemIdx = 1 Then
+    If iCurItemIdx = 0 Then
       SpcNavBar1.BackEnabled = False
     Else
       SpcNavBar1.BackEnabled = True
     End If
 
-    If iCurItemIdx = 20 Then
+    If iCurItemIdx = 19 Then
       SpcNavBar1.NextEnabled = False
     Else
       SpcNavBar1.NextEnabled = True
@@ -370,11 +376,13 @@ Public Class SteamTrap1
     Dim KeyCode As Short = e.keyCode
     Dim Shift As Short = e.shift
     Dim i As Short
+    Dim iRow As Short
 
     If KeyCode = System.Windows.Forms.Keys.Delete Then
       i = MsgBox("Are you sure you want to delete Line Item " & CStr(gridSummary.Row) & "?" & vbNewLine & vbNewLine & "This operation cannot be undone.", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete Item")
       If i = MsgBoxResult.Yes Then
         On Error GoTo ErrHandler
+        iRow = gridSummary.Row
         With MeasInfo.Item(gridSummary.Row - 1)
           ' Deleting only blanks the type. The item slot remains and DisplayRow shows it as an
           ' empty row, and copy treats it as a free slot.
@@ -382,7 +390,7 @@ Public Class SteamTrap1
         End With
         Call SaveData()
         Call LoadData()
-        cmbLineItem.SelectedIndex = gridSummary.Row - 2
+        cmbLineItem.SelectedIndex = iRow - 1
       End If
     End If
 
@@ -488,10 +496,10 @@ ErrHandler:
 
   Private Sub txtSteamTrapTypes_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtSteamTrapTypes.KeyPress
     If eventArgs.KeyChar = vbCr Or eventArgs.KeyChar = vbCrLf Or eventArgs.KeyChar = vbLf Then 'See whether Return or CR or LF was pressed
-      ' Moving focus fires Validated, which already runs UpdateTankTypes. Once the count is
-      ' applied, the call below finds no difference and returns.
+      ' Moving focus fires Validated, which already runs UpdateTankTypes. The call below
+      ' runs only when focus stays in the box.
       txtSteamTrapTypes.SelectNextControl(eventSender, True, True, True, True)
-      Call UpdateTankTypes()
+      If txtSteamTrapTypes.Focused Then Call UpdateTankTypes()
     End If
   End Sub
 
