@@ -292,7 +292,7 @@ Public Class SteamTrap2
         End If
 
         'calculate steam enthalpy
-        S = Utils.SafeCDbl(steamPressureTextBox.Text)
+        S = Utils.SafeCDbl(steamPressureTextBox.Text) + 14.7
 
         bIsSuperHeated = False
         bWarn = False

@@ -1,6 +1,6 @@
 /* Stand-in for steam67.dll (steam properties for SteamTrapMeasureFuncs.flash67): computes them for real from
    the saturation equations of Wagner and Pruss (IAPWS supplementary release on saturation properties of
-   ordinary water, 1992). Units: deg F, psig, Btu/lb, Btu/lb.F, lb/ft3, centipoise, ft/s; quality in percent.
+   ordinary water, 1992). Units: deg F, psia, Btu/lb, Btu/lb.F, lb/ft3, centipoise, ft/s; quality in percent.
    A temperature of 0 (none given) means saturation at the given pressure. */
 #include <math.h>
 #include <stdint.h>
@@ -34,7 +34,7 @@ static double viscosity(double t, int gas) /* Pa.s: dilute gas (IAPWS 2008) or l
 int64_t steam67(double *temperature, double *pressure, double *quality, double *weight, double *enthalpy, double *entropy,
   double *sat_temperature, double *sat_pressure, double *superheat, double *subcooling, double *visc, double *crit_velocity, int64_t action)
 { const double KJ = 2.326e3, KJK = 4186.8, LB = 16.0185; (void)action; /* J/kg per Btu/lb, J/kg.K per Btu/lb.F, kg/m3 per lb/ft3 */
-  double pa = (*pressure + 14.696) * 6894.757, ts = tsat(pa), tf = ts * 1.8 - 459.67, t = *temperature;
+  double pa = *pressure * 6894.757, ts = tsat(pa), tf = ts * 1.8 - 459.67, t = *temperature;
   double rl, hl, sl, rv, hv, sv, rho, h, s, mu, x;
   if (pa <= 611.657 || pa >= PC) return 1;
   sat(ts, 0, &rl, &hl, &sl); sat(ts, 1, &rv, &hv, &sv);

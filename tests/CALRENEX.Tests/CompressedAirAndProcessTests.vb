@@ -17,8 +17,8 @@ Public Class CompressedAirAndProcessTests
     Public Sub SteamTrapSavingsComeFromTheSteamPropertiesOfFlash67()
         TestDatabases.Start()
         Dim item As New SteamTrapMeasureFuncs.SteamTrapItem
-        ' As SteamTrap2's Calculate button: saturated steam at 100 psig, makeup water at 60 F.
-        Dim steam() As Double = item.flash67(0, 100, 100, 0, 0)
+        ' As SteamTrap2's Calculate button: saturated steam at 100 psig (114.7 psia), makeup water at 60 F.
+        Dim steam() As Double = item.flash67(0, 114.7, 100, 0, 0)
         Dim water() As Double = item.flash67(60, 14.7, 100, 0, 0)
         Assert.InRange(steam(0), 337, 339)
         Assert.InRange(steam(4), 1186, 1192)
