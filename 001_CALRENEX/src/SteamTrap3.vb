@@ -111,6 +111,11 @@ Public Class SteamTrap3
         ' time.
         Call MeasInfo.LoadFromDatabase(iCurMeasureID)
 
+        ' Remove trap rows left from an earlier pass, keeping the header rows and the totals row.
+        Do While gridSummary.Rows - 1 > gridSummary.FixedRows
+            gridSummary.RemoveItem(gridSummary.Rows - 2)
+        Loop
+
         Dim rw As Short
         For rw = 1 To MeasInfo.NumSteamTrapTypes
             'if this is the blank trap type, we've completed all rows
