@@ -201,9 +201,9 @@ Module SteamTrapMeasureFuncs
                 dblTemperature = SteamTemperature
             End If
 
-            ' The orifice size is halved before squaring. Example: orifice 0.25, pressure 100,
-            ' temperature 338 gives about 51.5.
-            LeakageRateBasedManufOrificeSize = 2.51328 * ((OrificeSize / 2) ^ 2) / 4 * SteamPressure * 0.4118 * 3600 / Math.Sqrt(460 + dblTemperature)
+            ' The full orifice size is squared. Example: orifice 0.25, pressure 100,
+            ' temperature 338 gives about 206.1.
+            LeakageRateBasedManufOrificeSize = 2.51328 * (OrificeSize ^ 2) / 4 * SteamPressure * 0.4118 * 3600 / Math.Sqrt(460 + dblTemperature)
         End Function
 
         ''' <summary>
