@@ -131,9 +131,9 @@ Module SubmittalFuncs
         dblPeakBonus = getFullWithBonus(iProjID, False)
 
 
-        If dblPeakBonus > getProjectCost(iProjID) Then
-            ' The project year only changes the message wording. The comparison is the same in
-            ' both cases.
+        If dblPeakBonus > getProjectCost(iProjID) * If(iProjectYear = 2001, 0.7, 0.5) Then
+            ' The project year sets both the cap and the message wording: 70% of capital costs
+            ' for 2001, 50% otherwise.
             If iProjectYear = 2001 Then
                 If MsgBox("Total Energy Savings Incentive + Total Peak Demand Reduction Incentive + Small Customer Incentive cannot exceed 70% of the capital costs." & vbCrLf & vbCrLf & "Do you want to continue?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "CALRENEX") = MsgBoxResult.No Then
                     bProjOK = False
@@ -197,7 +197,7 @@ Module SubmittalFuncs
             sSQL = sSQL & " WHERE(pm.ProjectID = " & iProjID & ") AND (m.ID=pm.MeasureID)"
             RS = WorkingDatabase.Execute(sSQL)
             If Not RS.EOF Then
-                dblInstallKWh = RS.Fields("SumKWh").Value
+                dblInstallKWh = SafeCDbl(RS.Fields("SumKWh"))
             End If
             RS.Close()
 
