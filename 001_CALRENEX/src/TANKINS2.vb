@@ -150,9 +150,9 @@ Public Class Tankins2
         iCurTankinsItem.JacketThickness = SafeCDbl(Me.txtJacketThickness.Text)
         iCurTankinsItem.RoofThickness = SafeCDbl(Me.txtRoofThickness.Text)
         ' calc to not ask for U-factor
-        iCurTankinsItem.WallUFactor = iCurTankinsItem.WallConductivity / iCurTankinsItem.WallThickness
-        iCurTankinsItem.JacketUFactor = iCurTankinsItem.JacketConductivity / iCurTankinsItem.JacketThickness
-        iCurTankinsItem.RoofUFactor = iCurTankinsItem.RoofConductivity / iCurTankinsItem.RoofThickness
+        If iCurTankinsItem.WallThickness <> 0 Then iCurTankinsItem.WallUFactor = iCurTankinsItem.WallConductivity / iCurTankinsItem.WallThickness
+        If iCurTankinsItem.JacketThickness <> 0 Then iCurTankinsItem.JacketUFactor = iCurTankinsItem.JacketConductivity / iCurTankinsItem.JacketThickness
+        If iCurTankinsItem.RoofThickness <> 0 Then iCurTankinsItem.RoofUFactor = iCurTankinsItem.RoofConductivity / iCurTankinsItem.RoofThickness
         ' heights
         iCurTankinsItem.TankWallHeight = SafeCDbl(Me.txtWallHeight.Text)
         iCurTankinsItem.TankJcktHeight = SafeCDbl(Me.txtCoolingJacketHeight.Text)
