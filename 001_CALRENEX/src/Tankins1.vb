@@ -142,6 +142,9 @@ Partial Public Class Tankins1
       Dim rs As ADODB.Recordset
 
       ' The text is converted implicitly, so it must hold a whole number within Short range.
+      If Not IsNumeric(Trim(txtTankTypes.Text)) Then
+         Exit Sub
+      End If
       iNum = Trim(txtTankTypes.Text)
       i = MeasInfo.NumTankTypes - iNum
       ' An unchanged count exits here. This also makes the second call from KeyPress plus
@@ -254,7 +257,7 @@ Partial Public Class Tankins1
       GlobalVars.bModifiedInit = True
 
       iCurTankinsItemIdx = CShort(cmbLineItem.SelectedIndex)
-      If (iCurTankinsItemIdx = 1) Then
+      If (iCurTankinsItemIdx = 0) Then
          SpcNavBar1.BackEnabled = False
       Else
          SpcNavBar1.BackEnabled = True
