@@ -325,6 +325,7 @@ Module TankinsMeasureFuncs
           SourceArray(CurrentMonth) = Utils.SafeCDbl(DataPerMonth.Fields(Utils.DMonthName(CurrentMonth)))
         Next
       End If
+      DataPerMonth.Close()
     End Sub
     Public Sub SaveToDatabase(ByRef iID As Short, ByVal LineItem As Integer)
       Dim sqlQuery As String
@@ -821,7 +822,11 @@ Module TankinsMeasureFuncs
 
       ' LineItem is the 1-based position, matching LoadFromDatabase.
       For i = 0 To m_NumTankTypes - 1
-        m_TankinsItem(i).WarningMessage = "The following warning were found for " & m_TankinsItem(i).Description & ": " & Replace(m_TankinsItem(i).GetWarningMessages, ",", "<br>&nbsp;&nbsp;&nbsp;")
+        If m_TankinsItem(i).GetWarningMessages = "" Then
+          m_TankinsItem(i).WarningMessage = ""
+        Else
+          m_TankinsItem(i).WarningMessage = "The following warning were found for " & m_TankinsItem(i).Description & ": " & Replace(m_TankinsItem(i).GetWarningMessages, ",", "<br>&nbsp;&nbsp;&nbsp;")
+        End If
         m_TankinsItem(i).SaveToDatabase(iID, i + 1)
       Next
     End Sub
