@@ -399,6 +399,7 @@ Public Class ThermalOxidizer
         ' Both keys are integers, so they are joined into the query without quoting. The dynamic,
         ' pessimistic cursor is needed so the row can be added or edited in place.
         RS.Open("SELECT * FROM ThermalOxidizerDetail WHERE ID=" & ID & " AND LineItem=" & CInt(iModel), Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
+        Try
         ' No matching row means a new one is created with its keys set before the other fields are
         ' written.
         If RS.EOF Then
@@ -434,7 +435,10 @@ Public Class ThermalOxidizer
         ' this row.
         RS.Update()
 
-        RS.Close()
+        Finally
+            If RS.EditMode <> EditModeEnum.adEditNone Then RS.CancelUpdate()
+            RS.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -462,16 +466,20 @@ Public Class ThermalOxidizer
             m_OxidizerType = CInt(RS.Fields("OxidizerType").Value)
             m_HeatExchangerEff = RS.Fields("ThermalEff").Value
             m_CombustionChamberTemp = RS.Fields("CombustionChamberTemp").Value
+            m_TurndownRatio = RS.Fields("TurndownRatio").Value
+            m_CombustionPressureDrop = RS.Fields("CombustionPressureDrop").Value
             m_CombustionAirFlow = RS.Fields("CombustionAirFlow").Value
             m_CombustionBlowerHP = RS.Fields("CombustionBlowerHP").Value
             m_CombustionBlowerMotorEff = RS.Fields("CombustionBlowerMotorEff").Value
             ' Assigned to the field, not the property, so the stored motor efficiency is kept as
             ' saved and is not recalculated from the letter code.
             m_CombustionBlowerMotorLetterCode = RS.Fields("CombustionBlowerMotorLetterCode").Value
+            m_CombustionBlowerEff = RS.Fields("CombustionBlowerEff").Value
             m_OxPressureDrop = RS.Fields("OxidizerPressureDrop").Value
             m_OxidationFanHP = RS.Fields("OxidationFanHP").Value
             m_OxidationFanMotorEff = RS.Fields("OxidationFanMotorEff").Value
             m_OxidationFanMotorLetterCode = RS.Fields("OxidationFanMotorLetterCode").Value
+            m_OxidationFanEff = RS.Fields("OxidationFanEff").Value
             ' Only an exact 1 reads as True; 0 or any other number reads as False.
             m_BlowerRunsAtIdle = IIf(RS.Fields("BlowerRunsAtIdle").Value = 1, True, False)
             m_BlowerRunsAtFull = IIf(RS.Fields("BlowerRunsAtFull").Value = 1, True, False)

@@ -19,6 +19,12 @@ Public Enum ObjectStateEnum
     adStateOpen = 1
 End Enum
 
+Public Enum EditModeEnum
+    adEditNone = 0
+    adEditInProgress = 1
+    adEditAdd = 2
+End Enum
+
 Public Enum AffectEnum
     adAffectCurrent = 1
 End Enum

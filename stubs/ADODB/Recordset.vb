@@ -21,6 +21,7 @@ Public Class Recordset
     Private m_Open As Boolean
     Private m_Fields As New Fields(Me, 0)
     Private m_Editing, m_New As Boolean
+    Private m_Saved() As Object
     Private ReadOnly m_Dirty As New List(Of Integer)
 
     ''' <summary>Runs the Jet SQL; a query leaves the recordset open on its first row. Returns the rows affected.</summary>
@@ -235,6 +236,26 @@ Public Class Recordset
         m_Dirty.Clear()
     End Sub
 
+    Public ReadOnly Property EditMode As EditModeEnum
+        Get
+            Return If(Not m_Editing, EditModeEnum.adEditNone, If(m_New, EditModeEnum.adEditAdd, EditModeEnum.adEditInProgress))
+        End Get
+    End Property
+
+    ''' <summary>Drops the pending edit: a new row goes, an edited row takes back its values.</summary>
+    Public Sub CancelUpdate()
+        CheckOpen()
+        If m_New Then
+            m_Rows.RemoveAt(m_Pos)
+            m_Pos = NextLive(0)
+        ElseIf m_Editing Then
+            Current().Values = m_Saved
+        End If
+        m_Editing = False
+        m_New = False
+        m_Dirty.Clear()
+    End Sub
+
     Public Sub Delete(Optional ByVal AffectRecords As AffectEnum = AffectEnum.adAffectCurrent)
         CheckWrite()
         Dim r As Row = Current()
@@ -293,6 +314,7 @@ Public Class Recordset
         If Not m_Editing Then
             m_Editing = True
             m_Dirty.Clear()
+            m_Saved = CType(r.Values.Clone(), Object())
         End If
         r.Values(i) = Jet.Coerce(v, Types(i))
         If Not m_Dirty.Contains(i) Then m_Dirty.Add(i)
