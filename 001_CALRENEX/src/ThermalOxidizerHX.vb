@@ -270,6 +270,9 @@ Imports ADODB
             ' Assigned to the field, not the property, so the stored efficiency above is kept
             ' rather than recomputed from the code.
             m_OxidationFanMotorLetterCode = RS.Fields("OxidationFanMotorLetterCode").Value
+            m_OxidationFanEff = RS.Fields("OxidationFanEff").Value
+
+            m_TurndownRatio = RS.Fields("TurndownRatio").Value
 
         End If
 		RS.Close()
