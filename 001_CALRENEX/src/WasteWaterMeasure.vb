@@ -226,8 +226,8 @@ Imports System.Math
 
                 m_rs.MoveNext()
             Loop
-            m_rs.Close()
         End If
+        m_rs.Close()
     End Sub
 
     ''' <summary>
@@ -245,7 +245,7 @@ Imports System.Math
         If m_rs.EOF Then
             m_rs.AddNew()
             m_rs.Fields("ID").Value = iMeasID
-        Else
+        End If
             With MeasureData
                 If .ADChecked Then
                     m_rs.Fields("ADChecked").Value = .ADChecked
@@ -291,6 +291,7 @@ Imports System.Math
                     m_rs.Fields("ACInfluentTKN").Value = .ACInfluentTKN(1)
                     m_rs.Fields("ACCapacity").Value = .ACCapacity(1)
 
+                    m_rs.Fields("ACAerationTypeP").Value = .ACAerationType(2)
                     m_rs.Fields("ACFanTypeP").Value = .ACFanType(2)
                     m_rs.Fields("ACOxygenLevelP").Value = .ACOxygenLevel(2)
                     m_rs.Fields("ACDescriptionP").Value = .ACDescription(2)
@@ -306,6 +307,7 @@ Imports System.Math
                     m_rs.Fields("ACInfluentTKN").Value = 0
                     m_rs.Fields("ACCapacity").Value = 0
 
+                    m_rs.Fields("ACAerationTypeP").Value = 0
                     m_rs.Fields("ACFanTypeP").Value = 0
                     m_rs.Fields("ACOxygenLevelP").Value = 0
                     m_rs.Fields("ACDescriptionP").Value = ""
@@ -383,7 +385,6 @@ Imports System.Math
                     m_rs.Fields("PEDescription").Value = ""
                 End If
             End With
-        End If
         m_rs.Update()
         m_rs.Close()
     End Sub
