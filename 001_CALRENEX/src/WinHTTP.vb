@@ -206,7 +206,7 @@ Class WinHTTP
         ' The error code is read straight after the failed call, before WinHttpCloseHandle runs
         ' and can replace it.
         If Not bStatus Then
-            dwLastError = GetLastError()
+            dwLastError = Marshal.GetLastWin32Error()
         End If
 
         ' Closed before the result is checked, so the session is released on both the success and
