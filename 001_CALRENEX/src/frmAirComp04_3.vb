@@ -451,6 +451,7 @@ Handles MyBase.Load
 			End If
 			rsHP.MoveNext()
 		Loop
+		rsHP.Close()
 		' save the value
 		cmbHP.Text = Utils.SafeCStr(m_CompressorInfo.DriveMotor.HP)
 	End Sub
