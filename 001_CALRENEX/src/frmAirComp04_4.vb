@@ -430,6 +430,7 @@ Friend Class frmAirComp04_4
 
                 ' Answering No stays on this sheet; the data was already saved above.
                 If MsgBox(MsgString, MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                    RebindControls(cmbCurDay.SelectedIndex)
                     Exit Sub
                 End If
 
