@@ -97,6 +97,7 @@ Friend Class frmAirComp04_5
           m_DayType = m_MeasureInfo.DayTypes(m_DayTypeNum)
         Else
           m_DayType = m_MeasureInfo.ProposedDayTypes(m_DayTypeNum)
+          SetTableStyle(DataGrid1, True, m_MeasureInfo.AllocationFailures(m_DayTypeNum))
         End If
         m_ProfileTable = New ACProfileTable(m_MeasureInfo, m_DayType, m_IsExisting, False)
         m_ProfileTable2 = New ACProfileTable(m_MeasureInfo, m_DayType, m_IsExisting, True)
@@ -446,7 +447,7 @@ Friend Class frmAirComp04_5
     Dim day As AirCompressorDayType
     Dim errors As String
     Dim value As Double
-    Dim anyCompDataFound(2) As Boolean 'exclude > comp 3
+    Dim anyCompDataFound(m_MeasureInfo.Site.NumCompressors - 1) As Boolean 'one flag per compressor
     Dim noDataFound As Boolean
 
     day = m_MeasureInfo.DayTypes(dayNum)
