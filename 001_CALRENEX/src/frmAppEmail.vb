@@ -83,19 +83,29 @@ Public Class frmAppEmail
                 Try
                     objMAPI.AttachFile(CStr(vAttachment))
                 Catch ex As Exception
+                    MsgBox("Unable to attach file: " & CStr(vAttachment) & vbCrLf & ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "CALRENEX")
                 End Try
             End If
         Next
 
+        Dim bLoggedOn As Boolean = False
         Try
             objMAPI.Logon("", "")
+            bLoggedOn = True
             objMAPI.Recipient = txtTo.Text
             objMAPI.Subject = txtSubject.Text
             objMAPI.Body = txtBody.Text
             objMAPI.SendMessage()
             objMAPI.Logoff()
+            bLoggedOn = False
         Catch ex As Exception
             MsgBox("Error: Unable to send e-mail. Make sure e-mail entered is valid." & vbCrLf & ex.Message)
+            If bLoggedOn Then
+                Try
+                    objMAPI.Logoff()
+                Catch
+                End Try
+            End If
         End Try
 
         Me.Cursor = Cursors.Default
