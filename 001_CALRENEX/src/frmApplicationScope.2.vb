@@ -334,7 +334,10 @@ Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As
             If iEntryMode = DataEntryMode.MODE_PAGE Then
                 cmdExpressEntry.Enabled = False
             End If
-            If iResp = 2 Then Exit Sub
+            If iResp = 2 Then
+                tblImport.Close()
+                Exit Sub
+            End If
             iSiteID = LookupIntegerField("ID", "Site", "Name = '" & Replace(measSite, "'", "''") & "'", 0, Nothing)
         End If
         tblImport.Close()
@@ -349,7 +352,10 @@ Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As
             If iEntryMode = DataEntryMode.MODE_PAGE Then
                 cmdExpressEntry.Enabled = False
             End If
-            If iResp = 2 Then Exit Sub
+            If iResp = 2 Then
+                tblImport.Close()
+                Exit Sub
+            End If
             iMeterID = LookupIntegerField("ID", "Meter", "SiteID = " & iSiteID & " And UtilityMeterNum = '" & Replace(measMeter, "'", "''") & "'", 0, Nothing)
         End If
         tblImport.Close()
@@ -419,10 +425,10 @@ Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As
             End If
             r.Close()
 
-            Dim tmpYears As Double = CDbl(sCostFld)
-            Dim tmpLife As Short = CShort(sIncentive)
-            Dim tmpSalvageExP As Double = CDbl(sMeasName)
-            Dim tmpSalvageProp As Double = CDbl(sSite)
+            Dim tmpYears As Double = SafeCDbl(sCostFld)
+            Dim tmpLife As Short = SafeCInt(sIncentive)
+            Dim tmpSalvageExP As Double = SafeCDbl(sMeasName)
+            Dim tmpSalvageProp As Double = SafeCDbl(sSite)
             ' The customer-type argument is True only when CustomerType is 1. The lines after this
             ' call turn the arguments back into strings, so whatever they hold afterwards is what
             ' gets written to Cost, Life and the salvage fields.
