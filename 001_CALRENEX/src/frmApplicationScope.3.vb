@@ -55,7 +55,7 @@ Partial Friend Class frmApplicationScope
         SiteRS = WorkingDatabase.Execute(sSQL)
         iSiteIndex = 0
         Do While Not SiteRS.EOF
-            ReDim Preserve sSiteName(iSiteIndex)
+            ReDim Preserve sSiteName(iSiteIndex), iSiteID(iSiteIndex)
             iSiteID(iSiteIndex) = CShort(SiteRS.Fields("ID").Value)
             sSiteName(iSiteIndex) = Trim(CStr(SiteRS.Fields("Name").Value))
             If Len(sSiteName(iSiteIndex)) > 0 Then
@@ -70,6 +70,7 @@ Partial Friend Class frmApplicationScope
             iSiteIndex = iSiteIndex + 1
         Loop
         iNumSites = iSiteIndex
+        SiteRS.Close()
         ' A return of 1 is MsgBoxResult.Ok. Any other result leaves the site list untouched.
         If (GetComboInput("Select the site you would like to remove:", "", sSiteName, Me, "", sChoice) = 1) Then
             iTask = CShort(MsgBox("Removing this site will remove associated measures.  This operation cannot be undone." & vbNewLine & "Do you want to continue?", MsgBoxStyle.Question Or MsgBoxStyle.Critical Or MsgBoxStyle.YesNo, "CALRENEX"))
@@ -142,7 +143,7 @@ Partial Friend Class frmApplicationScope
         MeasRS = WorkingDatabase.Execute(sSQL)
         iMeasIndex = 0
         Do While Not MeasRS.EOF
-            ReDim Preserve sMeasName(iMeasIndex)
+            ReDim Preserve sMeasName(iMeasIndex), iMeasID(iMeasIndex)
             iMeasID(iMeasIndex) = CShort(MeasRS.Fields("ID").Value)
             sMeasName(iMeasIndex) = Trim(CStr(MeasRS.Fields("Name").Value))
             If Len(sMeasName(iMeasIndex)) > 0 Then
@@ -154,6 +155,7 @@ Partial Friend Class frmApplicationScope
             iMeasIndex = iMeasIndex + 1
         Loop
         iNumMeasures = iMeasIndex
+        MeasRS.Close()
         ' Unlike site removal, the measure is removed without a confirmation prompt. This function
         ' returns True only if a listed label matched.
         If (GetComboInput("Select the measure you would like to remove:", "", sMeasName, Me, "", sChoice) = 1) Then
@@ -267,8 +269,8 @@ Skip:
         Else
             dInstallDate = dResult.Date
             lblAnticipatedInstallDate.Text = FormatDateTime(dInstallDate, DateFormat.ShortDate)
-            WorkingDatabase.Execute("UPDATE Project SET AnticipatedInstallDate=#" & dInstallDate & "# WHERE ID=" & iProjID)
-            FinalDatabase.Execute("UPDATE Project SET AnticipatedInstallDate=#" & dInstallDate & "# WHERE ID=" & iProjID)
+            WorkingDatabase.Execute("UPDATE Project SET AnticipatedInstallDate=#" & dInstallDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE ID=" & iProjID)
+            FinalDatabase.Execute("UPDATE Project SET AnticipatedInstallDate=#" & dInstallDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE ID=" & iProjID)
         End If
     End Sub
 
