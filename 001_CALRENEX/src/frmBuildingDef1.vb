@@ -406,7 +406,9 @@ Friend Class frmBuildingDef1
                     txtOffTime(iIndex).SelectedIndex = 0
                 Next iIndex
             End If
+            rsTemp.Close()
         Else
+            rsTemp.Close()
             ' With no building row the screen is cleared, and an iStartStopID of -1 makes SaveData
             ' allocate a new times row.
             cboBuildingType.SelectedIndex = -1
@@ -439,6 +441,8 @@ Friend Class frmBuildingDef1
     Public Sub SaveData()
         Dim rsTemp As New Recordset
         Dim lCalcs As CalcResults.CALC_RESULTS2
+        ' A page opened for an unsupported measure type has no measure table to save against.
+        If sMeasureTable = "Unknown" Then Exit Sub
         'Code to Save Start and Stop Times
         'Open our recordset
         If iStartStopID > 0 Then
@@ -637,7 +641,7 @@ Friend Class frmBuildingDef1
             Clipboard.SetDataObject(d)
         ElseIf KeyAscii = 22 Then 'paste cell
             If Clipboard.GetDataObject.GetDataPresent(CStr(txtOffTime(Index).SelectedIndex)) Then
-                txtOnTime(Index).SelectedIndex = Clipboard.GetDataObject.GetData(CStr(txtOffTime(Index).SelectedIndex))
+                txtOffTime(Index).SelectedIndex = Clipboard.GetDataObject.GetData(CStr(txtOffTime(Index).SelectedIndex))
 
             End If
         End If
