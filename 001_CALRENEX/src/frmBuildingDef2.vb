@@ -419,6 +419,13 @@ Friend Class frmBuildingDef2
         rs.Update()
         rs.Close()
 
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = WorkingDatabase
+        cmd.CommandText = "UPDATE BuildingDetail SET StartStopTimes=? WHERE ID=?"
+        cmd.Parameters.Append(cmd.CreateParameter("StartStopTimes", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 0, iStartStopID))
+        cmd.Parameters.Append(cmd.CreateParameter("ID", DataTypeEnum.adInteger, ParameterDirectionEnum.adParamInput, 0, iCurBldgID))
+        cmd.Execute()
+
         ' The missing-data flag is refreshed on every save, so it follows the current state of the
         ' form.
         If GetMissingFields(Me) <> "" Then
@@ -444,8 +451,10 @@ Friend Class frmBuildingDef2
             ClipData.SetData(CStr(txtOffTime(Index).SelectedIndex))
             Clipboard.SetDataObject(ClipData)
         ElseIf KeyAscii = 22 Then
-            If Clipboard.GetDataObject.GetDataPresent(CStr(txtOffTime(Index).SelectedIndex)) Then
-                txtOnTime(Index).SelectedIndex = Clipboard.GetDataObject.GetData(CStr(txtOffTime(Index).SelectedIndex))
+            ' Only text that is one of the list's indexes is pasted.
+            Dim iPaste As Integer
+            If Integer.TryParse(Clipboard.GetText(), iPaste) AndAlso iPaste >= -1 AndAlso iPaste < txtOffTime(Index).Items.Count Then
+                txtOffTime(Index).SelectedIndex = iPaste
             End If
         End If
 
@@ -470,8 +479,10 @@ Friend Class frmBuildingDef2
             ClipData.SetData(CStr(txtOnTime(Index).SelectedIndex))
             Clipboard.SetDataObject(ClipData)
         ElseIf KeyAscii = 22 Then
-            If Clipboard.GetDataObject.GetDataPresent(CStr(txtOnTime(Index).SelectedIndex)) Then
-                txtOnTime(Index).SelectedIndex = Clipboard.GetDataObject.GetData(CStr(txtOnTime(Index).SelectedIndex))
+            ' Only text that is one of the list's indexes is pasted.
+            Dim iPaste As Integer
+            If Integer.TryParse(Clipboard.GetText(), iPaste) AndAlso iPaste >= -1 AndAlso iPaste < txtOnTime(Index).Items.Count Then
+                txtOnTime(Index).SelectedIndex = iPaste
             End If
         End If
 
