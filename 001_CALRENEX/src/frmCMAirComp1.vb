@@ -68,6 +68,8 @@ Friend Class frmCMAirComp1
 			Exit Function
 		End If
 		
+		rsCompLib.Close()
+		
 		Select Case SafeCInt(ACData.iCompType)
 			Case 1, 2
 				fMinPressure = 100
@@ -438,7 +440,7 @@ Friend Class frmCMAirComp1
 	Private Sub txtBHP_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtBHP.TextChanged
 		bModified = True
 		
-		If txtBHP.Text <> "" Then
+		If txtBHP.Text <> "" AndAlso IsNumeric(txtBHP.Text) Then
 			ACData.fCompBHP = CSng(DefInstance.txtBHP.Text)
 			calBHP1()
 		End If
