@@ -366,8 +366,8 @@ Friend Class frmCMMotors1
 				Call TotOperHrs(CurOpP)
 				Call UpdateSavingsDisplay()
 			Else
-				CurOpP.fDays = 24
-				txtDaysPro.Text = "24"
+				CurOpP.fDays = 7
+				txtDaysPro.Text = "7"
 				txtDaysPro.Focus()
 			End If
 		End If
@@ -540,8 +540,8 @@ Friend Class frmCMMotors1
         End If
 		rs.Close()
 		rs = WorkingDatabase.Execute("SELECT * FROM MotorMeasure WHERE ID=" & iCurMeasureID)
-		' If no MotorMeasure row exists, these members keep whatever values this instance already
-		' held. UpdateMotorMeasure inserts the row on the next save.
+		' If no MotorMeasure row exists, these members are reset to empty values. UpdateMotorMeasure
+		' inserts the row on the next save.
 		If rs.EOF = False Then
             strLocation = Trim(rs.Fields("Location").Value)
             strFunction = Trim(rs.Fields("Function").Value)
@@ -555,6 +555,17 @@ Friend Class frmCMMotors1
 			' The stored LoadTypeP is ignored on load, and the proposed load type is taken from
 			' the existing one.
 			iLoadTypeP = iLoadTypeE
+		Else
+			strLocation = ""
+			strFunction = ""
+			strDesignation = ""
+			iQuantityE = 0
+			iQuantityP = 0
+			iDetailIDE = 0
+			iDetailIDP = 0
+			iMeasurementID = 0
+			iLoadTypeE = 0
+			iLoadTypeP = 0
 		End If
 		rs.Close()
 		
