@@ -458,13 +458,17 @@ Partial Friend Class frmCMPVSD1
 			txtDesignation.Text = ""
 			txtQuantity.Text = ""
 			cboOperStrategy.SelectedIndex = -1
+			iDetailID = 0
+			iMeasurementID = 0
+			iOpPctIDE = 0
+			iOpPctIDP = 0
 		End If
 		rs.Close()
 		
 		
 		
-		' These loads use the DetailID read above. If there is no PVSDMeasure row, the IDs keep
-		' their earlier values.
+		' These loads use the DetailID read above. If there is no PVSDMeasure row, the IDs are
+		' 0.
 		LoadMotorInfo(CurMotInfo, iDetailID)
 		LoadMotorOpHours(CurMotOpHrs, iDetailID)
 		LoadMotorResultInfo(CurMotRes, iDetailID)
