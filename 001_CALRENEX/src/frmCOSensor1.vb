@@ -109,6 +109,7 @@ Friend Class frmCOSensor1
 
         '*** MeasureForms initialization
         If iCurMeasureID > 0 Then
+            If m_COSensorMeasure Is Nothing Then m_COSensorMeasure = New COSensorMeasure()
             Call m_COSensorMeasure.LoadFromDatabase(iCurMeasureID, WorkingDatabase)
         Else
             m_COSensorMeasure = New COSensorMeasure()
