@@ -208,9 +208,11 @@ Friend Class frmCOSensor2
 	
 	Private Sub SaveData()
 		
-		' The amount is the rate times the raw kWh difference, e.g. 0.05 x (10,000 - 4,000) =
+		' The amount is the rate times the kWh difference, not below zero, e.g. 0.05 x (10,000 - 4,000) =
 		' 300.00.
-		Call SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+		Dim fSaveKWh As Double = SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH
+		If fSaveKWh < 0 Then fSaveKWh = 0
+		Call SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * fSaveKWh)
 		
 	End Sub
 	Private Function CalcSavings() As Boolean
