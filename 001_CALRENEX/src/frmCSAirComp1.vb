@@ -148,7 +148,7 @@ Friend Class frmCSAirComp1
 		Else
 			' The pressure warning can be overridden. Answering No leaves without saving or moving
 			' on.
-			If Not AirCompCSValidPressure(ACData.fOpPressure, ACData.iCompType) Then
+			If Not AirCompCSValidPressure(SafeCDbl(txtPressure.Text), ACData.iCompType) Then
 				If MsgBox("Your Pressure is invalid based on your Size(HP), Compressor Type and Control Method." & Chr(13) & Chr(10) & "Your incentive will not be correct." & Chr(13) & Chr(10) & "Continue?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "CALRENEX") = MsgBoxResult.No Then Exit Sub
 			End If
 
@@ -269,8 +269,11 @@ Friend Class frmCSAirComp1
 		Call SelMatchingItem(cmbSelSize, "" & ACData.fMotorHP)
 		txtPressure.Text = CStr(ACData.fOpPressure)
 		cmbShifts.SelectedIndex = ACData.iShifts - 1
-		' This runs last so the model and size lists are rebuilt for the loaded type.
+		' This runs after the selections so the model and size lists are rebuilt for the loaded type.
 		Call cboCompStype_SelectedIndexChanged(cboCompStype, New System.EventArgs())
+		If ACData.iCompControl = 4 Then
+			Call SelMatchingItem(cboModel, "Load/Unload")
+		End If
 		
 	End Sub
 	
