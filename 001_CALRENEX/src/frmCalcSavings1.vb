@@ -72,6 +72,7 @@ Friend Class frmCalcSavings1
         '-----Decide which navbar buttons to enable-----
         If iCurItem = 1 Then
             SpcNavBar1.BackEnabled = False
+            SpcNavBar1.NextEnabled = True
         Else
             SpcNavBar1.BackEnabled = True
             '-----Can't go forward-----
@@ -364,6 +365,9 @@ Friend Class frmCalcSavings1
                 lblQuantityPr.Text = "Proposed Quantity"
 
                 cmbCity.Enabled = False
+                cmbEquipTypeEx.Enabled = True
+                ' Lighting codes carry no measure letter.
+                sMeasLetter = ""
 
                 'The measure type is HVAC
             Case MeasureType.TYPE_HVAC
@@ -408,6 +412,7 @@ Friend Class frmCalcSavings1
         iCurItem = 0
 
         LoadData()
+        If iCurItem = 0 Then cmbLineItem_SelectedIndexChanged(cmbLineItem, New System.EventArgs())
 
         bModifiedInit = False
         Me.Visible = True
