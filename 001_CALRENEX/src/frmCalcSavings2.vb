@@ -341,9 +341,9 @@ Friend Class frmCalcSavings2
 			gridSummary.set_TextMatrix(gridSummary.Rows - 2, 5, sMeasLetter & sProposeIDName)
 			gridSummary.set_TextMatrix(gridSummary.Rows - 2, 6, CStr(CurInfo.LineItems(iRow).Quantity(2)))
 			gridSummary.set_TextMatrix(gridSummary.Rows - 2, 7, VB6.Format(dProposeKWH, "0.00"))
-			' Demand reduction is kWh saved divided by hours. Example: 10 × 0.1 kW at 3000 h gives
+			' Demand reduction is existing kW less proposed kW. Example: 10 × 0.1 kW at 3000 h gives
 			' 3000 kWh, and 10 × 0.06 kW gives 1800 kWh. That saves 1200 kWh, or 0.4 kW.
-			gridSummary.set_TextMatrix(gridSummary.Rows - 2, 8, VB6.Format((dExistKWH - dProposeKWH) / dExistHourly, "0.00"))
+			gridSummary.set_TextMatrix(gridSummary.Rows - 2, 8, VB6.Format(dExistKW - dProposeKW, "0.00"))
 			gridSummary.set_TextMatrix(gridSummary.Rows - 2, 9, VB6.Format(dExistKWH - dProposeKWH, "0.00"))
 			gridSummary.set_TextMatrix(gridSummary.Rows - 2, 10, VB6.Format((dExistKWH - dProposeKWH) * fIncentRate, "$0.00"))
 		End If
