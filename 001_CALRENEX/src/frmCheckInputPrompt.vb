@@ -70,9 +70,7 @@ Friend Class frmCheckInputPrompt
 		
 		' disable help button if there's no help ref
 
-		If sHelpRef = "" Then
-			cmdHelp.Enabled = False
-		End If
+		cmdHelp.Enabled = (sHelpRef <> "")
 	End Sub
 	
 	Private Sub frmCheckInputPrompt_Deactivate(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Deactivate
@@ -94,7 +92,7 @@ Friend Class frmCheckInputPrompt
 
 		' set up form
 		
-		sHelpRef = ""
+		If sHelpRef Is Nothing Then sHelpRef = ""
 	End Sub
 	
 	Private Sub frmCheckInputPrompt_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
