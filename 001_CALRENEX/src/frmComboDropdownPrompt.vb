@@ -61,6 +61,8 @@ Friend Class frmComboDropdownPrompt
 		' Load clears sManHelpRef, so set it after the form has loaded or Help stays disabled.
 		If sManHelpRef = "" Then
 			cmdHelp.Enabled = False
+		Else
+			cmdHelp.Enabled = True
 		End If
 		
 	End Sub
