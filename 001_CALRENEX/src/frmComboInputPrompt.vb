@@ -81,8 +81,8 @@ Partial Friend Class frmComboInputPrompt
 		' Every activation resets the answer to vbCancel, so only the OK button leaves vbOK. This
 		' also runs when focus comes back from the help viewer.
 		iResult = vbCancel
-		' Help is only ever disabled here and never re-enabled on a reused instance.
-		If sHelpRef = "" Then cmdHelp.Enabled = False
+		' Help is enabled only while a help reference is set.
+		cmdHelp.Enabled = (sHelpRef <> "")
 	End Sub
 	
 	Private Sub frmComboInputPrompt_Deactivate(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Deactivate
@@ -98,9 +98,8 @@ Partial Friend Class frmComboInputPrompt
         SetFormColors(Me)
         Text = "CALRENEX"
         PositionForm(Me, True)
-        ' Any help reference set before the first Show is cleared here, so callers must set
-        ' sHelpRef after the form has loaded.
-        sHelpRef = ""
+        ' Any help reference set before the first Show is kept; an unset one becomes empty.
+        If sHelpRef Is Nothing Then sHelpRef = ""
 
     End Sub
 
