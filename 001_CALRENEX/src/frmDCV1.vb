@@ -350,6 +350,10 @@ Friend Class frmDCV1
         bModified = True
     End Sub
 
+    Private Sub txtSerial_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSerial.TextChanged
+        bModified = True
+    End Sub
+
     Private Sub txtBldgArea_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBldgArea.TextChanged
         bModified = True
     End Sub
