@@ -202,9 +202,9 @@ Const SC_CLOSE As Int32 = &HF060
 	End Sub
 	
 	Private Sub SaveData()
-		' The stored incentive uses the raw baseline-minus-proposed kWh from SavingsRes, so it
-		' depends on CalcSavings having filled SavingsRes first.
-		Call SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+		' The stored incentive uses the baseline-minus-proposed kWh from SavingsRes, never below
+		' zero, so it depends on CalcSavings having filled SavingsRes first.
+		Call SaveMeasureResults(iCurMeasureID, SavingsRes, System.Math.Max(0, fElecIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH)))
 	End Sub
 	
 	Private Function CalcSavings() As Boolean
