@@ -71,6 +71,8 @@ Friend Class frmDateInputPrompt
 		iResult = 2
 		If sHelpRef = "" Then
 			cmdHelp.Enabled = False
+		Else
+			cmdHelp.Enabled = True
 		End If
 	End Sub
 	
@@ -93,7 +95,7 @@ Friend Class frmDateInputPrompt
 		' disables Help on activation.
 		sHelpRef = ""
         If iSubmitLevel = GlobalVars.SubmittalLevel.SUBMIT_APP And iApplicationType = GlobalVars.ApplicationType.BELRAVEL_PEAK_LIGHTING Then
-            DateTimePicker1.MaxDate = "#8/31/2005#"
+            DateTimePicker1.MaxDate = New Date(2005, 8, 31)
         End If
 	
 	End Sub
