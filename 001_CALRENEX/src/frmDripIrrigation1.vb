@@ -121,6 +121,7 @@ Friend Class frmDripIrrigation1
 
 		' Load existing measure data if it exists
 		If iCurMeasureID > 0 Then
+			If m_DripIrrigationMeasure Is Nothing Then m_DripIrrigationMeasure = New DripIrrigationMeasure
 			m_DripIrrigationMeasure.LoadDripMeasureInfo(iCurMeasureID, WorkingDatabase)
 		Else
 			m_DripIrrigationMeasure = New DripIrrigationMeasure
@@ -221,10 +222,12 @@ Friend Class frmDripIrrigation1
 			' ETZone is 1-based and the combo index is 0-based, so zone 1 selects index 0. This
 			' holds only while DripEToZonesDef has ZoneIDs 1, 2, 3… with no gaps, because the
 			' items are loaded in ZoneID order.
+			If cmbETZone.Items.Count > 0 Then
 			cmbETZone.SelectedIndex = m_DripIrrigationData.ETZone - 1
             ' Setting SelectedIndex to the value it already has raises no event, so the handler is
             ' called directly to write the zone back to the data object.
             Call cmbETZone_SelectedIndexChanged(Me, New System.EventArgs())
+			End If
 			txtWellDepth.DataBindings.Add("Text", m_DripIrrigationData, "WellDepth")
 			txtPumpLift.DataBindings.Add("Text", m_DripIrrigationData, "PumpLift")
 			txtDistanceWellPump.DataBindings.Add("Text", m_DripIrrigationData, "DistanceWellPump")
