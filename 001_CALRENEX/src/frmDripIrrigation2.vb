@@ -203,8 +203,8 @@ Friend Class frmDripIrrigation2
 		iCurItem = CInt(cmbLineItem.Text)
 		
 		If iCurItem > 0 And iCurItem <= 20 Then
-			' A negative CropType clears every control instead of loading values.
-			If CurInfo.LineItems(iCurItem).CropType >= 0 Then
+			' A CropType of 0 or less clears every control instead of loading values.
+			If CurInfo.LineItems(iCurItem).CropType > 0 Then
 				With CurInfo.LineItems(iCurItem)
 					' A CropType of 0 means no type has been chosen yet.
 					If CurInfo.LineItems(iCurItem).CropType > 0 Then
@@ -412,17 +412,16 @@ Friend Class frmDripIrrigation2
 
     Private Sub datPlantingDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles datPlantingDate.ValueChanged
 
-        ' Formatting to "M/d/yy" and parsing back drops the time of day. The year is rebuilt from
-        ' two digits by CDate under the current culture. The grid cell below still shows the full
+        ' Taking only the Date part drops the time of day. The grid cell below still shows the full
         ' Value.
-        CurInfo.LineItems(iCurItem).PlantingDate = CDate(Format(datPlantingDate.Value, "M/d/yy"))
+        CurInfo.LineItems(iCurItem).PlantingDate = datPlantingDate.Value.Date
         gridSummary.set_TextMatrix(iCurItem, 4, CStr(datPlantingDate.Value))
 
     End Sub
 
     Private Sub datHarvestDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles datHarvestDate.ValueChanged
 
-        CurInfo.LineItems(iCurItem).HarvestDate = CDate(Format(datHarvestDate.Value, "M/d/yy"))
+        CurInfo.LineItems(iCurItem).HarvestDate = datHarvestDate.Value.Date
         gridSummary.set_TextMatrix(iCurItem, 5, CStr(datHarvestDate.Value))
 
     End Sub
@@ -561,8 +560,15 @@ Friend Class frmDripIrrigation2
                         ' grid rows from the stored data.
                         SaveData()
                         LoadData()
-                        ' Selects the line item above the deleted one. For row 1 this gives -1.
-                        cmbLineItem.SelectedIndex = gridSummary.Row - 2
+                        ' Selects the line item above the deleted one. For row 1 line item 1 is
+                        ' selected again and reloaded.
+                        If gridSummary.Row > 1 Then
+                            cmbLineItem.SelectedIndex = gridSummary.Row - 2
+                        ElseIf cmbLineItem.SelectedIndex = 0 Then
+                            cmbLineItem_SelectedIndexChanged(cmbLineItem, EventArgs.Empty)
+                        Else
+                            cmbLineItem.SelectedIndex = 0
+                        End If
                     End With
                 End If
 		End Select
