@@ -105,8 +105,9 @@ Friend Class frmEconoCycle1
         End If
         rs.Close()
 
-        ' If no row exists, iCurEconoCycle keeps whatever value it already had, and that detail
-        ' record is loaded and later saved.
+        ' If no row exists, iCurEconoCycle stays 0, as on a newly created form.
+        iCurEconoCycle = 0
+        iCurBuilding = 0
         rs = WorkingDatabase.Execute("SELECT * FROM EconoCycleMeasure WHERE ID=" & CStr(iCurMeasureID))
         If Not rs.EOF Then
             iCurEconoCycle = SafeCInt(rs.Fields("EconoCycleDetail"))
