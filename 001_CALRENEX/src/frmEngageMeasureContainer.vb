@@ -116,6 +116,7 @@ Public Class frmEngageMeasureContainer
 		Else
 			' With no EngageMeasure row the wizard also starts from the beginning.
 			m_Activity = Activity.BUILDING_SPECIFICATIONS
+			tmpRS.Close()
 		End If
 	End Sub
 
@@ -426,6 +427,7 @@ Public Class frmEngageMeasureContainer
 		Select Case m_Activity
 			Case Activity.SPC_BUILDING_SPECIFICATIONS
 				Utils.SavePosition(Me, False)
+				Me.Cursor = Cursors.Default
 				' ExitMeasure returning False cancels leaving, and the form stays on the first
 				' page.
 				If FormStack.ExitMeasure(Me) = False Then
