@@ -43,7 +43,7 @@ Friend Class frmFlexGridPrompt
 	Private Sub frmFlexGridPrompt_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 		' The result stays 2 (cancel) unless OK is pressed.
 		iResult = 2
-		If sHelpRef = "" Then cmdHelp.Enabled = False
+		cmdHelp.Enabled = (sHelpRef <> "")
 	End Sub
 	
 	Private Sub frmFlexGridPrompt_Deactivate(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Deactivate
@@ -79,7 +79,7 @@ Friend Class frmFlexGridPrompt
 				lGridWidth = lGridWidth + lMaxTextWidth
 			Next lCol
 			' If necessary, the grid width is less than the form width expand the grid columns proportionally.
-			lTextWidth = (oGraphicsContext.VisibleClipBounds.Width - lGridWidth) / gridSummary.Cols
+			lTextWidth = Math.Max(0, (oGraphicsContext.VisibleClipBounds.Width - lGridWidth) / gridSummary.Cols)
 			' Dispose only after VisibleClipBounds has been read.
 			oGraphicsContext.Dispose()
 			For lCol = 0 To gridSummary.Cols - 1
