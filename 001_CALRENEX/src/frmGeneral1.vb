@@ -157,7 +157,7 @@ Friend Class frmGeneral1
         Dim iNumSheets As Short
 
         iMeasureTypeID = LookupMeasureType(iCurMeasureID)
-        iNumSheets = SheetsPerMeasure(iMeasureTypeID, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        iNumSheets = SheetsPerMeasure(iMeasureTypeID, GlobalVars.CalcMethod.METHOD_GENERAL)
 
         rsTemp = WorkingDatabase.Execute("SELECT Name FROM MeasureType WHERE ID = " & LookupMeasureType(iMeasID))
         If rsTemp.EOF Then
@@ -166,6 +166,7 @@ Friend Class frmGeneral1
         Else
             Call SetFormHeader(Me, CalcMethodID2Name(GlobalVars.CalcMethod.METHOD_GENERAL) & " - " & rsTemp.Fields("Name").Value, "Sheet 1 of " & iNumSheets)
         End If
+        rsTemp.Close()
 
         Call LoadData()
 
