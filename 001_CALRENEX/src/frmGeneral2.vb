@@ -131,6 +131,7 @@ Friend Class frmGeneral2
 		Else
 			Call Utils.SetFormHeader(Me, CalcMethodID2Name(CalcMethod.METHOD_GENERAL) & " - " & rsOrig.Fields("Name").Value, "Sheet 2 of " & CStr(iTotalSheets))
 		End If
+		rsOrig.Close()
 		
 		'Load the main form
 		Call LoadData()
@@ -226,7 +227,7 @@ Friend Class frmGeneral2
 			' Hours are stored only when SafeMaxDateTime accepts them. Otherwise the value becomes
 			' 0 and focus returns here. Empty text leaves the previous CurInfo value unchanged.
 			If Utils.SafeMaxDateTime(DateTimeType.TYPE_HOUR, txtPropHour.Text) Then
-				CurInfo.PropHourValue = Utils.SafeCInt(txtPropHour.Text)
+				CurInfo.PropHourValue = SafeCDbl(txtPropHour.Text)
 			Else
 				CurInfo.PropHourValue = 0
 				txtPropHour.Focus()
