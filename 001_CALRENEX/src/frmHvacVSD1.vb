@@ -301,6 +301,9 @@ Friend Class frmHvacVSD1
             Me.lblMeasureName.Text = Table("Name").Value
         End If
         Table.Close()
+        iCurMotorCount = 0
+        iCurMotorID = 0
+        iCurMeasurementID = 0
         Table = WorkingDatabase.Execute("SELECT * FROM VSDMeasure WHERE ID=" & iCurMeasureID)
         If Not Table.EOF Then
             txtManufacturer.Text = Trim(CALRENEX.Utils.SafeCStr(Table.Fields("Manufacturer")))
@@ -313,9 +316,11 @@ Friend Class frmHvacVSD1
 
         Table.Close()
 
-        ' iCurMotorID is set only when a VSDMeasure row exists; otherwise it keeps the value from
-        ' the last display of this reused instance. The same holds for load, BHP and kW when no
+        ' iCurMotorID is zero when no VSDMeasure row exists, and load, BHP and kW are zero when no
         ' MotorDetails row matches.
+        fCurMotorLoad = 0
+        fCurMotorBHP = 0
+        fCurMotorKW = 0
         Table = WorkingDatabase.Execute("SELECT * FROM MotorDetails WHERE ID=" & iCurMotorID)
         If Not Table.EOF Then
             fCurMotorLoad = Table("Load").Value
@@ -440,7 +445,7 @@ Friend Class frmHvacVSD1
 
         ' An empty or blank box counts as zero motors, so the totals show "0.0".
         If Len(Trim(txtMotorQuantity.Text)) > 0 Then
-            iCurMotorCount = SafeCInt(txtMotorQuantity.Text)
+            iCurMotorCount = Math.Min(SafeCInt(txtMotorQuantity.Text), CInt(Short.MaxValue))
         Else
             iCurMotorCount = 0
         End If
