@@ -59,6 +59,7 @@ Partial Friend Class frmImport
 			iYear = CShort(SafeCInt(rs2.Fields("Message")))
 			If iYear = 0 Then
 				MsgBox("This database is not a valid Custom Calculation Tool database and cannot be imported.", MsgBoxStyle.Critical, "CALRENEX")
+				iRetVal = 7
 			ElseIf iYear < 2012 Then 
                 MsgBox("This database is from a different program year (" & iYear & ").  Due to changes in the database structure and program operation, this file cannot be opened.", MsgBoxStyle.Critical, "CALRENEX")
                 iRetVal = 7
@@ -81,6 +82,7 @@ Partial Friend Class frmImport
                 If iRetVal = MsgBoxResult.No Then GoTo PROC_EXIT
         End Select
 
+        On Error GoTo ErrorHandler
         'get projects...
         rs = New ADODB.Recordset
         rs.Open("SELECT * FROM Project WHERE ID > 0", ImportDatabase, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockPessimistic)
@@ -120,6 +122,10 @@ Partial Friend Class frmImport
 
         rs.Close()
         rs = Nothing
+        If Not rs2 Is Nothing Then
+            rs2.Close()
+            rs2 = Nothing
+        End If
 
         getImportFile = True
         Exit Function
@@ -132,6 +138,10 @@ PROC_EXIT:
 		If Not rs Is Nothing Then
 			If rs.State = 1 Then rs.Close()
 			rs = Nothing
+		End If
+		If Not rs2 Is Nothing Then
+			If rs2.State = 1 Then rs2.Close()
+			rs2 = Nothing
 		End If
 		getImportFile = False
 		Exit Function
