@@ -238,10 +238,9 @@ Friend Class frmInjMolder2
     End Sub
 
     Private Sub SaveData()
-        ' The stored incentive is the rate times the raw baseline minus proposed kWh, with no
-        ' floor at zero, so a proposed load above the baseline stores a negative amount while the
-        ' label shows $0.00.
-        SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+        ' The stored incentive is the rate times the baseline minus proposed kWh, floored at
+        ' zero, so a proposed load above the baseline stores $0.00 as the label shows.
+        SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * System.Math.Max(0.0, SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
     End Sub
 
     Private Function CalcSavings() As Boolean
