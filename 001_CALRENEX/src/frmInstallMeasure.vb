@@ -89,9 +89,8 @@ Partial Friend Class frmInstallMeasure
         Do While rst1.EOF = False
             strTemp = RTrim(rst1("Name").Value)
 
-            iCounter = iCounter + 1
-
             If strTemp <> "" Then
+                iCounter = iCounter + 1
                 ReDim Preserve InstMeas(iCounter - 1)
                 InstMeas(iCounter - 1).ID = rst1("ID").Value
                 InstMeas(iCounter - 1).CalcMethodID = rst1("CalcMethodID").Value
@@ -219,6 +218,10 @@ Partial Friend Class frmInstallMeasure
 		Dim i As Short
         Dim rst1 As ADODB.Recordset
 
+		If InstMeas Is Nothing Then
+			Exit Sub
+		End If
+
 		For i = 0 To SafeCInt(UBound(InstMeas))
 			rst1 = New ADODB.Recordset
 			rst1.Open("SELECT * FROM InstallMeasure WHERE ID = " & CStr(InstMeas(i).ID), GlobalVars.WorkingDatabase, 2, 2)
@@ -307,7 +310,7 @@ Partial Friend Class frmInstallMeasure
     End Sub
     Private Sub chkPeakVerified_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkPeakVerified.CheckStateChanged
 
-        If InstMeas(Me.cmbMeasures.SelectedIndex).isPeakVerified = IIf((Me.chkPeakVerified.CheckState = System.Windows.Forms.CheckState.Checked), True, False) Then
+        If InstMeas(Me.cmbMeasures.SelectedIndex).isPeakVerified = IIf((Me.chkPeakVerified.CheckState = System.Windows.Forms.CheckState.Checked), 1, 0) Then
             Exit Sub
         End If
 
@@ -319,7 +322,7 @@ Partial Friend Class frmInstallMeasure
 
     Private Sub chkVerified_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkVerified.CheckStateChanged
 
-        If InstMeas(Me.cmbMeasures.SelectedIndex).isVerified = IIf((Me.chkVerified.CheckState = System.Windows.Forms.CheckState.Checked), True, False) Then
+        If InstMeas(Me.cmbMeasures.SelectedIndex).isVerified = IIf((Me.chkVerified.CheckState = System.Windows.Forms.CheckState.Checked), 1, 0) Then
             Exit Sub
         End If
 
