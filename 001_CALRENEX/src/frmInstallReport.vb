@@ -114,6 +114,7 @@ Friend Class frmInstallReport
         
         Dim iSiteKWh As Double
         Dim dSiteKW As Double
+        Try
         Do While Not oRec.EOF
             iNumMeas = iNumMeas + 1
             ' Row 0 is the header, so measure n is on grid row n.
@@ -176,7 +177,9 @@ Friend Class frmInstallReport
             System.Windows.Forms.Application.DoEvents()
             oRec.MoveNext()
         Loop
-        oRec.Close()
+        Finally
+            oRec.Close()
+        End Try
         ' The totals row is appended after the last measure. With no measures it becomes row 1,
         ' under the header.
         grdCalc.Rows = grdCalc.Rows + 1
