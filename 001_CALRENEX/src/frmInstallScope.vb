@@ -92,6 +92,7 @@ Friend Class frmInstallScope
         Do While Not rsPCCust.EOF
 
             ReDim Preserve sCust(iNumChoices)
+            If iNumChoices > UBound(iCustID) Then ReDim Preserve iCustID(iNumChoices)
             iCustID(iNumChoices) = rsPCCust.Fields("ID").Value
             sCust(iNumChoices) = Trim(rsPCCust.Fields("Name").Value)
             If Len(sCust(iNumChoices)) > 0 Then
@@ -696,12 +697,13 @@ Friend Class frmInstallScope
                 sProjName = sNewName
                 Me.lblProjectName.Text = sNewName
                 Me.lblProjName.Text = sNewName
-                WorkingDatabase.Execute("UPDATE Project SET Name='" & Replace(sProjName, "'", "''") & " ' WHERE ID=" & iProjID)
-                FinalDatabase.Execute("UPDATE Project SET Name='" & Replace(sProjName, "'", "''") & " ' WHERE ID=" & iProjID)
+                WorkingDatabase.Execute("UPDATE Project SET Name='" & Replace(sProjName, "'", "''") & "' WHERE ID=" & iProjID)
+                FinalDatabase.Execute("UPDATE Project SET Name='" & Replace(sProjName, "'", "''") & "' WHERE ID=" & iProjID)
 
                 bModified = True
 
             End If
+            rsProj.Close()
 
         End If
 
@@ -743,8 +745,8 @@ Friend Class frmInstallScope
             GoTo GetProjNum
         Else
             lblProjectNumber.Text = sNewCode
-            WorkingDatabase.Execute("UPDATE Project SET ApplicationID='" & Replace(lblProjectNumber.Text, "'", "''") & " ' WHERE ID=" & iProjID)
-            FinalDatabase.Execute("UPDATE Project SET ApplicationID='" & Replace(lblProjectNumber.Text, "'", "''") & " ' WHERE ID=" & iProjID)
+            WorkingDatabase.Execute("UPDATE Project SET ApplicationID='" & Replace(lblProjectNumber.Text, "'", "''") & "' WHERE ID=" & iProjID)
+            FinalDatabase.Execute("UPDATE Project SET ApplicationID='" & Replace(lblProjectNumber.Text, "'", "''") & "' WHERE ID=" & iProjID)
 
             bModified = True
             rsProj.Close() 'to avoid MS  memory errors in vista
@@ -853,6 +855,7 @@ Friend Class frmInstallScope
         ' A project without measures stops here. This exit restores the same state as the normal
         ' exit below.
         If rsTemp.EOF = True Then
+            rsTemp.Close()
             MsgBox("No Measures found! Please create measure before generating Installation Report", MsgBoxStyle.OkOnly, "No Measures")
             Call Able(Me, True)
             ' The express entry button stays enabled only in step mode, matching
@@ -866,6 +869,7 @@ Friend Class frmInstallScope
             Exit Sub
         End If
 
+        rsTemp.Close()
         ' Savings are recalculated before CheckAllProjectData, so the check sees current values. A
         ' Cancel from the check skips saving and export.
         Call UpdateAllSavings(iProjID)
@@ -1131,8 +1135,8 @@ Friend Class frmInstallScope
         ' literal.
         dateResult = CDate(dateResult).Date
         lblActualInstallDate.Text = FormatDateTime(dateResult, DateFormat.ShortDate)
-        WorkingDatabase.Execute("UPDATE Project SET ActualInstallDate=#" & dateResult & "# WHERE ID=" & iProjID)
-        FinalDatabase.Execute("UPDATE Project SET ActualInstallDate=#" & dateResult & "# WHERE ID=" & iProjID)
+        WorkingDatabase.Execute("UPDATE Project SET ActualInstallDate=#" & dateResult.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE ID=" & iProjID)
+        FinalDatabase.Execute("UPDATE Project SET ActualInstallDate=#" & dateResult.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE ID=" & iProjID)
         ' Recomputed after the stored install date changes.
         lblIncentive.Text = VB6.Format(NewIncentive(iProjID), "$###,###,##0.00")
 
