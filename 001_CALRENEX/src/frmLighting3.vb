@@ -302,6 +302,7 @@ Friend Class frmLighting3
 			LightingTableDefs.Add(rsTemp.Fields("ID").Value, Utils.SafeCStr(rsTemp.Fields("Description")))
 			rsTemp.MoveNext()
 		Loop
+		rsTemp.Close()
 
 		'now load this data for display on this page if necessary
 		Dim ccurTemp() As Double
@@ -315,6 +316,11 @@ Friend Class frmLighting3
 
 		lblItemizedWarning.Visible = False
 		bHasMaybeItemized = False
+
+		' Remove line rows from an earlier load, keeping the two header rows and the Total row.
+		Do While gridSummary.Rows > 3
+			gridSummary.RemoveItem(2)
+		Loop
 
 		BaselineKWTot(1) = 0
 		BaselineKWHTot(1) = 0
@@ -393,15 +399,14 @@ Friend Class frmLighting3
 			'collect interactive effects
 			IncentiveFuncs.GetInteractiveEffects(iCurMeasureID, CurInfo(iLine).LampType(2), ccurTemp)
 
-			' The differences used here are the running totals as they stand after this line, not
-			' this line's own values.
-			fInteractiveKW = fInteractiveKW + ((BaselineKWTot(1) - BaselineKWTot(2)) * ccurTemp(0))
-			fInteractiveKWH = fInteractiveKWH + ((BaselineKWHTot(1) - BaselineKWHTot(2)) * ccurTemp(1))
-			fInteractiveTherms = fInteractiveTherms + ((BaselineKWHTot(1) - BaselineKWHTot(2)) * ccurTemp(2))
+			' The differences used here are this line's own values, not the running totals.
+			fInteractiveKW = fInteractiveKW + (((CurInfo(iLine).NumFixtures(1) * CurInfo(iLine).WattsPerFix(1)) - (CurInfo(iLine).NumFixtures(2) * CurInfo(iLine).WattsPerFix(2))) / 1000 * ccurTemp(0))
+			fInteractiveKWH = fInteractiveKWH + (((CurInfo(iLine).NumFixtures(1) * CurInfo(iLine).WattsPerFix(1) * CurInfo(iLine).OpHours(1)) - (CurInfo(iLine).NumFixtures(2) * CurInfo(iLine).WattsPerFix(2) * CurInfo(iLine).OpHours(2))) / 1000 * ccurTemp(1))
+			fInteractiveTherms = fInteractiveTherms + (((CurInfo(iLine).NumFixtures(1) * CurInfo(iLine).WattsPerFix(1) * CurInfo(iLine).OpHours(1)) - (CurInfo(iLine).NumFixtures(2) * CurInfo(iLine).WattsPerFix(2) * CurInfo(iLine).OpHours(2))) / 1000 * ccurTemp(2))
 
-			' Always cleared before display. SaveData writes this flag back, so every stored
-			' MaybeItemized is 0 after a load.
-			CurInfo(iLine).MaybeItemized = False
+			' Set from the itemization rules before display. SaveData writes this flag back.
+			CurInfo(iLine).MaybeItemized = MaybeItemized(iLine)
+			If CurInfo(iLine).MaybeItemized Then bHasMaybeItemized = True
 			DisplayRow(iLine)
 		Next iLine
 
