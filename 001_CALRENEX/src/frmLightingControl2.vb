@@ -123,7 +123,7 @@ Friend Class frmLightingControl2
     ''' line item so the visible controls show its data.
     ''' </summary>
     Private Sub cmbFixType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbFixType.SelectedIndexChanged
-        Static Temp As Short
+        Static Temp(20) As Short
 
         If iFixType <> cmbFixType.SelectedIndex Then
             iFixType = cmbFixType.SelectedIndex
@@ -134,7 +134,7 @@ Friend Class frmLightingControl2
             Case FT_STANDARD
 
                 If Not bLoading Then
-                    CurInfo(iCurItem).LampType(iExisting) = Temp
+                    CurInfo(iCurItem).LampType(iExisting) = Temp(iCurItem)
                 End If
 
                 cmbLampType.Visible = True
@@ -155,10 +155,10 @@ Friend Class frmLightingControl2
             Case FT_CUSTOM
                 ' This saves the standard lamp type ID only when it is not already the 999 marker.
                 ' Picking Custom twice in a row therefore cannot overwrite the saved ID with 999.
-                ' Temp is Static, so it keeps its value between calls and is shared by every line
+                ' Temp is Static, so it keeps its value between calls, with one slot per line
                 ' item.
                 If CurInfo(iCurItem).LampType(iExisting) <> 999 Then
-                    Temp = CurInfo(iCurItem).LampType(iExisting)
+                    Temp(iCurItem) = CurInfo(iCurItem).LampType(iExisting)
                 End If
                 ' 999 marks the line item as custom. cmbLineItem_SelectedIndexChanged and
                 ' DisplayRow branch on it and show the free-text values from Custom instead of
@@ -451,13 +451,13 @@ Friend Class frmLightingControl2
         LoadData()
 
         cmbLineItem.Items.Clear()
-        ' The grid is reset to the header row only. One row is then added per existing line item,
-        ' in line order.
+        ' The grid is reset to the header row only. It then grows to each existing line item's
+        ' number, so row i holds line item i.
         gridSummary.Rows = 1
 
         For i = 1 To 20
             If CurInfo(i).ControlType <> -1 Then
-                gridSummary.Rows = gridSummary.Rows + 1
+                gridSummary.Rows = i + 1
                 gridSummary.set_TextMatrix(i, 0, SafeCStr(i))
                 cmbLineItem.Items.Add(SafeCStr(i))
                 DisplayInputBox(LineItem2ControlType(CShort(SafeCInt(cmbLineItem.SelectedIndex + 1)), iCurMeasureID))
@@ -826,6 +826,7 @@ Friend Class frmLightingControl2
             cmbSpaceType.Items.Add(r.Fields("Description").Value)
             r.MoveNext()
         Loop
+        r.Close()
 
 
         cmbSpaceType.SelectedItem = SpaceType2Description(CurInfo(iCurItem).SpaceType)
@@ -900,6 +901,7 @@ Friend Class frmLightingControl2
             cmbLength.Items.Add(r.Fields("Description").Value)
             r.MoveNext()
         Loop
+        r.Close()
 
 
         ' A single option is selected automatically, which raises the handler and continues the
@@ -945,6 +947,7 @@ Friend Class frmLightingControl2
             cmbBallastType.Items.Add(r.Fields("Description").Value)
             r.MoveNext()
         Loop
+        r.Close()
 
         If cmbBallastType.Items.Count = 1 Then
             cmbBallastType.SelectedIndex = 0
@@ -986,6 +989,7 @@ Friend Class frmLightingControl2
             cmbLampsPerFix.Items.Add(r.Fields("Description").Value)
             r.MoveNext()
         Loop
+        r.Close()
 
         If cmbLampsPerFix.Items.Count = 1 Then
             cmbLampsPerFix.SelectedIndex = 0
@@ -1027,6 +1031,7 @@ Friend Class frmLightingControl2
             cmbWattsPerLamp.Items.Add(r.Fields("Description").Value)
             r.MoveNext()
         End While
+        r.Close()
 
         If cmbWattsPerLamp.Items.Count = 1 Then
             cmbWattsPerLamp.SelectedIndex = 0
@@ -1089,9 +1094,9 @@ Friend Class frmLightingControl2
     ''' </summary>
     Private Sub lblWattsPerFix_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblWattsPerFix.TextChanged
         If iCurItem > 0 Then
-            If CurInfo(iCurItem).WattsPerFix(iExisting) <> SafeCInt((lblWattsPerFix.Text)) Then
+            If CurInfo(iCurItem).WattsPerFix(iExisting) <> SafeCDbl((lblWattsPerFix.Text)) Then
                 bModified = True
-                CurInfo(iCurItem).WattsPerFix(iExisting) = SafeCInt((lblWattsPerFix.Text))
+                CurInfo(iCurItem).WattsPerFix(iExisting) = SafeCDbl((lblWattsPerFix.Text))
             End If
 
             gridSummary.set_TextMatrix(iCurItem, 7, SafeCStr(CurInfo(iCurItem).WattsPerFix(iExisting)))
