@@ -211,7 +211,7 @@ Friend Class frmLightingControl3
 		Dim i As Short
 		Dim ActHoursE(2) As Double
 		Dim tKWhE(2), tHours(2) As Double
-		Dim tIKW, tIKWh, tITherms As Double
+		Dim tIKW, tIKWh, tITherms, dPrevKW, dPrevKWh As Double
 		Dim tFactors() As Double
 		
 		Dim rsTemp As ADODB.Recordset
@@ -309,25 +309,28 @@ Friend Class frmLightingControl3
 							' Proposed kW is the baseline kW scaled by proposed over baseline
 							' hours, e.g. 2 kW at 3,000 of 4,000 hours gives 1.5 kW. For occupancy
 							' sensors the hours cancel, leaving kW times the space-type factor.
-							tKWp = tKWp + tKW * dRatio * CurInfo(i).OpHours(1) / CurInfo(i).OpHours(1)
+							tKWp = tKWp + tKW * dRatio
 						Else
 							ActHoursE(nFetch) = ActHoursE(nFetch) + CurInfo(i).NewOpHours
 							tHours(nFetch) = CInt(tHours(nFetch) + tKW * CurInfo(i).NewOpHours)
-							tKWp = tKWp + tKW * CurInfo(i).NewOpHours / CurInfo(i).OpHours(1)
+							If CurInfo(i).OpHours(1) <> 0 Then tKWp = tKWp + tKW * CurInfo(i).NewOpHours / CurInfo(i).OpHours(1)
 						End If
 					Else
 						ActHoursE(nFetch) = ActHoursE(nFetch) + CurInfo(i).OpHours(nFetch)
 					End If
 					tHours(nFetch) = CInt(tHours(nFetch) + CurInfo(i).NumFixtures(nFetch) * CurInfo(i).WattsPerFix(nFetch) * CurInfo(i).OpHours(nFetch) / 1000#)
 				Next 
+				tKWhE(2) = tKWp
 			End If
             rsTemp.Close()
             ' This runs for every line, including lines with no record. Factors are chosen by the
             ' line's baseline lamp type.
             Call GetInteractiveEffects(iCurMeasureID, CurInfo(i).LampType(1), tFactors)
-            tIKW = tIKW + (tKWhE(1) - tKWhE(2)) * tFactors(0)
-            tIKWh = tIKWh + (tHours(1) - tHours(2)) * tFactors(1)
-            tITherms = tITherms + (tHours(1) - tHours(2)) * tFactors(2)
+            tIKW = tIKW + ((tKWhE(1) - tKWhE(2)) - dPrevKW) * tFactors(0)
+            tIKWh = tIKWh + ((tHours(1) - tHours(2)) - dPrevKWh) * tFactors(1)
+            tITherms = tITherms + ((tHours(1) - tHours(2)) - dPrevKWh) * tFactors(2)
+            dPrevKW = tKWhE(1) - tKWhE(2)
+            dPrevKWh = tHours(1) - tHours(2)
 
 			DisplayRow(i)
 		Next i
