@@ -75,6 +75,7 @@ Public Class frmMarketTransformation
 		Else
 			SetFormHeader(Me, Utils.CalcMethodID2Name(GlobalVars.CalcMethod.METHOD_GENERAL) & " - " & TempRS.Fields("Name").Value, "Sheet 1 of " & iNumSheets)
 		End If
+		TempRS.Close()
 		
 		'UPDATE FORMS WITH CURRENT INFO
 		LoadData()
