@@ -73,7 +73,7 @@ Friend Class frmMeasure
     ''' keeps the form open when HandleQueryUnload refuses.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        If m.Msg = &H112 And m.WParam.ToInt32 = &HF060 Then
+        If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
             If Not HandleQueryUnload(Me) Then Return
         End If
         MyBase.WndProc(m)
@@ -700,6 +700,7 @@ Friend Class frmMeasure
         End If
 
         Able(Me, False)
+        Try
         Cursor.Current = Cursors.WaitCursor
 
         NewPercent(0, Me)
@@ -752,13 +753,17 @@ Friend Class frmMeasure
                 Else
                     sFileName = sDBDir & ml.name_Renamed & ".mdx"
                 End If
-                SaveToDB(sFileName)
-                frmAppEmail.DefInstance.txtAttachment.Text = sFileName
-                frmAppEmail.DefInstance.ShowDialog()
+                If SaveToDB(sFileName) Then
+                    frmAppEmail.DefInstance.txtAttachment.Text = sFileName
+                    frmAppEmail.DefInstance.ShowDialog()
+                End If
                 ' The working file is emptied after the mail dialog closes.
                 ClearWorkingDB()
             End If
         End If
+        Finally
+            Able(Me, True)
+        End Try
 
     End Sub
     ''' <summary>
@@ -780,6 +785,7 @@ Friend Class frmMeasure
             SaveToDB = False
             Exit Function
         End If
+        On Error GoTo 0
         ' Clears the file attributes so that a read-only template does not produce a read-only
         ' copy.
         SetAttr(sFile, vbNormal)
