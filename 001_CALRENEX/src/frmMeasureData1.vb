@@ -238,6 +238,7 @@ Friend Class frmMeasureData1
         Dim linkMsgBox As New HyperlinkMessageBox
         Dim utility2URLString As String
 
+        iMeasType = DatabaseFuncs.MeasureTypeStrToID(cmbMeasureType.Text)
         If Not iAppType = ApplicationType.BELRAVEL_PEAK_LIGHTING And iMeasType = MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING Then
             BELRAVELPeakLightingApp.ShowUnallowedMessage()
             Exit Sub
@@ -270,7 +271,7 @@ Friend Class frmMeasureData1
         End If
         If iMeasType = MeasureType.TYPE_BOILER Then
             'check to make sure that if the utility is BELRAVEL, they're not trying to put in a gas measure
-            If Id2Name(iUtilityMeterNum2UtilityID(Trim(Microsoft.VisualBasic.Right(cmbMeter.Text, Len(cmbMeter.Text) - 3))), "Utility") = "BELRAVEL" Then
+            If Id2Name(iUtilityMeterNum2UtilityID(Trim(Mid(cmbMeter.Text, InStr(cmbMeter.Text, " - ") + 3))), "Utility") = "BELRAVEL" Then
                 newMeas = MsgBox("Gas measures are not eligible in BELRAVEL's service territory." & vbCrLf & "Do you wish to continue?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "CALRENEX")
                 If newMeas = MsgBoxResult.No Then Exit Sub
             End If
@@ -396,7 +397,7 @@ Friend Class frmMeasureData1
                 sMsg = sMsg & "At least 20% of the total project savings must come from other non-lighting or "
                 sMsg = sMsg & "lighting control measures such as occupancy sensors, daylighting, "
                 sMsg = sMsg & "AC&R, VSD, refrigeration, etc."
-                newMeas = MsgBox(sMsg + vbCrLf + vbCrLf + "Do you wish to continue?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "CALRENEX")
+                sMsg = sMsg & vbCrLf & vbCrLf & "Do you wish to continue?"
 
                 newMeas = linkMsgBox.ShowMessageWithLink(sMsg, utility2URLString, MsgBoxStyle.YesNo, "CALRENEX", Nothing)
 
@@ -462,7 +463,7 @@ Friend Class frmMeasureData1
                         Case MeasureType.TYPE_MOTOR
                             MsgBox(CalcMethodID2Name(CalcMethod.METHOD_CALC_SAVINGS) & " can not be used for motor replacement.")
                         Case MeasureType.TYPE_AIR_COMP
-                            If CreateAirCompEntry(iMeasIDs(iMeasNum), CalcMethod.METHOD_MEASURED_SAVINGS) <> -1 Then doContinue = True
+                            If CreateAirCompEntry(iMeasIDs(iMeasNum), CalcMethod.METHOD_CALC_SAVINGS) <> -1 Then doContinue = True
                             dlg = frmCSAirComp1.DefInstance
                         Case MeasureType.TYPE_ECONO_CYCLE
                             MsgBox(CalcMethodID2Name(CalcMethod.METHOD_CALC_SAVINGS) _
@@ -1239,7 +1240,7 @@ Friend Class frmMeasureData1
 			' LoadMeterBox builds each item as the meter ID, then " - ", then the utility meter
 			' number. The ID is read back from the start of that text, so the two formats must
 			' change together.
-			If iMeterID = SafeCInt(VB.Left(VB6.GetItemString(cmbMeter, i), 1)) Then
+			If iMeterID = SafeCInt(Split(VB6.GetItemString(cmbMeter, i), " - ")(0)) Then
 				cmbMeter.SelectedIndex = i
 				Exit For
 			End If
@@ -1250,7 +1251,7 @@ Friend Class frmMeasureData1
 		GetSelectedMeter = 0
 		If cmbMeter.SelectedIndex >= 0 Then
 			' Returns 0 when no meter is selected, and SaveData stores that as MeterID.
-			GetSelectedMeter = SafeCInt(VB.Left(VB6.GetItemString(cmbMeter, cmbMeter.SelectedIndex), 1))
+			GetSelectedMeter = SafeCInt(Split(VB6.GetItemString(cmbMeter, cmbMeter.SelectedIndex), " - ")(0))
 		End If
 	End Function
 
