@@ -355,10 +355,10 @@ Friend Class frmMnV2
         txtGridPop.SelectionStart = 1000
         ' The box is a sibling of the grid on the form, so the cell offset is added to the grid's
         ' own position.
-        txtGridPop.Left = gridSummary.CellLeft + gridSummary.Left
-        txtGridPop.Top = gridSummary.CellTop + gridSummary.Top
-        txtGridPop.Width = gridSummary.CellWidth
-        txtGridPop.Height = gridSummary.CellHeight
+        txtGridPop.Left = VB6.TwipsToPixelsX(gridSummary.CellLeft) + gridSummary.Left
+        txtGridPop.Top = VB6.TwipsToPixelsY(gridSummary.CellTop) + gridSummary.Top
+        txtGridPop.Width = VB6.TwipsToPixelsX(gridSummary.CellWidth)
+        txtGridPop.Height = VB6.TwipsToPixelsY(gridSummary.CellHeight)
         txtGridPop.Visible = True
         txtGridPop.Focus()
     End Sub

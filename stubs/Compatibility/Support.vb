@@ -121,6 +121,14 @@ Namespace VB6
             Return X * 15
         End Function
 
+        Public Function TwipsToPixelsX(ByVal X As Double) As Double
+            Return X / 15
+        End Function
+
+        Public Function TwipsToPixelsY(ByVal Y As Double) As Double
+            Return Y / 15
+        End Function
+
         Public Function FontChangeName(ByVal CurrentFont As Font, ByVal Name As String) As Font
             Return New Font(Name, CurrentFont.Size, CurrentFont.Style, CurrentFont.Unit, CurrentFont.GdiCharSet)
         End Function

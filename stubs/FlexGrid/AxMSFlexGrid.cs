@@ -215,11 +215,11 @@ namespace AxMSFlexGridLib
             Changed();
         }
 
-        // The current cell's place and size in pixels, relative to the grid.
-        public int CellLeft { get { return Offset(col, fixedCols, leftCol, ColPx); } }
-        public int CellTop { get { return Offset(row, fixedRows, topRow, RowPx); } }
-        public int CellWidth { get { return ColPx(col); } }
-        public int CellHeight { get { return RowPx(row); } }
+        // The current cell's place and size in twips, relative to the grid.
+        public int CellLeft { get { return Offset(col, fixedCols, leftCol, ColPx) * TwipsPerPixel; } }
+        public int CellTop { get { return Offset(row, fixedRows, topRow, RowPx) * TwipsPerPixel; } }
+        public int CellWidth { get { return ColPx(col) * TwipsPerPixel; } }
+        public int CellHeight { get { return RowPx(row) * TwipsPerPixel; } }
 
         // ---- rows and columns ----
         public Indexed1<int> ColWidth { get; private set; }
