@@ -222,6 +222,9 @@ Partial Friend Class frmMotorDetails
                 MotorDef.iNEMAClass = 2
         End Select
         If Not bLoading Then
+            If iProjectYear > 2003 And bEarlyRetirement And iCurDetailID = iExistingDetailID Then
+                MotorDef.fEffcy = GetEpactEff(MotorDef.fHPSize, MotorDef.iEnclosure, MotorDef.fRPM, CShort(EarlyRetQ.YearBuilt), MotorDef.iNEMAClass)
+            End If
             Call CalExistMotorLoad()
         End If
     End Sub
