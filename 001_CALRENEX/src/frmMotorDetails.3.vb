@@ -185,9 +185,9 @@ Partial Friend Class frmMotorDetails
 
 		txtFlamps.Text = NonZeroString(String.Format("{0:N1}", MotorDef.fAmps)) 'changing to N1
 		' The TextChanged handler reads the formatted text back into MotorDef, so the stored value
-		' becomes the rounded display value; a power factor of 0.87 is shown as 0.9 and
-		' MotorDef.fFLPwFactor then holds 0.9.
-		txtPwFactor.Text = NonZeroString(String.Format("{0:N1}", MotorDef.fFLPwFactor))
+		' becomes the rounded display value; a power factor of 0.87 is shown as 0.87 and
+		' MotorDef.fFLPwFactor then holds 0.87.
+		txtPwFactor.Text = NonZeroString(String.Format("{0:N2}", MotorDef.fFLPwFactor))
 		' change format to N1 from N2
 		txtFLEffcy.Text = NonZeroString(String.Format("{0:N1}", MotorDef.fEffcy))
 
@@ -422,7 +422,7 @@ Partial Friend Class frmMotorDetails
 		' Any non-empty text passes this test; clearing the box keeps the last BHP value and skips
 		' the recalculation.
 		If txtBHP.Text > vbNullString Then
-			MotorRes.fBHP = CSng(txtBHP.Text)
+			MotorRes.fBHP = CSng(SafeCDbl(txtBHP.Text))
 			CalExistMotorLoad()
 		End If
 	End Sub
