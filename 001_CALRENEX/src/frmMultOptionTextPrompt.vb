@@ -92,6 +92,8 @@ Friend Class frmMultOptionTextPrompt
 		
 		If sHelpRef = "" Then
 			cmdHelp.Enabled = False
+		Else
+			cmdHelp.Enabled = True
 		End If
 	End Sub
 	
@@ -110,7 +112,7 @@ Friend Class frmMultOptionTextPrompt
 		Me.Text = "CALRENEX"
 		Call PositionForm(Me, True)
 
-		sHelpRef = "" 'set default
+		If sHelpRef Is Nothing Then sHelpRef = "" 'set default
 	End Sub
 	
 	Private Sub frmMultOptionTextPrompt_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
