@@ -94,6 +94,8 @@ Friend Class frmMultiTextInputPrompt
         iResult = 2
         If sHelpRef = "" Then
             cmdHelp.Enabled = False
+        Else
+            cmdHelp.Enabled = True
         End If
 		
 	End Sub
@@ -112,9 +114,9 @@ Friend Class frmMultiTextInputPrompt
 	Private Sub frmMultiTextInputPrompt_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         SetFormColors(Me)
         PositionForm(Me, True)
-        ' Load runs on first display and clears sHelpRef, so the caller must set it after that
-        ' point.
-        sHelpRef = ""
+        ' Load runs on first display and keeps any sHelpRef the caller set before it; an unset
+        ' one becomes empty.
+        If sHelpRef Is Nothing Then sHelpRef = ""
 	End Sub
 	
 	Private Sub frmMultiTextInputPrompt_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
