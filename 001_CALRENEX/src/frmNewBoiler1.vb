@@ -498,18 +498,12 @@ Friend Class frmNewBoiler1
     End Sub
 
     ''' <summary>
-    ''' Recomputes the cached BTU/BHP through the unit handler before testing. Custom Built is only
-    ''' allowed at or above 10,000,000 BTU/hr. At 9,999,999 it is unchecked and disabled.
+    ''' Recomputes the cached BTU/BHP through the unit handler, which also tests it: Custom Built is
+    ''' only allowed at or above 10,000,000 BTU/hr. At 9,999,999 it is unchecked and disabled.
     ''' </summary>
     Private Sub txtExInput_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtExInput.TextChanged
         bModified = True
         cmbExInpConv_SelectedIndexChanged(Me, New System.EventArgs())
-        If fExInputBTU >= 10000000 Then
-            chkCustomBuilt.Enabled = True
-        Else
-            chkCustomBuilt.Checked = False
-            chkCustomBuilt.Enabled = False
-        End If
     End Sub
 
     Private Sub txtExInput_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtExInput.Enter
@@ -904,6 +898,12 @@ Friend Class frmNewBoiler1
                 fExInputBTU = ConvertBHP2BTU(SafeCDbl(txtExInput.Text))
                 fExInputBHP = SafeCDbl(txtExInput.Text)
         End Select
+        If fExInputBTU >= 10000000 Then
+            chkCustomBuilt.Enabled = True
+        Else
+            chkCustomBuilt.Checked = False
+            chkCustomBuilt.Enabled = False
+        End If
     End Sub
 
     Private Sub cmbExOutConv_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbExOutConv.SelectedIndexChanged
@@ -928,6 +928,7 @@ Friend Class frmNewBoiler1
                 fPrInputBTU = ConvertBHP2BTU(SafeCDbl(txtPropInput.Text))
                 fPrInputBHP = SafeCDbl(txtPropInput.Text)
         End Select
+        lblEfficiency.Text = "Boiler Efficiency (%) - " & GetBoilerEfficiencyTypeStr(iBoilerApplication, cmbPrOutput.SelectedIndex + 1, fPrInputBTU)
     End Sub
 
     Private Sub cmbPrOutConv_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPrOutConv.SelectedIndexChanged
