@@ -461,9 +461,9 @@ Friend Class frmNewBoiler2b
 	''' fails. Entering is checked first, so only the first failing field is reported and focused.
 	''' </summary>
 	Private Function isValidGasTemp() As Boolean
-		' Integer receives the SafeCLng results; values beyond the 260..2560 range are rejected
+		' Long receives the SafeCLng results; values beyond the 260..2560 range are rejected
 		' anyway.
-		Dim enteringTemp, leavingTemp As Integer
+		Dim enteringTemp, leavingTemp As Long
 		
 		enteringTemp = SafeCLng((txtEnteringGasTemp.Text))
 		leavingTemp = SafeCLng((txtLeavingGasTemp.Text))
