@@ -177,6 +177,8 @@ Friend Class frmOptionInputPrompt
         iResult = 2
         If sHelpRef = "" Then
             cmdHelp.Enabled = False
+        Else
+            cmdHelp.Enabled = True
         End If
 
     End Sub
@@ -186,7 +188,7 @@ Friend Class frmOptionInputPrompt
         ' open.
         If (Me.Visible And Not bHelpViewerVisible) Then
             Beep()
-            Me.Show()
+            Me.Activate()
         End If
 
     End Sub
@@ -197,9 +199,10 @@ Friend Class frmOptionInputPrompt
         SetFormColors(Me)
         Me.Text = "CALRENEX"
         PositionForm(Me, True)
-        ' Load clears sHelpRef, so a value set before the form first loads is lost, and Activated
-        ' then disables Help.
-        sHelpRef = ""
+        ' Load sets sHelpRef to empty only when no value was set before the form first loads.
+        If sHelpRef Is Nothing Then
+            sHelpRef = ""
+        End If
 
     End Sub
     Private Sub frmOptionInputPrompt_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
