@@ -119,6 +119,7 @@ Friend Class frmPCD1
 		UnbindControls()
 
 		If (iCurMeasureID > 0) Then
+			If m_PCDMeasure Is Nothing Then m_PCDMeasure = New PCDMeasure()
 			m_PCDMeasure.LoadFromDatabase(iCurMeasureID, WorkingDatabase)
 		Else
 			m_PCDMeasure = New PCDMeasure()
