@@ -265,14 +265,14 @@ Public m_PrevForm As System.Windows.Forms.Form
     End Sub
 
     ''' <summary>
-    ''' The stored incentive is rate × (baseline − proposed) without the zero floor used on screen.
-    ''' When proposed kWh exceeds baseline, the stored value is negative while the label shows
+    ''' The stored incentive is rate × (baseline − proposed) with the same zero floor used on screen.
+    ''' When proposed kWh exceeds baseline, the stored value is zero, matching the label, which shows
     ''' $0.00.
     ''' </summary>
     Private Sub SaveData()
 
         'save results saved in calculating savings
-        SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+        SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * Math.Max(0.0#, SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
 
     End Sub
 
