@@ -500,12 +500,14 @@ Friend Class frmPeak
 
         pdRs.Fields("DEERIncentive").Value = SafeCDbl((lblTotalIncentive.Text))
         ' These are whatever values ReportFuncs holds from the last myIrr run in CalcFat. When
-        ' payback is off for the project, CalcFat does not call myIrr.
-        pdRs.Fields("NetPresentValue").Value = ReportFuncs.npv
-        pdRs.Fields("PaybackPeriod").Value = ReportFuncs.pBP
-        ' The rate is stored as a percentage, so 0.125 is saved as 12.5, matching the figure shown
-        ' in lblIRR.
-        pdRs.Fields("InternalRateofReturn").Value = ((ReportFuncs.myIrrRes * 100))
+        ' payback is off for the project, CalcFat does not call myIrr, so they are not written.
+        If bSimplePayback Then
+            pdRs.Fields("NetPresentValue").Value = ReportFuncs.npv
+            pdRs.Fields("PaybackPeriod").Value = ReportFuncs.pBP
+            ' The rate is stored as a percentage, so 0.125 is saved as 12.5, matching the figure shown
+            ' in lblIRR.
+            pdRs.Fields("InternalRateofReturn").Value = ((ReportFuncs.myIrrRes * 100))
+        End If
 
         pdRs.Update()
         pdRs.Close()
@@ -915,7 +917,7 @@ Friend Class frmPeak
     Protected Function LookupIzone(ByVal citee As String) As Integer
         Dim cityRs As ADODB.Recordset
         Dim cityCmd As String
-        Dim Result As String = ""
+        Dim Result As String = "0"
         Dim cityArray() As String
         Dim cityNameOnly As String = ""
 
