@@ -644,6 +644,7 @@ Friend Class frmPeakLighting2
 			cmbLampType.Items.Add(rsTemp.Fields("Description").Value)
 			rsTemp.MoveNext()
 		End While
+		rsTemp.Close()
 	End Sub
 
 	Private Sub ReloadLengthBox()
@@ -662,6 +663,7 @@ Friend Class frmPeakLighting2
 			cmbLength.Items.Add(rsTemp.Fields("Description").Value)
 			rsTemp.MoveNext()
 		End While
+		rsTemp.Close()
 
 		'Select it if none other
 		If cmbLength.Items.Count = 1 Then
@@ -692,6 +694,7 @@ Friend Class frmPeakLighting2
 			cmbBallastType.Items.Add(rsTemp.Fields("Description").Value)
 			rsTemp.MoveNext()
 		End While
+		rsTemp.Close()
 
 		'Select it if none other
 		If cmbBallastType.Items.Count = 1 Then
@@ -718,6 +721,7 @@ Friend Class frmPeakLighting2
 			cmbLampsPerFix.Items.Add(rsTemp.Fields("Description").Value)
 			rsTemp.MoveNext()
 		End While
+		rsTemp.Close()
 
 		'Select if only one
 		If cmbLampsPerFix.Items.Count = 1 Then
@@ -745,6 +749,7 @@ Friend Class frmPeakLighting2
 			cmbWattsPerLamp.Items.Add(rsTemp.Fields("Description").Value)
 			rsTemp.MoveNext()
 		End While
+		rsTemp.Close()
 
 		'Select if only one
 		If cmbWattsPerLamp.Items.Count = 1 Then
@@ -1030,6 +1035,7 @@ Friend Class frmPeakLighting2
 					CheckGeneration = False
 				End If
 			End If
+			rsTemp.Close()
 		End If
 	End Function
 
