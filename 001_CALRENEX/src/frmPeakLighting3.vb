@@ -168,9 +168,9 @@ Friend Class frmPeakLighting3
 			Dim sMsg As String
 			
 			sMsg = "Your total estimated savings and incentive are:"
-            sMsg = sMsg & Chr(13) & Chr(10) & vbTab & gridSummary.get_TextMatrix(gridSummary.Rows - 1, 7) & " kW"
-            sMsg = sMsg & Chr(13) & Chr(10) & vbTab & gridSummary.get_TextMatrix(gridSummary.Rows - 1, 8) & " kWh/year"
-            sMsg = sMsg & Chr(13) & Chr(10) & vbTab & gridSummary.get_TextMatrix(gridSummary.Rows - 1, 9)
+            sMsg = sMsg & Chr(13) & Chr(10) & vbTab & gridSummary.get_TextMatrix(gridSummary.Rows - 1, 5) & " kW"
+            sMsg = sMsg & Chr(13) & Chr(10) & vbTab & gridSummary.get_TextMatrix(gridSummary.Rows - 1, 6) & " kWh/year"
+            sMsg = sMsg & Chr(13) & Chr(10) & vbTab & VB6.Format(fTotalIncentive, "$#,##0.00")
             sMsg = sMsg & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Press OK to continue."
 			
 			MsgBox(sMsg, CType(MsgBoxStyle.Information + MsgBoxStyle.OkOnly, MsgBoxStyle), "CALRENEX")
@@ -304,6 +304,7 @@ Friend Class frmPeakLighting3
 			LightingTableDefs.Add(oldRs.Fields("ID").Value, SafeCStr(oldRs.Fields("Description")))
             oldRs.MoveNext()
         Loop
+        oldRs.Close()
 		
 		lblItemizedWarning.Visible = False
 		bHasMaybeItemized = False
@@ -324,6 +325,12 @@ Friend Class frmPeakLighting3
 
         fTotalIncentive = 0
         fTotalCost = 0
+        fTotalControlKWh = 0
+        fTotalControlIncentive = 0
+
+        Do While gridSummary.Rows > 3
+            gridSummary.RemoveItem(2)
+        Loop
 
         For iRow = 1 To 20
 
@@ -383,6 +390,7 @@ Friend Class frmPeakLighting3
         Dim calcinfo As CalcLightingInfo
         Dim iteminfo As ItemizedMeasureInfo
         Dim RS As ADODB.Recordset
+        Dim iGridRow As Integer
 
         ' SavingsRes must already hold the totals from LoadData, since they are stored here as the
         ' measure's results.
@@ -396,7 +404,9 @@ Friend Class frmPeakLighting3
         End If
         RS.Close()
 
+        iGridRow = 1
         For iRow = 1 To 20
+            If CurInfo(iRow).LightingType > -1 Then iGridRow = iGridRow + 1
             RS.Open("SELECT * FROM PeakLightingDetail WHERE ID=" & iCurMeasureID & " AND LineItem=" & iRow, WorkingDatabase, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockPessimistic)
             ' Line items with no PeakLightingDetail record are skipped. The same recordset object
             ' is reopened for each row, so it must be closed before the next Open.
@@ -404,12 +414,12 @@ Friend Class frmPeakLighting3
                 RS.Fields("MaybeItemized").Value = IIf(CurInfo(iRow).MaybeItemized, 1, 0)
                 ' The pre-deadline incentive is the demand payment plus the energy payment of this
                 ' line item, read back from the grid text.
-                RS.Fields("PreDeadlineIncentive").Value = SafeCDbl(gridSummary.get_TextMatrix(iRow + 1, 7)) + SafeCDbl(gridSummary.get_TextMatrix(iRow + 1, 8))
+                RS.Fields("PreDeadlineIncentive").Value = GridValue(CurInfo(iRow).LightingType > -1, iGridRow, 7) + GridValue(CurInfo(iRow).LightingType > -1, iGridRow, 8)
                 RS.Fields("PreDeadlineSavedkWh").Value = SafeCDbl(GetSavedkWh(CurInfo(iRow)))
                 RS.Fields("PostDeadlineComprehensive").Value = IsComprehensive(CurInfo(iRow))
 
-                RS.Fields("ControlSavedkWh").Value = SafeCDbl(gridSummary.get_TextMatrix(iRow + 1, 9))
-                RS.Fields("ControlIncentive").Value = SafeCDbl(gridSummary.get_TextMatrix(iRow + 1, 10))
+                RS.Fields("ControlSavedkWh").Value = GridValue(CurInfo(iRow).LightingType > -1, iGridRow, 9)
+                RS.Fields("ControlIncentive").Value = GridValue(CurInfo(iRow).LightingType > -1, iGridRow, 10)
 
                 calcinfo = New CalcLightingInfo()
                 iteminfo = New ItemizedMeasureInfo()
@@ -431,6 +441,14 @@ Friend Class frmPeakLighting3
             RS.Close()
         Next iRow
     End Sub
+
+	Private Function GridValue(ByVal bUsed As Boolean, ByVal iGridRow As Integer, ByVal iCol As Integer) As Double
+		If bUsed Then
+			GridValue = SafeCDbl(gridSummary.get_TextMatrix(iGridRow, iCol))
+		Else
+			GridValue = 0
+		End If
+	End Function
 
 	Private Sub DisplayRow(ByRef iRow As Short)
 
