@@ -733,6 +733,7 @@ Partial Public Class frmPrescribedMeasures1
            
             rs.MoveNext()
         End While
+        rs.Close()
         ' IndexOf gives -1 when the previous type is not listed, which falls back to the first
         ' entry.
         currentSelection = Math.Max(0, cmbBuildingType.Items.IndexOf(PrevBldgType))
