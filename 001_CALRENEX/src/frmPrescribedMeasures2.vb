@@ -128,6 +128,8 @@ Public Class frmPrescribedMeasures2
 		
 		fTotalIncentive = 0
 		fTotalCost = 0
+		fTotalCostAdj = 0
+		fTotalAdjIncentive = 0
 		ikWh = 0
 		ikW = 0
 		iTherms = 0
@@ -136,6 +138,11 @@ Public Class frmPrescribedMeasures2
 		Call CurInfo.Initialize()
 		
         Call LoadPMMeasure(iCurMeasureID, CurInfo)
+        
+        ' remove line item rows from any earlier load, keeping the two header rows and the totals row
+        Do While gridSummary.Rows > 3
+            gridSummary.RemoveItem(2)
+        Loop
         
         ' All 20 line item slots are summed, including empty ones; DisplayRow skips slots whose
         ' MeasureIndex is not positive, so only used items get a grid row.
