@@ -233,7 +233,7 @@ Partial Friend Class frmProcessChiller2
     End Sub
 
     Private Function CalcSavings() As Boolean
-        On Error Resume Next
+        On Error GoTo CalcFailed
 
         If (Not m_ProcessChillerMeasure Is Nothing) Then
             m_ProcessChillerMeasure.IncentiveRate = fIncentRate
@@ -254,8 +254,11 @@ Partial Friend Class frmProcessChiller2
             lblIncentive.Text = Format(SavingsRes.Incentive, "$0.00")
             lblTotalIncentive.Text = Format(SavingsRes.Incentive + SavingsRes.EarlyRetirementBonus, "$#,##0.00")
         End If
-        ' This returns True even when a line above fails, since On Error Resume Next skips it. A
-        ' failed step leaves its label unchanged.
+        ' This returns False when a line above fails. The labels not yet reached keep their
+        ' earlier text.
         CalcSavings = True
+        Exit Function
+CalcFailed:
+        CalcSavings = False
     End Function
 End Class
