@@ -251,6 +251,7 @@ Public Class frmPumpOffController1
         Dim Resp As MsgBoxResult
         ' The text must convert to a whole number in Short range, because CInt raises on empty or
         ' non-numeric text.
+        If Not IsNumeric(Trim(txtWellsPerField.Text)) Then Exit Sub
         iNewVal = CInt(Trim(txtWellsPerField.Text))
         ' Example: with 5 stored wells, typing 3 gives 2, so the user is asked before the last 2
         ' rows go. Typing 7 gives -2, and rows are added with no prompt.
@@ -284,8 +285,10 @@ Public Class frmPumpOffController1
             DisplayRow(iRow)
         Next iRow
         ' set first line
-        cmbLineItem.SelectedIndex = 0
-        gridSummary.Col = 3
+        If cmbLineItem.Items.Count > 0 Then
+            cmbLineItem.SelectedIndex = 0
+            gridSummary.Col = 3
+        End If
     End Sub
 
     Private Sub frmPumpOffController1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
