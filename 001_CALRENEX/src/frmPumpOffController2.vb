@@ -141,6 +141,12 @@ Public Class frmPumpOffController2
 
         LoadPOCMeasure(iCurMeasureID, CurInfo)
 
+        ' Remove line item rows left from an earlier pass, keeping the two heading rows and the
+        ' total row.
+        Do While gridSummary.Rows > 3
+            gridSummary.RemoveItem(2)
+        Loop
+
         ' The totals here and the grid rows in DisplayRow come from separate runs of the same
         ' helper calls. Change both together, or the shown rows will not add up to the total row.
         For i = 1 To CurInfo.WellsPerField
@@ -159,6 +165,7 @@ Public Class frmPumpOffController2
                 ' baseline and this well counts zero savings.
                 If fPredAnnualRunHours > 100 Then ' Percent runtime will be on the margin.
                     fPostKWH = fBaseKWHours
+                    fPostKW = GetPostPowerDemand(fAvgMotorHP, fBaseKWHours, fPostKWH)
                 End If
 
                 fTotalBaseKWH += fBaseKWHours
