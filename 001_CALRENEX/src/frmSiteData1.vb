@@ -553,17 +553,17 @@ Friend Class frmSiteData1
 		txtOtherPropertyType.Text = Trim(SafeCStr(rs.Fields("OtherPropertyType")))
 		' A stored 0 shows as an empty box; SaveSiteData writes 0 for an empty box, so the two
 		' round-trip.
-		If rs.Fields("FacilityArea").Value > 0 Then
+		If Not IsDBNull(rs.Fields("FacilityArea").Value) AndAlso rs.Fields("FacilityArea").Value > 0 Then
 			txtBldgArea.Text = SafeCStr(rs.Fields("FacilityArea"))
 		Else
 			txtBldgArea.Text = ""
 		End If
-		If rs.Fields("FacilityAge").Value > 0 Then
+		If Not IsDBNull(rs.Fields("FacilityAge").Value) AndAlso rs.Fields("FacilityAge").Value > 0 Then
 			txtBldgAge.Text = SafeCStr(rs.Fields("FacilityAge"))
 		Else
 			txtBldgAge.Text = ""
 		End If
-		If rs.Fields("NumFloors").Value > 0 Then
+		If Not IsDBNull(rs.Fields("NumFloors").Value) AndAlso rs.Fields("NumFloors").Value > 0 Then
 			txtNoFloors.Text = SafeCStr(rs.Fields("NumFloors"))
 		Else
 			txtNoFloors.Text = ""
@@ -571,8 +571,11 @@ Friend Class frmSiteData1
 		rs.Close()
 
 		Exit Sub
-' Any load error only shows a message, and the fields may be left partly filled.
+' Any load error closes the recordset and shows a message; the fields may be left partly filled.
 LoadSiteData_ERR:
+		If Not rs Is Nothing AndAlso rs.State = ObjectStateEnum.adStateOpen Then
+			rs.Close()
+		End If
 		MsgBox("There has been an internal error.  It is strongly recommended that you restart the program.", _
 			   MsgBoxStyle.Critical, "CALRENEX")
 	End Sub
@@ -596,7 +599,7 @@ LoadSiteData_ERR:
 		rs.Open("SELECT * FROM Site" & " WHERE ID=" & CStr(iSiteIDs(iSiteNum)), GlobalVars.WorkingDatabase, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
 
 		'save the site data
-		On Error Resume Next
+		On Error GoTo SaveSiteData_ERR
 		rs.Fields("Name").Value = NonEmptyString(txtSiteName.Text)
 		rs.Fields("CustomerID").Value = iCustIDs(iCustNum)
 		rs.Fields("Address1").Value = NonEmptyString(txtStreetAddress1.Text)
@@ -640,6 +643,15 @@ LoadSiteData_ERR:
 			SetMissingData(Me.Name, iSiteIDs(iSiteNum), GlobalVars.FormType.FORM_SITE, False)
 		End If
 
+		Exit Sub
+SaveSiteData_ERR:
+		If rs.State = ObjectStateEnum.adStateOpen Then
+			If rs.EditMode <> EditModeEnum.adEditNone Then
+				rs.CancelUpdate()
+			End If
+			rs.Close()
+		End If
+		MsgBox("The site data could not be saved.", MsgBoxStyle.Critical, "CALRENEX")
 	End Sub
 
     Private Sub LoadSiteBox()
