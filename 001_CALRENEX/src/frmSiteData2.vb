@@ -240,7 +240,7 @@ Friend Class frmSiteData2
                 'Else copy data into row (but first add row if it is empty)
                 If rs.EOF Then
                     ' Only a newly added row starts Usage, Peak and Therms at 0. On an existing
-                    ' row, a blank box leaves the stored number unchanged.
+                    ' row, a blank box stores 0, as on a new row.
                     rs.AddNew()
                     rs.Fields("Usage").Value = 0
                     rs.Fields("Peak").Value = 0
@@ -253,12 +253,18 @@ Friend Class frmSiteData2
                 rs.Fields("Supplier").Value = txtEnergySupplier(i).Text & " "
                 If Len(Trim(txtElectUsage(i).Text)) > 0 Then
                     rs.Fields("Usage").Value = SafeCDbl(txtElectUsage(i).Text)
+                Else
+                    rs.Fields("Usage").Value = 0
                 End If
                 If Len(Trim(txtPeakkW(i).Text)) > 0 Then
                     rs.Fields("Peak").Value = SafeCDbl(txtPeakkW(i).Text)
+                Else
+                    rs.Fields("Peak").Value = 0
                 End If
                 If Len(Trim(txtTherms(i).Text)) > 0 Then
                     rs.Fields("Therms").Value = SafeCDbl(txtTherms(i).Text)
+                Else
+                    rs.Fields("Therms").Value = 0
                 End If
                 rs.Update()
             End If
