@@ -208,7 +208,7 @@
         'frmSubmitViewer
         '
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.CancelButton = Me.cmdPrint
+        Me.CancelButton = Me.cmdOK
         Me.ClientSize = New System.Drawing.Size(628, 425)
         Me.Controls.Add(Me.WB)
         Me.Controls.Add(Me.fraFooter1)
