@@ -126,6 +126,8 @@ Friend Class frmTextInputPrompt
         'Grey out Help button if no topic specified
         If sHelpRef = "" Then
             cmdHelp.Enabled = False
+        Else
+            cmdHelp.Enabled = True
         End If
 	End Sub
 
