@@ -234,7 +234,7 @@ Friend Class frmThermalOxidizers1
     End Sub
 
     Private Function CheckRanges() As Boolean
-        If m_ThermalOxData.VOCConcentration < 0 Then
+        If m_ThermalOxData.VOCConcentration <= 0 Then
             VB.MsgBox("Average VOC concentration must be greater than 0.", VB.MsgBoxStyle.OkOnly, "CALRENEX")
             txtWasteGasConcentration.Focus()
             Return False
