@@ -89,7 +89,7 @@ Module modMotorDetails
         Else
             strEpactEffcyField = "Efficiency"
         End If
-        Dim Epactsql As String = "SELECT " & strEpactEffcyField & " FROM EPACTEfficiency WHERE (HP = " & fHP & ")   AND (RPM = "
+        Dim Epactsql As String = "SELECT " & strEpactEffcyField & " FROM EPACTEfficiency WHERE (HP = " & fHP.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")   AND (RPM = "
         Dim dStdRPM As Double
         ' Speed is rounded up to the next standard speed; anything above 3600 is treated as 3600.
         If fRPM <= 900 Then
@@ -127,7 +127,7 @@ Module modMotorDetails
     ''' 0.
     ''' </summary>
     Private Sub GetMotorCoef(ByRef fHP As Single, ByRef iEnclosure As Short, ByRef fRPM As Single, ByRef iType As Short, ByRef fPrimaryCoef() As Single)
-        Dim LoadSet As ADODB.Recordset = GlobalVars.WorkingDatabase.Execute("SELECT * FROM MotorCoefficients WHERE (HP = " & fHP & ") AND (RPM = " & fRPM & ") AND (Enclosure = " & iEnclosure & ") AND (CoeffType = " & iType & ")")
+        Dim LoadSet As ADODB.Recordset = GlobalVars.WorkingDatabase.Execute("SELECT * FROM MotorCoefficients WHERE (HP = " & fHP.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") AND (RPM = " & fRPM & ") AND (Enclosure = " & iEnclosure & ") AND (CoeffType = " & iType & ")")
         If Not LoadSet.EOF Then
             fPrimaryCoef(1) = LoadSet.Fields("CoeffA").Value
             fPrimaryCoef(2) = LoadSet.Fields("CoeffB").Value
