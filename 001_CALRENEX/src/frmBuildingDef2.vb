@@ -283,7 +283,7 @@ Friend Class frmBuildingDef2
         'Is this an early retirement measure?
         If iProjectYear >= 2004 Then
             ' The early-retirement prefix only applies to projects from 2004 onwards.
-            If LookupIntegerField("EarlyRetirement", "Measure", "ID=" & CStr(iCurMeasureID), 0, Nothing) > 0 Then
+            If LookupIntegerField("EarlyRetirement", "Measure", "ID=" & CStr(iCurMeasureID), 0, Nothing) <> 0 Then
                 sMeasureName = "Early Retirement of " & sMeasureName
             End If
         End If
