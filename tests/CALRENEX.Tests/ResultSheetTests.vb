@@ -214,4 +214,15 @@ Public Class ResultSheetTests
         Assert.True(dSum > 0)
         Assert.Equal(Stored("SavedKWh", iMeas), dSum, 6.0) ' twelve months, each rounded to the kWh
     End Sub
+
+    <Fact>
+    Public Sub ResavedEarlyRetirementResultsKeepTheirStoredTotals()
+        Dim iMeas As Short = NewMeasure("ER Resave", "", GlobalVars.MeasureType.TYPE_HVAC, GlobalVars.CalcMethod.METHOD_CALC_SAVINGS)
+        GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET EarlyRetirement=1, SavedKWh=1000, EarlyRetirementKWh=1200, SavedTherm=10, EarlyRetirementTherm=30 WHERE ID=" & iMeas)
+        Dim r As New CalcResults.CALC_RESULTS2
+        r.LoadMeasureResults(iMeas, GlobalVars.WorkingDatabase)
+        r.SaveMeasureResults(iMeas, GlobalVars.WorkingDatabase)
+        Assert.Equal(1000.0, Stored("SavedKWh", iMeas))
+        Assert.Equal(10.0, Stored("SavedTherm", iMeas))
+    End Sub
 End Class
