@@ -427,7 +427,7 @@ Public Class FanSystem2
             ' Warnings are joined with commas and split again here, so a comma inside a warning
             ' also starts a new line, as in the pressure warning.
             strWarnings = vbCrLf & vbTab & Replace(strWarnings, ",", vbCrLf & vbTab)
-            Ans = MsgBox(sMsg1 & strWarnings & sMsg2, vbQuestion + vbYesNo + vbCritical, "CALRENEX")
+            Ans = MsgBox(sMsg1 & strWarnings & sMsg2, vbQuestion + vbYesNo, "CALRENEX")
 
             If Ans = vbNo Then
                 Return False
