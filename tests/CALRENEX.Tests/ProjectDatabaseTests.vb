@@ -19,6 +19,25 @@ Public Class ProjectDatabaseTests
         Assert.Equal(iSpon, DatabaseFuncs.LookupIntegerField("SponsorID", "Project", "Name='ProjectDB Copy'", -1, GlobalVars.FinalDatabase))
     End Sub
 
+    ' M&V details saved with the most groups the page takes (25) load back with every group.
+    <Fact>
+    Public Sub MnVDetailsWithTwentyFiveGroupsLoadBack()
+        TestDatabases.Start()
+        Dim iMeas As Short = DatabaseFuncs.CreateNewEmptyMeasure(0)
+        Dim Info As New MnVFuncs.MandVInfo
+        Info.Initialize()
+        Info.NumGroups = 25
+        For j As Short = 1 To 25
+            Info.PopSizes(j) = 10 + j
+        Next
+        MnVFuncs.SaveMnVInfo(iMeas, Info)
+        Dim Back As New MnVFuncs.MandVInfo
+        Back.Initialize()
+        MnVFuncs.LoadMnVInfo(iMeas, Back)
+        Assert.Equal(25S, Back.NumGroups)
+        Assert.Equal(35S, Back.PopSizes(25))
+    End Sub
+
     <Fact>
     Public Sub UpdateTablesBringsTheSchemaUpToTheModel()
         TestDatabases.Start()
