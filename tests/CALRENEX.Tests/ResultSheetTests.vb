@@ -167,6 +167,23 @@ Public Class ResultSheetTests
         Assert.Equal(Format(200, "Currency"), sShown)
     End Sub
 
+    <Fact>
+    Public Sub PrescribedLineItemsKeepTheirSlotsWhenSavedTwice()
+        Dim iMeas As Short = NewMeasure("Prescribed Slots", "", CType(2, GlobalVars.MeasureType), GlobalVars.CalcMethod.METHOD_PRESCRIBED)
+        Dim d As PrescribedMeasuresFuncs.PrescribedMeasure
+        PrescribedMeasuresFuncs.LoadPMMeasure(iMeas, d)
+        d.LineItems(2).MeasureTypeID = 1 : d.LineItems(2).MeasureIndex = 1 : d.LineItems(2).Quantity = 10
+        d.LineItems(5).MeasureTypeID = 2 : d.LineItems(5).MeasureIndex = 3 : d.LineItems(5).Quantity = 4
+        PrescribedMeasuresFuncs.SavePMMeasure(iMeas, d)
+        PrescribedMeasuresFuncs.SavePMMeasure(iMeas, d)
+        Dim l As PrescribedMeasuresFuncs.PrescribedMeasure
+        PrescribedMeasuresFuncs.LoadPMMeasure(iMeas, l)
+        Assert.Equal(1, l.LineItems(2).MeasureIndex)
+        Assert.Equal(10, l.LineItems(2).Quantity)
+        Assert.Equal(3, l.LineItems(5).MeasureIndex)
+        Assert.Equal(4, l.LineItems(5).Quantity)
+    End Sub
+
     ' Two dock doors of one type, existing strip curtains against the proposed device, saved as RCDoors1-3 save them.
     Private Function NewDoorMeasure(ByVal sName As String) As Short
         Dim iMeas As Short = NewMeasure(sName, "RCDoorMeasure", GlobalVars.MeasureType.TYPE_RAPID_CLOSE_DOORS, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
