@@ -94,4 +94,20 @@ Public Class PumpAndFanSystemTests
         Assert.Equal(kw * (0.5 * 0.75 + 0.25) * 3650, res.dProposedKWH, 6)
         Assert.Equal(kw / 2, l.MilkingDemandReduction, 6)
     End Sub
+
+    <Fact>
+    Public Sub PositiveDisplacementPumpInDailyUnitsTakesItsPeakFromTheDemandMonth()
+        TestDatabases.Start()
+        GlobalVars.iProjectYear = 2012
+        Dim m As PumpSystemMeasure = ThrottledPumpWithADrive()
+        m(0).ControlType = PumpSystem.ControlTypes.RECIRC : m(0).PumpDischargePressure = 50
+        m.Units = PumpSystemMeasure.OperatingUnits.DAILY
+        m.NumOperModes = 1
+        m.OperModes(0).AvgFlowRate = 1000 : m.OperModes(0).HoursPerYear = 248 : m.OperModes(0).IsOnPeak = True
+        m.OperModes(0).Profile(7) = 8 ' August only; the demand period starts in August
+        m.PositiveDisplacement(m(0), True)
+        Dim kw As Double = m.PositiveDisplacementKWBaseline(m(0), m.OperModes(0))
+        Assert.True(kw > 0)
+        Assert.Equal(kw, m.Results.dBaselineKW, 6)
+    End Sub
 End Class
