@@ -674,7 +674,7 @@ Partial Class PumpSystem2
                        Replace(sMissing, ",", ControlChars.CrLf & ControlChars.Tab)
 
             ' MAKE SURE THAT USER WANTS TO LEAVE WITH EMPTY FIELDS
-            iResult = MsgBox(sWarningCaption & sMissing & sLastPrompt, MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "CALRENEX")
+            iResult = MsgBox(sWarningCaption & sMissing & sLastPrompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "CALRENEX")
             If iResult = MsgBoxResult.No Then
                 CheckFields = False
                 Exit Function
