@@ -218,7 +218,7 @@ Public Class PSMonthlyTable
             ' The constructor adds a single row with index 0, and edits to any other row are
             ' ignored.
             If RecIndex = 0 Then
-                m_MeasureInfo.OperDaysPerMonth(IntMonth) = CType(e.ProposedValue, Integer)
+                m_MeasureInfo.OperDaysPerMonth(IntMonth) = If(IsDBNull(e.ProposedValue), 0, CType(e.ProposedValue, Integer))
                 MyBase.OnColumnChanged(e)
                 If Me.Rows.Count = m_MeasureInfo.NumOperModes + 2 Then
 
