@@ -110,4 +110,14 @@ Public Class PumpAndFanSystemTests
         Assert.True(kw > 0)
         Assert.Equal(kw, m.Results.dBaselineKW, 6)
     End Sub
+
+    <Fact>
+    Public Sub ClearingAnAnnualHoursCellSetsTheModeToNoHours()
+        Dim m As PumpSystemMeasure = ThrottledPumpWithADrive()
+        m.NumOperModes = 1
+        m.OperModes(0).HoursPerYear = 3000
+        Dim t As New PSProfileTable(m)
+        t.Rows(0)(2) = DBNull.Value
+        Assert.Equal(0, m.OperModes(0).HoursPerYear)
+    End Sub
 End Class
