@@ -155,8 +155,8 @@ Public Class DriveMotor
                 CoeffType = IIf(_Efficiency < epactEfficiency, 0, 1)
 
                 rs = WorkingDatabase.Execute("SELECT * FROM MotorCoefficients " &
-                    "WHERE (HP = " & _Size & ") " &
-                    "AND (RPM = " & _Speed & ") " &
+                    "WHERE (HP = " & _Size.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") " &
+                    "AND (RPM = " & _Speed.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") " &
                     "AND (Enclosure = " & CType(_EnclosureType, Integer) & ") " &
                     "AND (CoeffType = " & CoeffType & ")")
 
@@ -199,8 +199,8 @@ Public Class DriveMotor
                 ' HP, RPM, enclosure and coefficient type must all match a table row exactly, or
                 ' the fallback below is used.
                 rs = WorkingDatabase.Execute("SELECT * FROM MotorCoefficients " &
-                    "WHERE (HP = " & _Size & ") " &
-                    "AND (RPM = " & _Speed & ") " &
+                    "WHERE (HP = " & _Size.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") " &
+                    "AND (RPM = " & _Speed.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") " &
                     "AND (Enclosure = " & CType(_EnclosureType, Integer) & ") " &
                     "AND (CoeffType = " & CoeffType & ")")
 
