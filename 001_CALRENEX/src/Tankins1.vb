@@ -350,7 +350,7 @@ Partial Public Class Tankins1
       If (e.KeyChar = Chr(13)) Or (e.KeyChar = vbCrLf) Or (e.KeyChar = Chr(10)) Then
          ' Moving focus can raise Validated, which also calls UpdateTankTypes.
          txtTankTypes.SelectNextControl(sender, True, True, True, True)
-         UpdateTankTypes()
+         If txtTankTypes.Focused Then UpdateTankTypes()
       End If
    End Sub
 
