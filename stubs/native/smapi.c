@@ -17,6 +17,7 @@ static char *unix_path(const char *s) { char *p = strdup(s ? s : ""); for (char 
 static int set(Sms *m, char **field, const char *value) { free(*field); *field = strdup(value ? value : ""); return 0; }
 
 void *smsInit(void) { return calloc(1, sizeof(Sms)); }
+void smsDeinit(Sms *m) { if (!m) return; while (m->nfiles) free(m->files[--m->nfiles]); free(m->files); free(m->to); free(m->subject); free(m->body); free(m->error); free(m); }
 int smsLogon(Sms *m, const char *profile, const char *password) { (void)profile; (void)password; m->logged = 1; return 0; }
 int smsLogoff(Sms *m) { m->logged = 0; return 0; }
 int smsSetTo(Sms *m, const char *to) { return set(m, &m->to, to); }
