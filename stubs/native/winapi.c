@@ -2,6 +2,7 @@
    real where Linux does the work (free disk space, a new GUID, the folders), plain where it is the window
    system's (window placement, menus, device contexts, status-bar messages: nothing is changed, failure or 0
    comes back), and no proxy for WinHTTP. Handles declared As Integer arrive as 32-bit ints. */
+#include <errno.h>
 #include <stdint.h>
 #include <stdio.h>
 #include <stdlib.h>
@@ -56,4 +57,4 @@ void *WinHttpOpen(const void *agent, int access, void *proxy, void *bypass, int 
 int WinHttpCloseHandle(void *handle) { (void)handle; return 1; }
 int WinHttpGetIEProxyConfigForCurrentUser(IEProxyConfig *config) { memset(config, 0, sizeof *config); return 1; }
 int WinHttpGetProxyForUrl(void *session, const void *url, void *options, void *info)
-{ (void)session; (void)url; (void)options; (void)info; last_error = 12180; /* ERROR_WINHTTP_AUTODETECTION_FAILED */ return 0; }
+{ (void)session; (void)url; (void)options; (void)info; errno = last_error = 12180; /* ERROR_WINHTTP_AUTODETECTION_FAILED; errno is what Mono saves for SetLastError:=True */ return 0; }
