@@ -132,6 +132,19 @@ Public Class ResultSheetTests
     End Sub
 
     <Fact>
+    Public Sub WasteWaterFirstSaveStoresTheInputs()
+        ' A measure with no WastewaterMeasure row yet: the first save adds it.
+        Dim iMeas As Short = NewMeasure("Wastewater First", "", GlobalVars.MeasureType.WASTE_WATER, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim m As New WasteWaterMeasure, d As WasteWaterMeasure.WasteWaterInfo, d2 As WasteWaterMeasure.WasteWaterInfo
+        m.LoadFromDatabase(iMeas, d)
+        d.PEChecked = True : d.PEFlowrate(1) = 1000 : d.PEFlowrate(2) = 900
+        m.SaveToDatabase(iMeas, d)
+        m.LoadFromDatabase(iMeas, d2)
+        Assert.True(d2.PEChecked)
+        Assert.Equal(900, d2.PEFlowrate(2))
+    End Sub
+
+    <Fact>
     Public Sub WasteWaterSheetStoresAndShowsThePumpSavings()
         Dim iMeas As Short = NewMeasure("Wastewater", "WastewaterMeasure", GlobalVars.MeasureType.WASTE_WATER, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim m As New WasteWaterMeasure, d As WasteWaterMeasure.WasteWaterInfo
