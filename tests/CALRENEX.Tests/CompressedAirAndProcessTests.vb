@@ -161,4 +161,29 @@ Public Class CompressedAirAndProcessTests
         Assert.Equal(201600, loaded.Results.dBaselineTherms)
         Assert.Equal(156800, loaded.Results.dProposedTherms)
     End Sub
+    <Fact>
+    Public Sub SteamTrapLeakageIsCappedByTheFullOrificeArea()
+        TestDatabases.Start()
+        Dim item As New SteamTrapMeasureFuncs.SteamTrapItem
+        ' As SteamTrap2 saves one trap: a surveyed 1000 lb/h, a 0.25 in orifice at 100 psia and 338 F.
+        With item
+            .SteamEnthalpy = 1189 : .MakeupWaterEnthalpy = 28 : .SteamPressure = 100 : .SteamTemperature = 338
+            .NumOfTraps = 1 : .LeakageRate = 1000 : .OrificeSize = 0.25 : .BoilerEfficiency = 0.8 : .SteamSysAnnOps = 8760 : .CondensateRecovered = 1
+        End With
+        ' The orifice lets about 206.1 lb/h through: 206.1 x 8760 h x 1161 Btu/lb at 80 % is about 26,200 therms.
+        Assert.InRange(item.AnnualThermsSavings(), 26100, 26300)
+    End Sub
+
+    <Fact>
+    Public Sub OxidizerKeepsItsSavedTurndownAndFanEfficiencies()
+        TestDatabases.Start()
+        ' As frmThermalOxidizers2 saves an existing oxidizer with its own turndown, pressure drop and fan efficiencies.
+        Dim m As New ThermalOxidizerMeasure
+        m.MeasureType = ThermalOxidizerMeasure.OxidizerMeasureTypes.OXIDIZER_REPLACEMENT
+        m(True).TurndownRatio = 5 : m(True).CombustionPressureDrop = 4 : m(True).CombustionBlowerEff = 60 : m(True).OxidationFanEff = 65
+        m.SaveToDatabase(2331, GlobalVars.WorkingDatabase)
+        Dim loaded As New ThermalOxidizerMeasure
+        loaded.LoadFromDatabase(2331, GlobalVars.WorkingDatabase)
+        Assert.Equal({5.0, 4.0, 60.0, 65.0}, {loaded(True).TurndownRatio, loaded(True).CombustionPressureDrop, loaded(True).CombustionBlowerEff, loaded(True).OxidationFanEff})
+    End Sub
 End Class
