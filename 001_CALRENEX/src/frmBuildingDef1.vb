@@ -640,8 +640,10 @@ Friend Class frmBuildingDef1
             d.SetData(CStr(txtOffTime(Index).SelectedIndex))
             Clipboard.SetDataObject(d)
         ElseIf KeyAscii = 22 Then 'paste cell
-            If Clipboard.GetDataObject.GetDataPresent(CStr(txtOffTime(Index).SelectedIndex)) Then
-                txtOffTime(Index).SelectedIndex = Clipboard.GetDataObject.GetData(CStr(txtOffTime(Index).SelectedIndex))
+            ' Only text that is one of the list's indexes is pasted.
+            Dim iPaste As Integer
+            If Integer.TryParse(Clipboard.GetText(), iPaste) AndAlso iPaste >= -1 AndAlso iPaste < txtOffTime(Index).Items.Count Then
+                txtOffTime(Index).SelectedIndex = iPaste
 
             End If
         End If
@@ -666,8 +668,10 @@ Friend Class frmBuildingDef1
             d.SetData(CStr(txtOnTime(Index).SelectedIndex))
             Clipboard.SetDataObject(d)
         ElseIf KeyAscii = 22 Then 'paste cell
-            If Clipboard.GetDataObject.GetDataPresent(CStr(txtOnTime(Index).SelectedIndex)) Then
-                txtOnTime(Index).SelectedIndex = Clipboard.GetDataObject.GetData(CStr(txtOnTime(Index).SelectedIndex))
+            ' Only text that is one of the list's indexes is pasted.
+            Dim iPaste As Integer
+            If Integer.TryParse(Clipboard.GetText(), iPaste) AndAlso iPaste >= -1 AndAlso iPaste < txtOnTime(Index).Items.Count Then
+                txtOnTime(Index).SelectedIndex = iPaste
             End If
         End If
         If KeyAscii = 0 Then eventArgs.Handled = True
