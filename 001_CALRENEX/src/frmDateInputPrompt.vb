@@ -91,9 +91,9 @@ Friend Class frmDateInputPrompt
 		SetFormColors(Me)
 		Me.Text = "CALRENEX"
 		PositionForm(Me, True)
-		' Load clears sHelpRef, so callers must set it after the form has loaded. An empty value
-		' disables Help on activation.
-		sHelpRef = ""
+		' A help reference set before the first Show is kept. An empty value disables Help on
+		' activation.
+		If sHelpRef Is Nothing Then sHelpRef = ""
         If iSubmitLevel = GlobalVars.SubmittalLevel.SUBMIT_APP And iApplicationType = GlobalVars.ApplicationType.BELRAVEL_PEAK_LIGHTING Then
             DateTimePicker1.MaxDate = New Date(2005, 8, 31)
         End If
