@@ -58,7 +58,7 @@ Friend Class frmComboDropdownPrompt
 		' Set default response to 2 (Cancel) whenever the form is activated
 		iResultItem = MsgBoxResult.Cancel
 		
-		' Load clears sManHelpRef, so set it after the form has loaded or Help stays disabled.
+		' Help is enabled only while a help reference is set.
 		If sManHelpRef = "" Then
 			cmdHelp.Enabled = False
 		Else
@@ -87,7 +87,7 @@ Friend Class frmComboDropdownPrompt
 		PositionForm(Me, True)
 		
 		'20020428-i
-		sManHelpRef = ""
+		If sManHelpRef Is Nothing Then sManHelpRef = ""
 		
 	End Sub
 	
