@@ -293,4 +293,18 @@ Public Class HvacAndEngineTests
         Assert.True(Saved(0) > 0)
         Assert.True(Saved(1) > Saved(0))
     End Sub
+    ' Peak hours: a building with no linked schedule gets its new times row linked, so the hours come back.
+    <Fact>
+    Public Sub PeakHoursOfABuildingWithoutTimesAreKept()
+        Dim iMeas As Short = HVACMeasure(20000, 12)
+        Dim iBldg As Integer = LookupIntegerField("BuildingDetail", "HVACMeasure", "ID=" & iMeas)
+        WorkingDatabase.Execute("UPDATE BuildingDetail SET StartStopTimes=0 WHERE ID=" & iBldg)
+        Dim frm As frmBuildingDef2 = frmBuildingDef2.DefInstance
+        Utils2.CallDoFormDisplay(0, 0, 0, iMeas, frm)
+        frm.txtOnTime(0).SelectedIndex = 12
+        frm.SaveData()
+        frm.Close()
+        Dim iTimes As Integer = LookupIntegerField("StartStopTimes", "BuildingDetail", "ID=" & iBldg)
+        Assert.Equal(12, LookupIntegerField("MondayPeakOn", "StartStopTimes", "ID=" & iTimes))
+    End Sub
 End Class
