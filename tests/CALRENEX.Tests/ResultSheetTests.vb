@@ -33,6 +33,19 @@ Public Class ResultSheetTests
         Assert.Equal(3267.0, m2.Results.dProposedKWH)
     End Sub
 
+    ' The CO sensor sheet opens on a stored measure with the measure's fans.
+    <Fact>
+    Public Sub COSensorSheetOpensTheStoredMeasure()
+        Dim iMeas As Short = NewMeasure("CO Sensor Open", "COSensorMeasure", GlobalVars.MeasureType.TYPE_GARAGE_CO_SENSOR, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim m As New COSensorMeasure
+        m.Site = New COSensorData("Maker", "M1", 2, 10, 0.9, 4000)
+        m.SaveToDatabase(iMeas, GlobalVars.WorkingDatabase)
+        Dim f As New frmCOSensor1
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, f)
+        Assert.Equal("Maker", Trim(f.txtManufacturer.Text))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub WetCleaningSavesItsSavingsToTheMeasure()
         Dim iMeas As Short = NewMeasure("Wet Cleaning", "WetCleaningMeasure", GlobalVars.MeasureType.TYPE_WET_CLEANING, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
