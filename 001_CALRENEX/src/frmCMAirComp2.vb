@@ -322,7 +322,7 @@ Friend Class frmCMAirComp2
 	Private Sub txtNEMA_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtNEMA.TextChanged
 		bModified = True
 		' Clearing the box leaves the last stored efficiency in ACData.
-		If Not (txtNEMA.Text = "") Then
+		If Not (txtNEMA.Text = "") AndAlso IsNumeric(txtNEMA.Text) Then
 			ACData.fMotorNomEffcy = CSng(txtNEMA.Text)
 		End If
 
