@@ -116,7 +116,7 @@ Friend Class frmGeneral2
 		
 		'Determine how many sheets there are for this measure
 		Dim eMeasureType As MeasureType = LookupMeasureType(iCurMeasureID)
-		Dim iTotalSheets As Short = SheetsPerMeasure(eMeasureType, CalcMethod.METHOD_MEASURED_SAVINGS)
+		Dim iTotalSheets As Short = SheetsPerMeasure(eMeasureType, CalcMethod.METHOD_GENERAL)
 		
 		'Get the measure name from the database
 		Dim rsOrig As ADODB.Recordset
