@@ -42,7 +42,7 @@ Friend Class frmGeneral3
 		iCurSponID = iSponID
 		iCurSiteID = iSiteID
 		iCurMeasureID = iMeasID
-		Dim iTotalSheets As Short = SheetsPerMeasure(LookupMeasureType(iCurMeasureID), CalcMethod.METHOD_MEASURED_SAVINGS)
+		Dim iTotalSheets As Short = SheetsPerMeasure(LookupMeasureType(iCurMeasureID), CalcMethod.METHOD_GENERAL)
 		Call Utils.SetFormHeader(Me, CalcMethodID2Name(CalcMethod.METHOD_GENERAL), "Sheet 3 of " & CStr(iTotalSheets))
 		lblSiteName.Text = LookupStringField("Name", "Site", "ID=" & iCurSiteID, "", Nothing)
 		lblMeasureName.Text = LookupStringField("Name", "Measure", "ID=" & iCurMeasureID, "", Nothing)
