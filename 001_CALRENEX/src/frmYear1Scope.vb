@@ -553,9 +553,9 @@ ProjNameEntry:
 
             lblProjName.Text = sNewName
 
-            WorkingDatabase.Execute("UPDATE Project SET Name='" & Replace(sProjName, "'", "''") & " ' WHERE ID=" & CStr(iProjID))
+            WorkingDatabase.Execute("UPDATE Project SET Name='" & Replace(sProjName, "'", "''") & "' WHERE ID=" & CStr(iProjID))
 
-            FinalDatabase.Execute("UPDATE Project SET Name='" & Replace(sProjName, "'", "''") & " ' WHERE ID=" & CStr(iProjID))
+            FinalDatabase.Execute("UPDATE Project SET Name='" & Replace(sProjName, "'", "''") & "' WHERE ID=" & CStr(iProjID))
 
             GlobalVars.bModified = True
 
@@ -591,9 +591,9 @@ ProjNameEntry:
             End If
             Me.lblProjectNumber.Text = sNewNumber
 
-            WorkingDatabase.Execute("UPDATE Project SET ApplicationID='" & Replace(Me.lblProjectNumber.Text, "'", "''") & " ' WHERE ID=" & CStr(iProjID))
+            WorkingDatabase.Execute("UPDATE Project SET ApplicationID='" & Replace(Me.lblProjectNumber.Text, "'", "''") & "' WHERE ID=" & CStr(iProjID))
 
-            FinalDatabase.Execute("UPDATE Project SET ApplicationID='" & Replace(Me.lblProjectNumber.Text, "'", "''") & " ' WHERE ID=" & CStr(iProjID))
+            FinalDatabase.Execute("UPDATE Project SET ApplicationID='" & Replace(Me.lblProjectNumber.Text, "'", "''") & "' WHERE ID=" & CStr(iProjID))
 
             GlobalVars.bModified = True
 
