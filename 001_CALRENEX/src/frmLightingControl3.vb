@@ -244,6 +244,11 @@ Friend Class frmLightingControl3
 		gridSummary.ColWidth(7) = 950
 		gridSummary.ColWidth(8) = 1350
 		
+		' Remove line rows from an earlier load, keeping the two header rows and the Total row.
+		Do While gridSummary.Rows > 3
+			gridSummary.RemoveItem(2)
+		Loop
+
 		tKWhE(1) = 0
 		tHours(1) = 0
 		ActHoursE(1) = 0
