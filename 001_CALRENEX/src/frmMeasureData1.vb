@@ -675,7 +675,7 @@ Friend Class frmMeasureData1
         If DatabaseFuncs.MeasureTypeStrToID(cmbMeasureType.Text) = 4 Then
             If cmbMeter.SelectedIndex >= 0 Then
                 'check to make sure that if the utility is BELRAVEL, they're not trying to put in a gas measure
-                If Id2Name(iUtilityMeterNum2UtilityID(Trim(Microsoft.VisualBasic.Right(cmbMeter.Text, Len(cmbMeter.Text) - 3))), "Utility") = "BELRAVEL" Then
+                If Id2Name(iUtilityMeterNum2UtilityID(Trim(Mid(cmbMeter.Text, InStr(cmbMeter.Text, " - ") + 3))), "Utility") = "BELRAVEL" Then
                     result = MsgBox("Gas retrofits are ineligible in BELRAVEL's service territory." & vbCrLf & "Do you wish to continue?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "CALRENEX")
                     If result = MsgBoxResult.No Then Exit Sub
                 End If
@@ -722,7 +722,7 @@ Friend Class frmMeasureData1
 		If DatabaseFuncs.MeasureTypeStrToID(cmbMeasureType.Text) = 4 Then
             If cmbMeter.SelectedIndex >= 0 Then
                 'check to make sure that if the utility is BELRAVEL, they're not trying to put in a gas measure
-                If Id2Name(iUtilityMeterNum2UtilityID(Trim(Microsoft.VisualBasic.Right(cmbMeter.Text, Len(cmbMeter.Text) - 3))), "Utility") = "BELRAVEL" Then
+                If Id2Name(iUtilityMeterNum2UtilityID(Trim(Mid(cmbMeter.Text, InStr(cmbMeter.Text, " - ") + 3))), "Utility") = "BELRAVEL" Then
                     newMeas = MsgBox("Gas retrofits are ineligible in BELRAVEL's service territory." & vbCrLf & "Do you wish to continue?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "CALRENEX")
                     If newMeas = MsgBoxResult.No Then Exit Sub
                 End If
