@@ -63,6 +63,24 @@ Public Class LightingTests
         Assert.Equal(2000.0, Stored("BaselineKWh - ProposedKWh", id))
         f.Close()
     End Sub
+    ' Interactive effects weigh each line's own change once: with weights of 1, two timed lines that cut 0.25 and
+    ' 0.5 kW (1,000 kWh each) give 0.75 kW and 2,000 kWh, not the running totals again for every line.
+    <Fact>
+    Public Sub LightingControl3WeighsEachLinesChangeOnce()
+        Dim id As Short = NewMeasure(GlobalVars.MeasureType.TYPE_LIGHTING_CONTROL, "LightingControlDetail", "ControlType NumFixtures WattsPerFix OpHoursE OpHoursP", New Object() {2, 10, 100, 4000, 3000}, New Object() {2, 5, 200, 2000, 1000})
+        Dim iLampCat As Integer = DatabaseFuncs.LookupIntegerField("LampCategory", "LampType", "ID=0", -1, GlobalVars.WorkingDatabase)
+        Dim sWhere As String = " WHERE UtilityID=0 AND LampCategoryID=" & iLampCat & " AND BuildingTypeCodeID=-1"
+        GlobalVars.WorkingDatabase.Execute("INSERT INTO InteractiveEffects (UtilityID, LampCategoryID, BuildingTypeCodeID, IntActKwWeight, IntActKWhWeight, IntActThermWeight) VALUES (0, " & iLampCat & ", -1, 1, 1, 0)")
+        Try
+            Dim f As frmLightingControl3 = frmLightingControl3.DefInstance
+            f.RecalcSavings(0, 0, 0, id, False)
+            Assert.Equal(0.75, Stored("InteractiveKw", id), 2)
+            Assert.Equal(2000.0, Stored("InteractiveKwh", id))
+            f.Close()
+        Finally
+            GlobalVars.WorkingDatabase.Execute("DELETE FROM InteractiveEffects" & sWhere)
+        End Try
+    End Sub
     ' Summer peak lighting takes each line's kW before and after over the existing hours.
     <Fact>
     Public Sub PeakLighting3ComputesTwoFixturesKWh()
