@@ -138,7 +138,7 @@ Friend Class frmTextInputPrompt
             ' The Visible check lets OK and Cancel hide the form without it being pulled back in
             ' front.
             Call Beep()
-            Me.Show()
+            Me.Activate()
         End If
 	End Sub
 	'----------------------------------------------
@@ -161,8 +161,8 @@ Friend Class frmTextInputPrompt
         'Set form position and margins
         Call PositionForm(Me, True)
 
-        'Clear the help ref
-        sHelpRef = ""
+        'Clear the help ref unless the caller set one
+        If sHelpRef Is Nothing Then sHelpRef = ""
 	End Sub
 	'----------------------------------------------
 	
