@@ -106,7 +106,7 @@ Friend Class frmMultiTextInputPrompt
         ' open.
         If Me.Visible = True And bHelpViewerVisible = False Then
             Beep()
-            Me.Show()
+            Me.Activate()
         End If
 	End Sub
 	
