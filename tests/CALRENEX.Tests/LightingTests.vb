@@ -91,4 +91,16 @@ Public Class LightingTests
         Assert.Equal(4400.0, Stored("BaselineKWh - ProposedKWh", id))
         f.Close()
     End Sub
+
+    ' Line item 1 removed: items 2 and 3 fill grid rows 2 and 3, and each stores its own control savings.
+    <Fact>
+    Public Sub PeakLighting3StoresEachItemsControlSavingsAfterARemovedItem()
+        Dim id As Short = NewMeasure(GlobalVars.MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING, "PeakLightingDetail", LIGHTING & " HasOtherControl", New Object() {1, "A", 10, 100, 3000, 10, 100, 3000, 1}, New Object() {1, "B", 10, 100, 3000, 10, 100, 2000, 1}, New Object() {1, "C", 10, 100, 3000, 10, 100, 3000, 1})
+        GlobalVars.WorkingDatabase.Execute("DELETE FROM PeakLightingDetail WHERE ID=" & id & " AND LineItem=1")
+        Dim f As frmPeakLighting3 = frmPeakLighting3.DefInstance
+        f.RecalcSavings(0, 0, 0, id, False)
+        f.Close()
+        Assert.Equal(1000S, DatabaseFuncs.LookupIntegerField("ControlSavedkWh", "PeakLightingDetail", "ID=" & id & " AND LineItem=2", -1, GlobalVars.WorkingDatabase))
+        Assert.Equal(0S, DatabaseFuncs.LookupIntegerField("ControlSavedkWh", "PeakLightingDetail", "ID=" & id & " AND LineItem=3", -1, GlobalVars.WorkingDatabase))
+    End Sub
 End Class
