@@ -53,25 +53,41 @@ Public Class MotorPumpGeneralTests
         Assert.True(l.Results.dProposedKWH > 0 And l.Results.dProposedKWH < l.Results.dBaselineKWH)
     End Sub
 
-    <Fact>
-    Public Sub PumpOffControllerResultsKeepTheirCaptionRows()
-        Dim iMeas As Short = ResultSheetTests.NewMeasure("Pump Off Controller", "", GlobalVars.MeasureType.TYPE_PUMP_OFF_CONTROL, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+    ' A pump-off controller measure with one well of the given daily production, saved and shown on the results sheet.
+    Private Function PumpOffSheetOnOneWell(ByVal fDailyProd As Double, ByRef iMeas As Short) As frmPumpOffController2
+        iMeas = ResultSheetTests.NewMeasure("Pump Off Controller", "", GlobalVars.MeasureType.TYPE_PUMP_OFF_CONTROL, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         DatabaseFuncs.CreateMeasureEntry(iMeas, "PumpOffControllerMeasure", GlobalVars.MeasureType.TYPE_PUMP_OFF_CONTROL, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
         Dim d As PumpOffControllerFuncs.PumpOffControllerMeasure
         PumpOffControllerFuncs.LoadPOCMeasure(iMeas, d)
         d.Initialize()
         d.WellsPerField = 1
         With d.LineItems(1)
-            .ProdWellID = "W1" : .AvgDailyProd = 50 : .AnnualHours = 8760 : .Diameter = 2 : .StrokeLength = 100 : .StrokesPerMinute = 10 : .MotorHP = 10
+            .ProdWellID = "W1" : .AvgDailyProd = fDailyProd : .AnnualHours = 8760 : .Diameter = 2 : .StrokeLength = 100 : .StrokesPerMinute = 10 : .MotorHP = 10
         End With
         PumpOffControllerFuncs.SavePOCMeasure(iMeas, d)
         Dim f As frmPumpOffController2 = frmPumpOffController2.DefInstance
         f.Show()
         f.DoFormDisplay(1, 1, 1, iMeas)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PumpOffControllerResultsKeepTheirCaptionRows()
+        Dim iMeas As Short
+        Dim f As frmPumpOffController2 = PumpOffSheetOnOneWell(50, iMeas)
         Dim g As AxMSFlexGridLib.AxMSFlexGrid = f.gridSummary
         Dim s() As String = {g.TextMatrix(1, 7), g.TextMatrix(2, 0), g.TextMatrix(3, 0), CStr(g.Rows)}
         f.Close()
         Assert.Equal(New String() {"kWh Saved", "1", "Total", "4"}, s)
+    End Sub
+
+    ' 1000 barrels a day is over 100 % runtime: the well's proposed kWh is its baseline, so its proposed kW is 1.062 x baseline kW.
+    <Fact>
+    Public Sub PumpOffControllerStoresTheProposedKWOfAWellAtItsRuntimeLimit()
+        Dim iMeas As Short
+        Dim f As frmPumpOffController2 = PumpOffSheetOnOneWell(1000, iMeas)
+        f.Close()
+        Assert.Equal(1.062 * 0.746 * 10 * 0.2 / 0.75, Stored("ProposedKW", iMeas), 6)
     End Sub
 
     <Fact>
