@@ -47,6 +47,20 @@ Public Class CompressedAirAndProcessTests
         Assert.Equal(80000, loaded.Results.dBaselineKWH - loaded.Results.dProposedKWH, 6)
     End Sub
 
+    ' A stored pulse cooling measure opens on its first sheet with its pump input unit.
+    <Fact>
+    Public Sub PulseCoolingSheet1OpensAStoredMeasure()
+        TestDatabases.Start()
+        Dim m As New PCDMeasure
+        m.PumpInputUnit = PCDMeasure.PumpInputTypes.HP
+        m.SaveToDatabase(2318, GlobalVars.WorkingDatabase)
+        Dim f As New frmPCD1
+        f.DoFormDisplay(1, 1, 1, 2318)
+        Dim iShown As Integer = f.cmbPumpInputUnit.SelectedIndex
+        f.Close()
+        Assert.Equal(PCDMeasure.PumpInputTypes.HP - 1, iShown)
+    End Sub
+
     <Fact>
     Public Sub ProcessChillerSavesTheStoredUsageDifference()
         TestDatabases.Start()
