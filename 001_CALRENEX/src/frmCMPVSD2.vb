@@ -203,7 +203,7 @@ Friend Class frmCMPVSD2
         Const WM_SYSCOMMAND As Integer = &H112
         Const SC_CLOSE As Integer = &HF060
         If m.Msg = WM_SYSCOMMAND And _
-            m.WParam.ToInt32() = SC_CLOSE Then
+            (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 
             ' If HandleQueryUnload returns False, the close message is swallowed and the form
             ' stays open.

@@ -207,7 +207,7 @@ Friend Class frmHvacVSD2
 		' A system-menu close is dropped when HandleQueryUnload returns False, so the form stays
 		' open.
 		If m.Msg = WM_SYSCOMMAND And _
-			m.WParam.ToInt32() = SC_CLOSE Then
+			(m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload(Me) Then Exit Sub
 		End If
 		MyBase.WndProc(m)

@@ -538,7 +538,7 @@ Partial Friend Class frmInstallMeasure
         Const SC_CLOSE As Integer = &HF060
 
         If m.Msg = WM_SYSCOMMAND And _
-       m.WParam.ToInt32 = SC_CLOSE Then
+       (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Return
             End If

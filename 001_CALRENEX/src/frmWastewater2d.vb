@@ -120,7 +120,7 @@ Friend Class frmWasteWater2d
 
         ' Only the window's close command is intercepted. If HandleQueryUnload returns False, the
         ' message is dropped and the form stays open. All other messages pass through unchanged.
-        If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32() = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If HandleQueryUnload(Me) Then
                 MyBase.WndProc(m)
             Else

@@ -433,7 +433,7 @@ ExitFunction:
       ' Closing through the window's close command runs HandleQueryUnload first. If it returns
       ' False the message is dropped and the form stays open.
       If m.Msg = WM_SYSCOMMAND And _
-          m.WParam.ToInt32() = SC_CLOSE Then
+          (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
          If Not HandleQueryUnload(Me) Then Exit Sub
       End If
       MyBase.WndProc(m)
