@@ -338,9 +338,9 @@ Friend Class frmCMPVSD2
         CalcSavings = True
     End Function
     Private Sub SaveData()
-        ' The stored incentive is the rate times the raw kWh difference, with no floor at zero,
-        ' unlike the label.
-        SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+        ' The stored incentive is the rate times the kWh difference, floored at zero like the
+        ' label.
+        SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * Math.Max(0.0#, SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
     End Sub
 
 End Class
