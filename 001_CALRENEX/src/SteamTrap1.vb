@@ -311,17 +311,9 @@ Public Class SteamTrap1
     ' the one fixed header row.
     iCurItemIdx = cmbLineItem.SelectedIndex
 
-    If iCurItemIdx = 0 Then
-      SpcNavBar1.BackEnabled = False
-    Else
-      SpcNavBar1.BackEnabled = True
-    End If
-
-    If iCurItemIdx = 19 Then
-      SpcNavBar1.NextEnabled = False
-    Else
-      SpcNavBar1.NextEnabled = True
-    End If
+    ' Back and Next move between pages, so they stay available for every line item.
+    SpcNavBar1.BackEnabled = True
+    SpcNavBar1.NextEnabled = True
 
     If iCurItemIdx >= 0 Then
       ' Setting SelectedItem raises steamTrapTypeComboBox_SelectedIndexChanged, which writes the

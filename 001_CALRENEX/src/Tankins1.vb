@@ -257,16 +257,9 @@ Partial Public Class Tankins1
       GlobalVars.bModifiedInit = True
 
       iCurTankinsItemIdx = CShort(cmbLineItem.SelectedIndex)
-      If (iCurTankinsItemIdx = 0) Then
-         SpcNavBar1.BackEnabled = False
-      Else
-         SpcNavBar1.BackEnabled = True
-      End If
-      If (iCurTankinsItemIdx = 20) Then
-         SpcNavBar1.NextEnabled = False
-      Else
-         SpcNavBar1.NextEnabled = True
-      End If
+      ' Back and Next move between pages, so they stay available for every line item.
+      SpcNavBar1.BackEnabled = True
+      SpcNavBar1.NextEnabled = True
       If (iCurTankinsItemIdx >= 0) Then
          ' Assigning Text raises txtDescription_TextChanged, which writes the trimmed value back
          ' to the item and the grid.

@@ -69,19 +69,9 @@ Friend Class frmCalcSavings1
         ' below skips.
         iCurItem = cmbLineItem.SelectedIndex + 1
 
-        '-----Decide which navbar buttons to enable-----
-        If iCurItem = 1 Then
-            SpcNavBar1.BackEnabled = False
-            SpcNavBar1.NextEnabled = True
-        Else
-            SpcNavBar1.BackEnabled = True
-            '-----Can't go forward-----
-            If iCurItem = 20 Then
-                SpcNavBar1.NextEnabled = False
-            Else
-                SpcNavBar1.NextEnabled = True
-            End If
-        End If
+        ' Back and Next move between pages, so they stay available for every line item.
+        SpcNavBar1.BackEnabled = True
+        SpcNavBar1.NextEnabled = True
 
         '-----Load the info for the current line item-----
         If iCurItem > 0 Then
