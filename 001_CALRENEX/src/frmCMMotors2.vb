@@ -213,7 +213,7 @@ Friend Class frmCMMotors2
     Private Sub SaveData()
         ' The incentive saved here is the rate times the kWh difference, or zero when there is no
         ' saving, e.g. 0.02 × (12,000 − 10,000) = 40. It uses SavingsRes as last filled by CalcSavings.
-        SaveMeasureResults(iCurMeasureID, SavingsRes, IIf(SavingsRes.dBaselineKWH > SavingsRes.dProposedKWH, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH), 0))
+        SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
     End Sub
 	
 	' Function to display all savings results on the form

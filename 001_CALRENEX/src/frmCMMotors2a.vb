@@ -253,8 +253,8 @@ Friend Class frmCMMotors2a
         If iProjectYear >= 2004 Then
             Results.SaveMeasureResults(iCurMeasureID, WorkingDatabase)
         Else
-            ' Before 2004 the incentive is passed as rate times baseline minus proposed kWh, floored at zero.
-            Call SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * Math.Max(0.0, SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+            ' Before 2004 the incentive is passed as rate times baseline minus proposed kWh.
+            Call SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
         End If
     End Sub
     Private Function CalcSavings() As Boolean

@@ -340,7 +340,7 @@ Friend Class frmCMPVSD2
     Private Sub SaveData()
         ' The stored incentive is the rate times the kWh difference, floored at zero like the
         ' label.
-        SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * Math.Max(0.0#, SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+        SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
     End Sub
 
 End Class

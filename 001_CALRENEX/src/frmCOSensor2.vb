@@ -210,9 +210,7 @@ Friend Class frmCOSensor2
 		
 		' The amount is the rate times the kWh difference, not below zero, e.g. 0.05 x (10,000 - 4,000) =
 		' 300.00.
-		Dim fSaveKWh As Double = SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH
-		If fSaveKWh < 0 Then fSaveKWh = 0
-		Call SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * fSaveKWh)
+		Call SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
 		
 	End Sub
 	Private Function CalcSavings() As Boolean

@@ -171,7 +171,7 @@ Friend Class frmCSDairyPumps2
 	
 	Private Sub SaveData()
 		' Incentive is rate times kWh saved. For example, 0.02 × (50,000 − 30,000) = $400.
-		DatabaseFuncs.SaveMeasureResults(iCurMeasureID, SavingsRes, System.Math.Max(0.0, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH)))
+		DatabaseFuncs.SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
         modCSDairyPumps.SaveDairyPumpDetail(iCurMeasureID, tPumpInfo)
 	End Sub
 

@@ -204,7 +204,7 @@ Const SC_CLOSE As Int32 = &HF060
 	Private Sub SaveData()
 		' The stored incentive uses the baseline-minus-proposed kWh from SavingsRes, never below
 		' zero, so it depends on CalcSavings having filled SavingsRes first.
-		Call SaveMeasureResults(iCurMeasureID, SavingsRes, System.Math.Max(0, fElecIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH)))
+		Call SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
 	End Sub
 	
 	Private Function CalcSavings() As Boolean

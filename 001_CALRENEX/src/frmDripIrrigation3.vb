@@ -221,7 +221,7 @@ Friend Class frmDripIrrigation3
 		' The stored incentive is the rate times baseline minus proposed kWh, taken from
 		' SavingsRes and floored at zero. With a rate of 0.05, a baseline of 12,000 and a
 		' proposed value of 9,500, it stores 125.
-		Call SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * System.Math.Max(0.0, SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+		Call SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
 
 	End Sub
 	

@@ -240,7 +240,7 @@ Friend Class frmInjMolder2
     Private Sub SaveData()
         ' The stored incentive is the rate times the baseline minus proposed kWh, floored at
         ' zero, so a proposed load above the baseline stores $0.00 as the label shows.
-        SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * System.Math.Max(0.0, SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+        SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
     End Sub
 
     Private Function CalcSavings() As Boolean

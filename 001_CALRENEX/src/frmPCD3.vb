@@ -272,7 +272,7 @@ Public m_PrevForm As System.Windows.Forms.Form
     Private Sub SaveData()
 
         'save results saved in calculating savings
-        SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * Math.Max(0.0#, SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+        SaveMeasureResults(iCurMeasureID, SavingsRes, fElecIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
 
     End Sub
 

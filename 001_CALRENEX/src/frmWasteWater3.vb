@@ -228,7 +228,7 @@ Friend Class frmWasteWater3
 		
         Private Sub SaveData()
             'Save Reults
-            SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * Math.Max(0.0#, SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
+            SaveMeasureResults(iCurMeasureID, SavingsRes, fIncentRate * (SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH))
         End Sub
 
         Private Function CalcSavings() ' Display savings
