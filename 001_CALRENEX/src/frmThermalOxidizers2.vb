@@ -216,7 +216,7 @@ Friend Class frmThermalOxidizers2
             Return False
         End If
 
-        If Not Utils2.ValidateRange(m_ThermalOxHX.OxidizerExhaustTemp, 200, 2201, True, "Average exhause gas temperature must be between 400 and 2,200.", txtOxidizerExhaustTemp) Then
+        If Not Utils2.ValidateRange(m_ThermalOxHX.OxidizerExhaustTemp, 400, 2200, True, "Average exhause gas temperature must be between 400 and 2,200.", txtOxidizerExhaustTemp) Then
             Return False
         End If
 
