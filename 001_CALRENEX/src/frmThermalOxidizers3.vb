@@ -123,10 +123,10 @@ Partial Class frmThermalOxidizers3
         End If
 
         ' Default efficiencies to 75%
-        m_ThermalOxData.CombustionBlowerEff = 75
-		' This runs after LoadData, so any loaded value for these two efficiencies is replaced
-		' with 75 on every display. RebindControls follows so the page reflects the new values.
-		m_ThermalOxData.OxidationFanEff = 75
+        If m_ThermalOxData.CombustionBlowerEff = 0 Then m_ThermalOxData.CombustionBlowerEff = 75
+		' This runs after LoadData, so only an unset value for these two efficiencies is given
+		' 75. RebindControls follows so the page reflects the new values.
+		If m_ThermalOxData.OxidationFanEff = 0 Then m_ThermalOxData.OxidationFanEff = 75
 		
 		RebindControls()
 		
