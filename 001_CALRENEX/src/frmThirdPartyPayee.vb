@@ -217,9 +217,10 @@ Friend Class frmThirdPartyPayee
 		' get window title in case we need it for an error message
 		frmTitle = lblFormTitle.Text
 		
-		' The payee row is still chosen by iPayeeID. This fills the controls so GetMissingFields
+		' The payee row is chosen by the PayeeID of the given project. This fills the controls so GetMissingFields
 		' can inspect them without the form being shown.
 		iProjID = iProjectID
+		iPayeeID = DatabaseFuncs.ProjectID2PayeeID(iProjID)
 		LoadPayeeData()
 		
 		CheckRequiredData = Utils.GetMissingFields(Me)
