@@ -187,7 +187,7 @@ Partial Friend Class frmWasteWater2b
         If (m_CurInfo.ADChecked) Then
             'look up the air diffuser Aeration type for the existing
             If m_CurInfo.ADAerationType(1) > 0 Then
-                Desc = DatabaseFuncs.LookupStringField("AerationType", "WasteWaterAeratorDef", "[ID]=" & m_CurInfo.ADAerationType(2), "", Nothing)
+                Desc = DatabaseFuncs.LookupStringField("AerationType", "WasteWaterAeratorDef", "[ID]=" & m_CurInfo.ADAerationType(1), "", Nothing)
                 Utils.SelMatchingItem(cmbExAerationType, Desc)
                 lblAerationType.Text = Desc
             Else
