@@ -30,8 +30,8 @@ Partial Friend Class frmWasteWater2c
 	
 	
 	''' <summary>
-	''' Back saves before leaving, with no required-field check, so an empty numeric box raises
-	''' here.
+	''' Back saves before leaving, with no required-field check, so an empty numeric box is saved
+	''' as zero.
 	''' </summary>
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.BackClicked
 		
@@ -47,7 +47,7 @@ Partial Friend Class frmWasteWater2c
 	End Sub
 	
 	''' <summary>
-	''' Home saves the same way as Back, and empty numeric fields stop it in the same way.
+	''' Home saves the same way as Back, and empty numeric fields are saved in the same way.
 	''' </summary>
 	Private Sub cmdMainPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.HomeClicked
 		SaveData()
@@ -188,28 +188,28 @@ Partial Friend Class frmWasteWater2c
 	
 	
 	''' <summary>
-	''' CDbl on an empty or non-numeric box throws InvalidCastException before anything is written,
-	''' so Back, Home and Save all stop on a blank field. Only Finish checks required fields first.
-	''' CDbl also parses by the current culture's decimal separator.
+	''' An empty or non-numeric box is stored as zero, so Back, Home and Save all go on past a blank
+	''' field. Only Finish checks required fields first.
+	''' SafeCDbl also parses by the current culture's decimal separator.
 	''' </summary>
 	Private Sub SaveData()
 		
 		'Copy data from controls to arrays
-		m_CurInfo.BEFlowrate(iBaseID) = CDbl(txtExFlowrate.Text)
-		m_CurInfo.BETemperature(iBaseID) = CDbl(txtExTemperature.Text)
-		m_CurInfo.BEBlowerEffcy(iBaseID) = CDbl(txtExBlowerEffcy.Text)
-		m_CurInfo.BEMotorEffcy(iBaseID) = CDbl(txtExMotorEffcy.Text)
-		m_CurInfo.BEInletPressure(iBaseID) = CDbl(txtExInletPressure.Text)
-		m_CurInfo.BEOutletPressure(iBaseID) = CDbl(txtExOutletPressure.Text)
-		m_CurInfo.BEAnnualHours(iBaseID) = CDbl(txtAnnualHours.Text)
-		m_CurInfo.BECapacity(iBaseID) = CDbl(txtCapacity.Text)
+		m_CurInfo.BEFlowrate(iBaseID) = Utils.SafeCDbl(txtExFlowrate.Text)
+		m_CurInfo.BETemperature(iBaseID) = Utils.SafeCDbl(txtExTemperature.Text)
+		m_CurInfo.BEBlowerEffcy(iBaseID) = Utils.SafeCDbl(txtExBlowerEffcy.Text)
+		m_CurInfo.BEMotorEffcy(iBaseID) = Utils.SafeCDbl(txtExMotorEffcy.Text)
+		m_CurInfo.BEInletPressure(iBaseID) = Utils.SafeCDbl(txtExInletPressure.Text)
+		m_CurInfo.BEOutletPressure(iBaseID) = Utils.SafeCDbl(txtExOutletPressure.Text)
+		m_CurInfo.BEAnnualHours(iBaseID) = Utils.SafeCDbl(txtAnnualHours.Text)
+		m_CurInfo.BECapacity(iBaseID) = Utils.SafeCDbl(txtCapacity.Text)
 		
-		m_CurInfo.BEFlowrate(iPropID) = CDbl(txtPrFlowrate.Text)
-		m_CurInfo.BETemperature(iPropID) = CDbl(txtPrTemperature.Text)
-		m_CurInfo.BEBlowerEffcy(iPropID) = CDbl(txtPrBlowerEffcy.Text)
-		m_CurInfo.BEMotorEffcy(iPropID) = CDbl(txtPrMotorEffcy.Text)
-		m_CurInfo.BEInletPressure(iPropID) = CDbl(txtPrInletPressure.Text)
-		m_CurInfo.BEOutletPressure(iPropID) = CDbl(txtPrOutletPressure.Text)
+		m_CurInfo.BEFlowrate(iPropID) = Utils.SafeCDbl(txtPrFlowrate.Text)
+		m_CurInfo.BETemperature(iPropID) = Utils.SafeCDbl(txtPrTemperature.Text)
+		m_CurInfo.BEBlowerEffcy(iPropID) = Utils.SafeCDbl(txtPrBlowerEffcy.Text)
+		m_CurInfo.BEMotorEffcy(iPropID) = Utils.SafeCDbl(txtPrMotorEffcy.Text)
+		m_CurInfo.BEInletPressure(iPropID) = Utils.SafeCDbl(txtPrInletPressure.Text)
+		m_CurInfo.BEOutletPressure(iPropID) = Utils.SafeCDbl(txtPrOutletPressure.Text)
 		m_CurInfo.BEDescription = txtDescription.Text
 		
 		' The record is written first. The missing-data flag is then worked out from the controls
