@@ -220,6 +220,7 @@ Friend Class frmWetCleaning1
                 Exit Sub
             Else
                 MsgBox("This estimating tool is applicable for professional cleaning facilities with an average monthly energy usage of less than or equal to 4,000 kWh.", MsgBoxStyle.Critical, "CALRENEX")
+                e.Cancel = True
                 txtMonthlyKWh.Focus()
                 Exit Sub
             End If
