@@ -56,6 +56,7 @@ Friend Class frmYear1Measure
     ''' one-to-one with the combo items.
     ''' </summary>
     Dim Year1Meas() As TypeYear1Measure
+    Private bReloadOnActivate As Boolean = True
     Private Structure TypeYear1Measure
         Dim ID As Integer
         Dim CalcMethodID As Integer
@@ -169,8 +170,8 @@ Friend Class frmYear1Measure
         rsMeas = WorkingDatabase.Execute("SELECT * FROM Measure ORDER BY ID")
         Do While Not rsMeas.EOF
             sName = RTrim(rsMeas.Fields("Name").Value)
-            iCount = iCount + 1
             If sName <> "" Then
+                iCount = iCount + 1
                 ReDim Preserve Year1Meas(iCount - 1)
                 Year1Meas(iCount - 1).ID = rsMeas.Fields("ID").Value
                 Year1Meas(iCount - 1).CalcMethodID = rsMeas.Fields("CalcMethodID").Value
@@ -223,6 +224,8 @@ Friend Class frmYear1Measure
         Dim i As Short
         Dim rsYear1 As Recordset
 
+        If Year1Meas Is Nothing Then Exit Sub
+
         For i = 0 To UBound(Year1Meas, 1)
             rsYear1 = New Recordset
             rsYear1.Open("SELECT * FROM Year1Measure WHERE ID = " & Year1Meas(i).ID, WorkingDatabase, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
@@ -262,7 +265,7 @@ Friend Class frmYear1Measure
             txtMeasActKWh.Enabled = False
             lblCap.Text = "Savings verification is not necessary for calculated savings measures."
         Else
-            txtMeasActKWh.Enabled = True
+            txtMeasActKWh.Enabled = (Year1Meas(cmbMeasures.SelectedIndex).CalcMethodID <> 1)
             lblCap.Text = "Revised project incentive will be limited to 110% of approved application incentive."
         End If
 
@@ -418,10 +421,16 @@ Friend Class frmYear1Measure
 
     Private Sub frmYear1Measure_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         ' Activated fires every time the form regains focus, including on return from a measure
-        ' screen. The list is rebuilt from the database each time, so in-memory values not yet
-        ' written by SaveData are replaced.
-        LoadData()
+        ' screen. The list is rebuilt from the database only on the first activation after the
+        ' form was hidden, so in-memory values are kept while the form stays visible.
+        If bReloadOnActivate Then
+            bReloadOnActivate = False
+            LoadData()
+        End If
         PositionForm(Me, False)
+    End Sub
+    Private Sub frmYear1Measure_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Me.Visible Then bReloadOnActivate = True
     End Sub
     Private Sub Form_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         SavePosition(Me, False)
