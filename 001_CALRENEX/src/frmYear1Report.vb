@@ -88,6 +88,7 @@ Friend Class frmYear1Report
       rs = GlobalVars.WorkingDatabase.Execute(SQL)
       Do While rs.EOF = False
          iMeasID = CInt(rs.Fields("ID").Value)
+         dCalcEquipmentCost = 0
          rs2 = GlobalVars.WorkingDatabase.Execute("SELECT Incentive FROM Year1Measure WHERE ID = " & CStr(iMeasID))
          If rs2.EOF = False Then
             dCalcEquipmentCost = SafeCDbl(rs2.Fields("Incentive"))
@@ -121,6 +122,7 @@ Friend Class frmYear1Report
       GoTo ExitFunction
 
 CancelCalc:
+      rs.Close()
 
 ExitFunction:
 
@@ -206,6 +208,10 @@ ExitFunction:
             dActualEnergy = SafeCDbl(rs2.Fields("ActualKWh"))
             dSavedKWh = SafeCDbl(rs2.Fields("SavedKWh"))
             dMeasureIncentive = SafeCDbl(rs2.Fields("Incentive"))
+         Else
+            dActualEnergy = 0
+            dSavedKWh = 0
+            dMeasureIncentive = 0
          End If
          rs2.Close()
 
@@ -424,7 +430,7 @@ ExitFunction:
          lblCapitalCostAdj.Visible = True
       End If
 
-      CType(ScaleLayout1, System.ComponentModel.ISupportInitialize).BeginInit()
+      CType(ScaleLayout1, System.ComponentModel.ISupportInitialize).EndInit()
    End Sub
 
    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
