@@ -187,7 +187,7 @@ Module modAirCompWrkSht
             fFLBHP100 = 0.0
         End If
 
-        If CurData.fOpPressure > 0 Then
+        If CurData.fOpPressure > 0 AndAlso CurData.fCompPressure <> 0 Then
             '3. FL_Corr_BHP
             fCorrBHP = fFLBHP100 * (((CurData.fOpPressure + Patm) / Patm) ^ (Exp1) - 1) / (((CurData.fCompPressure + Patm) / Patm) ^ (Exp1) - 1)
             fFLCorrBHP = fCorrBHP
