@@ -125,9 +125,9 @@ Module modCMInjMolder
                 .PrProdRate = SafeCDbl(rs.Fields("PropProductionRate").Value)
                 .PrOpHours = SafeCDbl(rs.Fields("PropOpHours").Value)
             End With
-
-            rs.Close()
         End If
+
+        rs.Close()
 
     End Sub
 
