@@ -65,6 +65,9 @@ Module modMotorDetails
         If Not LoadSet.EOF Then
             iQuantE = LoadSet.Fields("QuantityE").Value
             iQuantP = LoadSet.Fields("Quantityp").Value
+        Else
+            iQuantE = 0
+            iQuantP = 0
         End If
         LoadSet.Close()
     End Sub
@@ -373,7 +376,7 @@ RoutineError:
         Else
             ' BHP is scaled by existing/proposed counts from GetEPQuantity. Example: 10 BHP with
             ' QuantityE 4 and QuantityP 2 gives 20 BHP per proposed motor. When no MotorMeasure
-            ' row matched, iQuantE and iQuantP keep the values from the previous call.
+            ' row matched, iQuantE and iQuantP are 0 and BHP is not scaled.
             Results.fBHP = IIf(iQuantP > 0, fExistBHP * iQuantE / iQuantP, fExistBHP)
         End If
         If Not Results.fBHP = 0 Then
@@ -773,6 +776,7 @@ RoutineError:
                 fPct(iPct) = 0
             Next iPct
         End If
+        LoadSet.Close()
     End Sub
 
     Public Sub LoadPVSDEffcy(ByRef fEffcy() As Single, ByRef iStrategy As Short)
