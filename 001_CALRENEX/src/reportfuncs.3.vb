@@ -364,7 +364,7 @@ Partial Module ReportFuncs
         End If
 
 
-        If iSubmitLevel >= 3 AndAlso iSubmitLevel >= 4 Then
+        If iSubmitLevel >= 3 Then
 
             GenericReport(FileNum, IN_LOAD_VERIFICATION, MeasID)
 
