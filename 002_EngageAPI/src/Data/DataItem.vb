@@ -193,11 +193,14 @@ Namespace Data
         End Sub
 
         Public Sub ResetToDefault() Implements IDataItem.ResetToDefault
-            ' The status is RuleDefault only for this call. If SetBDBaseDataDefault throws, it
-            ' stays RuleDefault and the exception propagates.
+            ' The status is RuleDefault only for this call. If SetBDBaseDataDefault throws, the
+            ' status is still set back to UserDefined and the exception propagates.
             m_BDBData.iStatus = Interop.PropertyStatus.RuleDefault
-            API.SetBDBaseDataDefault(m_BDBData)
-            m_BDBData.iStatus = Interop.PropertyStatus.UserDefined
+            Try
+                API.SetBDBaseDataDefault(m_BDBData)
+            Finally
+                m_BDBData.iStatus = Interop.PropertyStatus.UserDefined
+            End Try
         End Sub
 
 #Region "CLIENT-SERVER Behavior"
