@@ -89,10 +89,9 @@ Namespace Data
                 Return m_BDBData.fData
             End Get
             Set(ByVal Value As Object)
-                ' And does not short-circuit, so CSng(Value) runs even when the item is disabled,
-                ' and a non-numeric value throws InvalidCastException here. The engine is written
-                ' only when the item is enabled and the value differs.
-                If (Enabled = True) And (m_BDBData.fData <> CSng(Value)) Then
+                ' AndAlso short-circuits, so CSng(Value) runs only when the item is enabled. The
+                ' engine is written only when the item is enabled and the value differs.
+                If (Enabled = True) AndAlso (m_BDBData.fData <> CSng(Value)) Then
 
                     If ValidateImmediate = True Then Me.Validate(Value)
 
