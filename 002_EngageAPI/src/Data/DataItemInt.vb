@@ -76,19 +76,19 @@ Namespace Data
 
             Set(ByVal Value As Object)
                 Try
-                    ' CInt rounds halves to even, so "2.5" stores 2 and "3.7" stores 4. And
-                    ' evaluates CInt(Value) even when the item is disabled.
-                    If (Enabled = True) And (m_BDBData.lData <> CInt(Value)) Then
+                    ' CInt rounds halves to even, so "2.5" stores 2 and "3.7" stores 4. AndAlso
+                    ' skips CInt(Value) when the item is disabled.
+                    If (Enabled = True) AndAlso (m_BDBData.lData <> CInt(Value)) Then
 
-                        If ValidateImmediate = True Then Me.Validate()
+                        If ValidateImmediate = True Then Me.Validate(Value)
 
                         m_BDBData.lData = CInt(Value)
                         API.SetBDBaseData(m_BDBData, PropertyStatus.Undefined, "")
                     End If
                     NotifyPropertyChanged(New PropertyChangedEventArgs("Value"))
                     NotifyChangeMadeByClient(New PropertyChangedEventArgs("Value"))
-                Catch e As InvalidCastException
-                    ' Any InvalidCastException in this setter, including one from a notification
+                Catch e As Exception When TypeOf e Is InvalidCastException OrElse TypeOf e Is OverflowException
+                    ' Any InvalidCastException or OverflowException in this setter, including one from a notification
                     ' handler, becomes a validation error naming the parameter.
                     Throw New DataValidationException(m_BDBData.sCompParam & " must be a valid integer format.")
                 End Try
@@ -99,10 +99,10 @@ Namespace Data
         Public Overrides Sub Validate(ByVal Value As Object)
             If Me.Enabled Then
                 Try
-                    ' Only the conversion matters. A failed cast is rethrown as
-                    ' DataValidationException.
+                    ' Only the conversion matters. A failed cast or an out-of-range number is
+                    ' rethrown as DataValidationException.
                     Dim temp As Object = CInt(Value)
-                Catch e As InvalidCastException
+                Catch e As Exception When TypeOf e Is InvalidCastException OrElse TypeOf e Is OverflowException
                     Throw New DataValidationException(e.Message)
                 End Try
                 MyBase.Validate(Value)
