@@ -60,8 +60,8 @@ Namespace Data
             If diList Is Nothing Then
                 diList = New DataItemList(Name, StageRule, Dependency, Component, Instance, IsComponent, IsLocked)
             Else
-                ' On reuse the Dependency argument is not passed on; Nothing is used instead.
-                diList.ReInitialize(Name, StageRule, Nothing, Component, Instance, IsComponent, IsLocked)
+                ' On reuse the Dependency argument is passed on to the existing item.
+                diList.ReInitialize(Name, StageRule, Dependency, Component, Instance, IsComponent, IsLocked)
             End If
 
         End Sub
@@ -436,7 +436,7 @@ Namespace Data
         End Property
         Public ReadOnly Property SupportsSearching() As Boolean Implements System.ComponentModel.IBindingList.SupportsSearching
             Get
-                Return True
+                Return False
             End Get
         End Property
         Public ReadOnly Property SupportsSorting() As Boolean Implements System.ComponentModel.IBindingList.SupportsSorting
