@@ -776,7 +776,7 @@ Public Class GDL_LSHGCWindows : Inherits Measure
         m_LblCUFactor1 = New DataItemStatic("Ufactor:")
         m_LblCSHGC1 = New DataItemStatic("SHGC:")
         'CGls_DataType
-        AddDataItem(m_StrCDataType2, New DataItemStr("DEERProto:CGls_DataType", m_Rule, , 0, 1))
+        AddDataItem(m_StrCDataType2, New DataItemStr("DEERProto:CGls_DataType", m_Rule, m_LstXDataType2, 0, 1))
         AddDataItem(m_FltCUFactor2, New DataItemFlt("DEERProto:CGls_UFactor", m_Rule, m_StrCDataType2, 0, 1, 3))
         AddDataItem(m_FltCSHGC2, New DataItemFlt("DEERProto:CGls_SHGC", m_Rule, m_FltCUFactor2, 0, 1, 3))
         m_FltCUFactor2.RegisterDependency(m_IntXGls_Have2)
