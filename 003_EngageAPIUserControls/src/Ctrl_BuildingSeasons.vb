@@ -108,6 +108,7 @@ Public Class Ctrl_BuildingSeasons
         ' The delete button of the shared root dialog is hidden here.
         dlgRootDialog.ButtonDelete.Hide()
         dlgRootDialog.ShowDialog()
+        dlgRootDialog.Dispose()
     End Sub
 
     ' Public stuff ##################################################################################
