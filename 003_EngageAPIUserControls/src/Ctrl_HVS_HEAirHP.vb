@@ -161,12 +161,16 @@ Public Class Ctrl_HVS_HEAirHP
             Dim dialog As New Form_RootDialog(cell)
             Me.m_Appearance.ApplyFormColors(dialog)
             dialog.ShowDialog()
+            ' The unit control stays in its grid row for the next click, so it is taken out of
+            ' the dialog before the dialog is disposed.
+            dialog.Controls.Remove(cell)
+            dialog.Dispose()
 
             ' Compare the zeroed state before and after the dialog. A blank row that gained data
-            ' takes the next free slot for a new blank row. A filled row that was zeroed gives its
+            ' takes the next free slot, if any, for a new blank row. A filled row that was zeroed gives its
             ' slot back and loses its row.
             If zeroed And Not cell.MeasureDataZeroedOut Then
-                Me.grdExisting.Rows.Add(New Ctrl_HVS_HEAir_XEquip(Me.m_HEAirData.ID, Me.m_XUnitInstances.Pop(), Me.m_BuildingProject))
+                If Me.m_XUnitInstances.Count > 0 Then Me.grdExisting.Rows.Add(New Ctrl_HVS_HEAir_XEquip(Me.m_HEAirData.ID, Me.m_XUnitInstances.Pop(), Me.m_BuildingProject))
             ElseIf Not zeroed And cell.MeasureDataZeroedOut Then
                 'This unit was removed
                 Me.m_XUnitInstances.Push(cell.Instance)
@@ -199,11 +203,13 @@ Public Class Ctrl_HVS_HEAirHP
             Dim dialog As New Form_RootDialog(cell)
             Me.m_Appearance.ApplyFormColors(dialog)
             dialog.ShowDialog()
+            dialog.Controls.Remove(cell)
+            dialog.Dispose()
 
 
             ' Same slot bookkeeping as the existing grid, using the replacement pool.
             If zeroed And Not cell.MeasureDataZeroedOut Then
-                Me.grdReplacement.Rows.Add(New Ctrl_HVS_HEAir_REquip(Me.m_HEAirData.ID, Me.m_RUnitInstances.Pop()))
+                If Me.m_RUnitInstances.Count > 0 Then Me.grdReplacement.Rows.Add(New Ctrl_HVS_HEAir_REquip(Me.m_HEAirData.ID, Me.m_RUnitInstances.Pop()))
             ElseIf Not zeroed And cell.MeasureDataZeroedOut Then
                 'This unit was removed
                 Me.m_RUnitInstances.Push(cell.Instance)
