@@ -169,7 +169,7 @@ Public Class Ctrl_HVS_HEWSHP
             ' When the empty row is filled, a new empty row is added on the next free slot. That
             ' keeps exactly one blank row at the end of the grid.
             If FirstTimeDataComplete = True And RowData.MeasureDataZeroedOut = False Then
-                grdExisting.Rows.Add(New Object() {New Ctrl_HVS_HEAir_XEquip(m_HEAirData.ID, m_XUnitInstances.Pop, m_BuildingProject)})
+                If m_XUnitInstances.Count > 0 Then grdExisting.Rows.Add(New Object() {New Ctrl_HVS_HEAir_XEquip(m_HEAirData.ID, m_XUnitInstances.Pop, m_BuildingProject)})
             ElseIf FirstTimeDataComplete = False And RowData.MeasureDataZeroedOut = True Then
                 m_XUnitInstances.Push(RowData.Instance)
                 grdExisting.Rows.RemoveAt(e.RowIndex)
@@ -200,7 +200,7 @@ Public Class Ctrl_HVS_HEWSHP
             ' Same rule as the existing grid: fill the blank row to get a new one, clear a row to
             ' free its slot.
             If FirstTimeDataComplete = True And RowData.MeasureDataZeroedOut = False Then
-                grdReplacement.Rows.Add(New Object() {New Ctrl_HVS_HEAir_REquip(m_HEAirData.ID, m_RUnitInstances.Pop)})
+                If m_RUnitInstances.Count > 0 Then grdReplacement.Rows.Add(New Object() {New Ctrl_HVS_HEAir_REquip(m_HEAirData.ID, m_RUnitInstances.Pop)})
             ElseIf FirstTimeDataComplete = False And RowData.MeasureDataZeroedOut = True Then
                 m_RUnitInstances.Push(RowData.Instance)
                 grdReplacement.Rows.RemoveAt(e.RowIndex)
