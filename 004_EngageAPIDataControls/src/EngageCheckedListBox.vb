@@ -27,13 +27,9 @@ Public Class EngageCheckedListBox
     Private Sub OnControlItemCheck(ByVal sender As Object, ByVal e As ItemCheckEventArgs) Handles Me.ItemCheck
         If Not e Is Nothing And Not m_LoadingDataSource Then
             ' ItemCheck fires before the state changes, so CurrentValue is the old state and
-            ' the stored value is its opposite.
+            ' NewValue is the state being stored.
             m_EngageDataChecks.Instance = CType(Me.Items(e.Index), DataValues).iValue - 1
-            If e.CurrentValue = CheckState.Checked Then
-                m_EngageDataChecks.Value = CheckState.Unchecked
-            Else
-                m_EngageDataChecks.Value = CheckState.Checked
-            End If
+            m_EngageDataChecks.Value = e.NewValue
         End If
     End Sub
     Public Sub EngageDataSource(ByVal DataList As DataItemList, ByVal Checks As DataItemInt)
