@@ -43,9 +43,9 @@ Public Class EngageIntSelectBox
 #Region "Event Handlers"
     Protected Sub OnEnableChanged(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         If Enabled And Not (m_EngageData Is Nothing) Then
-            ' FindString returns the first item whose text starts with the data's text, or -1,
+            ' FindStringExact returns the first item whose text equals the data's text, or -1,
             ' which leaves nothing selected.
-            Dim selIndex As Integer = Me.FindString(m_EngageData.Text)
+            Dim selIndex As Integer = Me.FindStringExact(m_EngageData.Text)
             SelectedIndex = selIndex
         Else
             ' Disabled or unbound controls show no selection, and index -1 is never pushed back to
@@ -99,7 +99,7 @@ Public Class EngageIntSelectBox
             For i = Min To Max
                 Items.Add(i)
             Next
-            Dim selIndex As Integer = Me.FindString(m_EngageData.Text)
+            Dim selIndex As Integer = Me.FindStringExact(m_EngageData.Text)
             SelectedIndex = selIndex
         End If
     End Sub
