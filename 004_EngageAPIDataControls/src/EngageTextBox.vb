@@ -33,6 +33,10 @@ Public Class EngageTextBox
                 ' Mono's DataBindings.Clear leaves the old bindings writing on Validating; suspended,
                 ' they write nothing into the item bound before.
                 If Not (m_EngageBindingSource Is Nothing) Then m_EngageBindingSource.SuspendBinding()
+                If Not (m_EngageBindingSource Is Nothing) Then
+                    DataBindings.Clear()
+                    m_EngageBindingSource.Dispose()
+                End If
                 m_EngageBindingSource = New System.Windows.Forms.BindingSource(components)
                 CType(m_EngageBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
                 DataBindings.Clear()
@@ -74,11 +78,13 @@ Public Class EngageTextBox
         ' Text the user has not edited is left alone, so a value with more decimals than the box
         ' shows is not overwritten by its rounded text when focus passes through. Text that differs
         ' from the item's (pasted from the menu, which Mono does not mark) is still checked.
-        If Not Modified AndAlso Text = m_EngageData.Text Then Exit Sub
+        If Not Modified AndAlso (m_EngageData Is Nothing OrElse Text = m_EngageData.Text) Then Exit Sub
         Try
             ' Only DataValidationException is caught; any other failure from Validate propagates
             ' to the caller.
-            m_EngageData.Validate(Text)
+            If Not (m_EngageData Is Nothing) Then
+                m_EngageData.Validate(Text)
+            End If
         Catch ex As Data.DataValidationException
             e.Cancel = True
             MsgBox(ex.Message)
@@ -99,7 +105,7 @@ Public Class EngageTextBox
             ' The check may show the value again rounded, so the typed text is kept to be stored.
             Dim Typed As String = Text
             OnValidating(ce)
-            If Not ce.Cancel Then
+            If Not ce.Cancel AndAlso Not (m_EngageData Is Nothing) Then
                 ' On rejection the typed text stays in the box for correction after the message.
                 m_EngageData.Text = Typed
             End If
