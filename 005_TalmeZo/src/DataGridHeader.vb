@@ -103,7 +103,11 @@ Option Explicit On
 		End Get
 		Set(ByVal Value As Color)
 			' DoPaint draws text with m_ForeBrush, so the brush has to follow the colour.
+			Dim oldBrush As Brush = m_ForeBrush
 			m_ForeBrush = New SolidBrush(Value)
+			If Not oldBrush Is Nothing AndAlso Not oldBrush Is System.Drawing.Brushes.Black Then
+				oldBrush.Dispose()
+			End If
 			MyBase.ForeColor = Value
 		End Set
 	End Property
