@@ -120,7 +120,7 @@ Friend Class frmWasteWater2d
 
         ' Only the window's close command is intercepted. If HandleQueryUnload returns False, the
         ' message is dropped and the form stays open. All other messages pass through unchanged.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If HandleQueryUnload(Me) Then
                 MyBase.WndProc(m)
             Else
@@ -194,21 +194,21 @@ Friend Class frmWasteWater2d
     End Sub
 
     Private Sub SaveData()
-        ' CDbl uses the current culture and throws on empty or non-numeric text. If any box is
-        ' blank, SaveData stops at that line and SaveToDatabase is never reached.
-        m_CurInfo.PEFlowrate(iBaseID) = CDbl(txtExFlowrate.Text)
-        m_CurInfo.PESystemHeadFT(iBaseID) = CDbl(txtExSystemHeadFT.Text)
-        m_CurInfo.PEFluidGravity(iBaseID) = CDbl(txtExFluidGravity.Text)
-        m_CurInfo.PEPumpEffcy(iBaseID) = CDbl(txtExBlowerEffcy.Text)
-        m_CurInfo.PEMotorEffcy(iBaseID) = CDbl(txtExMotorEffcy.Text)
-        m_CurInfo.PEAnnualHours(iBaseID) = CDbl(txtAnnualHours.Text)
-        m_CurInfo.PECapacity(iBaseID) = CDbl(txtCapacity.Text)
+        ' SafeCDbl uses the current culture and gives 0 for empty or non-numeric text, so a blank
+        ' box is saved as zero.
+        m_CurInfo.PEFlowrate(iBaseID) = Utils.SafeCDbl(txtExFlowrate.Text)
+        m_CurInfo.PESystemHeadFT(iBaseID) = Utils.SafeCDbl(txtExSystemHeadFT.Text)
+        m_CurInfo.PEFluidGravity(iBaseID) = Utils.SafeCDbl(txtExFluidGravity.Text)
+        m_CurInfo.PEPumpEffcy(iBaseID) = Utils.SafeCDbl(txtExBlowerEffcy.Text)
+        m_CurInfo.PEMotorEffcy(iBaseID) = Utils.SafeCDbl(txtExMotorEffcy.Text)
+        m_CurInfo.PEAnnualHours(iBaseID) = Utils.SafeCDbl(txtAnnualHours.Text)
+        m_CurInfo.PECapacity(iBaseID) = Utils.SafeCDbl(txtCapacity.Text)
 
-        m_CurInfo.PESystemHeadFT(iPropID) = CDbl(txtPrSystemHeadFT.Text)
-        m_CurInfo.PEFluidGravity(iPropID) = CDbl(txtPrFluidGravity.Text)
-        m_CurInfo.PEPumpEffcy(iPropID) = CDbl(txtPrBlowerEffcy.Text)
-        m_CurInfo.PEMotorEffcy(iPropID) = CDbl(txtPrMotorEffcy.Text)
-        m_CurInfo.PEFlowrate(iPropID) = CDbl(txtPrFlowrate.Text)
+        m_CurInfo.PESystemHeadFT(iPropID) = Utils.SafeCDbl(txtPrSystemHeadFT.Text)
+        m_CurInfo.PEFluidGravity(iPropID) = Utils.SafeCDbl(txtPrFluidGravity.Text)
+        m_CurInfo.PEPumpEffcy(iPropID) = Utils.SafeCDbl(txtPrBlowerEffcy.Text)
+        m_CurInfo.PEMotorEffcy(iPropID) = Utils.SafeCDbl(txtPrMotorEffcy.Text)
+        m_CurInfo.PEFlowrate(iPropID) = Utils.SafeCDbl(txtPrFlowrate.Text)
 
         ' Description is the only value stored as text, so it alone can be saved blank.
         m_CurInfo.PEDescription = txtDescription.Text
