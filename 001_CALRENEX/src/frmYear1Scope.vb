@@ -66,7 +66,7 @@ Friend Class frmYear1Scope
             frmYear1Report.DefInstance.iProjID = iProjID
             frmYear1Report.DefInstance.LoadData()
             frmYear1Report.DefInstance.SaveData()
-            frmYear1Measure.DefInstance.Close()
+            frmYear1Report.DefInstance.Close()
             System.Windows.Forms.Application.DoEvents()
             picMessage.Visible = False
         Else
@@ -88,7 +88,7 @@ Friend Class frmYear1Scope
             frmYear1Report.DefInstance.iProjID = iProjID
             frmYear1Report.DefInstance.LoadData()
             frmYear1Report.DefInstance.SaveData()
-            frmYear1Measure.DefInstance.Close()
+            frmYear1Report.DefInstance.Close()
             GlobalVars.iEntryMode = ot
             System.Windows.Forms.Application.DoEvents()
             picMessage.Visible = False
@@ -272,7 +272,7 @@ Friend Class frmYear1Scope
         Dim iMsg As Short
         Dim i As Short
         Dim rsTmp As Recordset
-        Dim CustList(50) As Short
+        Dim CustList() As Short
         Dim CustNames() As String
         Dim sTmp As String
         Dim sInput As String
@@ -288,6 +288,7 @@ Friend Class frmYear1Scope
             i = i + 1
             ' The arrays are used from index 1, and index 0 is left empty.
             ReDim Preserve CustNames(i)
+            ReDim Preserve CustList(i)
             CustList(i) = rsTmp.Fields("ID").Value
             CustNames(i) = Trim(rsTmp.Fields("Name").Value)
             If Len(CustNames(i)) > 0 Then
@@ -298,6 +299,7 @@ Friend Class frmYear1Scope
             rsTmp.MoveNext()
         Loop
 
+        rsTmp.Close()
         txt = "Select the customer you would like to remove:"
         Caption = ""
         ' Only a return value of 1 from GetComboInput goes on to the confirmation.
@@ -305,7 +307,7 @@ Friend Class frmYear1Scope
             iMsg = MsgBox("Removing this customer will remove associated sites and measures.  THis operation cannot be undone." & vbCrLf & "Do you want to continue?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "CALRENEX")
 
             If iMsg = MsgBoxResult.Yes Then
-                For i = 1 To 50
+                For i = 1 To UBound(CustNames)
                     If sInput = CustNames(i) Then
                         Call RemoveCustomer(CustList(i))
                         QueryRemoveCustomer = True
@@ -374,6 +376,7 @@ Friend Class frmYear1Scope
             rsTmp.MoveNext()
         Loop
 
+        rsTmp.Close()
         txt = "Select the site you would like to remove:"
         Caption = ""
         If (InputBoxFuncs.GetComboInput(txt, Caption, SiteNames, Me, "", sInput) = 1) Then
@@ -672,9 +675,9 @@ ProjNameEntry:
         fMeasFormy1 = New frmYear1Measure
         fForm1y1 = New frmYear1Report
 
-        ' Errors are passed over, so the Able(Me, True), cursor reset and isSubmitting reset at
-        ' the end run even when a step fails.
-        On Error Resume Next
+        ' An error skips the remaining steps and jumps to the handler, so the Able(Me, True),
+        ' cursor reset and isSubmitting reset at the end run even when a step fails.
+        On Error GoTo SubmitErr
         Call Able(Me, False)
         System.Windows.Forms.Application.DoEvents()
         isSubmitting = True
@@ -692,6 +695,7 @@ ProjNameEntry:
             fMeasFormy1.SaveData()
             fMeasFormy1.Close()
 
+            fForm1y1.iProjID = iProjID
             fForm1y1.LoadData()
             fForm1y1.SaveData()
             fForm1y1.Close()
@@ -706,10 +710,15 @@ ProjNameEntry:
             frmAppExport.DefInstance.fParentForm = Me
             frmAppExport.DefInstance.ShowDialog()
         End If
+SubmitDone:
         Call Able(Me, True)
         Me.Cursor = Cursors.Default
         System.Windows.Forms.Cursor.Current = Cursors.Default
         isSubmitting = False
+        Exit Sub
+SubmitErr:
+        MsgBox("The submittal could not be completed." & vbCrLf & Err.Description, MsgBoxStyle.Exclamation, "CALRENEX")
+        Resume SubmitDone
 
     End Sub
 
