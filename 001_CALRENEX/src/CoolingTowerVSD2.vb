@@ -136,7 +136,7 @@ Partial Friend Class CoolingTowerVSD2
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' When HandleQueryUnload refuses, the close command is dropped and the form stays open.
-        If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then 'WM_SYSCOMMAND, SC_CLOSE
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then 'WM_SYSCOMMAND, SC_CLOSE
             If Not Utils.HandleQueryUnload(Me) Then
                 Return
             End If

@@ -92,7 +92,7 @@ Friend Class FanSystem1
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Windows close command (WM_SYSCOMMAND with SC_CLOSE). When HandleQueryUnload returns
         ' False the message is dropped and the form stays open.
-        If m.Msg = 274 And (m.WParam.ToInt32 And 65520) = 61536 Then
+        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
             If HandleQueryUnload(Me) = False Then
                 Exit Sub
             End If

@@ -212,7 +212,7 @@ Public Class FanSystem2
 
         ' Closing through the window's X is cancelled when HandleQueryUnload returns False,
         ' because the message is not passed on.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If HandleQueryUnload(Me) = False Then Exit Sub
         End If
         MyBase.WndProc(m)

@@ -149,7 +149,7 @@ Friend Class FanSystem3
     End Sub
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        If m.Msg = &H112 And (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
             If HandleQueryUnload(Me) = False Then Exit Sub
         End If
         MyBase.WndProc(m)

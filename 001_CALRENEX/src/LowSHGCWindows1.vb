@@ -497,7 +497,7 @@ Public Class LowSHGCWindows1
     Protected Overrides Sub WndProc(ByRef m As Message)
         ' WM_SYSCOMMAND with SC_CLOSE is the title-bar close. Returning without calling the base
         ' procedure cancels the close when HandleQueryUnload refuses it.
-        If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If
         MyBase.WndProc(m)

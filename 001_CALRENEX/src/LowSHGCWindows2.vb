@@ -323,7 +323,7 @@ Public Class LowSHGCWindows2
 
         ' This catches only the window close command. If HandleQueryUnload returns False, the
         ' message is swallowed and the form stays open.
-        If m.Msg = WM_SYSCOMMAND And _
+        If m.Msg = WM_SYSCOMMAND AndAlso _
            (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Return

@@ -193,7 +193,7 @@ Public Class PeakIncentive
 		
 		' If HandleQueryUnload refuses, the close command is dropped and never reaches the base
 		' WndProc, so the form stays open.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

@@ -389,7 +389,7 @@ Public Class PeakOccupancySensor
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' 0x112 is WM_SYSCOMMAND and 0xF060 is SC_CLOSE. When HandleQueryUnload returns False, the
         ' message is dropped and the form stays open.
-        If m.Msg = &H112S And (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
+        If m.Msg = &H112S AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
             ' If the user clicks the X
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If

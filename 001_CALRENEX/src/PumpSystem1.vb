@@ -116,7 +116,7 @@ Friend Class PumpSystem1
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' System close command: let the query-unload handler cancel it.
-        If m.Msg = 274 And (m.WParam.ToInt32() And 65520) = 61536 AndAlso Not HandleQueryUnload(Me) Then
+        If m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536 AndAlso Not HandleQueryUnload(Me) Then
             Exit Sub
         End If
         MyBase.WndProc(m)

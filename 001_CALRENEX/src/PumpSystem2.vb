@@ -248,7 +248,7 @@ Partial Class PumpSystem2
         'click event to be raised. Write and Call our own cancel button click method 
         'handler. This will replace the existing event and manage the closing of the form.
 
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             ' Returning False swallows the close command and keeps the form open.
             If Not HandleQueryUnload(Me) Then
                 Exit Sub

@@ -197,7 +197,7 @@ Friend Class PumpSystem3
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' This catches the window's system-menu close command (WM_SYSCOMMAND with SC_CLOSE). If
         ' HandleQueryUnload returns False, the message is dropped and the form stays open.
-        If ((m.Msg = &H112) And ((m.WParam.ToInt32() And &HFFF0) = &HF060)) Then
+        If ((m.Msg = &H112) AndAlso ((m.WParam.ToInt32() And &HFFF0) = &HF060)) Then
             If (Not HandleQueryUnload(Me)) Then
                 Return
             End If

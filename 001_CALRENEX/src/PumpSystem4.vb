@@ -282,7 +282,7 @@ Friend Class PumpSystem4
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         'Trap the window closing
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             ' Returning without calling the base procedure cancels the close.
             If HandleQueryUnload(Me) = False Then Return
         End If

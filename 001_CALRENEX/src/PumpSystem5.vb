@@ -143,7 +143,7 @@ Friend Class PumpSystem5
 
     Protected Overrides Sub WndProc(ByRef m As Message)
         ' Listen for operating system messages, checking for form closing.  
-        If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If
 

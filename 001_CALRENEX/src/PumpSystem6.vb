@@ -149,7 +149,7 @@ Partial Friend Class PumpSystem6
     Protected Overrides Sub WndProc(ByRef m As Message)
 
         'WM_SYSCOMMAND with SC_CLOSE
-        If (m.Msg = 274 And (m.WParam.ToInt32() And 65520) = 61536) Then
+        If (m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536) Then
             ' Returning without calling the base procedure cancels the close.
             If Not Utils.HandleQueryUnload(Me) Then
                 Exit Sub

@@ -65,7 +65,7 @@ Friend Class PumpSystem7
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Close-box clicks (WM_SYSCOMMAND with SC_CLOSE) go to HandleQueryUnload first, and the
         ' message is passed on only when it returns True, so returning False keeps the form open.
-        If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
             If Not HandleQueryUnload(Me) Then
                 'do nothing (let user continue working with the form)
             Else

@@ -306,7 +306,7 @@ Friend Class RCDoors1
 
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' Passing the message on is what closes the window, so returning early cancels the close.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If HandleQueryUnload(Me) = False Then
 				Return
 			Else

@@ -336,7 +336,7 @@ Friend Class RCDoors2
     End Sub
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        If ((m.Msg = WM_SYSCOMMAND) And ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE)) Then 'Capture the Alt+F4 or Close routines and run our own Unload routine
+        If ((m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE)) Then 'Capture the Alt+F4 or Close routines and run our own Unload routine
             ' Returning without calling MyBase.WndProc drops the close command and keeps the form
             ' open.
             If Not HandleQueryUnload(Me) Then

@@ -449,7 +449,7 @@ Friend Class RCDoors3
 		Const SC_CLOSE As Integer = &HF060
 		' Closing from the window menu or title bar goes through HandleQueryUnload. Returning
 		' without calling the base cancels the close.
-		If (m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
+		If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
 			If Not (Utils.HandleQueryUnload(Me)) Then Exit Sub
 		End If
 		MyBase.WndProc(m)

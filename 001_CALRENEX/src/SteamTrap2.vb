@@ -258,7 +258,7 @@ Public Class SteamTrap2
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' A close from the system menu is swallowed when HandleQueryUnload returns False, so the
         ' form stays open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If HandleQueryUnload(Me) = False Then Exit Sub
         End If
 

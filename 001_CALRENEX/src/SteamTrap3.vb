@@ -296,7 +296,7 @@ ErrorHandler:
         'user clicks the x (close) box
         Const WM_SYSCOMMAND As Integer = &H112
         Const SC_CLOSE As Integer = &HF060
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             ' Returning without calling the base WndProc drops the close command, so the form
             ' stays open when HandleQueryUnload declines.
             If Not HandleQueryUnload(Me) Then

@@ -194,7 +194,7 @@ Public Class Tankins2
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		
 		'  ignore an Alt + F4 = Close
-		If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Return
 			End If

@@ -320,7 +320,7 @@ Partial Public Class Tankins1
    Protected Overloads Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
       ' WM_SYSCOMMAND with SC_CLOSE also arrives from Alt+F4 and the system menu. Returning
       ' without calling MyBase swallows the close, so the form stays open.
-      If (m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060) Then 'Close via the X button.
+      If (m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060) Then 'Close via the X button.
             If Not Utils.HandleQueryUnload(Me) Then
                 Exit Sub
             End If

@@ -284,7 +284,7 @@ Public Class Tankins4
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' 274 is WM_SYSCOMMAND and 61536 is SC_CLOSE. When HandleQueryUnload returns False, the
 		' message is dropped and the window stays open.
-		If m.Msg = 274 And (m.WParam.ToInt32 And 65520) = 61536 Then
+		If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

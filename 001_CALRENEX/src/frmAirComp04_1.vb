@@ -144,7 +144,7 @@ Friend Class frmAirComp04_1
 	
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' Returning without calling the base cancels the close when HandleQueryUnload refuses it.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload(Me) Then Return  'Add to each Form's WndProc
 		End If
 		MyBase.WndProc(m)

@@ -206,7 +206,7 @@ Friend Class frmAirComp04_2
         ' A close from the window's system menu or close box is passed on only if
         ' HandleQueryUnload returns True. Otherwise the message is dropped and the form stays
         ' open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

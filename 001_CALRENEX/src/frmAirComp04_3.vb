@@ -203,7 +203,7 @@ Handles MyBase.Load
 		Const SC_CLOSE As Integer = &HF060
 
 		' check for WM_SYSCOMMAND message with the SC_CLOSE system command.
-		If ((m.Msg = WM_SYSCOMMAND) And ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE)) Then
+		If ((m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE)) Then
 			If Utils.HandleQueryUnload(Me) = False Then
 				' if handle query unload is false then just exit the procedure.
 				Exit Sub

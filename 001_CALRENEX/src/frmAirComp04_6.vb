@@ -152,7 +152,7 @@ Friend Class frmAirComp04_6
 
         ' A system close is passed on only if HandleQueryUnload agrees. Otherwise the message is
         ' dropped and the window stays open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             Dim bClosing As Boolean = Utils.HandleQueryUnload(Me)
             If Not bClosing Then Exit Sub
         End If

@@ -250,7 +250,7 @@ ExitSub:
 
         ' Only the title bar close box is intercepted; returning without calling the base keeps
         ' the form open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             ' User pressed the built in close box
             If Not HandleQueryUnload(Me) Then
                 ' Do not let the form close

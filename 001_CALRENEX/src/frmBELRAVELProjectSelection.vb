@@ -165,7 +165,7 @@ Partial Friend Class frmBELRAVELProjectSelection
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Only the system Close command is checked; when HandleQueryUnload returns False the
         ' message is dropped and the window stays open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Return
             End If

@@ -233,7 +233,7 @@ Friend Class frmBuildingDef1
         ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, as sent by the title-bar close button or
         ' the system menu. When HandleQueryUnload returns False the message is dropped and the
         ' form stays open.
-        If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If
         MyBase.WndProc(m)

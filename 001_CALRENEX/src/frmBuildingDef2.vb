@@ -229,7 +229,7 @@ Friend Class frmBuildingDef2
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' 274 is WM_SYSCOMMAND and 61536 is SC_CLOSE, which come from the title-bar close button
         ' or Alt+F4.
-        If m.Msg = 274 And (m.WParam.ToInt32() And 65520) = 61536 Then
+        If m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536 Then
             ' Returning without calling the base handler cancels the close.
             If Not Utils.HandleQueryUnload(Me) Then Exit Sub
         End If

@@ -277,7 +277,7 @@ Friend Class frmCMAirComp2
 		
 		' &HF060 is the close command from the title bar or system menu. If HandleQueryUnload
 		' refuses, the message is dropped and the form stays open.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

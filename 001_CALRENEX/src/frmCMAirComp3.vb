@@ -125,7 +125,7 @@ Friend Class frmCMAirComp3
         Const WM_SYSCOMMAND As Integer = &H112
         Const SC_CLOSE As Integer = &HF060
         ' close button click
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
             ' The close is dropped when HandleQueryUnload refuses it.
             Exit Sub
         End If

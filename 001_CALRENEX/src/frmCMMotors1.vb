@@ -222,7 +222,7 @@ Friend Class frmCMMotors1
 		Const SC_CLOSE As Int32 = &HF060
         ' Only a close from the window's close command is screened. HandleQueryUnload returning
         ' False keeps the form open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE AndAlso Not HandleQueryUnload(Me) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE AndAlso Not HandleQueryUnload(Me) Then
             Exit Sub
         End If
 		MyBase.WndProc(m)

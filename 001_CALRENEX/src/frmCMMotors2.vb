@@ -170,7 +170,7 @@ Friend Class frmCMMotors2
 
         ' Only the system Close command is checked. If HandleQueryUnload refuses, the message is
         ' dropped so the form stays open.
-        If m.Msg = WM_SYSCOMMAND And _
+        If m.Msg = WM_SYSCOMMAND AndAlso _
             (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If (Not HandleQueryUnload(Me)) Then Exit Sub
         End If

@@ -189,7 +189,7 @@ Friend Class frmCMMotors2a
         ' 274 is WM_SYSCOMMAND and 61536 is SC_CLOSE. A close from the title bar or system menu
         ' goes through HandleQueryUnload, and returning without calling the base keeps the form
         ' open.
-        If m.Msg = 274 And (m.WParam.ToInt32 And 65520) = 61536 Then
+        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

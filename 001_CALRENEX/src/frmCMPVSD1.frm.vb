@@ -178,7 +178,7 @@ Partial Friend Class frmCMPVSD1
 		
 		' Returning without calling MyBase.WndProc cancels a close from the title bar or system
 		' menu.
-		If ((m.Msg = WM_SYSCOMMAND) And ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE)) Then
+		If ((m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE)) Then
 			If Not HandleQueryUnload(Me) Then
 
 				'Cancel the unload if necessary

@@ -202,7 +202,7 @@ Friend Class frmCMPVSD2
         '   Required code that handles the Form's X button click event
         Const WM_SYSCOMMAND As Integer = &H112
         Const SC_CLOSE As Integer = &HF060
-        If m.Msg = WM_SYSCOMMAND And _
+        If m.Msg = WM_SYSCOMMAND AndAlso _
             (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 
             ' If HandleQueryUnload returns False, the close message is swallowed and the form

@@ -267,7 +267,7 @@ Friend Class frmCOSensor1
 
         ' Skipping MyBase.WndProc on a close command cancels the close when HandleQueryUnload
         ' returns False.
-        If (m.Msg = WM_SYSCOMMAND) And ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
+        If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If
 

@@ -220,7 +220,7 @@ Friend Class frmCSAirComp1
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' The close box is caught here. If HandleQueryUnload returns False the message is never
 		' passed on, so the form stays open.
-		If (m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
+		If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
 			If Not HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

@@ -111,7 +111,7 @@ Friend Class frmCSAirComp2
 
         ' Returning without calling the base handler cancels the close when HandleQueryUnload
         ' refuses it.
-        If (m.Msg = WM_SYSCOMMAND) And ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
+        If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             ' Detected Alt+F4, Windows Logo+F4, or  the X at the top right
             If Not HandleQueryUnload(Me) Then
                 Return

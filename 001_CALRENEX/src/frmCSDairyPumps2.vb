@@ -144,7 +144,7 @@ Friend Class frmCSDairyPumps2
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' 61536 is SC_CLOSE. If HandleQueryUnload refuses, the message is dropped and the window
 		' stays open.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And 65520) = 61536 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

@@ -216,7 +216,7 @@ Friend Class frmCalcSavings2
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' The window close box goes through HandleQueryUnload. A False result swallows the message
 		' and the form stays open.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

@@ -484,7 +484,7 @@ Friend Class frmCoolRoof1
 		
 		' Catches the window's close command (title-bar X, Alt+F4). If HandleQueryUnload returns
 		' False, the message is dropped and the form stays open.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload(Me) Then Return
 		End If
 		MyBase.WndProc(m)

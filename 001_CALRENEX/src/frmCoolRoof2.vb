@@ -132,7 +132,7 @@ Friend Class frmCoolRoof2
         ' Windows sends WM_SYSCOMMAND (&H112) with SC_CLOSE (&HF060) when the title-bar close is
         ' pressed. Returning without calling the base handler cancels the close when
         ' HandleQueryUnload returns False.
-        If m.Msg = &H112 And (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
             If Utils.HandleQueryUnload(Me) = False Then Exit Sub
         End If
         MyBase.WndProc(m)

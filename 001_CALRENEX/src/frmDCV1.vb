@@ -363,7 +363,7 @@ Friend Class frmDCV1
         Const SC_CLOSE As Integer = &HF060
 
         ' Swallowing the close command keeps the form open when HandleQueryUnload returns False.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

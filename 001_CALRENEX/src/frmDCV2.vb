@@ -179,7 +179,7 @@ Friend Class frmDCV2
 Const WM_SYSCOMMAND As Int32 = &H112
 Const SC_CLOSE As Int32 = &HF060
 		
-		If (m.Msg = WM_SYSCOMMAND) And ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
+		If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
 			' Skipping MyBase.WndProc cancels the close when HandleQueryUnload returns False.
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub

@@ -284,7 +284,7 @@ Friend Class frmDripIrrigation1
 		
 		' &H112 with &HF060 is WM_SYSCOMMAND/SC_CLOSE, the title-bar close. Returning without
 		' calling the base procedure keeps the form open.
-		If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
 			If Not HandleQueryUnload(Me) Then Exit Sub
 		End If
 		

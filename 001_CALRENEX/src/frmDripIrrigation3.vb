@@ -161,7 +161,7 @@ Friend Class frmDripIrrigation3
 
 		' 274 and 61536 are the Win32 WM_SYSCOMMAND message and its SC_CLOSE command. Returning
 		' without calling the base handler cancels the close when HandleQueryUnload refuses it.
-		If m.Msg = 274 And ((m.WParam.ToInt32 And 65520) = 61536) Then
+		If m.Msg = 274 AndAlso ((m.WParam.ToInt32 And 65520) = 61536) Then
 			If Not HandleQueryUnload(Me) Then
 				Return
 			End If

@@ -83,7 +83,7 @@ Public Class frmEngageMeasureContainer
 
         ' WM_SYSCOMMAND with SC_CLOSE comes from the title-bar close box and Alt+F4. When
         ' HandleQueryUnload returns False, the message is dropped and the form stays open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

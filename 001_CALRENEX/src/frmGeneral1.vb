@@ -205,7 +205,7 @@ Friend Class frmGeneral1
         Const SC_CLOSE As Integer = &HF060
         ' Dropping the close command when HandleQueryUnload returns False cancels the window
         ' close.
-        If (m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
+        If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If
         MyBase.WndProc(m)

@@ -210,7 +210,7 @@ Friend Class frmHvacVSD1
         ' top right corner of the form, or alt+F4.
         Const WM_SYSCOMMAND As Integer = &H112
         Const SC_CLOSE As Integer = &HF060
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             ' When HandleQueryUnload returns False, the close message never reaches the base form,
             ' so the form stays open.
             If Not CALRENEX.Utils.HandleQueryUnload(Me) Then

@@ -206,7 +206,7 @@ Friend Class frmHvacVSD2
 	Protected Overloads Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' A system-menu close is dropped when HandleQueryUnload returns False, so the form stays
 		' open.
-		If m.Msg = WM_SYSCOMMAND And _
+		If m.Msg = WM_SYSCOMMAND AndAlso _
 			(m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload(Me) Then Exit Sub
 		End If

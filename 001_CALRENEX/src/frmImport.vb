@@ -267,7 +267,7 @@ PROC_EXIT:
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         Const WM_SYSCOMMAND As Integer = &H112
         Const SC_CLOSE As Integer = &HF060
-        If (m.Msg = WM_SYSCOMMAND) And ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
+        If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             Dim result As Boolean
 
             result = Utils.HandleQueryUnload(Me)

@@ -202,7 +202,7 @@ Friend Class frmInjMolder2
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Returning without calling MyBase.WndProc discards the close command, so the window stays
         ' open when HandleQueryUnload refuses.
-        If (m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
+        If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             If (HandleQueryUnload(Me) = False) Then
                 Exit Sub
             End If

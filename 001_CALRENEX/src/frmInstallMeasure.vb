@@ -537,7 +537,7 @@ Partial Friend Class frmInstallMeasure
         Const WM_SYSCOMMAND As Integer = &H112
         Const SC_CLOSE As Integer = &HF060
 
-        If m.Msg = WM_SYSCOMMAND And _
+        If m.Msg = WM_SYSCOMMAND AndAlso _
        (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Return

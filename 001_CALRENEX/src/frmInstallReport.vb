@@ -376,7 +376,7 @@ Friend Class frmInstallReport
     End Sub
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         '//The #define for WM_SYSCOMMAND is 274
-        If m.Msg = 274 And (m.WParam.ToInt32 And 65520) = 61536 Then
+        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
             '//then we know that 61536 [hex 0xF060] int value of the
             '//SC_CLOSE sys command was sent
             If HandleQueryUnload(Me) Then

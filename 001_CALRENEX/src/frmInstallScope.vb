@@ -1092,7 +1092,7 @@ Friend Class frmInstallScope
 
 
         'Trap to see when user selects 'X' from form or SystemMenu... or does not Trap user and exits immediately
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             'If You Return Without calling the base WndProc... the user is essentially trapped, prevented from closing form
             If Not HandleQueryUnload(Me) Then
                 Exit Sub

@@ -197,7 +197,7 @@ Friend Class frmLightingControl3
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' &H112 with &HF060 is a system close (title-bar X or system menu). If HandleQueryUnload
 		' returns False the message is dropped and the form stays open.
-		If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
 			If Not HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

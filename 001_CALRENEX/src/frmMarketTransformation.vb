@@ -41,7 +41,7 @@ Public Class frmMarketTransformation
 		' 274 is WM_SYSCOMMAND and 61536 is SC_CLOSE. When HandleQueryUnload returns False the
 		' message is dropped and the form stays open. HandleQueryUnload only runs for that close
 		' command.
-		If m.Msg = 274 And (m.WParam.ToInt32() And 65520) = 61536 AndAlso Not Utils.HandleQueryUnload(Me) Then
+		If m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536 AndAlso Not Utils.HandleQueryUnload(Me) Then
 		Else
 			MyBase.WndProc(m)
 		End If

@@ -810,7 +810,7 @@ Friend Class frmMeasureData1
         ' &H112 with &HF060 is WM_SYSCOMMAND with SC_CLOSE, the close from the title bar or system
         ' menu. When HandleQueryUnload returns False the message is dropped and the form stays
         ' open.
-        If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

@@ -204,7 +204,7 @@ Partial Friend Class frmMnV1
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Closing from the window's system menu is passed on only when HandleQueryUnload agrees.
         ' Returning without calling the base class cancels the close.
-        If (m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
+        If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
 			If Not HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

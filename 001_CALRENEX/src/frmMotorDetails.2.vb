@@ -455,7 +455,7 @@ Partial Friend Class frmMotorDetails
         ' And and AndAlso share precedence and evaluate left to right, so HandleQueryUnload runs
         ' only for a close command. When it returns False, the message is swallowed and the form
         ' stays open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not HandleQueryUnload(Me) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not HandleQueryUnload(Me) Then
             ' do nothing
         Else
             MyBase.WndProc(m)

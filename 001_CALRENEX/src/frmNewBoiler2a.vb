@@ -121,7 +121,7 @@ Friend Class frmNewBoiler2a
 
 		' Swallowing the close command keeps the window open when HandleQueryUnload returns False;
 		' all other messages pass through.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
 			Exit Sub
 		End If
 		MyBase.WndProc(m)

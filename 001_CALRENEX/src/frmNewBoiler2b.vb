@@ -146,7 +146,7 @@ Friend Class frmNewBoiler2b
 		' WM_SYSCOMMAND with SC_CLOSE is the window close request from the title bar, system menu
 		' or Alt+F4. If HandleQueryUnload returns False, the message is never passed on and the
 		' form stays open.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload((Me)) Then Exit Sub
 		End If
 		

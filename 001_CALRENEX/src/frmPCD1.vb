@@ -373,7 +373,7 @@ Friend Class frmPCD1
         Const SC_CLOSE As Integer = &HF060
 
         ' Listen for operating system messages; intercept the system close command.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not HandleQueryUnload(Me) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not HandleQueryUnload(Me) Then
             Exit Sub
         End If
         MyBase.WndProc(m)

@@ -605,7 +605,7 @@ Friend Class frmPeak
 
         ' A close from the window's system menu is passed on only when HandleQueryUnload agrees.
         ' Otherwise the message is dropped and the form stays open.
-        If m.Msg = WM_SYSCOMMAND And _
+        If m.Msg = WM_SYSCOMMAND AndAlso _
                     (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             'Try to close.  Don't return if we didn't close.
             If HandleQueryUnload(Me) = False Then Return

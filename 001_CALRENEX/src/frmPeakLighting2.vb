@@ -507,7 +507,7 @@ Friend Class frmPeakLighting2
 		Const SC_CLOSE As Integer = &HF060
 
 		' Swallowing the message when HandleQueryUnload refuses keeps the form open.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			'If we are not allowed to close, don't pass the WM_SYSCOMMAND message on
 			If Not Utils.HandleQueryUnload(Me) Then Exit Sub
 

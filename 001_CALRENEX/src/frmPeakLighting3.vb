@@ -276,7 +276,7 @@ Friend Class frmPeakLighting3
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' 0x112 is WM_SYSCOMMAND and 0xF060 is SC_CLOSE. Returning without calling the base
 		' handler cancels the window close when HandleQueryUnload refuses it.
-		If m.Msg = &H112 And (m.WParam.ToInt32 And &HFFF0) = &HF060& Then
+		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060& Then
 			If Not HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

@@ -196,7 +196,7 @@ Partial Friend Class frmProcessChiller2
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Returning without calling the base handler cancels a title-bar close.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             'If user is closing with the Close button in the upper-right,
             ' don't let it happen if this returns False.
             If Not HandleQueryUnload(Me) Then

@@ -255,7 +255,7 @@ Friend Class frmProjSponsor1
 
         ' Only the system-menu Close command (title bar X or Alt+F4) is checked; Close called from
         ' code does not pass through here. Returning without calling the base keeps the form open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If
         MyBase.WndProc(m)

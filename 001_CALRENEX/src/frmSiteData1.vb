@@ -378,7 +378,7 @@ Friend Class frmSiteData1
 
         ' Intercepts the window's close command; if HandleQueryUnload returns False the message is
         ' swallowed and the form stays open.
-        If (m.Msg = WM_SYSCOMMAND) And ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
+        If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             If Not HandleQueryUnload(Me) Then
                 Return
             End If

@@ -344,7 +344,7 @@ Friend Class frmSiteData2
 		
 		' A title-bar or system-menu close is swallowed when HandleQueryUnload returns False,
 		' because the message never reaches the base WndProc.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			If HandleQueryUnload(Me) = False Then
 				Exit Sub
 			End If

@@ -279,7 +279,7 @@ Friend Class frmThermalOxidizers1
 
         ' 274 and 61536 are the Windows WM_SYSCOMMAND and SC_CLOSE values, so closing from the
         ' title bar or Alt+F4 is dropped when HandleQueryUnload returns False.
-        If m.Msg = 274 And (m.WParam.ToInt32 And 65520) = 61536 Then
+        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
             If HandleQueryUnload(Me) = False Then
                 Exit Sub
             End If

@@ -386,7 +386,7 @@ Partial Class frmThermalOxidizers3
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' This will trap when the user hits the "X" button.
         '
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             ' Returning without calling the base handler drops the close command, so the form
             ' stays open.
             If Not HandleQueryUnload(Me) Then

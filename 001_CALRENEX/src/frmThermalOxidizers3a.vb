@@ -229,7 +229,7 @@ Friend Class frmThermalOxidizers3a
         Const SC_CLOSE As Integer = &HF060
         ' A close from the system menu or ALT-F4 is dropped when HandleQueryUnload returns False.
         ' All other messages pass through.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not Utils.HandleQueryUnload(Me) Then
                 ' Ignore close command
                 Exit Sub

@@ -170,7 +170,7 @@ Friend Class frmThirdPartyPayee
         ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, so this catches a close from the title
         ' bar or system menu. When HandleQueryUnload returns False, the message is dropped and the
         ' window stays open.
-        If (m.Msg = &H112) And ((m.WParam.ToInt32 And &HFFF0) = &HF060) Then
+        If (m.Msg = &H112) AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060) Then
             If HandleQueryUnload(Me) = False Then
                 Exit Sub
             End If

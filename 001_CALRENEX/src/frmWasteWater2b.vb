@@ -135,7 +135,7 @@ Partial Friend Class frmWasteWater2b
         Const SC_CLOSE As Integer = &HF060
 
         'User Selected Close from the system menu
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
             Exit Sub
         End If
 

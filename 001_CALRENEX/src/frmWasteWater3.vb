@@ -124,7 +124,7 @@ Friend Class frmWasteWater3
 
             ' A close from the window's system menu or title bar runs through HandleQueryUnload.
             ' If that returns False, the message is dropped and the form stays open.
-            If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
+            If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
                 Exit Sub
             End If
             MyBase.WndProc(m)

@@ -152,7 +152,7 @@ Friend Class frmWetCleaning1
     ''' WndProc cancels the close whenever HandleQueryUnload returns False.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        If (m.Msg = 274) And ((m.WParam.ToInt32() And 65520) = 61536) Then
+        If (m.Msg = 274) AndAlso ((m.WParam.ToInt32() And 65520) = 61536) Then
             If Not (HandleQueryUnload(Me)) Then
                 Exit Sub
             End If

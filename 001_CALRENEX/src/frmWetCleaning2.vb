@@ -221,7 +221,7 @@ Friend Class frmWetCleaning2
 
         ' A close from the system menu is passed on only if HandleQueryUnload agrees; otherwise
         ' the message is dropped and the form stays open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Utils.HandleQueryUnload(Me) = False Then
 				Exit Sub
 			End If

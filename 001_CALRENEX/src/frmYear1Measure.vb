@@ -449,7 +449,7 @@ Friend Class frmYear1Measure
 
         ' A close request from the window's close box goes through HandleQueryUnload. When it
         ' returns False the message is dropped, and the form stays open.
-        If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then Return
         End If
         MyBase.WndProc(m)

@@ -438,7 +438,7 @@ ExitFunction:
       Const SC_CLOSE As Integer = &HF060
       ' Closing through the window's close command runs HandleQueryUnload first. If it returns
       ' False the message is dropped and the form stays open.
-      If m.Msg = WM_SYSCOMMAND And _
+      If m.Msg = WM_SYSCOMMAND AndAlso _
           (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
          If Not HandleQueryUnload(Me) Then Exit Sub
       End If

@@ -830,7 +830,7 @@ SubmitErr:
     ''' open. All other messages go to the base handler.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        If (m.Msg = &H112) And ((m.WParam.ToInt32() And &HFFF0) = &HF060) Then
+        If (m.Msg = &H112) AndAlso ((m.WParam.ToInt32() And &HFFF0) = &HF060) Then
             If Not HandleQueryUnload(Me) Then
                 Return
             End If
