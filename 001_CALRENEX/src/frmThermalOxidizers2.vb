@@ -51,9 +51,9 @@ Friend Class frmThermalOxidizers2
         Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(GlobalVars.MeasureType.MEASURE_THERMAL_OXIDIZER), "Sheet 2 of " & CStr(iSheets))
 
         LoadData()
-        ' This runs after LoadData, so every display replaces the loaded OxidationFanEff with 75.
+        ' This runs after LoadData, so only an unset OxidationFanEff is given 75.
         ' It is a separate property from the bound OxidationFanMotorEff.
-        m_ThermalOxHX.OxidationFanEff = 75
+        If m_ThermalOxHX.OxidationFanEff = 0 Then m_ThermalOxHX.OxidationFanEff = 75
 
         GlobalVars.bModifiedInit = False
         Me.Visible = True
