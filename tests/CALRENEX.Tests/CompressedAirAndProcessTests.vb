@@ -200,4 +200,22 @@ Public Class CompressedAirAndProcessTests
         loaded.LoadFromDatabase(2331, GlobalVars.WorkingDatabase)
         Assert.Equal({5.0, 4.0, 60.0, 65.0}, {loaded(True).TurndownRatio, loaded(True).CombustionPressureDrop, loaded(True).CombustionBlowerEff, loaded(True).OxidationFanEff})
     End Sub
+
+    <Fact>
+    Public Sub OxidizerPageKeepsTheSavedBlowerAndFanEfficienciesItShows()
+        TestDatabases.Start()
+        ' A stored replacement whose existing oxidizer has its own blower and fan efficiencies.
+        Dim m As New ThermalOxidizerMeasure
+        m.MeasureType = ThermalOxidizerMeasure.OxidizerMeasureTypes.OXIDIZER_REPLACEMENT
+        m(True).CombustionBlowerEff = 60 : m(True).OxidationFanEff = 65
+        m.SaveToDatabase(2332, GlobalVars.WorkingDatabase)
+        ' frmThermalOxidizers3 shows the existing oxidizer and saves it back.
+        Dim f As New frmThermalOxidizers3
+        f.DoFormDisplay(1, 1, 1, 2332)
+        f.GetType().GetMethod("SaveData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+        f.Close()
+        Dim loaded As New ThermalOxidizerMeasure
+        loaded.LoadFromDatabase(2332, GlobalVars.WorkingDatabase)
+        Assert.Equal({60.0, 65.0}, {loaded(True).CombustionBlowerEff, loaded(True).OxidationFanEff})
+    End Sub
 End Class

@@ -51,6 +51,22 @@ Public Class MotorsAndDrivesTests
         Assert.Equal(20.3, r.fKW, 1)
     End Sub
 
+    ' A proposed motor of a measure with no MotorMeasure row is not scaled by the counts of the measure before it.
+    <Fact>
+    Public Sub ProposedMotorWithoutCountsIsNotScaledByTheLastMeasures()
+        TestDatabases.Start()
+        GlobalVars.WorkingDatabase.Execute("INSERT INTO MotorMeasure (ID, QuantityE, Quantityp) VALUES (2341, 4, 2)")
+        Dim m As New modMotorDetails.MotorInfo, v As New modMotorDetails.MotorMeasureInfo, r As New modMotorDetails.MotorResults
+        m.fHPSize = 25 : m.fRPM = 1750 : m.fVolts = 460 : m.fAmps = 60 : m.fFLPwFactor = 85
+        m.fEffcy = modMotorDetails.GetEpactEff(25, 0, 1750)
+        v.fVoltsAB = 460 : v.fVoltsBC = 460 : v.fVoltsCA = 460 : v.fAmpsA = 30 : v.fAmpsB = 30 : v.fAmpsC = 30
+        modMotorDetails.CalMotorLoad(m, m, v, False, r, 2341)
+        ' Four existing motors' load on two proposed ones: twice the BHP each.
+        Dim fScaled As Single = r.fBHP
+        modMotorDetails.CalMotorLoad(m, m, v, False, r, 2342)
+        Assert.Equal(fScaled / 2, r.fBHP, 3)
+    End Sub
+
     <Fact>
     Public Sub EverySizeTheMotorPageOffersHasItsEfficiencyAndCurves()
         TestDatabases.Start()
