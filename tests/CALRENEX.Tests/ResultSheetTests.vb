@@ -157,6 +157,43 @@ Public Class ResultSheetTests
         Assert.Equal(900, d2.PEFlowrate(2))
     End Sub
 
+    ' With the aeration device chosen, the aeration-controls sheet shows and selects the existing side's aeration type.
+    <Fact>
+    Public Sub WasteWaterControlsSheetShowsTheExistingAerationType()
+        Dim iMeas As Short = NewMeasure("Wastewater Aeration", "WastewaterMeasure", GlobalVars.MeasureType.WASTE_WATER, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim m As New WasteWaterMeasure, d As WasteWaterMeasure.WasteWaterInfo
+        m.LoadFromDatabase(iMeas, d)
+        d.ADChecked = True : d.ACChecked = True : d.ADAerationType(1) = 1 : d.ADAerationType(2) = 3
+        m.SaveToDatabase(iMeas, d)
+        FormStack.InitFormStack()
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmWasteWater1.DefInstance)
+        frmWasteWater1.DefInstance.cmdAerationControls.PerformClick()
+        Dim s() As String = {frmWasteWater2b.DefInstance.lblAerationType.Text, CStr(frmWasteWater2b.DefInstance.cmbExAerationType.SelectedIndex)}
+        frmWasteWater2b.DefInstance.Close()
+        frmWasteWater1.DefInstance.Close()
+        Assert.Equal(New String() {"Mechanical surface aerator", "0"}, s)
+    End Sub
+
+    ' Back from the pump sheet with a box cleared saves what was typed, the blank box as zero, as the sister sheets do.
+    <Fact>
+    Public Sub WasteWaterPumpSheetBackSavesWithABlankBox()
+        Dim iMeas As Short = NewMeasure("Wastewater Back", "WastewaterMeasure", GlobalVars.MeasureType.WASTE_WATER, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
+        Dim m As New WasteWaterMeasure, d As WasteWaterMeasure.WasteWaterInfo, d2 As WasteWaterMeasure.WasteWaterInfo
+        m.LoadFromDatabase(iMeas, d)
+        d.PEChecked = True : d.PEFlowrate(2) = 1000 : d.PEMotorEffcy(2) = 90
+        m.SaveToDatabase(iMeas, d)
+        FormStack.InitFormStack()
+        Utils2.CallDoFormDisplay(1, 1, 1, iMeas, frmWasteWater1.DefInstance)
+        frmWasteWater1.DefInstance.cmdPumpEfficiency.PerformClick()
+        Dim f As frmWasteWater2d = frmWasteWater2d.DefInstance
+        f.txtPrFlowrate.Text = ""
+        f.txtPrMotorEffcy.Text = "95"
+        f.SpcNavBar1.cmdBack.PerformClick()
+        frmWasteWater1.DefInstance.Close()
+        m.LoadFromDatabase(iMeas, d2)
+        Assert.Equal(New Double() {0, 95}, New Double() {d2.PEFlowrate(2), d2.PEMotorEffcy(2)})
+    End Sub
+
     <Fact>
     Public Sub WasteWaterSheetStoresAndShowsThePumpSavings()
         Dim iMeas As Short = NewMeasure("Wastewater", "WastewaterMeasure", GlobalVars.MeasureType.WASTE_WATER, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
