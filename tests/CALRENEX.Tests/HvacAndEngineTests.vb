@@ -223,10 +223,23 @@ Public Class HvacAndEngineTests
     ' and the letters are not stored.
     <Fact>
     Public Sub EngageAccessKeyMovesOnOnlyFromAValidBox()
+        Assert.Equal("70,000", TypedBeforeNext("txtPrimaryBuildingSize", "abc", "70000"))
+    End Sub
+
+    ' A number of floors too large for an integer is refused with a message, like any bad number, and the
+    ' page moves on once a good one is typed.
+    <Fact>
+    Public Sub EngageFloorsTooLargeForAnIntegerAreRefused()
+        Assert.Equal("2", TypedBeforeNext("txtPrimaryNumFloors", "3000000000", "2"))
+    End Sub
+
+    ' Types each text into the box on a new economizer measure's first page and clicks Next, answering each
+    ' refusal; the last text must take the page on. Back then shows the box again, whose text is returned.
+    Private Shared Function TypedBeforeNext(ByVal sBox As String, ByVal ParamArray Typed() As String) As String
         Dim frm As frmEngageMeasureContainer = Opened(MeasureType.TYPE_ECONO_CYCLE_ENGAGE)
-        Dim Box As EngageAPI.DataControls.EngageTextBox = CType(frm.Controls.Find("txtPrimaryBuildingSize", True)(0), EngageAPI.DataControls.EngageTextBox)
+        Dim Box As EngageAPI.DataControls.EngageTextBox = CType(frm.Controls.Find(sBox, True)(0), EngageAPI.DataControls.EngageTextBox)
         Dim t As Timer = CalculatorTests.Answer(Nothing, "OK", "OK")
-        For Each sTyped As String In New String() {"abc", "70000"}
+        For Each sTyped As String In Typed
             Box.Focus()
             Box.Text = sTyped
             Box.Modified = True
@@ -235,9 +248,9 @@ Public Class HvacAndEngineTests
         t.Dispose()
         Assert.Equal("Building Seasons", frm.lblEquipDescp.Text)
         frm.SpcNavBar1.cmdBack.PerformClick()
-        Assert.Equal("70,000", frm.Controls.Find("txtPrimaryBuildingSize", True)(0).Text)
+        TypedBeforeNext = frm.Controls.Find(sBox, True)(0).Text
         frm.Close()
-    End Sub
+    End Function
 
     ' Building-simulation measures, building envelope (cool roof): a less absorptive proposed roof saves more.
     <Fact>
