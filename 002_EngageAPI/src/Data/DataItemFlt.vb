@@ -125,10 +125,10 @@ Namespace Data
         Public Overrides Sub Validate(ByVal Value As Object)
             If Me.Enabled Then
                 Try
-                    ' Only the conversion matters and its result is discarded. A failed cast is
-                    ' rethrown as DataValidationException, so callers catch one type.
+                    ' Only the conversion matters and its result is discarded. A failed cast or an
+                    ' out-of-range number is rethrown as DataValidationException, so callers catch one type.
                     Dim temp As Object = CSng(Value)
-                Catch e As InvalidCastException
+                Catch e As Exception When TypeOf e Is InvalidCastException OrElse TypeOf e Is OverflowException
                     Throw New DataValidationException(e.Message)
                 End Try
                 MyBase.Validate(Value)
