@@ -829,7 +829,7 @@ Friend Class frmInstallScope
     End Sub
 
     ''' <summary>
-    ''' With On Error Resume Next, a failing step does not stop the sequence, and the form is always
+    ''' A failing step skips the remaining steps and jumps to the handler, and the form is always
     ''' re-enabled at the end. isSubmitting is public so other screens can see that a submittal is
     ''' in progress.
     ''' </summary>
@@ -843,7 +843,7 @@ Friend Class frmInstallScope
         Dim rsTemp As Recordset
         Dim intResults As Short
 
-        On Error Resume Next
+        On Error GoTo SubmitErr
         Call Able(Me, False)
         System.Windows.Forms.Application.DoEvents()
         isSubmitting = True
@@ -910,6 +910,7 @@ Friend Class frmInstallScope
 
         End If
 
+SubmitDone:
         Call Able(Me, True)
         If iEntryMode <> DataEntryMode.MODE_STEP Then
             cmdExpressEntry.Enabled = False
@@ -917,6 +918,10 @@ Friend Class frmInstallScope
         Me.Cursor = System.Windows.Forms.Cursors.Default
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         isSubmitting = False
+        Exit Sub
+SubmitErr:
+        MsgBox("The submittal could not be completed." & vbCrLf & Err.Description, MsgBoxStyle.Exclamation, "CALRENEX")
+        Resume SubmitDone
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.HelpClicked
