@@ -7,9 +7,9 @@ Partial Friend Class frmApplicationScope
 
         dbTest = New ADODB.Connection
 
-        ' Errors are ignored from here on, so the handler always reaches ExitSub and re-enables
-        ' the form.
-        On Error Resume Next
+        ' An error skips the remaining steps and jumps to the handler, so the handler always
+        ' reaches ExitSub and re-enables the form.
+        On Error GoTo SubmitErr
 
         Call Utils.Able(Me, False)
 
@@ -49,6 +49,10 @@ ExitSub:
         If iEntryMode = DataEntryMode.MODE_PAGE Then
             Me.cmdExpressEntry.Enabled = False
         End If
+        Exit Sub
+SubmitErr:
+        MsgBox("The submittal could not be completed." & vbCrLf & Err.Description, MsgBoxStyle.Exclamation, "CALRENEX")
+        Resume ExitSub
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.FinishClicked
