@@ -240,4 +240,66 @@ Public Class ProjectReportAndSubmittalTests
         Assert.Equal(456.0, CDbl(cn.Execute("SELECT AppIncentive FROM Project").Fields(0).Value))
         cn.Close()
     End Sub
+
+    <Fact>
+    Public Sub Year1MeasureListShowsEachNamedMeasuresOwnFigures()
+        TestProject.Make("Year One List", 5000, 700)
+        ' The first measure is left unnamed, so only the second is listed.
+        GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET Name='' WHERE ID=(SELECT MIN(ID) FROM Measure)")
+        Dim f As New frmYear1Measure
+        f.LoadData()
+        Assert.Equal(1, f.cmbMeasures.Items.Count)
+        Assert.Equal("700", f.lblMeasEstKWh.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Year1SubmittalStampsTheProjectAndSavesTheReportUnderIt()
+        Dim iProj As Short = TestProject.Make("Year One Submittal", 5000, 700)
+        GlobalVars.WorkingDatabase.Execute("UPDATE Measure SET Cost=100000")
+        Dim iLevel As GlobalVars.SubmittalLevel = GlobalVars.iSubmitLevel
+        GlobalVars.iSubmitLevel = GlobalVars.SubmittalLevel.SUBMIT_1YEAR
+        ' The user goes on past the incomplete-data question and cancels the export dialog.
+        Dim t As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               For Each o As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not o.Modal Then Continue For
+                                   If TypeOf o Is frmAppExport Then CType(o, frmAppExport).cmdCancel.PerformClick() : Continue For
+                                   o.DialogResult = DialogResult.Yes
+                               Next
+                           End Sub
+        Dim f As frmYear1Scope = frmYear1Scope.DefInstance
+        Try
+            f.Show()
+            f.cmdGenSubmittal.PerformClick()
+        Finally
+            t.Dispose()
+            GlobalVars.iSubmitLevel = iLevel
+        End Try
+        f.Close()
+        Assert.Equal(456.0, CDbl(GlobalVars.WorkingDatabase.Execute("SELECT Year1Incentive FROM Project WHERE ID=" & iProj).Fields(0).Value))
+        ' The report's total is saved under the project only, not under a project 0.
+        Dim rs As ADODB.Recordset = GlobalVars.WorkingDatabase.Execute("SELECT ID FROM Year1Report ORDER BY ID")
+        Dim sIDs As String = ""
+        Do While Not rs.EOF
+            sIDs &= CStr(rs.Fields("ID").Value) & " "
+            rs.MoveNext()
+        Loop
+        rs.Close()
+        Assert.Equal(iProj & " ", sIDs)
+    End Sub
+
+    <Fact>
+    Public Sub InstallationReportHasTheLoadVerificationSection()
+        Dim iProj As Short = TestProject.Make("Load Verified", 5000, 700)
+        Dim sFile As String = "/tmp/CALRENEX.Tests/LoadVerified.html"
+        Dim iLevel As GlobalVars.SubmittalLevel = GlobalVars.iSubmitLevel
+        GlobalVars.iSubmitLevel = GlobalVars.SubmittalLevel.SUBMIT_INSTALL
+        Try
+            ReportFuncs.GenerateReport(sFile, iProj)
+        Finally
+            GlobalVars.iSubmitLevel = iLevel
+        End Try
+        Assert.Contains("<h3>Load Verification</h3>", File.ReadAllText(sFile))
+    End Sub
 End Class
