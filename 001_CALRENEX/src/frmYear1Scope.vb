@@ -351,7 +351,7 @@ Friend Class frmYear1Scope
         Dim iMsg As Short
         Dim i As Short
         Dim rsTmp As Recordset
-        Dim SiteList(50) As Short
+        Dim SiteList() As Short
         Dim SiteNames() As String
         Dim sTmp As String
         Dim sInput As String
@@ -366,6 +366,7 @@ Friend Class frmYear1Scope
         Do While Not rsTmp.EOF
             i = i + 1
             ReDim Preserve SiteNames(i)
+            ReDim Preserve SiteList(i)
             SiteList(i) = rsTmp.Fields("ID").Value
             SiteNames(i) = Trim(rsTmp.Fields("Name").Value)
             If Len(SiteNames(i)) > 0 Then
@@ -383,7 +384,7 @@ Friend Class frmYear1Scope
             iMsg = MsgBox("Removing this site will remove associated measures.  This operation caqnnot be undone." & vbCrLf & "Do you want to continue?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "CALRENEX")
 
             If iMsg = MsgBoxResult.Yes Then
-                For i = 1 To 50
+                For i = 1 To UBound(SiteNames)
                     If sInput = SiteNames(i) Then
                         Call RemoveSite(SiteList(i))
                         QueryRemoveSite = True
