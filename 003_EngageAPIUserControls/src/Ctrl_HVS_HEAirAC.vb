@@ -191,12 +191,16 @@ Public Class Ctrl_HVS_HEAirAC
             'set diag colors
             m_Appearance.ApplyFormColors(Dlg)
             Dlg.ShowDialog()
+            ' The unit control stays in its grid row for the next click, so it is taken out of
+            ' the dialog before the dialog is disposed.
+            Dlg.Controls.Remove(clickedCell)
+            Dlg.Dispose()
 
             'Replace the new unit button AFTER values have been entered.
             If TermsOfNoReturn = True And clickedCell.MeasureDataZeroedOut = False Then
                 ' The add-new row now holds data, so a fresh add-new row is added on the next free
-                ' instance.
-                Me.grdExisting.Rows.Add(New Ctrl_HVS_HEAir_XEquip(m_HEAirData.ID, m_XUnitInstances.Pop, m_BuildingProject))
+                ' instance, if any.
+                If m_XUnitInstances.Count > 0 Then Me.grdExisting.Rows.Add(New Ctrl_HVS_HEAir_XEquip(m_HEAirData.ID, m_XUnitInstances.Pop, m_BuildingProject))
             ElseIf TermsOfNoReturn = False And clickedCell.MeasureDataZeroedOut = True Then
                 ' The unit was cleared, so its instance goes back on top of the stack and the next
                 ' new row reuses it.
@@ -236,10 +240,12 @@ Public Class Ctrl_HVS_HEAirAC
             'set diag colors
             m_Appearance.ApplyFormColors(Dlg)
             Dlg.ShowDialog()
+            Dlg.Controls.Remove(clickedCell)
+            Dlg.Dispose()
 
             'Replace the new unit button AFTER values have been entered.
             If TermsOfNoReturn = True And clickedCell.MeasureDataZeroedOut = False Then
-                Me.grdReplacement.Rows.Add(New Ctrl_HVS_HEAir_REquip(m_HEAirData.ID, m_RUnitInstances.Pop))
+                If m_RUnitInstances.Count > 0 Then Me.grdReplacement.Rows.Add(New Ctrl_HVS_HEAir_REquip(m_HEAirData.ID, m_RUnitInstances.Pop))
             ElseIf TermsOfNoReturn = False And clickedCell.MeasureDataZeroedOut = True Then
                 m_RUnitInstances.Push(clickedCell.Instance)
                 Me.grdReplacement.Rows.RemoveAt(e.RowIndex)
