@@ -109,6 +109,7 @@ Public Class Ctrl_BuildingSeasons
         dlgRootDialog.ButtonDelete.Hide()
         dlgRootDialog.ShowDialog()
         dlgRootDialog.Dispose()
+        Holidays.Dispose()
     End Sub
 
     ' Public stuff ##################################################################################

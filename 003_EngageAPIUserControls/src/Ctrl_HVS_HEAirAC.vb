@@ -191,9 +191,6 @@ Public Class Ctrl_HVS_HEAirAC
             'set diag colors
             m_Appearance.ApplyFormColors(Dlg)
             Dlg.ShowDialog()
-            ' The unit control stays in its grid row for the next click, so it is taken out of
-            ' the dialog before the dialog is disposed.
-            Dlg.Controls.Remove(clickedCell)
             Dlg.Dispose()
 
             'Replace the new unit button AFTER values have been entered.
@@ -240,7 +237,6 @@ Public Class Ctrl_HVS_HEAirAC
             'set diag colors
             m_Appearance.ApplyFormColors(Dlg)
             Dlg.ShowDialog()
-            Dlg.Controls.Remove(clickedCell)
             Dlg.Dispose()
 
             'Replace the new unit button AFTER values have been entered.

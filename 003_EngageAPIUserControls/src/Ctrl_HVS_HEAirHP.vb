@@ -161,9 +161,6 @@ Public Class Ctrl_HVS_HEAirHP
             Dim dialog As New Form_RootDialog(cell)
             Me.m_Appearance.ApplyFormColors(dialog)
             dialog.ShowDialog()
-            ' The unit control stays in its grid row for the next click, so it is taken out of
-            ' the dialog before the dialog is disposed.
-            dialog.Controls.Remove(cell)
             dialog.Dispose()
 
             ' Compare the zeroed state before and after the dialog. A blank row that gained data
@@ -203,7 +200,6 @@ Public Class Ctrl_HVS_HEAirHP
             Dim dialog As New Form_RootDialog(cell)
             Me.m_Appearance.ApplyFormColors(dialog)
             dialog.ShowDialog()
-            dialog.Controls.Remove(cell)
             dialog.Dispose()
 
 

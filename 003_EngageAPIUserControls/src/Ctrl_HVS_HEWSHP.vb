@@ -163,9 +163,6 @@ Public Class Ctrl_HVS_HEWSHP
             Dim DataDialog As New Form_RootDialog(RowData)
             m_Appearance.ApplyFormColors(DataDialog)
             Call DataDialog.ShowDialog()
-            ' The unit control stays in its grid row for the next click, so it is taken out of
-            ' the dialog before the dialog is disposed.
-            DataDialog.Controls.Remove(RowData)
             DataDialog.Dispose()
 
 
@@ -200,7 +197,6 @@ Public Class Ctrl_HVS_HEWSHP
             Dim DataDialog As New Form_RootDialog(RowData)
             m_Appearance.ApplyFormColors(DataDialog)
             Call DataDialog.ShowDialog()
-            DataDialog.Controls.Remove(RowData)
             DataDialog.Dispose()
 
             ' Same rule as the existing grid: fill the blank row to get a new one, clear a row to

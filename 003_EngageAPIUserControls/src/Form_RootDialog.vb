@@ -27,6 +27,13 @@ Public Class Form_RootDialog
         Me.StartPosition = FormStartPosition.CenterParent
     End Sub
 
+    ' The hosted control is the caller's (a unit control stays in its grid row for the next
+    ' click), so disposing the dialog lets go of it and leaves it alone.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then Me.Controls.Remove(m_Ctrl)
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private Sub ButtonDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonDelete.Click
         m_Ctrl.Delete()
         Me.Close()
