@@ -2038,7 +2038,7 @@ CREATE INDEX ix_Year1Report_key ON Year1Report (ID);
 -- ================================================================================================
 
 -- BuildingDef   key: (ID)
---   rows ID<=17 are shipped definitions; ID>17 are user-defined custom buildings (DatabaseFuncs.5.vb:74-84, DatabaseFuncs.3.vb:355-369)
+--   rows ID<=17 are shipped definitions; ID>17 are user-defined custom buildings (DatabaseFuncs.NewProject.vb:74-84, DatabaseFuncs.CopyTables.vb:355-369)
 CREATE TABLE BuildingDef (
     ID       INTEGER,
     BldgType INTEGER,
