@@ -174,7 +174,7 @@ Public Class HVS_HEAirAC
             Return m_LblXAllU_OverallCapUnits
         End Get
     End Property
-    Private m_RayLblXAllU_Messages(3) As DataItemStr
+    Private m_RayLblXAllU_Messages(MaxMessages) As DataItemStr
     ''' <summary>
     ''' As the default property, it lets an instance be indexed directly, so obj(i) returns existing
     ''' message i. The replacement messages have no such shortcut.
@@ -243,7 +243,7 @@ Public Class HVS_HEAirAC
             Return m_LblRALLU_OverallCapUnits
         End Get
     End Property
-    Private m_RayLblRALLU_Messages(3) As DataItemStr
+    Private m_RayLblRALLU_Messages(MaxMessages) As DataItemStr
     Public ReadOnly Property RayLblRALLU_Messages(ByVal Index As Integer) As DataItemStr
         Get
             Return m_RayLblRALLU_Messages(Index)
