@@ -5,7 +5,8 @@ Public Class HVS_HEWSHP
     Inherits Measure
 
     ''' <summary>
-    ''' This sets the unit-count arrays' bound. LoadDataSource's loop limit of 14 depends on it.
+    ''' This sets the unit-count arrays' bound. The constructor and LoadDataSource fill units 0 to
+    ''' MaxUnits - 1.
     ''' </summary>
     Public Const MaxUnits As Int32 = 15
     Public Const MaxMessages As Int32 = 3
@@ -501,9 +502,9 @@ Public Class HVS_HEWSHP
         ' ResumeChangeProcessing.
         SuspendChangeProcessing()
         Dim Cntr As Int32
-        ' 14 is MaxUnits - 1. This loop must cover the same range the constructor fills, or it
-        ' calls LoadDataSource on an element that was never created.
-        For Cntr = 0 To 14
+        ' This loop must cover the same range the constructor fills, or it calls LoadDataSource
+        ' on an element that was never created.
+        For Cntr = 0 To MaxUnits - 1
             m_RayIntXUnit_Count(Cntr).LoadDataSource(True)
             m_RayIntRUnit_Count(Cntr).LoadDataSource(True)
         Next
