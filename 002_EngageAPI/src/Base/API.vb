@@ -67,11 +67,11 @@ Namespace Base
 
             Dim propertyData As String = ""
             Select Case BDBData.IDataType
-                Case 1 'PointerTypes.SPCFloat
+                Case Interop.DataType.DataTypeFlt
                     propertyData = BDBData.fData.ToString("N" & BDBData.iDecPrecision.ToString())
-                Case 0 'PointerTypes.SPCInteger
+                Case Interop.DataType.DataTypeInt
                     propertyData = BDBData.lData.ToString("D")
-                Case 3 'PointerTypes.SPCString
+                Case Interop.DataType.DataTypeStr
                     propertyData = BDBData.sData
                 Case Else
                     propertyData = "Object or Symbol"
@@ -85,11 +85,11 @@ Namespace Base
         Public Sub SetBDBaseData(ByVal BDBData As Interop.D2LSPC_BDBaseIO, Optional ByRef OverrideStatus As Interop.PropertyStatus = Interop.PropertyStatus.Undefined, Optional ByRef OverrideRule As String = "")
             Dim propertyData As String = ""
             Select Case BDBData.IDataType
-                Case 1 'PointerTypes.SPCFloat
+                Case Interop.DataType.DataTypeFlt
                     propertyData = BDBData.fData.ToString("N" & BDBData.iDecPrecision.ToString())
-                Case 0 'PointerTypes.SPCInteger
+                Case Interop.DataType.DataTypeInt
                     propertyData = BDBData.lData.ToString("D")
-                Case 3 'PointerTypes.SPCString
+                Case Interop.DataType.DataTypeStr
                     propertyData = BDBData.sData
                 Case Else
                     propertyData = "Object or Symbol"
