@@ -42,18 +42,18 @@ Public Class HVM_VAVRetrofit
         m_LblVMtr_CountSum = New EngageAPI.Data.DataItemStatic("Total Fan Motor Count:")
         m_LblVMtr_HPxCntSum = New EngageAPI.Data.DataItemStatic("Total Fan Motor Power:")
 
-        Dim Fa As System.ComponentModel.INotifyPropertyChanged = Nothing
-        Dim Fb As System.ComponentModel.INotifyPropertyChanged = Nothing
+        Dim NextMtrCount As System.ComponentModel.INotifyPropertyChanged = Nothing
+        Dim NextMtrPower As System.ComponentModel.INotifyPropertyChanged = Nothing
         ' The loop runs from the last row down so that the row idx + 1 items already exist when
         ' row idx is built. Each row is passed its successor, and row MaxIndex is passed Nothing.
         For idx As Int16 = FanMotorTable.MaxIndex To 0 Step -1
             If idx < FanMotorTable.MaxIndex Then
-                Fa = m_IntMtrCount(idx + 1)
-                Fb = m_FltMtrPower(idx + 1)
+                NextMtrCount = m_IntMtrCount(idx + 1)
+                NextMtrPower = m_FltMtrPower(idx + 1)
             End If
 
-            AddDataItem(m_FltMtrPower(idx), New EngageAPI.Data.DataItemFlt("DEERProto:VMtr_HP", m_Rule, Fb, 0, idx, 2))
-            AddDataItem(m_IntMtrCount(idx), New EngageAPI.Data.DataItemInt("DEERProto:VMtr_Count", m_Rule, Fa, 0, idx))
+            AddDataItem(m_FltMtrPower(idx), New EngageAPI.Data.DataItemFlt("DEERProto:VMtr_HP", m_Rule, NextMtrPower, 0, idx, 2))
+            AddDataItem(m_IntMtrCount(idx), New EngageAPI.Data.DataItemInt("DEERProto:VMtr_Count", m_Rule, NextMtrCount, 0, idx))
         Next idx
         ' The sums are linked to row 0, which is the head of the chain built above. Rows must be
         ' created before this line.
