@@ -31,31 +31,31 @@ Public Class HVC_HEChillersVSD
     Private m_IntChlr_OverhaulYr As Data.DataItemInt
 
     '--- These are values for Existing Base Case - will come from ProBuilder
-    Private m_LstBaseChillerType As Data.DataitemList
+    Private m_LstBaseChillerType As Data.DataItemList
     Private m_LstBaseCondenserType As Data.DataItemList
     Private m_LstBaseChillerCompType As Data.DataItemList
     Private m_IntBaseShowChlrCompType As Data.DataItemInt
     Private m_IntBaseChillerCount As Data.DataItemInt
-    Private m_LstBaseSpecifyChlrCap As Data.DataitemList
-    Private m_LstBaseChillerSizeCateg As Data.DataitemList
-    Private m_FltBaseChillerSize As Data.DataitemFlt
+    Private m_LstBaseSpecifyChlrCap As Data.DataItemList
+    Private m_LstBaseChillerSizeCateg As Data.DataItemList
+    Private m_FltBaseChillerSize As Data.DataItemFlt
     Private m_StrBaseChillerSizeUnit As Data.DataItemStatic
     Private m_StrBaseChlr_CapacityMsg As Data.DataItemStr
-    Private m_FltBaseChillerEff As Data.DataitemFlt
-    Private m_LstBaseChillerEffUnits As Data.DataitemList
+    Private m_FltBaseChillerEff As Data.DataItemFlt
+    Private m_LstBaseChillerEffUnits As Data.DataItemList
 
     '--- These are values for Measure - Initialized to ProCalc values 
-    Private m_LstMsrChillerType As Data.dataitemList
+    Private m_LstMsrChillerType As Data.DataItemList
     Private m_LstMsrCondenserType As Data.DataItemList
     Private m_LstMsrChillerCompType As Data.DataItemList
     Private m_IntMsrShowChlrCompType As Data.DataItemInt
     Private m_IntMsrChillerCount As Data.DataItemInt
     Private m_StrMsrSpecifyChlrCap As Data.DataItemStr
-    Private m_LstMsrChillerSizeCateg As Data.DataitemList
-    Private m_FltMsrChillerSize As Data.DataitemFlt
+    Private m_LstMsrChillerSizeCateg As Data.DataItemList
+    Private m_FltMsrChillerSize As Data.DataItemFlt
     Private m_StrMsrChillerSizeUnit As Data.DataItemStatic
     Private m_StrMsrChlr_CapacityMsg As Data.DataItemStr
-    Private m_FltMsrChillerEff As Data.DataitemFlt
+    Private m_FltMsrChillerEff As Data.DataItemFlt
     Private m_StrMsrChillerEffUnits As Data.DataItemStr
 
     '---- HERE IS THE STRANGNESS WITH STATE SPECIFIC/NOT SPECIFIC ------------------------------------------
@@ -67,7 +67,7 @@ Public Class HVC_HEChillersVSD
     '6-11  the "user rules", or "Program ruled".  
 
     '--- These values are only available if doing an sSPC path.......
-    Private m_FltSPCChillerEff As Data.DataitemFlt
+    Private m_FltSPCChillerEff As Data.DataItemFlt
     Private m_StrSPCChillerEffUnits As Data.DataItemStr
     Private m_StrSPCChlr_PrgQualMsg As Data.DataItemStr
 
@@ -88,7 +88,7 @@ Public Class HVC_HEChillersVSD
 
 
     'early retirement addition
-    Public ReadOnly Property IntChlr_ManufacYr() As Data.Dataitemint
+    Public ReadOnly Property IntChlr_ManufacYr() As Data.DataItemInt
         Get
             Return m_IntChlr_ManufacYr
         End Get
@@ -136,12 +136,12 @@ Public Class HVC_HEChillersVSD
         End Get
     End Property
 
-    Public ReadOnly Property LstBaseChillerSizeCateg() As Data.DataitemList
+    Public ReadOnly Property LstBaseChillerSizeCateg() As Data.DataItemList
         Get
             Return m_LstBaseChillerSizeCateg
         End Get
     End Property
-    Public ReadOnly Property FltBaseChillerSize() As Data.DataitemFlt
+    Public ReadOnly Property FltBaseChillerSize() As Data.DataItemFlt
         Get
             Return m_FltBaseChillerSize
         End Get
@@ -153,13 +153,13 @@ Public Class HVC_HEChillersVSD
         End Get
     End Property
 
-    Public ReadOnly Property StrBaseChlr_CapacityMsg() As Data.dataitemstr
+    Public ReadOnly Property StrBaseChlr_CapacityMsg() As Data.DataItemStr
         Get
             Return m_StrBaseChlr_CapacityMsg
         End Get
     End Property
 
-    Public ReadOnly Property FltBaseChillerEff() As Data.DataitemFlt
+    Public ReadOnly Property FltBaseChillerEff() As Data.DataItemFlt
         Get
             Return m_FltBaseChillerEff
         End Get
@@ -184,13 +184,13 @@ Public Class HVC_HEChillersVSD
         End Get
     End Property
 
-    Public ReadOnly Property LstMsrChillerCompType() As Data.DataitemList
+    Public ReadOnly Property LstMsrChillerCompType() As Data.DataItemList
         Get
-            Return m_LSTMsrChillerCompType
+            Return m_LstMsrChillerCompType
         End Get
     End Property
 
-    Public ReadOnly Property IntMsrChillerCount() As Data.dataItemint
+    Public ReadOnly Property IntMsrChillerCount() As Data.DataItemInt
         Get
             Return m_IntMsrChillerCount
         End Get
@@ -202,12 +202,12 @@ Public Class HVC_HEChillersVSD
         End Get
     End Property
 
-    Public ReadOnly Property LstMsrChillerSizeCateg() As Data.dataitemList
+    Public ReadOnly Property LstMsrChillerSizeCateg() As Data.DataItemList
         Get
             Return m_LstMsrChillerSizeCateg
         End Get
     End Property
-    Public ReadOnly Property FltMsrChillerSize() As Data.DataitemFlt
+    Public ReadOnly Property FltMsrChillerSize() As Data.DataItemFlt
         Get
             Return m_FltMsrChillerSize
         End Get
@@ -220,13 +220,13 @@ Public Class HVC_HEChillersVSD
 
     End Property
 
-    Public ReadOnly Property StrMsrChlr_CapacityMsg() As Data.dataitemstr
+    Public ReadOnly Property StrMsrChlr_CapacityMsg() As Data.DataItemStr
         Get
             Return m_StrMsrChlr_CapacityMsg
         End Get
     End Property
 
-    Public ReadOnly Property FltMsrChillerEff() As Data.DataitemFlt
+    Public ReadOnly Property FltMsrChillerEff() As Data.DataItemFlt
         Get
             Return m_FltMsrChillerEff
         End Get
@@ -240,7 +240,7 @@ Public Class HVC_HEChillersVSD
     End Property
 
     '---- For User rules --------
-    Public ReadOnly Property FltSPCChillerEff() As Data.DataitemFlt
+    Public ReadOnly Property FltSPCChillerEff() As Data.DataItemFlt
         Get
             Return m_FltSPCChillerEff
         End Get
@@ -287,53 +287,53 @@ Public Class HVC_HEChillersVSD
 
         'Base Case
         'M1
-        AddDataItem(m_LstBaseChillerType, New Data.DataitemList("PrimWiz:ChillerType", m_Rule, m_IntChlr_OverhaulYr, 0, 0))
+        AddDataItem(m_LstBaseChillerType, New Data.DataItemList("PrimWiz:ChillerType", m_Rule, m_IntChlr_OverhaulYr, 0, 0))
         'M1a
-        AddDataItem(m_LstBaseCondenserType, New Data.DataItemList("PrimWiz:CondenserType", m_Rule, m_LSTBaseChillerType, 0, 0))
+        AddDataItem(m_LstBaseCondenserType, New Data.DataItemList("PrimWiz:CondenserType", m_Rule, m_LstBaseChillerType, 0, 0))
         'M1b
-        AddDataItem(m_IntBaseShowChlrCompType, New Data.DataItemint("PrimWiz:ShowChlrCompType", m_Rule, m_LstBaseCondenserType, 0, 0))
-        AddDataItem(m_LstBaseChillerCompType, New Data.DataITemList("PrimWiz:ChillerCompType", m_Rule, m_IntBaseShowChlrCompType, 0, 0))
+        AddDataItem(m_IntBaseShowChlrCompType, New Data.DataItemInt("PrimWiz:ShowChlrCompType", m_Rule, m_LstBaseCondenserType, 0, 0))
+        AddDataItem(m_LstBaseChillerCompType, New Data.DataItemList("PrimWiz:ChillerCompType", m_Rule, m_IntBaseShowChlrCompType, 0, 0))
         AddDataItem(m_IntBaseChillerCount, New Data.DataItemInt("PrimWiz:ChillerCount", m_Rule, m_LstBaseChillerCompType, 0, 0))
         'M2
-        AddDataItem(m_LstBaseSpecifyChlrCap, New Data.DataitemList("PrimWiz:SpecifyChlrCap", m_Rule, m_IntBaseChillerCount, 0, 0))
+        AddDataItem(m_LstBaseSpecifyChlrCap, New Data.DataItemList("PrimWiz:SpecifyChlrCap", m_Rule, m_IntBaseChillerCount, 0, 0))
         'M2b
-        AddDataItem(m_LstBaseChillerSizeCateg, New Data.DataitemList("PrimWiz:ChillerSizeCateg", m_Rule, m_LstBaseSpecifyChlrCap, 0, 0))
+        AddDataItem(m_LstBaseChillerSizeCateg, New Data.DataItemList("PrimWiz:ChillerSizeCateg", m_Rule, m_LstBaseSpecifyChlrCap, 0, 0))
         'M2c
-        AddDataItem(m_FltBaseChillerSize, New Data.DataitemFlt("PrimWiz:ChillerSize", m_Rule, m_LstBaseChillerSizeCateg, Nothing, Nothing, 1))
+        AddDataItem(m_FltBaseChillerSize, New Data.DataItemFlt("PrimWiz:ChillerSize", m_Rule, m_LstBaseChillerSizeCateg, Nothing, Nothing, 1))
         ' The base size unit is fixed text and is registered like the other items.
         AddDataItem(m_StrBaseChillerSizeUnit, New Data.DataItemStatic("ton"))   'hardcode text
         'M2d
-        AddDataItem(m_StrBaseChlr_CapacityMsg, New Data.dataItemStr("DEERProto:Chlr_CapacityMsg", m_Rule, m_FltBaseChillerSize, 0, 0))
+        AddDataItem(m_StrBaseChlr_CapacityMsg, New Data.DataItemStr("DEERProto:Chlr_CapacityMsg", m_Rule, m_FltBaseChillerSize, 0, 0))
         'M3, M3a
-        AddDataItem(m_LstBaseChillerEffUnits, New Data.DataitemList("PrimWiz:ChillerEffUnits", m_Rule, m_StrBaseChlr_CapacityMsg, 0, 0))
-        AddDataItem(m_FltBaseChillerEff, New Data.DataitemFlt("PrimWiz:ChillerEff", m_Rule, m_LstBaseChillerEffUnits, Nothing, Nothing, 3))
+        AddDataItem(m_LstBaseChillerEffUnits, New Data.DataItemList("PrimWiz:ChillerEffUnits", m_Rule, m_StrBaseChlr_CapacityMsg, 0, 0))
+        AddDataItem(m_FltBaseChillerEff, New Data.DataItemFlt("PrimWiz:ChillerEff", m_Rule, m_LstBaseChillerEffUnits, Nothing, Nothing, 3))
 
         'Measure Case
         'M1
-        AddDataItem(m_LstMsrChillerType, New Data.DataitemList("PrimWiz:ChillerType", m_Rule, m_FltBaseChillerEff, Nothing, 20))
+        AddDataItem(m_LstMsrChillerType, New Data.DataItemList("PrimWiz:ChillerType", m_Rule, m_FltBaseChillerEff, Nothing, 20))
         'M1a
-        AddDataItem(m_LSTMsrCondenserType, New Data.DataItemList("PrimWiz:CondenserType", m_Rule, m_lstMsrChillerType, Nothing, 20))
+        AddDataItem(m_LstMsrCondenserType, New Data.DataItemList("PrimWiz:CondenserType", m_Rule, m_LstMsrChillerType, Nothing, 20))
         'M1b
-        AddDataItem(m_IntMsrShowChlrCompType, New Data.DataItemInt("PrimWiz:ShowChlrCompType", m_Rule, m_LSTMsrCondenserType, Nothing, 20))
-        AddDataItem(m_LSTMsrChillerCompType, New Data.DataITemList("PrimWiz:ChillerCompType", m_Rule, m_IntMsrShowChlrCompType, Nothing, 20))
+        AddDataItem(m_IntMsrShowChlrCompType, New Data.DataItemInt("PrimWiz:ShowChlrCompType", m_Rule, m_LstMsrCondenserType, Nothing, 20))
+        AddDataItem(m_LstMsrChillerCompType, New Data.DataItemList("PrimWiz:ChillerCompType", m_Rule, m_IntMsrShowChlrCompType, Nothing, 20))
         AddDataItem(m_IntMsrChillerCount, New Data.DataItemInt("PrimWiz:ChillerCount", m_Rule, m_LstMsrChillerCompType, Nothing, 20))
         'M2
         AddDataItem(m_StrMsrSpecifyChlrCap, New Data.DataItemStr("PrimWiz:SpecifyChlrCap", m_Rule, m_IntMsrChillerCount, Nothing, 20))
         'M2b
-        AddDataItem(m_LstMsrChillerSizeCateg, New Data.DataitemList("PrimWiz:ChillerSizeCateg", m_Rule, m_StrMsrSpecifyChlrCap, Nothing, 20))
+        AddDataItem(m_LstMsrChillerSizeCateg, New Data.DataItemList("PrimWiz:ChillerSizeCateg", m_Rule, m_StrMsrSpecifyChlrCap, Nothing, 20))
         'M2c
-        AddDataItem(m_FltMsrChillerSize, New Data.DataitemFlt("PrimWiz:ChillerSize", m_Rule, m_LstMsrChillerSizeCateg, Nothing, 20, 1))
+        AddDataItem(m_FltMsrChillerSize, New Data.DataItemFlt("PrimWiz:ChillerSize", m_Rule, m_LstMsrChillerSizeCateg, Nothing, 20, 1))
         AddDataItem(m_StrMsrChillerSizeUnit, New Data.DataItemStatic("ton"))   'hardcode text
         'M2d
         AddDataItem(m_StrMsrChlr_CapacityMsg, New EngageAPI.Data.DataItemStr("DEERProto:Chlr_CapacityMsg", m_Rule, m_FltMsrChillerSize, Nothing, 1))
         'M3, M3a
-        AddDataItem(m_StrMsrChillerEffUnits, New Data.DataitemStr("PrimWiz:ChillerEffUnits", m_Rule, m_StrMsrChlr_CapacityMsg, Nothing, 20))
-        AddDataItem(m_FltMsrChillerEff, New Data.DataitemFlt("PrimWiz:ChillerEff", m_Rule, m_StrMsrChillerEffUnits, Nothing, 20, 3))
+        AddDataItem(m_StrMsrChillerEffUnits, New Data.DataItemStr("PrimWiz:ChillerEffUnits", m_Rule, m_StrMsrChlr_CapacityMsg, Nothing, 20))
+        AddDataItem(m_FltMsrChillerEff, New Data.DataItemFlt("PrimWiz:ChillerEff", m_Rule, m_StrMsrChillerEffUnits, Nothing, 20, 3))
 
         'specific Case - SPC Data points
         'M8
-        AddDataItem(m_FltSPCChillerEff, New Data.DataitemFlt("PrimWiz:ChillerEff", m_Rule, m_FltMsrChillerEff, Nothing, 10, 3))
-        AddDataItem(m_StrSPCChillerEffUnits, New Data.dataitemStr("PrimWiz:ChillerEffUnits", m_Rule, m_FltSPCChillerEff, Nothing, 10))
+        AddDataItem(m_FltSPCChillerEff, New Data.DataItemFlt("PrimWiz:ChillerEff", m_Rule, m_FltMsrChillerEff, Nothing, 10, 3))
+        AddDataItem(m_StrSPCChillerEffUnits, New Data.DataItemStr("PrimWiz:ChillerEffUnits", m_Rule, m_FltSPCChillerEff, Nothing, 10))
         AddDataItem(m_StrSPCChlr_PrgQualMsg, New Data.DataItemStr("DEERProto:Chlr_PrgQualMsg", m_Rule, m_StrSPCChillerEffUnits))
 
         ' This runs last because it calls RefreshEnabledStatus, which reads every field created
@@ -381,7 +381,7 @@ Public Class HVC_HEChillersVSD
 
         'M1a, counts and OLD Type TRUE
         Dim BoolNewType As Boolean = (m_LstMsrChillerType.SelectedItem.iValue > 0)
-        m_LSTMsrCondenserType.Enabled = BoolNewType
+        m_LstMsrCondenserType.Enabled = BoolNewType
         m_IntMsrChillerCount.Enabled = BoolNewType
         m_StrMsrSpecifyChlrCap.Enabled = BoolNewType
         m_StrMsrChillerSizeUnit.Enabled = BoolNewType
@@ -430,7 +430,7 @@ Public Class HVC_HEChillersVSD
         ' The empty Then branch means only a year below the vintage minimum throws. The minimum
         ' sits five years before the vintage start, so "1993 - 2001" gives 1988. A default 0 year
         ' always fails here.
-        If m_IntChlr_ManufacYr.value >= (MinManuYear) Then 'unit could not have been manufactured prior to this
+        If m_IntChlr_ManufacYr.Value >= (MinManuYear) Then 'unit could not have been manufactured prior to this
         Else
             Throw New Data.DataValidationException("Chiller manufacture year expected to be no earlier than 5 years prior to the beginning of the building vintage")
         End If
@@ -469,14 +469,14 @@ Public Class HVC_HEChillersVSD
         If m_LstBaseChillerEffUnits.Text = "kW/ton" Then
             ' Round goes to the nearest thousandth, not down, so 0.5676 becomes 0.568. Equal
             ' rounded values pass in either unit.
-            Dim bB = Round(m_FltBaseChillerEff.value, 3)
-            Dim bM = Round(m_FltMsrChillerEff.value, 3)
+            Dim bB = Round(m_FltBaseChillerEff.Value, 3)
+            Dim bM = Round(m_FltMsrChillerEff.Value, 3)
             If Not bB >= bM Then
                 Throw New Data.DataValidationException("New Chiller efficiency must be more efficient than existing efficiency")
             End If
         ElseIf m_LstBaseChillerEffUnits.Text = "COP" Then
-            Dim bB = Round(m_FltBaseChillerEff.value, 3)
-            Dim bM = Round(m_FltMsrChillerEff.value, 3)
+            Dim bB = Round(m_FltBaseChillerEff.Value, 3)
+            Dim bM = Round(m_FltMsrChillerEff.Value, 3)
             If Not bB <= bM Then
                 Throw New Data.DataValidationException("New Chiller efficiency must be more efficient than existing efficiency")
             End If
