@@ -38,7 +38,7 @@ Public Class EngageDateTimePicker
             ' 31, so Value / 100 keeps a fraction below .5 and CInt yields the month: 1231 /
             ' 100 = 12.31, giving 12.
             If Me.Enabled = True And Value > 0 Then
-                Me.Value = New Date(1991, CInt((Value / 100)), CInt(Value Mod 100))
+                Me.Value = New Date(1991, CInt((Value / 100)), Value Mod 100)
             End If
         End Set
     End Property
