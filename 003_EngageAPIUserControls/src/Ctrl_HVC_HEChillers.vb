@@ -125,10 +125,7 @@ Public Class Ctrl_HVC_HEChillers
     ''' </summary>
     Private Sub MagicifySizeControls()
 
-        Dim ComboIndex As Int32
-
-        ComboIndex = cbBaseSpecifyChlrCap.SelectedIndex
-        If ComboIndex = 1 Then
+        If cbBaseSpecifyChlrCap.SelectedIndex = 1 Then
             panelBaseAutoSize.Hide()
             panelMsrAutoSize.Hide()
             panelBaseSpecifySize.Show()

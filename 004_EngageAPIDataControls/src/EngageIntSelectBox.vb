@@ -45,8 +45,7 @@ Public Class EngageIntSelectBox
         If Enabled And Not (m_EngageData Is Nothing) Then
             ' FindStringExact returns the first item whose text equals the data's text, or -1,
             ' which leaves nothing selected.
-            Dim selIndex As Integer = Me.FindStringExact(m_EngageData.Text)
-            SelectedIndex = selIndex
+            SelectedIndex = Me.FindStringExact(m_EngageData.Text)
         Else
             ' Disabled or unbound controls show no selection, and index -1 is never pushed back to
             ' the data item.
@@ -99,8 +98,7 @@ Public Class EngageIntSelectBox
             For i = Min To Max
                 Items.Add(i)
             Next
-            Dim selIndex As Integer = Me.FindStringExact(m_EngageData.Text)
-            SelectedIndex = selIndex
+            SelectedIndex = Me.FindStringExact(m_EngageData.Text)
         End If
     End Sub
 #End Region
