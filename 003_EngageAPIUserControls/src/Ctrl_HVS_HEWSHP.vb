@@ -154,7 +154,7 @@ Public Class Ctrl_HVS_HEWSHP
         Try
             ' Column 0 holds the equipment control itself, as added when the rows were built, not
             ' a display value.
-            Dim RowData As Ctrl_HVS_HEAir_XEquip = grdExisting.Rows(e.RowIndex).Cells(0).Value
+            Dim RowData As Ctrl_HVS_HEAir_XEquip = grdExisting.Rows(e.RowIndex).Cells(FirstCell).Value
             Dim FirstTimeDataComplete As Boolean
 
             ' This is read before the dialog opens. True means the row was the empty trailing row.
@@ -189,7 +189,7 @@ Public Class Ctrl_HVS_HEWSHP
 
     Private Sub grdReplacement_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdReplacement.CellContentClick
         Try
-            Dim RowData As Ctrl_HVS_HEAir_REquip = grdReplacement.Rows(e.RowIndex).Cells(0).Value
+            Dim RowData As Ctrl_HVS_HEAir_REquip = grdReplacement.Rows(e.RowIndex).Cells(FirstCell).Value
             Dim FirstTimeDataComplete As Boolean
 
             FirstTimeDataComplete = RowData.MeasureDataZeroedOut()
