@@ -183,7 +183,7 @@ Public Class Ctrl_HVS_HEAirAC
             Dim clickedCell As Ctrl_HVS_HEAir_XEquip = DirectCast(Me.grdExisting.Rows(e.RowIndex).Cells(Me.FirstCell).Value, Ctrl_HVS_HEAir_XEquip)
 
             'Detect if the cell was a "template" or an "add new" button.
-            Dim TermsOfNoReturn As Boolean = clickedCell.MeasureDataZeroedOut
+            Dim zeroed As Boolean = clickedCell.MeasureDataZeroedOut
 
             ' The zeroed state is captured before the dialog opens. Comparing it afterwards tells
             ' whether the row was just filled or just cleared.
@@ -194,11 +194,11 @@ Public Class Ctrl_HVS_HEAirAC
             Dlg.Dispose()
 
             'Replace the new unit button AFTER values have been entered.
-            If TermsOfNoReturn = True And clickedCell.MeasureDataZeroedOut = False Then
+            If zeroed = True And clickedCell.MeasureDataZeroedOut = False Then
                 ' The add-new row now holds data, so a fresh add-new row is added on the next free
                 ' instance, if any.
                 If m_XUnitInstances.Count > 0 Then Me.grdExisting.Rows.Add(New Ctrl_HVS_HEAir_XEquip(m_HEAirData.ID, m_XUnitInstances.Pop, m_BuildingProject))
-            ElseIf TermsOfNoReturn = False And clickedCell.MeasureDataZeroedOut = True Then
+            ElseIf zeroed = False And clickedCell.MeasureDataZeroedOut = True Then
                 ' The unit was cleared, so its instance goes back on top of the stack and the next
                 ' new row reuses it.
                 m_XUnitInstances.Push(clickedCell.Instance)
@@ -229,7 +229,7 @@ Public Class Ctrl_HVS_HEAirAC
             Dim clickedCell As Ctrl_HVS_HEAir_REquip = DirectCast(Me.grdReplacement.Rows(e.RowIndex).Cells(Me.FirstCell).Value, Ctrl_HVS_HEAir_REquip)
 
             'Detect if the cell was a "template" or an "add new" button.
-            Dim TermsOfNoReturn As Boolean = clickedCell.MeasureDataZeroedOut
+            Dim zeroed As Boolean = clickedCell.MeasureDataZeroedOut
 
             ' Follows the same filled and cleared transitions as the existing grid, using
             ' m_RUnitInstances.
@@ -240,9 +240,9 @@ Public Class Ctrl_HVS_HEAirAC
             Dlg.Dispose()
 
             'Replace the new unit button AFTER values have been entered.
-            If TermsOfNoReturn = True And clickedCell.MeasureDataZeroedOut = False Then
+            If zeroed = True And clickedCell.MeasureDataZeroedOut = False Then
                 If m_RUnitInstances.Count > 0 Then Me.grdReplacement.Rows.Add(New Ctrl_HVS_HEAir_REquip(m_HEAirData.ID, m_RUnitInstances.Pop))
-            ElseIf TermsOfNoReturn = False And clickedCell.MeasureDataZeroedOut = True Then
+            ElseIf zeroed = False And clickedCell.MeasureDataZeroedOut = True Then
                 m_RUnitInstances.Push(clickedCell.Instance)
                 Me.grdReplacement.Rows.RemoveAt(e.RowIndex)
             End If

@@ -155,10 +155,10 @@ Public Class Ctrl_HVS_HEWSHP
             ' Column 0 holds the equipment control itself, as added when the rows were built, not
             ' a display value.
             Dim RowData As Ctrl_HVS_HEAir_XEquip = grdExisting.Rows(e.RowIndex).Cells(FirstCell).Value
-            Dim FirstTimeDataComplete As Boolean
+            Dim zeroed As Boolean
 
             ' This is read before the dialog opens. True means the row was the empty trailing row.
-            FirstTimeDataComplete = RowData.MeasureDataZeroedOut()
+            zeroed = RowData.MeasureDataZeroedOut()
 
             Dim DataDialog As New Form_RootDialog(RowData)
             m_Appearance.ApplyFormColors(DataDialog)
@@ -169,9 +169,9 @@ Public Class Ctrl_HVS_HEWSHP
 
             ' When the empty row is filled, a new empty row is added on the next free slot. That
             ' keeps exactly one blank row at the end of the grid.
-            If FirstTimeDataComplete = True And RowData.MeasureDataZeroedOut = False Then
+            If zeroed = True And RowData.MeasureDataZeroedOut = False Then
                 If m_XUnitInstances.Count > 0 Then grdExisting.Rows.Add(New Object() {New Ctrl_HVS_HEAir_XEquip(m_HEAirData.ID, m_XUnitInstances.Pop, m_BuildingProject)})
-            ElseIf FirstTimeDataComplete = False And RowData.MeasureDataZeroedOut = True Then
+            ElseIf zeroed = False And RowData.MeasureDataZeroedOut = True Then
                 m_XUnitInstances.Push(RowData.Instance)
                 grdExisting.Rows.RemoveAt(e.RowIndex)
             End If
@@ -190,9 +190,9 @@ Public Class Ctrl_HVS_HEWSHP
     Private Sub grdReplacement_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdReplacement.CellContentClick
         Try
             Dim RowData As Ctrl_HVS_HEAir_REquip = grdReplacement.Rows(e.RowIndex).Cells(FirstCell).Value
-            Dim FirstTimeDataComplete As Boolean
+            Dim zeroed As Boolean
 
-            FirstTimeDataComplete = RowData.MeasureDataZeroedOut()
+            zeroed = RowData.MeasureDataZeroedOut()
 
             Dim DataDialog As New Form_RootDialog(RowData)
             m_Appearance.ApplyFormColors(DataDialog)
@@ -201,9 +201,9 @@ Public Class Ctrl_HVS_HEWSHP
 
             ' Same rule as the existing grid: fill the blank row to get a new one, clear a row to
             ' free its slot.
-            If FirstTimeDataComplete = True And RowData.MeasureDataZeroedOut = False Then
+            If zeroed = True And RowData.MeasureDataZeroedOut = False Then
                 If m_RUnitInstances.Count > 0 Then grdReplacement.Rows.Add(New Object() {New Ctrl_HVS_HEAir_REquip(m_HEAirData.ID, m_RUnitInstances.Pop)})
-            ElseIf FirstTimeDataComplete = False And RowData.MeasureDataZeroedOut = True Then
+            ElseIf zeroed = False And RowData.MeasureDataZeroedOut = True Then
                 m_RUnitInstances.Push(RowData.Instance)
                 grdReplacement.Rows.RemoveAt(e.RowIndex)
             End If
