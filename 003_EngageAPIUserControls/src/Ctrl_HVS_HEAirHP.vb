@@ -46,14 +46,14 @@ Public Class Ctrl_HVS_HEAirHP
         Try
             Me.grdExisting.Columns(FirstColumn).SortMode = DataGridViewColumnSortMode.NotSortable
 
-            Dim xExtantIns As Stack(Of Integer) = New Stack(Of Integer)
+            Dim xUnusedInstances As Stack(Of Integer) = New Stack(Of Integer)
             ' Slots 0 to 14 give 15 unit instances. A slot counts as in use only when its unit
             ' count is above zero.
             For i As Integer = FirstRow To 14
                 If Me.m_HEAirData.RayIntXUnit_Count(i).Value > 0 Then
                     Me.grdExisting.Rows.Add(New Ctrl_HVS_HEAir_XEquip(Me.m_HEAirData.ID, i, Me.m_BuildingProject))
                 Else
-                    xExtantIns.Push(i)
+                    xUnusedInstances.Push(i)
                 End If
             Next
 
@@ -61,10 +61,10 @@ Public Class Ctrl_HVS_HEAirHP
             Me.m_XUnitInstances = New Stack(Of Integer)
             ' Unused slots were pushed in ascending order, so the highest sits on top; moving them
             ' here reverses that and the lowest free slot pops first. With slots 0 and 2 in use,
-            ' xExtantIns has 14 on top, and after this loop 1 is on top. The loop bound is read
+            ' xUnusedInstances has 14 on top, and after this loop 1 is on top. The loop bound is read
             ' once, so popping inside it still moves every entry.
-            For i As Integer = 0 To xExtantIns.Count - 1
-                Me.m_XUnitInstances.Push(xExtantIns.Pop())
+            For i As Integer = 0 To xUnusedInstances.Count - 1
+                Me.m_XUnitInstances.Push(xUnusedInstances.Pop())
             Next
             ' Always adds one blank row taken from the free pool so a new unit can be entered. If
             ' all 15 slots are in use the pop throws, the empty Catch swallows it, and no blank
