@@ -81,11 +81,11 @@ Public Class Ctrl_HVC_HEChillers
         'Preset visibility of custom size panel on each tab
         Me.panelBaseSpecifySize.Location = Me.panelBaseAutoSize.Location
         ' Each pair shares one spot, so the hidden panel leaves no gap. This must happen before
-        ' the first MagicifySizeControls call.
+        ' the first ShowSizePanels call.
         Me.panelMsrSpecifySize.Location = Me.panelMsrAutoSize.Location
         ' Runs once here so the panels match the initial selection before any SelectedIndexChanged
         ' event fires.
-        MagicifySizeControls()
+        ShowSizePanels()
 
         ' Must follow creation of m_HECData, because the condenser-type setters dereference it.
         Me.LoadCompressorTypes(Project.UtilityID)
@@ -115,7 +115,7 @@ Public Class Ctrl_HVC_HEChillers
     Private Sub cbBaseSpecifyChlrCap_SelectedIndexChanged(ByVal sender As System.Object, _
             ByVal e As System.EventArgs) Handles cbBaseSpecifyChlrCap.SelectedIndexChanged
 
-        MagicifySizeControls()
+        ShowSizePanels()
 
     End Sub
     ''' <summary>
@@ -123,7 +123,7 @@ Public Class Ctrl_HVC_HEChillers
     ''' baseline capacity combo selects typed sizes. Any other index, including -1 for no selection,
     ''' selects categories. The one baseline combo drives the measure group as well.
     ''' </summary>
-    Private Sub MagicifySizeControls()
+    Private Sub ShowSizePanels()
 
         If cbBaseSpecifyChlrCap.SelectedIndex = 1 Then
             panelBaseAutoSize.Hide()

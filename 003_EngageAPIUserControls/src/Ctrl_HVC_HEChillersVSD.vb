@@ -62,7 +62,7 @@ Public Class Ctrl_HVC_HEChillersVSD
         Me.panelMsrSpecifySize.Location = Me.panelMsrAutoSize.Location
         ' Sets the panel visibility once at startup, since the selection-changed handler has not
         ' fired yet.
-        Me.MagicifySizeControls()
+        Me.ShowSizePanels()
 
         ' Order matters here: the baseline type list must be loaded before LoadMeasureChillerType
         ' copies its selected item into the measure list.
@@ -195,10 +195,10 @@ Public Class Ctrl_HVC_HEChillersVSD
     End Sub
 
     Private Sub cbBaseSpecifyChlrCap_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbBaseSpecifyChlrCap.SelectedIndexChanged
-        MagicifySizeControls()
+        ShowSizePanels()
     End Sub
 
-    Private Sub MagicifySizeControls()
+    Private Sub ShowSizePanels()
         ' Index 1 of the baseline capacity choice shows the typed-in size panels. Any other index,
         ' including -1 when nothing is selected, shows the size category lists. The measure panels
         ' always follow the baseline choice.
