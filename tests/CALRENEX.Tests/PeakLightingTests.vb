@@ -32,7 +32,7 @@ Public Class PeakLightingTests
         GlobalVars.iProjectYear = iYear : GlobalVars.iApplicationType = iApp
         Assert.True(bOpened)
         Dim iMeas As Short = DatabaseFuncs.LookupIntegerField("MeasureID", "ProjectMeasure", "ProjectID=" & iProj, 0, GlobalVars.WorkingDatabase)
-        Assert.Equal(GlobalVars.MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING, CType(DatabaseFuncs.LookupMeasureType(iMeas), GlobalVars.MeasureType))
+        Assert.Equal(GlobalVars.MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING, DatabaseFuncs.LookupMeasureType(iMeas))
         Assert.Equal("Warehouse", DatabaseFuncs.LookupStringField("AreaDescription", "PeakLightingDetail", "ID=" & iMeas & " AND LineItem=1 AND UsageGroup='Storage'", "", GlobalVars.WorkingDatabase))
         Assert.False(f.Visible)
         Assert.True(frmPeakLighting3.DefInstance.Visible)
