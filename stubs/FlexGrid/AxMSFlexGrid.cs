@@ -366,8 +366,7 @@ namespace AxMSFlexGridLib
                 sf.Alignment = a == '>' ? StringAlignment.Far : a == '^' ? StringAlignment.Center : StringAlignment.Near;
                 sf.LineAlignment = StringAlignment.Center;
                 sf.Trimming = StringTrimming.Character;
-                Rectangle tr = Rectangle.Inflate(rc, -2, 0);
-                g.DrawString(cell.Text.Replace("\r\n", "\n"), cell.Bold ? boldFont : Font, fb, tr, sf);
+                g.DrawString(cell.Text.Replace("\r\n", "\n"), cell.Bold ? boldFont : Font, fb, Rectangle.Inflate(rc, -2, 0), sf);
             }
             if (current && !fixedCell && Focused) ControlPaint.DrawFocusRectangle(g, Rectangle.Inflate(rc, -1, -1));
         }

@@ -24,8 +24,7 @@ Public Class UpdateCheckTests
             Dim upd As Object = Activator.CreateInstance(GetType(CALRENEX.Utils).Assembly.GetType("CALRENEX.spc_beldera.SPCUpdSvc"))
             upd.Url = "http://127.0.0.1:" & port & "/SPCUpdSvc.asmx"
             upd.Timeout = 10000
-            Dim answer As String = upd.UpdateCheckExt(2012, "", "12.1.0", "Unix", 1280, 1024, 800, 600)
-            Return answer
+            Return upd.UpdateCheckExt(2012, "", "12.1.0", "Unix", 1280, 1024, 800, 600)
         Finally
             svc.Kill()
         End Try
