@@ -107,7 +107,7 @@ Namespace VB6
         End Function
 
         ' Shows a form modal or modeless, with the given owner form.
-        Public Sub ShowForm(ByVal Form As Form, Optional ByVal Modal As Integer = 0, Optional ByVal OwnerForm As Form = Nothing)
+        Public Sub ShowForm(ByVal Form As Form, Optional ByVal Modal As Integer = FormShowConstants.Modeless, Optional ByVal OwnerForm As Form = Nothing)
             If Modal = FormShowConstants.Modal Then
                 Form.ShowDialog(OwnerForm)
             Else

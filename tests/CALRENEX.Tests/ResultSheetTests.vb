@@ -7,7 +7,7 @@ Public Class ResultSheetTests
         TestDatabases.Start()
         ' As the start-up menu commits the PG&E programme.
         GlobalVars.iDefaultProgramType = GlobalVars.ProgramType.PGE_SPC
-        GlobalVars.iDefaultIncentiveProgram = 1
+        GlobalVars.iDefaultIncentiveProgram = GlobalVars.IncentiveProgram.PGE_SPC
         GlobalVars.iProjectYear = 2012
         Dim iProj As Short = DatabaseFuncs.CreateNewProject(sName, sName & " Sponsor", 0, "PGE Customized Offering", GlobalVars.ApplicationType.NORMAL_SPC, 1)
         DatabaseFuncs.CreateNewEmptySite(iProj)
