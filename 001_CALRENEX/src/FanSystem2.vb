@@ -394,7 +394,7 @@ Public Class FanSystem2
     ''' </summary>
     Private Function CheckFields() As Boolean
         Dim Flds() As Object = {txtFanID, txtManufacturer, txtModel, txtSerialNum, cmbFanType, cmbControlType, cmbDriveType}
-        Dim FldNames() As String = CType(New String() {"Fan ID", "Manufacturer", "Model", "Serial #", "Fan Type", "Control Type", "Drive Type"}, String())
+        Dim FldNames() As String = New String() {"Fan ID", "Manufacturer", "Model", "Serial #", "Fan Type", "Control Type", "Drive Type"}
         Dim SysCheck As Boolean
         Dim i As Integer
         Dim ctl As Control

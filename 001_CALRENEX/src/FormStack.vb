@@ -235,7 +235,7 @@ Module FormStack
         Dim frm As Form
 
         ' With an empty stack, this returns to the start screen.
-        frm = CType(PopForm(), Form)
+        frm = PopForm()
 		' Mono still counts a page active when it hid itself right after a prompt, so showing it raised no Activated (which reloads it).
 		frm.WindowTarget.OnMessage(Message.Create(frm.Handle, 6, IntPtr.Zero, IntPtr.Zero)) ' WM_ACTIVATE, inactive
 		frm.Show()
@@ -304,7 +304,7 @@ Module FormStack
 		' Closes every stacked form; popping the empty stack then yields the start screen.
 		iStack = STACK_ROOT
 		GotoStackBookmark(iStack)
-		frm = CType(PopForm(), Form)
+		frm = PopForm()
 		
 		frm.Show()
 		frm.BringToFront()
@@ -370,7 +370,7 @@ Module FormStack
 		If (sName = "frmStartScreen") Then
 			i = STACK_ROOT
 			GotoStackBookmark(i)
-			frm = CType(PopForm(), Form)
+			frm = PopForm()
 			frm.Show()
 			CurPage.Close()
 		Else
@@ -380,7 +380,7 @@ Module FormStack
 			For i = 0 To iStackPtr
                 If (FormStack_Renamed(i).Name = sName) Then
                     GotoStackBookmark(i)
-					frm = CType(PopForm(), Form)
+					frm = PopForm()
 					frm.Show()
 					CurPage.Close()
 					Exit For
