@@ -82,13 +82,13 @@ Partial Module DatabaseFuncs
 			End If
 		Next fld
 		Dim iHVACDetailID As Short
-		Dim iBUildingDetailID As Short
+		Dim iBuildingDetailID As Short
 		' The detail and building records are created while the new row is still pending. Their
 		' IDs replace the 0s the loop wrote into the link columns.
 		iHVACDetailID = CreateNewRecord("HVACDetail", True)
-		iBUildingDetailID = CreateBuildingDetailEntry()
+		iBuildingDetailID = CreateBuildingDetailEntry()
 		objHVACEntry.Fields("HVACDetail").Value = iHVACDetailID
-		objHVACEntry.Fields("BuildingDetail").Value = iBUildingDetailID
+		objHVACEntry.Fields("BuildingDetail").Value = iBuildingDetailID
 		If iProjectYear > 2004 Then objHVACEntry.Fields("HVACDetailExist").Value = 0
 		objHVACEntry.Update()
 		
@@ -155,7 +155,7 @@ Partial Module DatabaseFuncs
 		'              Returns -1 on failure
 		Dim iExistingBoilerID As Short
 		Dim iProposedBoilerID As Short
-		Dim iBUildingDetailID As Short
+		Dim iBuildingDetailID As Short
 		Dim objBoilerEntry As ADODB.Recordset
 		Dim fld As ADODB.Field
 		'******* check the OLD 2002 and before Boiler THEN the OK else the new line
@@ -175,10 +175,10 @@ Partial Module DatabaseFuncs
 			' Two separate calls, so the existing and proposed boilers never share a detail row.
 			iExistingBoilerID = CreateNewRecord("BoilerDetail", True)
 			iProposedBoilerID = CreateNewRecord("BoilerDetail", True)
-			iBUildingDetailID = CreateBuildingDetailEntry()
+			iBuildingDetailID = CreateBuildingDetailEntry()
 			objBoilerEntry.Fields("ExistingBoiler").Value = iExistingBoilerID
 			objBoilerEntry.Fields("ProposedBoiler").Value = iProposedBoilerID
-			objBoilerEntry.Fields("BuildingDetail").Value = iBUildingDetailID
+			objBoilerEntry.Fields("BuildingDetail").Value = iBuildingDetailID
 			objBoilerEntry.Update()
 			
 			CreateBoilerEntry = iMeasID
@@ -190,7 +190,7 @@ Partial Module DatabaseFuncs
 			objBoilerEntry.Close()
 		Else
 			'**************new line
-			iBUildingDetailID = CreateBuildingDetailEntry()
+			iBuildingDetailID = CreateBuildingDetailEntry()
 			' From 2003 on there is no BoilerMeasure row. The measure is a BoilerDetail row whose
 			' ID is the measure number itself, and the only link filled in is the building detail.
 			objBoilerEntry = New ADODB.Recordset
@@ -215,7 +215,7 @@ Partial Module DatabaseFuncs
 					
 				End If
 			Next fld
-			objBoilerEntry.Fields("BuildingDetail").Value = iBUildingDetailID
+			objBoilerEntry.Fields("BuildingDetail").Value = iBuildingDetailID
 			objBoilerEntry.Update()
 			
 			CreateBoilerEntry = iMeasID
@@ -438,13 +438,13 @@ Partial Module DatabaseFuncs
 			End If
 		Next fld
 		Dim iEconoCycleDetailID As Short
-		Dim iBUildingDetailID As Short
+		Dim iBuildingDetailID As Short
 		' Both linked rows are created before Update, so the new measure row is saved already
 		' pointing at them.
 		iEconoCycleDetailID = CreateNewRecord("EconoCycleDetail", True)
-		iBUildingDetailID = CreateBuildingDetailEntry
+		iBuildingDetailID = CreateBuildingDetailEntry
 		objEconoCycleEntry.Fields("EconoCycleDetail").Value = iEconoCycleDetailID
-		objEconoCycleEntry.Fields("BuildingDetail").Value = iBUildingDetailID
+		objEconoCycleEntry.Fields("BuildingDetail").Value = iBuildingDetailID
 		objEconoCycleEntry.Update()
 		
 		CreateEconoCycleEntry = iMeasID

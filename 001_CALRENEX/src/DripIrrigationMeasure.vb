@@ -340,7 +340,7 @@ Public Class DripIrrigationMeasure
 
         Dim iWD As Double = m_Site.WellDepth                'Well Depth
         Dim iPL As Double = m_Site.PumpLift                 'Pumping Lift 
-        Dim dFT As Double = CalcFictionHead()               'Friciton head loss
+        Dim dFT As Double = CalcFrictionHead()               'Friction head loss
         Dim iMID As Double = 0.0
         Dim TDH As Double = iWD + psi + iPL + dFT + iMID 'Total dynamic Head
 
@@ -348,7 +348,7 @@ Public Class DripIrrigationMeasure
     End Function
 
     ' Hazen-Williams equation 
-    Private Function CalcFictionHead() As Double
+    Private Function CalcFrictionHead() As Double
         Dim fQ As Double = 1045.0#  'This equation was taken from www.engineeringtoolbox.com           '250 ft 100' of 5" pipe with N = 50.  N = 30 for rubber lined bituminous, concrete pipres
         Dim fRC As Double = 135                                            'Roughness coefficient 120 - 130 PVC
         Dim fL As Double = m_Site.DistanceWellPump
@@ -358,7 +358,7 @@ Public Class DripIrrigationMeasure
         ' Hazen-Williams head loss per 100 ft of pipe, scaled by length/100. Example: flow 500, C
         ' 135, diameter 6 and length 100 give about 1.9 ft. A PipeDiameter of 0 divides by zero.
         Dim dblFH As Double = fQ * (fQF / fRC) ^ (1.852) / fPD ^ (4.87) * fL / 100
-        CalcFictionHead = dblFH
+        CalcFrictionHead = dblFH
     End Function
 
     'Calculate AF (Acre Feet) of water pumped

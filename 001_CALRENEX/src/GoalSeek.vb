@@ -54,8 +54,8 @@ Class GoalSeek
         isFanMeasure = True
 
     End Sub
-    Sub SetConstants(ByVal nCofficients() As Double, ByVal nHeadStatic As Double, ByVal nHeadBEP As Double, ByVal nFlowBEP As Double, Optional ByVal nHeadSys As Double = 0, Optional ByVal nFlowBin As Double = 0)
-        coefficients = nCofficients
+    Sub SetConstants(ByVal nCoefficients() As Double, ByVal nHeadStatic As Double, ByVal nHeadBEP As Double, ByVal nFlowBEP As Double, Optional ByVal nHeadSys As Double = 0, Optional ByVal nFlowBin As Double = 0)
+        coefficients = nCoefficients
         headStatic = nHeadStatic
         headBEP = nHeadBEP
         flowBEP = nFlowBEP
@@ -64,7 +64,7 @@ Class GoalSeek
     End Sub
 
     Function funGoalSeek(ByVal oChangeCell As Object, ByVal oResultCell As Object, _
-        ByVal dTargetVaue As Object, Optional ByVal bIsVSD As Object = False, _
+        ByVal dTargetValue As Object, Optional ByVal bIsVSD As Object = False, _
         Optional ByVal dFirstGuess As Object = 0, _
         Optional ByVal dAccuracy As Object = 0.000001, _
         Optional ByVal fPositive As Object = False) As String()
@@ -106,7 +106,7 @@ Class GoalSeek
         End If
 
         ' The starting value already meets the target, so no duration is reported.
-        If Abs(dPrevY - dTargetVaue) < dAccuracy Then
+        If Abs(dPrevY - dTargetValue) < dAccuracy Then
             retStr(0) = "OK"
             retStr(1) = "Finished successfully"
             retStr(2) = CStr(dPrevX)
@@ -142,7 +142,7 @@ Class GoalSeek
             End If
             i = i + 1
 
-            If Abs(dY - dTargetVaue) < dAccuracy Then
+            If Abs(dY - dTargetValue) < dAccuracy Then
                 strStopTime = Now
                 dStopTime = strStopTime.ToOADate()
                 ' OADate values are days, so multiplying by 86400 gives seconds, truncated. Result
@@ -173,7 +173,7 @@ Class GoalSeek
 
             ' Flags a step that stays on the same side of the target but lands farther away. It
             ' only applies from the fifth pass on, since i is 2 after the first pass.
-            If Sign(dY - dTargetVaue) = Sign(dPrevY - dTargetVaue) And Abs(dY - dTargetVaue) > Abs(dPrevY - dTargetVaue) And i > 5 Then
+            If Sign(dY - dTargetValue) = Sign(dPrevY - dTargetValue) And Abs(dY - dTargetValue) > Abs(dPrevY - dTargetValue) And i > 5 Then
                 strStopTime = Now
                 dStopTime = strStopTime.ToOADate()
                 resString = "Discontinuity encountered" & vbLf & _
@@ -189,7 +189,7 @@ Class GoalSeek
             ' Secant step to the next guess, the same as x1 + (target - y1) * (x1 - x0) / (y1 -
             ' y0). Example: prev (1, 2), current (2, 6), target 4 gives (4*1 + 1*6 - 2*2) / 4 =
             ' 1.5.
-            dX = (dTargetVaue * (oDummy - dPrevX) + dPrevX * dY - oDummy * dPrevY) / (dY - dPrevY)
+            dX = (dTargetValue * (oDummy - dPrevX) + dPrevX * dY - oDummy * dPrevY) / (dY - dPrevY)
             ' Halving the current guess instead of stepping below zero keeps a positive guess
             ' positive.
             If dX < 0 And fPositive = True Then

@@ -52,7 +52,7 @@ Namespace EngageEngine
 		Private m_progressForm As EngageProgress
 
 		' ----- properties
-		Public ReadOnly Property ResultsAvilable() As Boolean
+		Public ReadOnly Property ResultsAvailable() As Boolean
 			Get
 				Return m_resultsAvailable
 			End Get
