@@ -447,7 +447,7 @@ Imports ADODB
 
             Dim rsAirComp As ADODB.Recordset
             Dim cmdAirComp As New ADODB.Command
-            Dim slPressureDelta As Double = 300000
+            Dim slMatchedPressure As Double = 300000
             Dim slRatedPressure As Double
             Dim slPackagePwr As Double
             Dim slRatedCapacity As Double
@@ -466,10 +466,10 @@ Imports ADODB
             'iterate through recordset to find the best match for the rated pressure
             Do Until rsAirComp.EOF
                 slRatedPressure = SafeCDbl(rsAirComp.Fields("RatedPressure"))
-                ' slPressureDelta holds the rated pressure of the best row so far, not a
-                ' difference; the 300000 start makes the first row win. Ties keep the earlier row.
-                If System.Math.Abs(slRatedPressure - m_FullLoadPressure) < System.Math.Abs(slPressureDelta - m_FullLoadPressure) Then
-                    slPressureDelta = slRatedPressure
+                ' slMatchedPressure holds the rated pressure of the best row so far; the 300000
+                ' start makes the first row win. Ties keep the earlier row.
+                If System.Math.Abs(slRatedPressure - m_FullLoadPressure) < System.Math.Abs(slMatchedPressure - m_FullLoadPressure) Then
+                    slMatchedPressure = slRatedPressure
 
                     slPackagePwr = SafeCDbl(rsAirComp.Fields("SpecPackagePower"))
                     slRatedCapacity = SafeCDbl(rsAirComp.Fields("RatedCapacity"))
@@ -480,13 +480,13 @@ Imports ADODB
             rsAirComp.Close()
 
             ' A value still at 300000 means no row was read, and the result stays 0.
-            If slPressureDelta <> 300000 Then
+            If slMatchedPressure <> 300000 Then
                 slPackagePower = slPackagePwr
 
                 ' Rescales library power from the matched rated pressure to this unit's full-load
                 ' pressure with the same compression term as FullLoadKWCorr.
                 slPackagePower = slPackagePower * (((m_FullLoadPressure + 14.5) / 14.5) ^ 0.2831541218637993 - 1) / _
-                    (((slPressureDelta + 14.5) / 14.5) ^ 0.2831541218637993 - 1)
+                    (((slMatchedPressure + 14.5) / 14.5) ^ 0.2831541218637993 - 1)
 
                 ' Library power is per 100 units of rated capacity: 20 on a unit rated 500 at
                 ' matching pressure gives 100.

@@ -999,7 +999,7 @@ Imports CALRENEX.Utils
 		Dim mWriter As XmlTextWriter
 		Dim mStream As New System.IO.MemoryStream
 		Dim mFormatter As New SoapFormatter
-		Dim mASCII As New System.Text.UTF8Encoding
+		Dim mUTF8 As New System.Text.UTF8Encoding
 		Dim idx As Integer
 
 		' Create a new writer
@@ -1022,7 +1022,7 @@ Imports CALRENEX.Utils
 		mWriter.WriteStartElement("AirCompressorSite")
 		mWriter.WriteAttributeString("idx", Nothing, "0")
 		mFormatter.Serialize(mStream, m_Site)
-		mWriter.WriteRaw(mASCII.GetString((mStream.ToArray())))
+		mWriter.WriteRaw(mUTF8.GetString((mStream.ToArray())))
 		mWriter.WriteEndElement()	' End MEA Site Information
 		mStream.SetLength(0)
 
@@ -1031,7 +1031,7 @@ Imports CALRENEX.Utils
 			mWriter.WriteStartElement("BaselineCompressor")
 			mWriter.WriteAttributeString("idx", Nothing, idx)
 			mFormatter.Serialize(mStream, m_BaselineCompressors(idx))
-			mWriter.WriteRaw(mASCII.GetString((mStream.ToArray())))
+			mWriter.WriteRaw(mUTF8.GetString((mStream.ToArray())))
 			mWriter.WriteEndElement()	' End BaselineCompressor Information
 			mStream.SetLength(0)
 		Next idx
@@ -1041,7 +1041,7 @@ Imports CALRENEX.Utils
 			mWriter.WriteStartElement("AirCompressorDayType")
 			mWriter.WriteAttributeString("idx", Nothing, idx)
 			mFormatter.Serialize(mStream, m_DayTypes(idx))
-			mWriter.WriteRaw(mASCII.GetString((mStream.ToArray())))
+			mWriter.WriteRaw(mUTF8.GetString((mStream.ToArray())))
 			mWriter.WriteEndElement()	' End AirCompressorDayType
 			mStream.SetLength(0)
 		Next idx
@@ -1051,7 +1051,7 @@ Imports CALRENEX.Utils
 			mWriter.WriteStartElement("ReplacementInfo")
 			mWriter.WriteAttributeString("idx", Nothing, idx)
 			mFormatter.Serialize(mStream, m_ReplacementInfo(idx))
-			mWriter.WriteRaw(mASCII.GetString((mStream.ToArray())))
+			mWriter.WriteRaw(mUTF8.GetString((mStream.ToArray())))
 			mWriter.WriteEndElement()	' End ReplacementInfo
 			mStream.SetLength(0)
 		Next idx
@@ -1060,7 +1060,7 @@ Imports CALRENEX.Utils
 		mWriter.WriteStartElement("FlowController")
 		mWriter.WriteAttributeString("idx", Nothing, "0")
 		mFormatter.Serialize(mStream, m_FlowControllerInfo)
-		mWriter.WriteRaw(mASCII.GetString((mStream.ToArray())))
+		mWriter.WriteRaw(mUTF8.GetString((mStream.ToArray())))
 		mWriter.WriteEndElement()	' End FlowController
 		mStream.SetLength(0)
 
@@ -1068,7 +1068,7 @@ Imports CALRENEX.Utils
 		mWriter.WriteStartElement("StorageUpgrade")
 		mWriter.WriteAttributeString("idx", Nothing, "0")
 		mFormatter.Serialize(mStream, m_UpgradeInfo)
-		mWriter.WriteRaw(mASCII.GetString((mStream.ToArray())))
+		mWriter.WriteRaw(mUTF8.GetString((mStream.ToArray())))
 		mWriter.WriteEndElement()	' End StorageUpgrade
 		mStream.SetLength(0)
 
@@ -1078,7 +1078,7 @@ Imports CALRENEX.Utils
 				mWriter.WriteStartElement("ProposedCompressor")
 				mWriter.WriteAttributeString("idx", Nothing, idx)
 				mFormatter.Serialize(mStream, m_ProposedCompressors(idx))
-				mWriter.WriteRaw(mASCII.GetString((mStream.ToArray())))
+				mWriter.WriteRaw(mUTF8.GetString((mStream.ToArray())))
 				mWriter.WriteEndElement()	' End ProposedCompressor
 				mStream.SetLength(0)
 			End If

@@ -210,22 +210,21 @@ Public Class BELRAVELPeakLightingApp
 	End Function
 
 	Public Shared Function getPostComprehensiveAdjustment(ByRef iProjID As Short) As Double
-		' CInt rounds each total to a whole number before the comparison. dPreSavingsKWH holds the
-		' comprehensive savings and dPostSavingsKWH the non-comprehensive savings.
-		Dim dPreSavingsKWH As Double = CInt(getPostSavingsKWH(iProjID, True))
-		Dim dPostSavingsKWH As Double = CInt(getPostSavingsKWH(iProjID, False))
+		' CInt rounds each total to a whole number before the comparison.
+		Dim dCompSavingsKWH As Double = CInt(getPostSavingsKWH(iProjID, True))
+		Dim dNonCompSavingsKWH As Double = CInt(getPostSavingsKWH(iProjID, False))
 
 		' Comprehensive savings up to four times the non-comprehensive savings earn no reduction.
 		' Example: 10,000 comprehensive against 2,000 non-comprehensive leaves 2,000 over the
 		' 8,000 limit; with a comprehensive incentive of 1,000 the rate is 0.1, giving 200.
-		If dPreSavingsKWH <= dPostSavingsKWH * 4 Then
+		If dCompSavingsKWH <= dNonCompSavingsKWH * 4 Then
 			getPostComprehensiveAdjustment = 0
 		Else
 			Dim dPostIncentive As Double = getPostIncentive(iProjID, True)
 			' IIf evaluates both arguments, so the division always runs; the zero test only picks
 			' which value is kept.
-			Dim dPostIncentiveRate As Double = IIf(dPreSavingsKWH > 0, dPostIncentive / dPreSavingsKWH, 0)
-			getPostComprehensiveAdjustment = (dPreSavingsKWH - dPostSavingsKWH * 4) * dPostIncentiveRate
+			Dim dPostIncentiveRate As Double = IIf(dCompSavingsKWH > 0, dPostIncentive / dCompSavingsKWH, 0)
+			getPostComprehensiveAdjustment = (dCompSavingsKWH - dNonCompSavingsKWH * 4) * dPostIncentiveRate
 		End If
 
 		' The comprehensive cost-cap reduction is subtracted here so it is not taken twice, and

@@ -68,7 +68,7 @@ Partial Module DatabaseFuncs
 	Private Sub InitializeNulls(ByRef sTable As String, ByVal iID As Integer)
 		
 		Dim oField As ADODB.Field
-		Dim bZZZ() As Byte
+		Dim EmptyBlob() As Byte
 		Dim rs As New ADODB.Recordset
 		
 		rs.Open("SELECT * FROM " & sTable & " WHERE ID=" & CStr(iID), FinalDatabase, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
@@ -79,7 +79,7 @@ Partial Module DatabaseFuncs
 					If IsStringType(oField.Type) Then
 						oField.Value = " "
 					ElseIf IsBlobType(oField.Type) Then
-						oField.Value = bZZZ
+						oField.Value = EmptyBlob
 					Else
 						oField.Value = 0
 					End If
