@@ -1513,11 +1513,11 @@ Namespace EngageEngine
 
 			' setup some variables to help the code run through decisions a bit faster
 			If m_analInps.iMeasure > 1000 Then
-				digitsApp = CInt(m_analInps.iMeasure \ 1000)
+				digitsApp = m_analInps.iMeasure \ 1000
 				m_analInps.iMeasure = m_analInps.iMeasure Mod 1000
 			End If
 			If m_spcInps.iBaselineHVACType > 1000 Then
-				digitsCurBase = CInt(m_spcInps.iBaselineHVACType \ 1000)
+				digitsCurBase = m_spcInps.iBaselineHVACType \ 1000
 				m_spcInps.iBaselineHVACType = m_spcInps.iBaselineHVACType Mod 1000
 			End If
 
