@@ -1217,7 +1217,7 @@ Namespace EngageEngine
 			Dim rs As ADODB.Recordset, ldata As Integer
 
 			' Set before the lookups and kept even when the measure row is missing.
-			EngageMeasure = 505
+			EngageMeasure = CCT_BldgType.LOW_SHGC_WINDOWS
 
 			' get the low SHGC properties associated with the measure
 			rs = WorkingDatabase.Execute("SELECT * FROM LowSHGCWindowsMeasure WHERE ID=" & iMeasureID)
@@ -1523,7 +1523,7 @@ Namespace EngageEngine
 
 			' setup the input structure -- these fields probably won't change in CCT, unless it comes down to
 			' making the DOE-2 runs faster
-			m_analInps.iRptCodeBaseline = CInt(IIf(m_analInps.iMeasure = 505, 1, appCfg.GetValue("RptCodeBaseline", GetType(Integer), IIf(m_hasEarlyRetirement, -1, 0))))
+			m_analInps.iRptCodeBaseline = CInt(IIf(m_analInps.iMeasure = CCT_BldgType.LOW_SHGC_WINDOWS, 1, appCfg.GetValue("RptCodeBaseline", GetType(Integer), IIf(m_hasEarlyRetirement, -1, 0))))
 			m_analInps.iStorageOption = CInt(appCfg.GetValue("StorageOption", GetType(Integer), 0))
 			m_analInps.iNumErrors = CInt(appCfg.GetValue("NumErrors", GetType(Integer), 0))
 			m_analInps.iDebugOutput = CInt(appCfg.GetValue("DebugOutput", GetType(Integer), 0))
