@@ -398,7 +398,7 @@ Public Class DripIrrigationMeasure
 
     'Crop Evapotranspiration for a given day - Equation 14.11
     Private Function CalcETc(ByVal iPhase As Short, ByVal iMonth As Short, ByVal iDay As Short) As Double
-        Dim iETo As Short = 1                                   'Day Standarized Reference Evapotranspiration 
+        Dim iETo As Short = RainfallReferenceTypes.ETo_IN_PER_DAY 'Day Standarized Reference Evapotranspiration 
         Dim dblKc As Double = CalcEtoGrowthCoefPhase(iPhase, iDay)
         Dim iETz As Short = m_Site.ETZone
         ' MonthName follows the current culture, so the table's month columns must match its
@@ -422,13 +422,13 @@ Public Class DripIrrigationMeasure
         ' leaves EToID at 0.
         Select Case m_CurInfo.LineItems(iCurItem).SoilType
             Case 1
-                iETo = 5        'slope = .2%
+                iETo = RainfallReferenceTypes.SLOPE_A_RUNOFF        'slope = .2%
             Case 2
-                iETo = 6        'slope = .5%
+                iETo = RainfallReferenceTypes.SLOPE_B_RUNOFF        'slope = .5%
             Case 3
-                iETo = 7        'slope = 1%
+                iETo = RainfallReferenceTypes.SLOPE_C_RUNOFF        'slope = 1%
             Case 4
-                iETo = 8        'slope = 3%
+                iETo = RainfallReferenceTypes.SLOPE_D_RUNOFF        'slope = 3%
         End Select
         'Day Standarized reference runoff 
         Dim fRRF As Double = LookupFloatField(MonthName(iMonth), "DripEToReferenceRainfallDef", "EToID=" & iETo & " AND ZoneID=" & iETz, 0, Nothing)
