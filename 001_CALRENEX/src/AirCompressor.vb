@@ -417,7 +417,7 @@ Imports ADODB
     ''' </summary>
     Public ReadOnly Property FullLoadKWCorr(ByVal elevation As Double, ByVal temp As Double, ByVal opPressure As Double) As Double
         Get
-            Dim slDPCorrPress As Double, slKWCorr As Double, slKWCorrBest As Double
+            Dim slDPCorrPress As Double, slKWCorr As Double
 
             slKWCorr = FullLoadKW
             ' Site atmospheric pressure in psia: 14.5 at zero elevation, falling with elevation;
@@ -431,8 +431,7 @@ Imports ADODB
                        (((m_FullLoadPressure + 14.5) / 14.5) ^ 0.2831541218637993 - 1)
 
 
-            slKWCorrBest = slKWCorr
-            Return slKWCorrBest
+            Return slKWCorr
         End Get
     End Property
 
@@ -517,7 +516,6 @@ Imports ADODB
     Public Function KW2ACFM(ByVal dKW As Double, ByVal dFanKW As Double, ByRef Site As AirCompressorSite, _
                             Optional ByVal bUserInput As Boolean = True, Optional ByVal AdditionalStorage As Double = 0.0#, _
                             Optional ByVal OperatingPressure As Double = 0.0#) As Double
-        Dim slACFMCapacity As Double
         Dim slACFMCapacityCorr As Double = RatedCapacityCorr(Site)
         Dim slKWCorr As Double, dCapRatio As Double, slPowerRatio As Double
         Dim slNoLoadPower As Double, slUnloadCapacity As Double
@@ -627,9 +625,7 @@ Imports ADODB
             End If
         End If
         ' Airflow is the curve ratio times site-corrected rated capacity.
-        slACFMCapacity = slPowerRatio * slACFMCapacityCorr
-
-        Return slACFMCapacity
+        Return slPowerRatio * slACFMCapacityCorr
     End Function
     ''' <summary>
     ''' Airflow to power: demand as a fraction of site-corrected rated capacity is mapped through

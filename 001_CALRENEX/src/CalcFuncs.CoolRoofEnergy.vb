@@ -199,7 +199,6 @@ Module CoolRoofFuncs
     Public Function InnerCalc(ByRef fRV As Double, ByRef fSR As Double, ByRef fIE As Double, ByRef iIndex As Short) As Double
         '共通計算ファンク
         Dim cCoe(4) As Double
-        Dim Result As Double
         Dim n As Short
         Dim iLast As Short
         Dim k As Short
@@ -210,9 +209,7 @@ Module CoolRoofFuncs
             k = k + 1
             cCoe(k) = g(n) + h(n) * fRV + i(n) * fRV * fRV + j(n) * fRV * fRV * fRV
         Next
-        Result = cCoe(1) + cCoe(2) * fSR + cCoe(3) * fSR * fSR + cCoe(4) * fIE
-
-        Return Result
+        Return cCoe(1) + cCoe(2) * fSR + cCoe(3) * fSR * fSR + cCoe(4) * fIE
     End Function
 
     ''' <summary>

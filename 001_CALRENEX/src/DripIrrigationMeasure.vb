@@ -357,8 +357,7 @@ Public Class DripIrrigationMeasure
 
         ' Hazen-Williams head loss per 100 ft of pipe, scaled by length/100. Example: flow 500, C
         ' 135, diameter 6 and length 100 give about 1.9 ft. A PipeDiameter of 0 divides by zero.
-        Dim dblFH As Double = fQ * (fQF / fRC) ^ (1.852) / fPD ^ (4.87) * fL / 100
-        CalcFrictionHead = dblFH
+        CalcFrictionHead = fQ * (fQF / fRC) ^ (1.852) / fPD ^ (4.87) * fL / 100
     End Function
 
     'Calculate AF (Acre Feet) of water pumped
@@ -404,9 +403,7 @@ Public Class DripIrrigationMeasure
         ' MonthName follows the current culture, so the table's month columns must match its
         ' output.
         Dim ETo As Double = LookupFloatField(MonthName(iMonth), "DripEToReferenceRainfallDef", "EToID=" & iETo & " AND ZoneID =" & iETz, 0, Nothing)
-        Dim dblETc As Double = dblKc * ETo
-
-        CalcETc = dblETc
+        CalcETc = dblKc * ETo
     End Function
 
     'Dp - Monthly Peak Period Effective Precipitation
@@ -461,8 +458,7 @@ Public Class DripIrrigationMeasure
     End Function
 
     Private Function GetIrrigationEfficiency(ByVal iMethod As Short) As Double
-        Dim dbl As Double = LookupFloatField("Ave", "DripIrrigationMethod", "ID=" & iMethod, 0, Nothing)
-        GetIrrigationEfficiency = dbl
+        GetIrrigationEfficiency = LookupFloatField("Ave", "DripIrrigationMethod", "ID=" & iMethod, 0, Nothing)
     End Function
 
     ''' <summary>

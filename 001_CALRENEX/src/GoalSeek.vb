@@ -205,15 +205,12 @@ Class GoalSeek
     'Development of optimal control strategies for large VSD fans
     'PME-URI-NSF Center for Energy-Efficient Control of IHVAC Systems
     Public Function flowGoalCalc(ByVal oChng As Object, ByVal vVal As Object, ByVal oRes As Object) As Double
-        Dim dTempValue As Double
         ' Needs at least ten coefficients. Index 9 is the system-curve term on the squared flow,
         ' and headStatic is taken off the end.
-        dTempValue = (((((headBEP * coefficients(4)) / (flowBEP ^ 4)) * vVal ^ 4) + ((headBEP * coefficients(3)) / (flowBEP ^ 3)) * vVal ^ 3) + (((((headBEP * coefficients(2)) / (flowBEP ^ 2)) - coefficients(9)) * vVal ^ 2)) + (((headBEP * coefficients(1)) / flowBEP * vVal))) + (headBEP * coefficients(0)) - headStatic
-        flowGoalCalc = dTempValue
+        flowGoalCalc = (((((headBEP * coefficients(4)) / (flowBEP ^ 4)) * vVal ^ 4) + ((headBEP * coefficients(3)) / (flowBEP ^ 3)) * vVal ^ 3) + (((((headBEP * coefficients(2)) / (flowBEP ^ 2)) - coefficients(9)) * vVal ^ 2)) + (((headBEP * coefficients(1)) / flowBEP * vVal))) + (headBEP * coefficients(0)) - headStatic
     End Function
 
     Public Function vsdGoalCalc(ByVal oChng As Object, ByVal vVal As Object, ByVal oRes As Object) As Double
-        Dim dTempValue As Double
         Dim temp1 As Double
         Dim temp2 As Double
         Dim temp3 As Double
@@ -227,11 +224,9 @@ Class GoalSeek
         temp4 = (headBEP / flowBEP * coefficients(1)) * vVal
         temp5 = headBEP * coefficients(0)
 
-        dTempValue = temp1 + temp2 + temp3 + temp4 + temp5
-        vsdGoalCalc = dTempValue
+        vsdGoalCalc = temp1 + temp2 + temp3 + temp4 + temp5
     End Function
     Public Function FanFlowGoalCalc(ByVal oChng As Object, ByVal vVal As Object, ByVal oRes As Object) As Double
-        Dim dTempValue As Double
         Dim temp1 As Double
         Dim temp2 As Double
         Dim temp3 As Double
@@ -243,12 +238,9 @@ Class GoalSeek
         temp2 = ((pressure * coefficients(3) / (flowBEP ^ 2) - (coefficients(0))) * vVal ^ 2.0#)
         temp3 = ((pressure * coefficients(2) / (flowBEP ^ 1)) * vVal ^ 1.0#)
 
-        dTempValue = temp1 + temp2 + temp3 + (pressure * coefficients(1))
-
-        FanFlowGoalCalc = dTempValue
+        FanFlowGoalCalc = temp1 + temp2 + temp3 + (pressure * coefficients(1))
     End Function
     Public Function EstFanFlowGoalCalc(ByVal oChng As Object, ByVal vVal As Object, ByVal oRes As Object) As Double
-        Dim dTempValue As Double
         Dim temp1 As Double
         Dim temp2 As Double
         Dim temp3 As Double
@@ -263,13 +255,10 @@ Class GoalSeek
         temp4 = ((pressure * coefficients(1) - (xValue * effBEP * coefficients(6) / (flowBEP ^ 1))) * vVal ^ 1.0#)
         temp5 = xValue * effBEP * coefficients(5)
 
-        dTempValue = temp1 + temp2 + temp3 + temp4 - temp5
-
-        EstFanFlowGoalCalc = dTempValue
+        EstFanFlowGoalCalc = temp1 + temp2 + temp3 + temp4 - temp5
     End Function
 
     Public Function FanVSDGoalCalc(ByVal vVal As Double) As Double
-        Dim dTempValue As Double
         Dim temp1 As Double
         Dim temp2 As Double
         Dim temp3 As Double
@@ -281,8 +270,6 @@ Class GoalSeek
         temp3 = coefficients(2) / (flowBEP) * vVal
         temp4 = coefficients(1)
 
-        dTempValue = temp1 + temp2 + temp3 + temp4
-
-        FanVSDGoalCalc = dTempValue
+        FanVSDGoalCalc = temp1 + temp2 + temp3 + temp4
     End Function
 End Class

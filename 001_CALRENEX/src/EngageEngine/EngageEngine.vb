@@ -389,7 +389,6 @@ Namespace EngageEngine
 
 		' ----- member functions
 		Public Shared Function LookupAllowableBuildings(ByVal MeasureID As Integer) As String()
-			Dim result As String()
 			Dim sql As String
 			Dim rs As ADODB.Recordset
 			Dim allowables As New ArrayList
@@ -404,33 +403,22 @@ Namespace EngageEngine
 				rs.MoveNext()
 			Loop
 			rs.Close()
-			result = CType(allowables.ToArray(GetType(String)), String())
-
-			Return result
+			Return CType(allowables.ToArray(GetType(String)), String())
 		End Function
 
 		Public Shared Function BuildingStr2ID(ByVal BuildingName As String) As Integer
-			Dim result As Integer
-
 			' Apostrophes are doubled to keep the name inside the SQL literal. -99 is passed as
 			' the fallback.
-			result = LookupIntegerField("ID", "EngageSymbols", "Type='BuildingType' AND Description='" & _
+			Return LookupIntegerField("ID", "EngageSymbols", "Type='BuildingType' AND Description='" & _
 				Replace(BuildingName, "'", "''") & "'", -99, Nothing)
-
-			Return result
 		End Function
 
 		Public Shared Function BuildingID2Str(ByVal BuildingID As Integer) As String
-			Dim result As String
-
-			result = LookupStringField("Description", "EngageSymbols", "Type='BuildingType' AND " & _
+			Return LookupStringField("Description", "EngageSymbols", "Type='BuildingType' AND " & _
 				"ID=" & BuildingID.ToString, "", Nothing)
-
-			Return result
 		End Function
 
 		Public Shared Function LookupAllowableVintages(ByVal MeasureID As Integer, ByVal BuildingID As Integer) As String()
-			Dim result As String()
 			Dim sql As String
 			Dim rs As ADODB.Recordset
 			Dim allowables As New ArrayList
@@ -444,62 +432,36 @@ Namespace EngageEngine
 				rs.MoveNext()
 			Loop
 			rs.Close()
-			result = CType(allowables.ToArray(GetType(String)), String())
-
-			Return result
+			Return CType(allowables.ToArray(GetType(String)), String())
 		End Function
 
 		Public Shared Function VintageStr2ID(ByVal Vintage As String) As Integer
-			Dim result As Integer
-
-			result = LookupIntegerField("ID", "EngageSymbols", "Type='Vintage' AND Description='" & _
+			Return LookupIntegerField("ID", "EngageSymbols", "Type='Vintage' AND Description='" & _
 				Replace(Vintage, "'", "''") & "'", -99, Nothing)
-
-			Return result
 		End Function
 
 		Public Shared Function VintageID2Str(ByVal VintageID As Integer) As String
-			Dim result As String
-
-			result = LookupStringField("Description", "EngageSymbols", "Type='Vintage' AND ID=" & _
+			Return LookupStringField("Description", "EngageSymbols", "Type='Vintage' AND ID=" & _
 				VintageID.ToString, "", Nothing)
-
-			Return result
 		End Function
 
 		Public Shared Function LookupBuildingMinSize(ByVal BuildingID As Integer) As Double
-			Dim result As Double
-
-			result = LookupFloatField("MinArea", "EngageBldgSizes", "BuildingID=" & BuildingID.ToString, 0, Nothing)
-
-			Return result
+			Return LookupFloatField("MinArea", "EngageBldgSizes", "BuildingID=" & BuildingID.ToString, 0, Nothing)
 		End Function
 
 		''' <summary>
 		''' 10,000,000 is passed as the fallback. Minimum area uses 0, and floors use 1 and 999.
 		''' </summary>
 		Public Shared Function LookupBuildingMaxSize(ByVal BuildingID As Integer) As Double
-			Dim result As Double
-
-			result = LookupFloatField("MaxArea", "EngageBldgSizes", "BuildingID=" & BuildingID.ToString, 10000000, Nothing)
-
-			Return result
+			Return LookupFloatField("MaxArea", "EngageBldgSizes", "BuildingID=" & BuildingID.ToString, 10000000, Nothing)
 		End Function
 
 		Public Shared Function LookupBuildingMinFloors(ByVal BuildingID As Integer) As Integer
-			Dim result As Integer
-
-			result = LookupIntegerField("MinFloors", "EngageBldgSizes", "BuildingID=" & BuildingID.ToString, 1, Nothing)
-
-			Return result
+			Return LookupIntegerField("MinFloors", "EngageBldgSizes", "BuildingID=" & BuildingID.ToString, 1, Nothing)
 		End Function
 
 		Public Shared Function LookupBuildingMaxFloors(ByVal BuildingID As Integer) As Integer
-			Dim result As Integer
-
-			result = LookupIntegerField("MaxFloors", "EngageBldgSizes", "BuildingID=" & BuildingID.ToString, 999, Nothing)
-
-			Return result
+			Return LookupIntegerField("MaxFloors", "EngageBldgSizes", "BuildingID=" & BuildingID.ToString, 999, Nothing)
 		End Function
 
 		''' <summary>
