@@ -649,7 +649,7 @@ Namespace EngageEngine
 		''' </summary>
 		Private Sub LoadHVACInputs(ByVal iMeasureID As Integer)
 			Dim rs As ADODB.Recordset
-			Dim newIsResist As Boolean
+			Dim existIsVSD As Boolean
 			Dim newIsVSD As Boolean
 			Dim btuFactor As Double
 			Dim newBldgDetail As Short
@@ -705,7 +705,7 @@ Namespace EngageEngine
 					ProposedHeatEfficiency = CSng(SafeCDbl(rs.Fields("HeatEff")))
 					TowerFanType = SafeCInt(rs.Fields("CoolingTowerFanType"))
 					ElecResistHeat = IIf(CBool(rs.Fields("HasResistanceHeat").Value), 1, 0)
-					newIsResist = IIf(rs.Fields("VSDExist").Value > 0, True, False)
+					existIsVSD = IIf(rs.Fields("VSDExist").Value > 0, True, False)
 					newIsVSD = IIf(rs.Fields("VSDNew").Value > 0, True, False)
 					BaselineEconType = SafeCInt(rs.Fields("EconoCycExist"))
 					ProposedEconType = SafeCInt(rs.Fields("EconoCycNew"))
@@ -781,7 +781,7 @@ Namespace EngageEngine
 					BaselineHeatEfficiency = CSng(rs.Fields("StandardHeatEff").Value)
 
 					' if the existing equipment includes a VSD, then reset the baseline to the VSD option
-					If newIsResist Then
+					If existIsVSD Then
 						BaselineHVACType = CInt(rs.Fields("MeasureIDVSD").Value)
 					End If
 				Else
