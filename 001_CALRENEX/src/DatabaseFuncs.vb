@@ -61,9 +61,9 @@ Partial Module DatabaseFuncs
 			If Err.Number Then
 				tmpConn.Open("Provider=Microsoft.Jet.OLEDB.3.51;Data Source=" & sDbFile & ";Mode=Share Deny Read|Share Deny Write;Persist Security Info=False")
 			End If
-			' State 1 is adStateOpen. The caller's connection is closed and replaced only after
-			' the new one is open, so a failed open leaves it untouched.
-			If tmpConn.State = 1 Then
+			' The caller's connection is closed and replaced only after the new one is open, so a
+			' failed open leaves it untouched.
+			If tmpConn.State = ObjectStateEnum.adStateOpen Then
 				' Errors are ignored here because CurConnection may be Nothing or already closed.
 				On Error Resume Next
 				CurConnection.Close()

@@ -784,9 +784,8 @@ Public Module GlobalVars
 
 
         ' This check runs after the lookups above, which fail silently on a closed connection.
-        ' State 1 is the ADO open state, and the text shown is the last error raised. End stops
-        ' the program at once.
-        If Final2012.State <> 1 Or Working2012.State <> 1 Then
+        ' The text shown is the last error raised. End stops the program at once.
+        If Final2012.State <> ObjectStateEnum.adStateOpen Or Working2012.State <> ObjectStateEnum.adStateOpen Then
             'oops...cannot open db...abort
             sFile = "There was a problem accessing the database.  Please try again."
             sFile = sFile & vbCrLf & "If problems persist, contact Sam Example at Example Engineering."
@@ -846,7 +845,7 @@ Public Module GlobalVars
 
         ' When either connection is not open, no update is attempted and only the message is
         ' shown.
-        If Final2012.State <> 1 Or a_BlankDB.State <> 1 Then
+        If Final2012.State <> ObjectStateEnum.adStateOpen Or a_BlankDB.State <> ObjectStateEnum.adStateOpen Then
             'Oops... version of database opened is out of date.  close down and reopen
             sFile = "There was a problem updating the database version.  Please try again."
             sFile = sFile & vbCrLf & "If problems persist, contact Sam Example at Example Engineering."
