@@ -217,7 +217,7 @@ CREATE TABLE BoilerDetail (
     BuildingDetail        INTEGER,
     BuildingSize          INTEGER,
     CustomBuilt           BOOLEAN,
-    EfficiencyType        INTEGER, -- no usage evidence; type from name
+    EfficiencyType        INTEGER,
     EnergyTransferred     INTEGER,
     EnergyTransferredType INTEGER,
     EnteringFlueGasTemp   INTEGER,
@@ -312,7 +312,7 @@ CREATE TABLE CoolingTowerVSDDetail (
     NumTowers         INTEGER,
     SerialNum         TEXT COLLATE NOCASE,
     TowerControlExist TEXT COLLATE NOCASE,
-    TowerControlNew   TEXT COLLATE NOCASE -- no usage evidence; type from name
+    TowerControlNew   TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_CoolingTowerVSDDetail_key ON CoolingTowerVSDDetail (ID);
 
@@ -337,7 +337,7 @@ CREATE INDEX ix_CoolRoofMeasure_key ON CoolRoofMeasure (ID);
 -- COSensorMeasure   key: (ID)
 CREATE TABLE COSensorMeasure (
     ID                        INTEGER,
-    AnnualOpHours             REAL, -- no usage evidence; type from name
+    AnnualOpHours             REAL,
     ExhaustFanMotor           INTEGER, -- COSensorData.MotorHP
     ExhaustFanMotorEfficiency REAL,
     Manufacturer              TEXT COLLATE NOCASE,
@@ -553,19 +553,19 @@ CREATE INDEX ix_EngageBuildingSeasons_key ON EngageBuildingSeasons (ID);
 -- EngageCoolRoof   key: (ID)
 CREATE TABLE EngageCoolRoof (
     ID                      INTEGER,
-    CoolRoofArea            REAL, -- no usage evidence; type from name
-    ExistingRoofAbsorptance TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ExistingRoofColor       TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ExistingRoofEmittance   TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ExistingRoofReflectance TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ProgramRoofAbsorptance  TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    CoolRoofArea            REAL,
+    ExistingRoofAbsorptance TEXT COLLATE NOCASE,
+    ExistingRoofColor       TEXT COLLATE NOCASE,
+    ExistingRoofEmittance   TEXT COLLATE NOCASE,
+    ExistingRoofReflectance TEXT COLLATE NOCASE,
+    ProgramRoofAbsorptance  TEXT COLLATE NOCASE,
     ProgramRoofColor        TEXT COLLATE NOCASE,
-    ProgramRoofEmittance    TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ProgramRoofReflectance  TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ProposedRoofAbsorptance TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ProposedRoofColor       TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ProposedRoofEmittance   TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ProposedRoofReflectance TEXT COLLATE NOCASE -- no usage evidence; type from name
+    ProgramRoofEmittance    TEXT COLLATE NOCASE,
+    ProgramRoofReflectance  TEXT COLLATE NOCASE,
+    ProposedRoofAbsorptance TEXT COLLATE NOCASE,
+    ProposedRoofColor       TEXT COLLATE NOCASE,
+    ProposedRoofEmittance   TEXT COLLATE NOCASE,
+    ProposedRoofReflectance TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_EngageCoolRoof_key ON EngageCoolRoof (ID);
 
@@ -675,13 +675,13 @@ CREATE TABLE EngageSplitPackageMeasure (
     BaseLoopFlow        TEXT COLLATE NOCASE,
     BaseOverallCapacity REAL,
     BasePumpControl     TEXT COLLATE NOCASE,
-    BaseSfTon           TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    BaseSfTon           TEXT COLLATE NOCASE,
     MsrAvgCoolEff       REAL,
     MsrAvgHeatEff       REAL,
     MsrLoopFlow         TEXT COLLATE NOCASE,
     MsrOverallCapacity  REAL,
     MsrPumpControl      TEXT COLLATE NOCASE,
-    MsrSfTon            TEXT COLLATE NOCASE -- no usage evidence; type from name
+    MsrSfTon            TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_EngageSplitPackageMeasure_key ON EngageSplitPackageMeasure (ID);
 
@@ -718,8 +718,8 @@ CREATE INDEX ix_EngageVavRetrofitMeasure_key ON EngageVavRetrofitMeasure (ID);
 -- EngageVavRetrofitProperties   key: (ID)
 CREATE TABLE EngageVavRetrofitProperties (
     ID         INTEGER,
-    MotorCount INTEGER, -- no usage evidence; type from name
-    MotorHP    REAL, -- no usage evidence; type from name
+    MotorCount INTEGER,
+    MotorHP    REAL,
     MotorID    INTEGER
 );
 CREATE INDEX ix_EngageVavRetrofitProperties_key ON EngageVavRetrofitProperties (ID);
@@ -739,8 +739,8 @@ CREATE INDEX ix_EngageVSDTowerFansMeasure_key ON EngageVSDTowerFansMeasure (ID);
 -- EngageVSDTowerFansProperties   key: (ID)
 CREATE TABLE EngageVSDTowerFansProperties (
     ID         INTEGER,
-    MotorCount INTEGER, -- no usage evidence; type from name
-    MotorHP    REAL, -- no usage evidence; type from name
+    MotorCount INTEGER,
+    MotorHP    REAL,
     MotorID    INTEGER
 );
 CREATE INDEX ix_EngageVSDTowerFansProperties_key ON EngageVSDTowerFansProperties (ID);
@@ -902,20 +902,20 @@ CREATE INDEX ix_HVACMeasure_key ON HVACMeasure (ID);
 CREATE TABLE InjectionMolderMeasure (
     ID                 INTEGER,
     Capacity           REAL,
-    Manufacturer       TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ModelNum           INTEGER, -- no usage evidence; type from name
+    Manufacturer       TEXT COLLATE NOCASE,
+    ModelNum           INTEGER,
     OpHours            REAL,
     ProductionRate     REAL,
     PropCapacity       REAL,
-    PropManufacturer   TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    PropModelNum       INTEGER, -- no usage evidence; type from name
+    PropManufacturer   TEXT COLLATE NOCASE,
+    PropModelNum       INTEGER,
     PropOpHours        REAL,
     PropProductionRate REAL,
     PropQtyMachine     INTEGER,
-    PropSerialNum      INTEGER, -- no usage evidence; type from name
+    PropSerialNum      INTEGER,
     PropType           INTEGER,
     QtyMachine         INTEGER,
-    SerialNum          INTEGER, -- no usage evidence; type from name
+    SerialNum          INTEGER,
     Type               INTEGER
 );
 CREATE INDEX ix_InjectionMolderMeasure_key ON InjectionMolderMeasure (ID);
@@ -923,12 +923,12 @@ CREATE INDEX ix_InjectionMolderMeasure_key ON InjectionMolderMeasure (ID);
 -- InstallMeasure   key: (ID)
 CREATE TABLE InstallMeasure (
     ID           INTEGER,
-    Incentive    REAL, -- no usage evidence; type from name
+    Incentive    REAL,
     PeakVerified INTEGER,
-    SavedKW      REAL, -- no usage evidence; type from name
-    SavedKWh     REAL, -- no usage evidence; type from name
-    SavedTherm   REAL, -- no usage evidence; type from name
-    UnitType     INTEGER, -- no usage evidence; type from name
+    SavedKW      REAL,
+    SavedKWh     REAL,
+    SavedTherm   REAL,
+    UnitType     INTEGER,
     Verification TEXT COLLATE NOCASE,
     Verified     INTEGER
 );
@@ -1099,7 +1099,7 @@ CREATE TABLE Measure (
     DEERJustify          TEXT COLLATE NOCASE,
     DEERKWSavings        REAL,
     DEERUserChanged      BOOLEAN,
-    Description          TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    Description          TEXT COLLATE NOCASE,
     DRType               INTEGER, -- read via LookupIntegerField (must be numeric)
     EarlyRetirement      INTEGER, -- read via LookupIntegerField (must be numeric)
     EarlyRetirementBonus REAL,
@@ -1112,7 +1112,7 @@ CREATE TABLE Measure (
     InteractiveKw        REAL,
     InteractiveKwh       REAL,
     InteractiveTherm     REAL,
-    InternalRateofReturn REAL, -- no usage evidence; type from name
+    InternalRateofReturn REAL,
     Life                 INTEGER,
     MeasureTypeID        INTEGER, -- read via LookupIntegerField (must be numeric)
     MeterID              INTEGER,
@@ -1160,7 +1160,7 @@ CREATE TABLE MeasureDemandReduction (
     DREquipmentCost TEXT COLLATE NOCASE,
     FridayOff       TEXT COLLATE NOCASE,
     FridayOn        TEXT COLLATE NOCASE,
-    Incentive       REAL, -- no usage evidence; type from name
+    Incentive       REAL,
     MondayOff       TEXT COLLATE NOCASE,
     MondayOn        TEXT COLLATE NOCASE,
     PeakReduction   TEXT COLLATE NOCASE,
@@ -1367,8 +1367,8 @@ CREATE TABLE PeakLightingDetail (
     OpHoursE                  REAL,
     OpHoursP                  REAL,
     PostDeadlineComprehensive INTEGER,
-    PostDeadlineIncentive     REAL, -- no usage evidence; type from name
-    PostDeadlineSavedkWh      REAL, -- no usage evidence; type from name
+    PostDeadlineIncentive     REAL,
+    PostDeadlineSavedkWh      REAL,
     PreDeadlineIncentive      REAL,
     PreDeadlineSavedkWh       REAL,
     TotalCost                 REAL,
@@ -1428,7 +1428,7 @@ CREATE TABLE ProcessChillerMeasure (
     ID              INTEGER,
     AnnualUsageE    REAL,
     AnnualUsageP    REAL,
-    CompressorTypeE TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    CompressorTypeE TEXT COLLATE NOCASE,
     CompressorTypeP INTEGER,
     ManufacturerE   TEXT COLLATE NOCASE,
     ManufacturerP   TEXT COLLATE NOCASE,
@@ -1453,7 +1453,7 @@ CREATE TABLE Project (
     AppSavedKWh            REAL,
     AppSavedTherm          REAL,
     AppSubmitDate          TEXT COLLATE NOCASE,
-    CustomerType           INTEGER, -- type from code reading
+    CustomerType           INTEGER,
     DiscountRate           REAL,
     GlobalID               TEXT COLLATE NOCASE,
     IncentiveProgramID     INTEGER,
@@ -1463,7 +1463,7 @@ CREATE TABLE Project (
     InstallSavedKWh        REAL,
     InstallSavedTherm      REAL,
     InstallSubmitDate      TEXT COLLATE NOCASE,
-    MissingData            TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    MissingData            TEXT COLLATE NOCASE,
     Name                   TEXT COLLATE NOCASE,
     PayeeID                INTEGER, -- read via LookupIntegerField (must be numeric)
     PayeeTypeID            INTEGER, -- read via LookupIntegerField (must be numeric)
@@ -1641,17 +1641,17 @@ CREATE TABLE RCDoorDetail (
     LineItem                INTEGER,
     BuildingIDE             TEXT COLLATE NOCASE,
     BuildingIDP             TEXT COLLATE NOCASE,
-    CondenserTypeE          TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    CondenserTypeP          TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    DoorDeviceE             TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    DoorDeviceP             TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    CondenserTypeE          TEXT COLLATE NOCASE,
+    CondenserTypeP          TEXT COLLATE NOCASE,
+    DoorDeviceE             TEXT COLLATE NOCASE,
+    DoorDeviceP             TEXT COLLATE NOCASE,
     ExteriorRefrigEffE      REAL,
     ExteriorRefrigEffP      REAL,
-    ExteriorRefrigEffUnitsE REAL, -- no usage evidence; type from name
-    ExteriorRefrigEffUnitsP REAL, -- no usage evidence; type from name
+    ExteriorRefrigEffUnitsE REAL,
+    ExteriorRefrigEffUnitsP REAL,
     HasMonthlyOps           BOOLEAN,
-    HeadTypeE               TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    HeadTypeP               TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    HeadTypeE               TEXT COLLATE NOCASE,
+    HeadTypeP               TEXT COLLATE NOCASE,
     HeightE                 REAL,
     HeightP                 REAL,
     InsulationMaterialE     TEXT COLLATE NOCASE,
@@ -1663,16 +1663,16 @@ CREATE TABLE RCDoorDetail (
     OpenCloseTime1P         REAL,
     OpenCloseTime2E         REAL,
     OpenCloseTime2P         REAL,
-    OpenDoorDeviceE         TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    OpenDoorDeviceP         TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    OpensToE                TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    OpensToP                TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    OpenDoorDeviceE         TEXT COLLATE NOCASE,
+    OpenDoorDeviceP         TEXT COLLATE NOCASE,
+    OpensToE                TEXT COLLATE NOCASE,
+    OpensToP                TEXT COLLATE NOCASE,
     OpenUFactorE            REAL,
     OpenUFactorP            REAL,
     RefrigerationEffE       REAL,
     RefrigerationEffP       REAL,
-    RefrigerationEffUnitsE  REAL, -- no usage evidence; type from name
-    RefrigerationEffUnitsP  REAL, -- no usage evidence; type from name
+    RefrigerationEffUnitsE  REAL,
+    RefrigerationEffUnitsP  REAL,
     UFactorE                REAL,
     UFactorP                REAL,
     VisHeaterKWE            REAL,
@@ -1927,12 +1927,12 @@ CREATE INDEX ix_ThirdPartyPayee_key ON ThirdPartyPayee (ID);
 CREATE TABLE VSDMeasure (
     ID             INTEGER,
     BuildingDetail INTEGER, -- read via LookupIntegerField (must be numeric)
-    Manufacturer   TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    Manufacturer   TEXT COLLATE NOCASE,
     MeasurementID  INTEGER, -- read via LookupIntegerField (must be numeric)
-    ModelNum       INTEGER, -- no usage evidence; type from name
+    ModelNum       INTEGER,
     MotorDetail    INTEGER, -- read via LookupIntegerField (must be numeric)
     NumMotors      INTEGER,
-    SerialNum      INTEGER -- no usage evidence; type from name
+    SerialNum      INTEGER
 );
 CREATE INDEX ix_VSDMeasure_key ON VSDMeasure (ID);
 
@@ -2018,10 +2018,10 @@ CREATE TABLE Year1Measure (
     ID           INTEGER,
     ActualKWh    REAL,
     Incentive    REAL,
-    SavedKW      REAL, -- no usage evidence; type from name
+    SavedKW      REAL,
     SavedKWh     REAL,
     SavedTherm   TEXT COLLATE NOCASE,
-    UnitType     INTEGER, -- no usage evidence; type from name
+    UnitType     INTEGER,
     Verification TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_Year1Measure_key ON Year1Measure (ID);
@@ -2069,7 +2069,7 @@ CREATE INDEX ix_HVACDef_key ON HVACDef (ID);
 CREATE TABLE Messages (
     ID      INTEGER,
     Code    TEXT COLLATE NOCASE,
-    FormID  INTEGER, -- no usage evidence; type from name
+    FormID  INTEGER,
     Message TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_Messages_key ON Messages (ID);
@@ -2132,8 +2132,8 @@ CREATE INDEX ix_BuildingType_key ON BuildingType (ID);
 
 -- BuildingTypeCode   key: (ID)
 CREATE TABLE BuildingTypeCode (
-    ID           INTEGER, -- no usage evidence; type from name
-    BuildingType TEXT COLLATE NOCASE -- no usage evidence; type from name; type from code reading
+    ID           INTEGER,
+    BuildingType TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_BuildingTypeCode_key ON BuildingTypeCode (ID);
 
@@ -2143,16 +2143,16 @@ CREATE TABLE BuildingTypeCS (
     LetterCode       TEXT COLLATE NOCASE,
     MeasureType      TEXT COLLATE NOCASE,
     Name             TEXT COLLATE NOCASE,
-    OriginalBldgType INTEGER -- no usage evidence; type from name
+    OriginalBldgType INTEGER
 );
 CREATE INDEX ix_BuildingTypeCS_key ON BuildingTypeCS (ID);
 
 -- ComprehensiveLightingTest   key: (LampTypeE, LampTypeP)
 CREATE TABLE ComprehensiveLightingTest (
-    LampTypeE   TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    LampTypeE   TEXT COLLATE NOCASE,
     LampTypeIDE INTEGER,
     LampTypeIDP INTEGER,
-    LampTypeP   TEXT COLLATE NOCASE -- no usage evidence; type from name
+    LampTypeP   TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_ComprehensiveLightingTest_key ON ComprehensiveLightingTest (LampTypeE, LampTypeP);
 
@@ -2176,15 +2176,15 @@ CREATE TABLE CompType (
     MaxPressure     REAL,
     MinHP           INTEGER,
     MinPressure     REAL,
-    sTable          TEXT COLLATE NOCASE -- no usage evidence; type from name
+    sTable          TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_CompType_key ON CompType (ID);
 
 -- CoolSystemType   key: (ID)
 CREATE TABLE CoolSystemType (
     ID                      INTEGER, -- read via LookupIntegerField (must be numeric)
-    CoolSystemType          INTEGER, -- no usage evidence; type from name
-    DEPFlag                 INTEGER, -- no usage evidence; type from name
+    CoolSystemType          INTEGER,
+    DEPFlag                 INTEGER,
     EarlyRetirementCategory INTEGER, -- read via LookupIntegerField (must be numeric)
     EffUnits                INTEGER, -- read via LookupIntegerField (must be numeric)
     EquipmentCode           TEXT COLLATE NOCASE,
@@ -2192,7 +2192,7 @@ CREATE TABLE CoolSystemType (
     MeasureIDEconomizer     INTEGER, -- read via LookupIntegerField (must be numeric)
     MeasureIDVSD            INTEGER, -- read via LookupIntegerField (must be numeric)
     Name                    TEXT COLLATE NOCASE,
-    SortOrder               INTEGER, -- no usage evidence; type from name
+    SortOrder               INTEGER,
     StandardEff             REAL,
     StandardEff1977         REAL,
     StandardEff1986         REAL,
@@ -2202,14 +2202,14 @@ CREATE TABLE CoolSystemType (
     StandardEff1999         REAL,
     StandardEff2001         REAL,
     StandardHeatEff         REAL,
-    TypeID                  INTEGER -- no usage evidence; type from name
+    TypeID                  INTEGER
 );
 CREATE INDEX ix_CoolSystemType_key ON CoolSystemType (ID);
 
 -- CoolType   key: (ID)
 CREATE TABLE CoolType (
-    ID   INTEGER, -- no usage evidence; type from name
-    Name TEXT COLLATE NOCASE -- no usage evidence; type from name
+    ID   INTEGER,
+    Name TEXT COLLATE NOCASE
 );
 CREATE INDEX ix_CoolType_key ON CoolType (ID);
 
@@ -2258,7 +2258,7 @@ CREATE INDEX ix_DripCropEfficiency_key ON DripCropEfficiency (ID);
 
 -- DripCropType   key: (ID)
 CREATE TABLE DripCropType (
-    ID          INTEGER, -- no usage evidence; type from name
+    ID          INTEGER,
     "Crop Type" INTEGER,
     Name        TEXT COLLATE NOCASE
 );
@@ -2284,8 +2284,8 @@ CREATE TABLE DripEToReferenceRainfallDef (
 
 -- DripEToZonesDef
 CREATE TABLE DripEToZonesDef (
-    Name   TEXT COLLATE NOCASE, -- no usage evidence; type from name
-    ZoneID INTEGER -- no usage evidence; type from name
+    Name   TEXT COLLATE NOCASE,
+    ZoneID INTEGER
 );
 
 -- DripIrrigationMethod   key: (ID)
@@ -2343,9 +2343,9 @@ CREATE INDEX ix_EngageLookupHVACPrototype_key ON EngageLookupHVACPrototype (ID);
 -- EngageLookupMeasureCompatibility   key: (ID)
 CREATE TABLE EngageLookupMeasureCompatibility (
     ID              INTEGER,
-    BuildingTypeID  INTEGER, -- no usage evidence; type from name
-    HVACPrototypeID INTEGER, -- no usage evidence; type from name
-    VintageID       INTEGER -- no usage evidence; type from name
+    BuildingTypeID  INTEGER,
+    HVACPrototypeID INTEGER,
+    VintageID       INTEGER
 );
 CREATE INDEX ix_EngageLookupMeasureCompatibility_key ON EngageLookupMeasureCompatibility (ID);
 
@@ -2368,7 +2368,7 @@ CREATE INDEX ix_EngageLowSHGCWindows_key ON EngageLowSHGCWindows (ID);
 CREATE TABLE EngageMsrBldgVint (
     BuildingID INTEGER,
     MeasureID  INTEGER,
-    VintageID  INTEGER -- no usage evidence; type from name
+    VintageID  INTEGER
 );
 
 -- EngageSymbols   key: (ID)
@@ -2385,7 +2385,7 @@ CREATE TABLE EPACTEfficiency (
     Efficiency1980 REAL,
     Efficiency1985 REAL,
     Enclosure      INTEGER,
-    HP             REAL, -- type from code reading
+    HP             REAL,
     NEMA           INTEGER,
     RPM            INTEGER
 );
@@ -2421,10 +2421,10 @@ CREATE INDEX ix_HVACDescriptionCS_key ON HVACDescriptionCS (ID);
 
 -- HVACTableCS
 CREATE TABLE HVACTableCS (
-    AnnualHours   REAL, -- no usage evidence; type from name
-    BldgLetter    TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    AnnualHours   REAL,
+    BldgLetter    TEXT COLLATE NOCASE,
     City          INTEGER, -- WeatherZone.ZoneID (h.City=w.ZoneID)
-    EquipmentCode TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    EquipmentCode TEXT COLLATE NOCASE,
     NewKW         REAL,
     OldKW         REAL
 );
@@ -2450,8 +2450,8 @@ CREATE TABLE IncentiveRates (
     CalculatedCap      REAL, -- read via LookupFloatField (must be numeric)
     DemandIncentive    REAL,
     EndUseTypeID       INTEGER,
-    Incentive          REAL, -- no usage evidence; type from name
-    IncentiveAdder     REAL, -- no usage evidence; type from name
+    Incentive          REAL,
+    IncentiveAdder     REAL,
     IncentiveProgramID INTEGER,
     ItemizedCap        REAL -- read via LookupFloatField (must be numeric)
 );
@@ -2477,7 +2477,7 @@ CREATE INDEX ix_LampType_key ON LampType (ID);
 
 -- LightingHoursCS   key: (BldgType)
 CREATE TABLE LightingHoursCS (
-    AnnualHours REAL, -- no usage evidence; type from name
+    AnnualHours REAL,
     BldgType    INTEGER
 );
 CREATE INDEX ix_LightingHoursCS_key ON LightingHoursCS (BldgType);
@@ -2486,7 +2486,7 @@ CREATE INDEX ix_LightingHoursCS_key ON LightingHoursCS (BldgType);
 CREATE TABLE LightingSpaceTypes (
     ID          INTEGER,
     Description TEXT COLLATE NOCASE,
-    Usage       REAL -- type from code reading
+    Usage       REAL
 );
 CREATE INDEX ix_LightingSpaceTypes_key ON LightingSpaceTypes (ID);
 
@@ -2509,7 +2509,7 @@ CREATE INDEX ix_LightingTable_key ON LightingTable (BallastTypeID, LampsPerFixID
 -- LightingTableCS   key: (ID)
 CREATE TABLE LightingTableCS (
     ID            INTEGER, -- read via LookupIntegerField (must be numeric)
-    Description   TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    Description   TEXT COLLATE NOCASE,
     EquipmentCode TEXT COLLATE NOCASE,
     kWPerFixture  REAL
 );
@@ -2529,9 +2529,9 @@ CREATE TABLE MeasureType (
     AllowIncreasedLoad BOOLEAN,
     AllowItemized      BOOLEAN,
     AllowNewInstall    BOOLEAN,
-    EndUseID           INTEGER, -- read via LookupIntegerField (must be numeric); type from code reading
+    EndUseID           INTEGER, -- read via LookupIntegerField (must be numeric)
     Name               TEXT COLLATE NOCASE,
-    SortOrder          INTEGER -- no usage evidence; type from name; type from code reading
+    SortOrder          INTEGER
 );
 CREATE INDEX ix_MeasureType_key ON MeasureType (ID);
 
@@ -2550,9 +2550,9 @@ CREATE INDEX ix_MotorCoefficients_key ON MotorCoefficients (CoeffType, Enclosure
 -- MVDefaults   key: (ID)
 CREATE TABLE MVDefaults (
     ID            INTEGER,
-    CalcMethodID  INTEGER, -- no usage evidence; type from name
+    CalcMethodID  INTEGER,
     DetailID      INTEGER, -- read via LookupIntegerField (must be numeric)
-    MeasureTypeID INTEGER, -- no usage evidence; type from name
+    MeasureTypeID INTEGER,
     SectionID     INTEGER
 );
 CREATE INDEX ix_MVDefaults_key ON MVDefaults (ID);
@@ -2572,7 +2572,7 @@ CREATE TABLE PeakLightingTable (
     LampsPerFixID  INTEGER,
     LampTypeID     INTEGER,
     TubeLengthID   INTEGER,
-    WattsPerLampID INTEGER -- no usage evidence; type from name
+    WattsPerLampID INTEGER
 );
 
 -- PeakLightingTableDefs   key: (ID)
@@ -2589,7 +2589,7 @@ CREATE TABLE PrescribedMeasureBuildings (
     AllowSDGE           BOOLEAN,
     BuildingType        TEXT COLLATE NOCASE,
     kWhSavings          REAL,
-    MeasureID           INTEGER, -- no usage evidence; type from name
+    MeasureID           INTEGER,
     PeakDemandReduction REAL,
     ThermsSavings       REAL
 );
@@ -2718,14 +2718,14 @@ CREATE INDEX ix_RCDWeather_key ON RCDWeather (ZoneID);
 
 -- States
 CREATE TABLE States (
-    Abbreviation TEXT COLLATE NOCASE -- no usage evidence; type from name
+    Abbreviation TEXT COLLATE NOCASE
 );
 
 -- StepByStep   key: (ID)
 CREATE TABLE StepByStep (
-    ID          INTEGER, -- no usage evidence; type from name
+    ID          INTEGER,
     Description TEXT COLLATE NOCASE,
-    FieldType   INTEGER, -- no usage evidence; type from name
+    FieldType   INTEGER,
     FormID      INTEGER,
     Name        TEXT COLLATE NOCASE,
     Prompt      TEXT COLLATE NOCASE,
@@ -2789,7 +2789,7 @@ CREATE TABLE TankinsEfficiencyAdj (
     Adjustment    REAL, -- read via LookupFloatField (must be numeric)
     CondenserType INTEGER,
     HeadType      INTEGER,
-    Month         INTEGER, -- type from code reading
+    Month         INTEGER,
     ZoneID        INTEGER
 );
 
@@ -2861,9 +2861,9 @@ CREATE INDEX ix_VSDDescriptionCS_key ON VSDDescriptionCS (ID);
 -- VSDTableCS
 CREATE TABLE VSDTableCS (
     AnnualHours   REAL,
-    BldgLetter    TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    BldgLetter    TEXT COLLATE NOCASE,
     City          INTEGER, -- WeatherZone.ZoneID (h.City=w.ZoneID)
-    EquipmentCode TEXT COLLATE NOCASE, -- no usage evidence; type from name
+    EquipmentCode TEXT COLLATE NOCASE,
     NewKW         REAL,
     OldKW         REAL
 );
@@ -2910,7 +2910,7 @@ CREATE INDEX ix_WeatherZone_key ON WeatherZone (ID);
 -- ZIP
 CREATE TABLE ZIP (
     Utility TEXT COLLATE NOCASE,
-    ZIPCode TEXT COLLATE NOCASE -- no usage evidence; type from name
+    ZIPCode TEXT COLLATE NOCASE
 );
 
 -- ================================================================================================
