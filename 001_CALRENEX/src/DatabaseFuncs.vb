@@ -534,19 +534,19 @@ Partial Module DatabaseFuncs
 	''' project row gives blank text for all three fields and so SUBMIT_NONE.
 	''' </summary>
 	Public Function LookupLastSubmittal(ByRef iProjID As Short) As SubmittalLevel
-		Dim sSubmit8, sSubmit6, sSubmit4 As String
+		Dim sAppSubmitDate, sInstallSubmitDate, sYear1SubmitDate As String
 		
-		sSubmit8 = Trim(LookupStringField("AppSubmitDate", "Project", "ID=" & iProjID, ""))
-		sSubmit6 = Trim(LookupStringField("InstallSubmitDate", "Project", "ID=" & iProjID, ""))
-		sSubmit4 = Trim(LookupStringField("Year1SubmitDate", "Project", "ID=" & iProjID, ""))
+		sAppSubmitDate = Trim(LookupStringField("AppSubmitDate", "Project", "ID=" & iProjID, ""))
+		sInstallSubmitDate = Trim(LookupStringField("InstallSubmitDate", "Project", "ID=" & iProjID, ""))
+		sYear1SubmitDate = Trim(LookupStringField("Year1SubmitDate", "Project", "ID=" & iProjID, ""))
 		
-		If sSubmit4 <> "" Then
+		If sYear1SubmitDate <> "" Then
 			LookupLastSubmittal = SubmittalLevel.SUBMIT_1YEAR
 			
-		ElseIf sSubmit6 <> "" Then 
+		ElseIf sInstallSubmitDate <> "" Then 
 			LookupLastSubmittal = SubmittalLevel.SUBMIT_INSTALL
 			
-		ElseIf sSubmit8 <> "" Then 
+		ElseIf sAppSubmitDate <> "" Then 
 			LookupLastSubmittal = SubmittalLevel.SUBMIT_APP
 			
 		Else
