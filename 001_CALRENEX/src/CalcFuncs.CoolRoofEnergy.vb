@@ -319,7 +319,7 @@ Module CoolRoofFuncs
         Dim Sys As Short '1=Electric; 0=NaturalGas/Other
         Dim hEff As Double
         Dim BldgSize As Integer
-        Dim CurZone As Short
+        Dim iCurve As Short
 
         ' The +1 lines the zone up with the 1-based climate tables. The result must fall in 1 to
         ' 16, or the table reads throw.
@@ -349,9 +349,9 @@ Module CoolRoofFuncs
             ' Curves 1 to 3 are applied to the cooling term Hr and curves 4 to 6 to the heating
             ' term Hrp. Baseline and proposed share the R-value and differ only in reflectance and
             ' emittance.
-            For CurZone = 1 To 6
-                BaseLL(CurZone) = InnerCalc(RV, SR, IE, CurZone)
-                Proposed(CurZone) = InnerCalc(RV, SRp, IEp, CurZone)
+            For iCurve = 1 To 6
+                BaseLL(iCurve) = InnerCalc(RV, SR, IE, iCurve)
+                Proposed(iCurve) = InnerCalc(RV, SRp, IEp, iCurve)
             Next
             Hr1 = BaseLL(1)
             Hr2 = BaseLL(2)
