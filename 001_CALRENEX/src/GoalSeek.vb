@@ -73,7 +73,7 @@ Class GoalSeek
         Dim dPrevY As Double
         Dim dX As Double
         Dim dY As Double
-        Dim oDummy As Double
+        Dim dCurX As Double
         Dim dStartTime As Double
         Dim dStopTime As Double
         ' Slots 0 to 3 exist. Slot 2 is filled only on "OK", and slot 3 is never set.
@@ -118,27 +118,27 @@ Class GoalSeek
         ' 102.
         If dFirstGuess = 0 Then
             If dPrevX = 0 Then
-                oDummy = 0.5
+                dCurX = 0.5
             Else
-                oDummy = dPrevX * 1.02
+                dCurX = dPrevX * 1.02
             End If
         Else
-            oDummy = dFirstGuess
+            dCurX = dFirstGuess
         End If
         Dim i As Integer = 1
         ' There is no iteration cap. The loop ends only through one of the three Exit Do branches.
         Do While 1
             'Call the goal_seeking calculation to account for VSD condition
             If isFanVSD Then
-                dY = FanVSDGoalCalc(oDummy)
+                dY = FanVSDGoalCalc(dCurX)
             ElseIf isEstFlow Then
-                dY = EstFanFlowGoalCalc(oChangeCell, oDummy, oResultCell)
+                dY = EstFanFlowGoalCalc(oChangeCell, dCurX, oResultCell)
             ElseIf isFanMeasure Then
-                dY = FanFlowGoalCalc(oChangeCell, oDummy, oResultCell)
+                dY = FanFlowGoalCalc(oChangeCell, dCurX, oResultCell)
             ElseIf bIsVSD = True Then
-                dY = vsdGoalCalc(oChangeCell, oDummy, oResultCell)
+                dY = vsdGoalCalc(oChangeCell, dCurX, oResultCell)
             Else
-                dY = flowGoalCalc(oChangeCell, oDummy, oResultCell)
+                dY = flowGoalCalc(oChangeCell, dCurX, oResultCell)
             End If
             i = i + 1
 
@@ -149,11 +149,11 @@ Class GoalSeek
                 ' is floored to a multiple of dAccuracy, e.g. 12.3456789 becomes 12.345678.
                 resString = "Finished successfully" & vbCrLf & _
                 "Duration = " & Int((dStopTime - dStartTime) * 24 * 60 * 60) & " " & "seconds" & vbCrLf & _
-                "Result = " & Int(oDummy / dAccuracy) * dAccuracy
+                "Result = " & Int(dCurX / dAccuracy) * dAccuracy
 
                 retStr(0) = "OK"
                 retStr(1) = resString
-                retStr(2) = CStr(oDummy)
+                retStr(2) = CStr(dCurX)
                 funGoalSeek = retStr
                 Exit Do
             End If
@@ -163,7 +163,7 @@ Class GoalSeek
                 dStopTime = strStopTime.ToOADate()
                 resString = "The target value is not changing." & vbLf & _
                 "Duration = " & Int((dStopTime - dStartTime) * 24 * 60 * 60) & " seconds" & vbLf & _
-                "Result = " & Int(oDummy / dAccuracy) * dAccuracy
+                "Result = " & Int(dCurX / dAccuracy) * dAccuracy
 
                 retStr(0) = "ERROR"
                 retStr(1) = resString
@@ -178,7 +178,7 @@ Class GoalSeek
                 dStopTime = strStopTime.ToOADate()
                 resString = "Discontinuity encountered" & vbLf & _
                 "Duration = " & Int((dStopTime - dStartTime) * 24 * 60 * 60) & " seconds" & vbLf & _
-                "Result = " & Int(oDummy / dAccuracy) * dAccuracy & vbLf & _
+                "Result = " & Int(dCurX / dAccuracy) * dAccuracy & vbLf & _
                 "Target = " & Int(dPrevY / dAccuracy) * dAccuracy
                 retStr(0) = "ERROR"
                 retStr(1) = resString
@@ -189,15 +189,15 @@ Class GoalSeek
             ' Secant step to the next guess, the same as x1 + (target - y1) * (x1 - x0) / (y1 -
             ' y0). Example: prev (1, 2), current (2, 6), target 4 gives (4*1 + 1*6 - 2*2) / 4 =
             ' 1.5.
-            dX = (dTargetValue * (oDummy - dPrevX) + dPrevX * dY - oDummy * dPrevY) / (dY - dPrevY)
+            dX = (dTargetValue * (dCurX - dPrevX) + dPrevX * dY - dCurX * dPrevY) / (dY - dPrevY)
             ' Halving the current guess instead of stepping below zero keeps a positive guess
             ' positive.
             If dX < 0 And fPositive = True Then
-                dX = oDummy / 2
+                dX = dCurX / 2
             End If
-            dPrevX = oDummy
+            dPrevX = dCurX
             dPrevY = dY
-            oDummy = dX
+            dCurX = dX
         Loop
     End Function
     'CCT Modification*************************
