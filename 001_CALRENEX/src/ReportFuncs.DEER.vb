@@ -262,7 +262,6 @@ Partial Module ReportFuncs
 
         '****************************************************
         'Get the peak I and Seasonal dates for the clientside based on city and zip code
-        'CCIssue# 148
         '****************************************************
 
         Dim myCity As String = getDEERCity(iMeasID)
