@@ -97,7 +97,7 @@ Friend Class RCDoors2
         '
         Dim iNumSheets As Short
         Dim strMeasureName As String
-        iNumSheets = CShort(SheetsPerMeasure(MeasureType.MEAS_RCDOORS, CalcMethod.METHOD_MEASURED_SAVINGS))
+        iNumSheets = SheetsPerMeasure(MeasureType.MEAS_RCDOORS, CalcMethod.METHOD_MEASURED_SAVINGS)
         strMeasureName = MeasureTypeIDToStr(MeasureType.MEAS_RCDOORS)
         '
         cmbLineItem.Items.Clear()

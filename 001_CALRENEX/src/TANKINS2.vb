@@ -128,8 +128,8 @@ Public Class Tankins2
     End Sub
 
     Private Sub SaveData()
-        iCurTankinsItem.CoolingEfficiency = CDbl(SafeCDbl(Me.txtCoolingEff.Text))
-        iCurTankinsItem.NumOfTanks = CInt(SafeCInt(Me.txtNumOfTanks.Text))
+        iCurTankinsItem.CoolingEfficiency = SafeCDbl(Me.txtCoolingEff.Text)
+        iCurTankinsItem.NumOfTanks = SafeCInt(Me.txtNumOfTanks.Text)
         iCurTankinsItem.TankMaterial = Trim(Me.cmbTankMaterial.Text)
         ' hardcoded values for material conduct BTUxin/ft2 h F
         Select Case Me.cmbTankMaterial.SelectedIndex

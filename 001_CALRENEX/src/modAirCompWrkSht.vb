@@ -207,12 +207,12 @@ Module modAirCompWrkSht
             fAnnKWh = fAnnKW * fOpHours
         End If
 
-        Res.fFLBHP100 = CSng(fFLBHP100)
+        Res.fFLBHP100 = fFLBHP100
         Res.fFLCorrBHP = CSng(fFLCorrBHP)
         Res.fPLBHP100 = CSng(fPLBHP100)
-        Res.fPLFlow = CSng(fPLFlow)
+        Res.fPLFlow = fPLFlow
         Res.fKW = CSng(fAnnKW)
-        Res.fAnnKWh = CSng(fAnnKWh)
+        Res.fAnnKWh = fAnnKWh
 
     End Sub
 
