@@ -270,7 +270,6 @@ Partial Module ReportFuncs
         Dim myZone As String
         Dim CriteriaName As String = ""
         Dim CriteriaValue As String = ""
-        Dim myPeriod As String
         ' MyZip is read only after getDEERCity has reset and set it for this measure, so that call
         ' must stay first.
         Dim myZipCode As String = MyZip
@@ -299,9 +298,7 @@ Partial Module ReportFuncs
 
         myRecordset.Close()
         If String.IsNullOrEmpty(myZone) Then Return String.Empty
-        myPeriod = DatabaseFuncs.GetDemandHours(CShort(myZone))
-
-        Return myPeriod
+        Return DatabaseFuncs.GetDemandHours(CShort(myZone))
 
     End Function
 

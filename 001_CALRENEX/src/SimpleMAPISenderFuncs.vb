@@ -145,8 +145,7 @@ Friend Module SimpleMAPISenderFuncs
         Public Property Recipient() As String
             Get
                 ' The getters never throw: an unset value comes back as "".
-                Dim res As String = smsGetTo(o)
-                Return res
+                Return smsGetTo(o)
             End Get
             Set(ByVal value As String)
                 Dim res As Integer = smsSetTo(o, value)
@@ -158,8 +157,7 @@ Friend Module SimpleMAPISenderFuncs
 
         Public Property Subject() As String
             Get
-                Dim res As String = smsGetSubject(o)
-                Return res
+                Return smsGetSubject(o)
             End Get
             Set(ByVal value As String)
                 Dim res As Integer = smsSetSubject(o, value)
@@ -171,8 +169,7 @@ Friend Module SimpleMAPISenderFuncs
 
         Public Property Body() As String
             Get
-                Dim res As String = smsGetBody(o)
-                Return res
+                Return smsGetBody(o)
             End Get
             Set(ByVal value As String)
                 Dim res As Integer = smsSetBody(o, value)

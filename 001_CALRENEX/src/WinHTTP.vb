@@ -158,8 +158,7 @@ Class WinHTTP
     ''' Uses WPAD auto-detection, because no PAC URL is given.
     ''' </summary>
     Public Shared Function GetProxyForUrl(ByVal DestinationUrl As String) As String
-        Dim ProxyUrl As String = GetProxyForUrl(DestinationUrl, Nothing)
-        Return ProxyUrl
+        Return GetProxyForUrl(DestinationUrl, Nothing)
     End Function
 
     ''' <summary>
