@@ -129,7 +129,7 @@ Friend Module IncentiveFuncs
                 'Only adjusted for Pacific and SCG
                 Dim iUtilityID As Short
                 iUtilityID = ProjectID2UtilityID(iProjID)
-                If iUtilityID = 3 Or iUtilityID = 1 Then
+                If iUtilityID = Utility.BELRAVEL Or iUtilityID = Utility.PGE Then
                     ' The False argument is required here. getFullPreBonus with adjustment
                     ' calls getPeakBonus with adjustment, so passing True back would make the
                     ' two functions call each other without end. False also means the 20%
@@ -1520,7 +1520,7 @@ Friend Module IncentiveFuncs
         " AND LampCategoryID=" & LampCat & " AND BuildingTypeCodeID=" & BuildingType
 
         ' The climate zone is added to the key only for utility IDs 2 and 3.
-        If iUtilityID = 2 Or iUtilityID = 3 Then
+        If iUtilityID = Utility.SDGE Or iUtilityID = Utility.BELRAVEL Then
             Zone = LookupStringField("DEERClimateZones.[Zone]", "((DEERClimateZones INNER JOIN Site ON Site.Zip = DEERClimateZones.Zip) INNER JOIN Measure ON Site.ID = Measure.SiteID)", "Measure.ID=" & MeasureID, -1, Nothing)
             ' The zone value is appended to the SQL text without quotes.
             sSQL = sSQL & " AND ClimateZone=" & Zone

@@ -42,7 +42,7 @@ Module PrescribedMeasuresFuncs
             End Select
 
             ' IR-only measures are excluded in calculator mode or below submit level 3.
-            If (iAppState = ApplicationState.APP_CALC Or iSubmitLevel < 3) Then
+            If (iAppState = ApplicationState.APP_CALC Or iSubmitLevel < SubmittalLevel.SUBMIT_INSTALL) Then
                 iUtil = iUtil & " AND IROnly=FALSE"
             End If
 

@@ -249,14 +249,14 @@ Partial Module ReportFuncs
 
         ' Only types 1, 11 and peak lighting set the template and table names.
         Select Case MeasType
-            Case 1
+            Case MeasureType.TYPE_LIGHTING
                 MS_LightingTemplate1 = MS_LIGHTING1_TEMPLATE
                 MS_LightingTemplate2 = MS_LIGHTING2_TEMPLATE
                 MS_LightingTemplate3 = MS_LIGHTING3_TEMPLATE
 
                 TableName = "LightingDetail"
                 CustomTableName = "LightingDetailCustom"
-            Case 11
+            Case MeasureType.TYPE_LIGHTING_CONTROL
                 MS_LightingTemplate1 = MS_LIGHTINGCONTROL1_TEMPLATE
                 MS_LightingTemplate2 = MS_LIGHTINGCONTROL2_TEMPLATE
                 MS_LightingTemplate3 = MS_LIGHTINGCONTROL3_TEMPLATE
@@ -334,7 +334,7 @@ Partial Module ReportFuncs
                         If InStr(1, Lines(i), DOUBLE_ASTERISK) > 0 Then
                             ' Measure type 11 goes to the control replacer, which reads its own
                             ' custom table and does not use CustomTableName.
-                            If MeasType = 11 Then
+                            If MeasType = MeasureType.TYPE_LIGHTING_CONTROL Then
                                 PrintLineInt(OutputFileNum, ReplaceLightingControlData(Lines(i), rsLighting))
                             Else
                                 PrintLineInt(OutputFileNum, ReplaceLightingData(Lines(i), rsLighting, CustomTableName))

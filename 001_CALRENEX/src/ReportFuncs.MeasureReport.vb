@@ -169,11 +169,11 @@ Partial Module ReportFuncs
                 Case MeasureType.TYPE_LIGHTING
                     ' The third argument is passed to LightingReport as is and differs for each
                     ' lighting type.
-                    LightingReport(FileNum, MeasID, 1)
+                    LightingReport(FileNum, MeasID, MeasureType.TYPE_LIGHTING)
                 Case MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING
-                    LightingReport(FileNum, MeasID, 31)
+                    LightingReport(FileNum, MeasID, MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING)
                 Case MeasureType.TYPE_LIGHTING_CONTROL
-                    LightingReport(FileNum, MeasID, 11)
+                    LightingReport(FileNum, MeasID, MeasureType.TYPE_LIGHTING_CONTROL)
 
                 Case MeasureType.TYPE_HVAC
                     GenericReport(FileNum, MS_HVAC_TEMPLATE, MeasID)
@@ -364,7 +364,7 @@ Partial Module ReportFuncs
         End If
 
 
-        If iSubmitLevel >= 3 Then
+        If iSubmitLevel >= SubmittalLevel.SUBMIT_INSTALL Then
 
             GenericReport(FileNum, IN_LOAD_VERIFICATION, MeasID)
 

@@ -138,7 +138,7 @@ Partial Module ReportFuncs
             GenericReport(FileNum, IN_BILLING_SUMMARY, ProjID)
         End If
 
-        If iProjectYear < 2004 And iSubmitLevel >= 4 Then
+        If iProjectYear < 2004 And iSubmitLevel >= SubmittalLevel.SUBMIT_1YEAR Then
             GenerateBill(FileNum, Y1_BILLING_SUMMARY_TABLE, ProjID)
             GenericReport(FileNum, Y1_BILLING_SUMMARY, ProjID)
         End If

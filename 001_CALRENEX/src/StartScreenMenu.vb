@@ -277,7 +277,7 @@ Public Class StartScreenMenu
             ' For program type 5 only, a name that differs from its category (ignoring case) is
             ' shown as "Category - Name", for example "Lighting - LED". A name equal to its
             ' category stays as it is.
-            If ((m_ProgramType = 5) AndAlso _
+            If ((m_ProgramType = GlobalVars.ProgramType.BELRAVEL_COMMUNITY) AndAlso _
                     (String.Compare(Name, Category, True) <> 0)) Then   ' meaning they are not equal
                 ' need to use the longer unique key to dis-ambiguate names
                 ' except for the items that doesn't match their category

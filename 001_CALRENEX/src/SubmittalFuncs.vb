@@ -185,7 +185,7 @@ Module SubmittalFuncs
         End If
 
         ' Energy Savings check is only for Energy Savings Projects.
-        If iSubmittalLevel = 3 Then
+        If iSubmittalLevel = SubmittalLevel.SUBMIT_INSTALL Then
             sApprochType = ProjectID2ApproachType(iProjID)
             sSQL = "SELECT AppSavedKWh FROM Project WHERE ID =" & iProjID
             RS = WorkingDatabase.Execute(sSQL)
