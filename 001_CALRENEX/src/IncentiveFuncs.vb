@@ -633,7 +633,7 @@ Friend Module IncentiveFuncs
         Dim curLightingCost, curEstWeightedCost, curLightingIncentive, curTotalLightingSavingsKWH, curTotalOtherSavingsKWH As Double
         Dim iUtilLightCap As Double
 
-        curTotalLightingSavingsKWH = getTotalLighingSavingsKWH(iProjID)
+        curTotalLightingSavingsKWH = getTotalLightingSavingsKWH(iProjID)
         curTotalOtherSavingsKWH = getTotalOtherSavingsKWH(iProjID)
         iUtilLightCap = getUtilityLightingCap(iDefaultProgramType)
         If iUtilLightCap < 100.0# Then
@@ -974,7 +974,7 @@ Friend Module IncentiveFuncs
         Dim iUtilLightCap As Double
         bComprehensiveLightingRule = False
 
-        curTotalLightingSavingsKWH = getTotalLighingSavingsKWH(iProjID)
+        curTotalLightingSavingsKWH = getTotalLightingSavingsKWH(iProjID)
         curTotalOtherSavingsKWH = getTotalOtherSavingsKWH(iProjID)
 
         iUtilLightCap = getUtilityLightingCap(iDefaultProgramType)
@@ -1067,7 +1067,7 @@ Friend Module IncentiveFuncs
             ' Subtract comprehensive lighting this only good until 2004 subtraction moved there.
             ' For 2004, standard light savings are only in the comprehensive lighting measure and thus
             ' savings should not be deducted in this calculation.
-            curTotalLightingSavingsKWH = curTotalLightingSavingsKWH - getTotalLighingSavingsKWH(iProjID, True)
+            curTotalLightingSavingsKWH = curTotalLightingSavingsKWH - getTotalLightingSavingsKWH(iProjID, True)
             'Make sure we don't double take off the PAL. If all light is comprehensive get 0.
             If curTotalLightingSavingsKWH > 0 Then
                 curTotalOtherSavingsKWH = curTotalOtherSavingsKWH + curTotalLightingSavingsKWH
@@ -1093,7 +1093,7 @@ Friend Module IncentiveFuncs
     End Function
 
     'Function to return the kWh savings attributed to comprehensive lighting
-    Function getTotalLighingSavingsKWH(ByRef iProjID As Short, Optional ByVal bExcludeItemized As Boolean = False) As Double
+    Function getTotalLightingSavingsKWH(ByRef iProjID As Short, Optional ByVal bExcludeItemized As Boolean = False) As Double
 
         Dim curTotalLightingSavingsKWH As Double = 0.0#
         Dim sSQL As String

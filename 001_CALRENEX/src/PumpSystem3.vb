@@ -55,7 +55,7 @@ Friend Class PumpSystem3
                 UnbindControls()
                 m_PumpMotor = Nothing
                 If m_IsExisting Then
-                    m_PumpInfo = m_MeasureInfo.ExisitingPumps(m_PumpNum)
+                    m_PumpInfo = m_MeasureInfo.ExistingPumps(m_PumpNum)
                 Else
                     m_PumpInfo = m_MeasureInfo.ProposedPumps(m_PumpNum)
                 End If
@@ -77,7 +77,7 @@ Friend Class PumpSystem3
                 UnbindControls()
                 m_PumpMotor = Nothing
                 If m_IsExisting Then
-                    m_PumpInfo = m_MeasureInfo.ExisitingPumps(m_PumpNum)
+                    m_PumpInfo = m_MeasureInfo.ExistingPumps(m_PumpNum)
                 Else
                     m_PumpInfo = m_MeasureInfo.ProposedPumps(m_PumpNum)
                 End If
@@ -108,7 +108,7 @@ Friend Class PumpSystem3
                 UnbindControls()
                 m_PumpMotor = Nothing
                 If m_IsExisting Then
-                    m_PumpInfo = m_MeasureInfo.ExisitingPumps(m_PumpNum)
+                    m_PumpInfo = m_MeasureInfo.ExistingPumps(m_PumpNum)
                 Else
                     m_PumpInfo = m_MeasureInfo.ProposedPumps(m_PumpNum)
                 End If

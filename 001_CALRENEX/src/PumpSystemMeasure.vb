@@ -123,9 +123,9 @@ Imports ADODB
             m_BaselinePumps(Idx) = Value
         End Set
     End Property
-    Public ReadOnly Property ExisitingPumps(ByVal Idx As Integer) As PumpSystem
+    Public ReadOnly Property ExistingPumps(ByVal Idx As Integer) As PumpSystem
         Get
-            ExisitingPumps = m_BaselinePumps(Idx)
+            ExistingPumps = m_BaselinePumps(Idx)
         End Get
     End Property
 

@@ -22,7 +22,7 @@ Public Class SPCBuildingSpecifications
         m_EngageMeasureID = EngageMeasureID
 
         LoadBuildingTypes()
-        LoadVinatge()
+        LoadVintage()
         LoadHVACTypes()
 
     End Sub
@@ -101,7 +101,7 @@ Public Class SPCBuildingSpecifications
         ' Refilling the list alone never calls it.
         Me.AllowedBuildingTypes = m_Stage.ListBuildingType.AllowedDataValuesList
     End Sub
-    Private Sub LoadVinatge()
+    Private Sub LoadVintage()
         With MyBase.m_Stage.ListVintage.AllowedDataValuesList
 
             .Clear()

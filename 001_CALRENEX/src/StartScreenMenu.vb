@@ -127,7 +127,7 @@ Public Class StartScreenMenu
 
         ' Commit must come before SaveGlobalVars, or the old values are saved. Only OK commits, so
         ' Cancel discards every change made in this dialog.
-        CommmitSettingsToGlobalVars()
+        CommitSettingsToGlobalVars()
         GlobalVars.SaveGlobalVars()
 
         ' if we are in "Restart mode" then close now but tell the
@@ -156,7 +156,7 @@ Public Class StartScreenMenu
     ''' <summary>
     ''' copy the current local kosher settings into the global state.
     ''' </summary>
-    Private Sub CommmitSettingsToGlobalVars()
+    Private Sub CommitSettingsToGlobalVars()
         GlobalVars.bRestarting = m_GV_bRestarting
         GlobalVars.bDoNotAskStartupQuestions = m_GV_bDoNotAskStartupQuestions
         GlobalVars.iDefaultUtility = m_GV_iDefaultUtility

@@ -114,7 +114,7 @@ Module SubmittalFuncs
         Dim bProjOK As Boolean = True
         Dim dblInstallKWh As Double
         Dim dblApplicationKWh As Double
-        Dim sApprochType As Approach
+        Dim eApproachType As Approach
         Dim sSQL As String
         Dim sUtility As String
 
@@ -186,7 +186,7 @@ Module SubmittalFuncs
 
         ' Energy Savings check is only for Energy Savings Projects.
         If iSubmittalLevel = SubmittalLevel.SUBMIT_INSTALL Then
-            sApprochType = ProjectID2ApproachType(iProjID)
+            eApproachType = ProjectID2ApproachType(iProjID)
             sSQL = "SELECT AppSavedKWh FROM Project WHERE ID =" & iProjID
             RS = WorkingDatabase.Execute(sSQL)
 
@@ -210,7 +210,7 @@ Module SubmittalFuncs
                     bProjOK = False
                     GoTo Exit_Function
                 End If
-            ElseIf dblInstallKWh > dblApplicationKWh * 1.1 And sApprochType = Approach.APPROACH_MEASURED Then
+            ElseIf dblInstallKWh > dblApplicationKWh * 1.1 And eApproachType = Approach.APPROACH_MEASURED Then
                 ' BELRAVEL_PEAK_LIGHTING applications are exempt from the upper limits but not from the
                 ' 70% floor.
                 If iApplicationType <> ApplicationType.BELRAVEL_PEAK_LIGHTING Then
@@ -219,7 +219,7 @@ Module SubmittalFuncs
                         GoTo Exit_Function
                     End If
                 End If
-            ElseIf dblInstallKWh > dblApplicationKWh And sApprochType = Approach.APPROACH_CALCULATED Then
+            ElseIf dblInstallKWh > dblApplicationKWh And eApproachType = Approach.APPROACH_CALCULATED Then
                 If iApplicationType <> ApplicationType.BELRAVEL_PEAK_LIGHTING Then
                     If MsgBox("Energy Savings(KWh) for the installation submittal are higher than the Application submittal.  The program limits the savings to 100% of the Energy Usage(KWh) referred to in the Application submittal." & vbCrLf & vbCrLf & "Do you want to continue?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "CALRENEX") = MsgBoxResult.No Then
                         bProjOK = False

@@ -23,7 +23,7 @@ Module Utils
 	Private Const GWL_HWNDPARENT As Short = (-8)
 
 	Private Declare Function SetWindowLong Lib "user32"  Alias "SetWindowLongA"(ByVal hwnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
-	Private Declare Function apiDiskFreeSpace Lib "kernel32"  Alias "GetDiskFreeSpaceA"(ByVal lpRootPathName As String, ByRef lpSectorsPerCluster As Integer, ByRef lpBytesPerSector As Integer, ByRef lpNumberOfFreeClusters As Integer, ByRef lpTtoalNumberOfClusters As Integer) As Integer
+	Private Declare Function apiDiskFreeSpace Lib "kernel32"  Alias "GetDiskFreeSpaceA"(ByVal lpRootPathName As String, ByRef lpSectorsPerCluster As Integer, ByRef lpBytesPerSector As Integer, ByRef lpNumberOfFreeClusters As Integer, ByRef lpTotalNumberOfClusters As Integer) As Integer
 	''' <summary>
 	''' Compared directly with getDiskSpaceRemaining, so both must stay in the same unit.
 	''' </summary>
@@ -56,14 +56,14 @@ Module Utils
 
     Public Function getDiskSpaceRemaining(ByVal sDriveChar As String) As Double
         Dim sDrive As String
-        Dim lpTtoalNumberOfClusters, lpSectorsPerCluster, lpBytesPerSector, lpNumberOfFreeClusters As Integer
+        Dim lpTotalNumberOfClusters, lpSectorsPerCluster, lpBytesPerSector, lpNumberOfFreeClusters As Integer
         Dim spaceMB, spaceKB As Double
 
         sDrive = sDriveChar & ":\"
 
         ' Free space is free clusters × sectors per cluster × bytes per sector / 1024. For
         ' example, 1,000 clusters of 8 × 512 bytes gives 4,000. A failed call returns 0.
-        If apiDiskFreeSpace(sDrive, lpSectorsPerCluster, lpBytesPerSector, lpNumberOfFreeClusters, lpTtoalNumberOfClusters) Then
+        If apiDiskFreeSpace(sDrive, lpSectorsPerCluster, lpBytesPerSector, lpNumberOfFreeClusters, lpTotalNumberOfClusters) Then
             spaceKB = lpNumberOfFreeClusters / 1024
             spaceMB = lpSectorsPerCluster * lpBytesPerSector * spaceKB
         End If
@@ -2916,16 +2916,16 @@ Except:
         '   Simple Payback (years) = (cost - (incentive - cost adjustments))/annual savings * 0.3
 
         Dim projectID As Integer
-        Dim electricitRate As Double
+        Dim electricityRate As Double
 
         projectID = LookupIntegerField("ProjectID", "ProjectMeasure", "MeasureID=" & CStr(measureID))
-        electricitRate = getElectricRate(projectID)
+        electricityRate = getElectricRate(projectID)
 
         ' A measure without SavedKWh counts as 1 kWh. Only electric savings, priced at the
         ' project's electric rate, are used.
         Dim savingsInKwh As Double = LookupFloatField("SavedKWh", "Measure", "ID=" & CStr(measureID), 1.0)
 
-        Dim annualKWhSavings As Double = savingsInKwh * electricitRate
+        Dim annualKWhSavings As Double = savingsInKwh * electricityRate
 
         Dim incentive As Double = getMeasureIncentive(measureID)
         Dim costAdjustments As Double = getMeasureCostAdjustment(measureID, False)
