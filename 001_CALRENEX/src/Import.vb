@@ -1273,7 +1273,7 @@ ExitFalse:
         Dim iMeasType As GlobalVars.MeasureType
         Dim iBuildID As Short
         Dim rsMeasure As ADODB.Recordset
-        Dim iuseID As Integer
+        Dim iUtilityID As Integer
         Dim iGroupID As Integer
 
         ' The measure row is always overwritten, whatever bOverwrite says. Only the detail tables
@@ -1283,8 +1283,8 @@ ExitFalse:
         'Set the ProgramTypeID to the Utility Company
         If LookupIntegerField("ProgramTypeID", "Measure", "ID=" & CStr(NewMeasureID), -1, ExpConn) < 1 Then
             ' A ProgramTypeID below 1 is filled from the measure's UtilityID.
-            iuseID = LookupIntegerField("UtilityID", "Measure", "ID=" & CStr(NewMeasureID), -1, ExpConn)
-            SetIntegerField("ProgramTypeID", "Measure", "ID=" & CStr(NewMeasureID), iuseID, ExpConn)
+            iUtilityID = LookupIntegerField("UtilityID", "Measure", "ID=" & CStr(NewMeasureID), -1, ExpConn)
+            SetIntegerField("ProgramTypeID", "Measure", "ID=" & CStr(NewMeasureID), iUtilityID, ExpConn)
         End If
 
         'Get the Calc method and measure type of the original measure
