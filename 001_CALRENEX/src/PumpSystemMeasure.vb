@@ -1190,8 +1190,8 @@ Imports ADODB
 
         Dim ioperMode As Integer
         Dim dHourSum As Double
-        Dim dKWUsed As Double
         Dim dHoursUsed As Double
+        Dim dKWUsed As Double
         KWTotal = OnOffControlKW(pump)
         ' CInt rounds to the nearest whole hour, with halves going to the even number.
         dTotalCombinedHours = CInt(OnOffControlHours(pump))
@@ -1220,20 +1220,20 @@ Imports ADODB
                 ' Each on-peak mode repeats the goal seek inside OnOffControlHoursMode with the
                 ' same pump, so the on/off flow is solved several times per pump and each solve
                 ' adds debug lines.
-                dKWUsed = OnOffControlHoursMode(pump, OperModes(ioperMode))
+                dHoursUsed = OnOffControlHoursMode(pump, OperModes(ioperMode))
                 ' Peak kW for on/off control is the running kW scaled by the share of scheduled
-                ' on-peak time the pump actually runs. dKWUsed is the mode's run hours from pumped
+                ' on-peak time the pump actually runs. dHoursUsed is the mode's run hours from pumped
                 ' gallons, and dHourSum is the sum of HoursPerYear over all on-peak modes.
                 ' Example: 20 kW, with 600 run hours against 1000 scheduled on-peak hours, gives
-                ' 20 × 600 / 1000 = 12 kW. Despite its name, dHoursUsed holds kW.
-                dHoursUsed = dHoursUsed + (KWTotal * (dKWUsed / dHourSum))
+                ' 20 × 600 / 1000 = 12 kW.
+                dKWUsed = dKWUsed + (KWTotal * (dHoursUsed / dHourSum))
             End If
         Next
 
         If isBaseline Then
-            ' This gate uses the on-peak hour sum, while the value stored is dHoursUsed.
+            ' This gate uses the on-peak hour sum, while the value stored is dKWUsed.
             If dKWAvgPeakDay > 0 Then
-                Results.dBaselineKW = dHoursUsed
+                Results.dBaselineKW = dKWUsed
             Else
                 Results.dBaselineKW = 0.0#
             End If
@@ -1243,7 +1243,7 @@ Imports ADODB
         Else
             'Calculate the KWPeak
             If dKWAvgPeakDay > 0 Then
-                Results.dProposedKW = dHoursUsed
+                Results.dProposedKW = dKWUsed
             Else
                 Results.dProposedKW = 0.0#
             End If

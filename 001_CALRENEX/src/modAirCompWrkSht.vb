@@ -104,7 +104,7 @@ Module modAirCompWrkSht
         Dim Y1 As Single
         Dim c2 As Object
         Dim c3 As Object
-        Dim fAnnKW As Single
+        Dim fAnnKWh As Single
         Dim SysEff As Single
         Dim fPartLoadFlow As Single
         Dim Exp2 As Object
@@ -141,7 +141,7 @@ Module modAirCompWrkSht
             c3 = (0.746 * (c2 * fPartLoadFlow / 100)) / (SysEff / 100)
 
             'Annual kWh
-            fAnnKW = c3 * fOpHours
+            fAnnKWh = c3 * fOpHours
         End If
 
         ' When the operating pressure is not above 0, the Object values are still Nothing and are
@@ -151,7 +151,7 @@ Module modAirCompWrkSht
         Res.fPLBHP100 = c2
         Res.fPLFlow = fPartLoadFlow
         Res.fKW = c3
-        Res.fAnnKWh = fAnnKW
+        Res.fAnnKWh = fAnnKWh
 
     End Sub
 
@@ -166,7 +166,7 @@ Module modAirCompWrkSht
         Dim fFLBHP100 As Single
         Dim fFLCorrBHP As Object
         Dim fPLBHP100 As Object
-        Dim fAnnKW As Object
+        Dim fKW As Object
         Dim fPLFlow As Single
         Dim fAnnKWh As Single
         Dim K As Object = 1.395
@@ -197,21 +197,20 @@ Module modAirCompWrkSht
 
             '5. kW
             If CurData.fMotorNomEffcy > 0 Then
-                ' Despite its name, fAnnKW holds kW, and it is stored in Res.fKW.
-                fAnnKW = 0.746 * (fPLBHP100 * fPLFlow / 100) / (CurData.fMotorNomEffcy / 100)
+                fKW = 0.746 * (fPLBHP100 * fPLFlow / 100) / (CurData.fMotorNomEffcy / 100)
             Else
-                fAnnKW = 0
+                fKW = 0
             End If
 
             '6. Ann_kWh
-            fAnnKWh = fAnnKW * fOpHours
+            fAnnKWh = fKW * fOpHours
         End If
 
         Res.fFLBHP100 = fFLBHP100
         Res.fFLCorrBHP = CSng(fFLCorrBHP)
         Res.fPLBHP100 = CSng(fPLBHP100)
         Res.fPLFlow = fPLFlow
-        Res.fKW = CSng(fAnnKW)
+        Res.fKW = CSng(fKW)
         Res.fAnnKWh = fAnnKWh
 
     End Sub
