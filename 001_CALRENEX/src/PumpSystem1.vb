@@ -55,7 +55,7 @@ Friend Class PumpSystem1
         ' Fill the weather zone list.
         Utils.LoadComboBoxItems(cmbCity, "Name", "WeatherZone", "ORDER BY ID")
 
-        SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(37), "Sheet 1")
+        SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(MeasureType.TYPE_PUMPING_SYSTEM), "Sheet 1")
         lblSiteName.Text = DatabaseFuncs.LookupStringField("Name", "Site", "ID=" & iCurSiteID, "", Nothing)
         lblMeasureName.Text = DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & iCurMeasureID, "", Nothing)
 

@@ -171,7 +171,7 @@ Partial Class PumpSystem2
         Else
             iCurPage = 7
         End If
-        SetFormHeader(Me, MeasureTypeIDToStr(37), "Sheet " & iCurPage)
+        SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_PUMPING_SYSTEM), "Sheet " & iCurPage)
         lblSiteName.Text = LookupStringField("Name", "Site", "ID=" & iCurSiteID, "", Nothing)
         lblMeasureName.Text = LookupStringField("Name", "Measure", "ID=" & iCurMeasureID, "", Nothing)
 

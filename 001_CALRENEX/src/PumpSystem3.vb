@@ -145,7 +145,7 @@ Friend Class PumpSystem3
         Else
             SheetNumber = 8
         End If
-        SetFormHeader(Me, MeasureTypeIDToStr(37), "Sheet " & SheetNumber)
+        SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_PUMPING_SYSTEM), "Sheet " & SheetNumber)
         LoadData()
 
         bModifiedInit = False

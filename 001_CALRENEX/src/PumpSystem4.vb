@@ -192,7 +192,7 @@ Friend Class PumpSystem4
         iCurMeasureID = iMeasID
         'Save this for future reference
         iInstType = LookupMeasureInstallType(iCurMeasureID)
-        Call SetFormHeader(Me, MeasureTypeIDToStr(37), "Sheet 4")
+        Call SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_PUMPING_SYSTEM), "Sheet 4")
         lblSiteName.Text = LookupStringField("Name", "Site", "ID=" & CStr(iCurSiteID), "", Nothing)
         lblMeasureName.Text = LookupStringField("Name", "Measure", "ID=" & CStr(iCurMeasureID), "", Nothing)
         Me.Visible = True

@@ -58,7 +58,7 @@ Friend Class PumpSystem5
         iCurSiteID = iSiteID
         iCurMeasureID = iMeasID
 
-        Call SetFormHeader(Me, MeasureTypeIDToStr(37), "Sheet 5")
+        Call SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_PUMPING_SYSTEM), "Sheet 5")
 
         lblSiteName.Text = LookupStringField("Name", "Site", "ID=" & iCurSiteID, "", Nothing)
         lblMeasureName.Text = LookupStringField("Name", "Measure", "ID=" & iCurMeasureID, "", Nothing)

@@ -82,7 +82,7 @@ Partial Friend Class PumpSystem6
         iInstType = DatabaseFuncs.LookupMeasureInstallType(iCurMeasureID)
 
         'Initialize display
-        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(37), "Sheet 6")
+        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(MeasureType.TYPE_PUMPING_SYSTEM), "Sheet 6")
         lblSiteName.Text = DatabaseFuncs.LookupStringField("Name", "Site", "ID=" & iCurSiteID, "", Nothing)
         lblMeasureName.Text = DatabaseFuncs.LookupStringField("Name", "Measure", "ID=" & iCurMeasureID, "", Nothing)
 
