@@ -127,7 +127,7 @@ Public Class LowSHGCWindows2
 
         iInstType = LookupMeasureInstallType(iCurMeasureID)
         fKWhIncentRate = getMeasureIncentiveRate(iCurMeasureID)
-        fThermIncentRate = getMeasureTypeIncentiveRate(4)
+        fThermIncentRate = getMeasureTypeIncentiveRate(GlobalVars.MeasureType.TYPE_BOILER)
 
         '1)determine # of sheets
         iNumSheets = SheetsPerMeasure(LookupMeasureType(iCurMeasureID), GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
