@@ -195,47 +195,47 @@ Public Class SteamTrap1
     gridSummary.set_TextMatrix(iRow, 2, d.Location)
     ' -32768 marks a numeric field with no value. Such a cell stays blank instead of showing the
     ' marker, and every check below follows the same rule.
-    If d.NumOfTraps <> -32768 Then
+    If d.NumOfTraps <> EMPTY_INT Then
       gridSummary.set_TextMatrix(iRow, 3, d.NumOfTraps)
     End If
 
-    If d.SteamPressure <> -32768 Then
+    If d.SteamPressure <> EMPTY_DBL Then
       gridSummary.set_TextMatrix(iRow, 4, d.SteamPressure)
     End If
-    If d.SteamTemperature <> -32768 Then
+    If d.SteamTemperature <> EMPTY_DBL Then
       gridSummary.set_TextMatrix(iRow, 5, d.SteamTemperature)
     End If
-    If d.MakeupWaterTemperature <> -32768 Then
+    If d.MakeupWaterTemperature <> EMPTY_DBL Then
       gridSummary.set_TextMatrix(iRow, 6, d.MakeupWaterTemperature)
     End If
-    If d.SteamSysAnnOps <> -32768 Then
+    If d.SteamSysAnnOps <> EMPTY_INT Then
       gridSummary.set_TextMatrix(iRow, 7, d.SteamSysAnnOps)
     End If
-    If d.BoilerEfficiency <> -32768 Then
+    If d.BoilerEfficiency <> EMPTY_DBL Then
       ' The value is stored as a fraction and shown as a percent, so 0.82 displays as 82.
       gridSummary.set_TextMatrix(iRow, 8, d.BoilerEfficiency * 100)
     End If
-    If d.TotalRetrofitCost <> -32768 Then
+    If d.TotalRetrofitCost <> EMPTY_DBL Then
       gridSummary.set_TextMatrix(iRow, 9, d.TotalRetrofitCost)
     End If
-    If d.LineSize <> -32768 Then
+    If d.LineSize <> EMPTY_DBL Then
       gridSummary.set_TextMatrix(iRow, 10, d.LineSize)
     End If
-    If d.OrificeSize <> -32768 Then
+    If d.OrificeSize <> EMPTY_DBL Then
       gridSummary.set_TextMatrix(iRow, 11, d.OrificeSize)
     End If
 
     ' A stored value of 0 shows YES and any other value shows NO.
     gridSummary.set_TextMatrix(iRow, 12, IIf(d.CondensateRecovered = 0, "YES", "NO"))
 
-    If d.LeakageRate <> -32768 Then
+    If d.LeakageRate <> EMPTY_DBL Then
       gridSummary.set_TextMatrix(iRow, 13, d.LeakageRate)
     End If
 
-    If d.SteamEnthalpy <> -32768 Then
+    If d.SteamEnthalpy <> EMPTY_DBL Then
       gridSummary.set_TextMatrix(iRow, 14, d.SteamEnthalpy)
     End If
-    If d.MakeupWaterEnthalpy <> -32768 Then
+    If d.MakeupWaterEnthalpy <> EMPTY_DBL Then
       gridSummary.set_TextMatrix(iRow, 15, d.MakeupWaterEnthalpy)
     End If
 

@@ -80,21 +80,21 @@ Public Class SteamTrap2
             locationTextBox.Text = .Location
             ' -32768 marks a value that was never entered, and such a value is shown as an empty
             ' box.
-            numOfTrapsTextBox.Text = IIf(.NumOfTraps = -32768, "", .NumOfTraps)
-            retrofitCostTextBox.Text = IIf(.TotalRetrofitCost = -32768, "", .TotalRetrofitCost)
-            steamPressureTextBox.Text = IIf(.SteamPressure = -32768, "", (.SteamPressure - 14.7))
-            steamTempTextBox.Text = IIf(.SteamTemperature = -32768, "", .SteamTemperature)
-            makeupWaterTempTextBox.Text = IIf(.MakeupWaterTemperature = -32768, "", .MakeupWaterTemperature)
-            boilerEfficiencyTextBox.Text = IIf(.BoilerEfficiency = -32768, "", .BoilerEfficiency * 100)
-            annualOperHoursTextBox.Text = IIf(.SteamSysAnnOps = -32768, "", .SteamSysAnnOps)
+            numOfTrapsTextBox.Text = IIf(.NumOfTraps = EMPTY_INT, "", .NumOfTraps)
+            retrofitCostTextBox.Text = IIf(.TotalRetrofitCost = EMPTY_DBL, "", .TotalRetrofitCost)
+            steamPressureTextBox.Text = IIf(.SteamPressure = EMPTY_DBL, "", (.SteamPressure - 14.7))
+            steamTempTextBox.Text = IIf(.SteamTemperature = EMPTY_DBL, "", .SteamTemperature)
+            makeupWaterTempTextBox.Text = IIf(.MakeupWaterTemperature = EMPTY_DBL, "", .MakeupWaterTemperature)
+            boilerEfficiencyTextBox.Text = IIf(.BoilerEfficiency = EMPTY_DBL, "", .BoilerEfficiency * 100)
+            annualOperHoursTextBox.Text = IIf(.SteamSysAnnOps = EMPTY_INT, "", .SteamSysAnnOps)
             steamPropertyComboBox.SelectedIndex = .SteamPropertyEntryMethod
-            steamEnthalpyTextBox.Text = IIf(.SteamEnthalpy = -32768, "", .SteamEnthalpy)
-            waterEnthalpyTextBox.Text = IIf(.MakeupWaterEnthalpy = -32768, "", .MakeupWaterEnthalpy)
+            steamEnthalpyTextBox.Text = IIf(.SteamEnthalpy = EMPTY_DBL, "", .SteamEnthalpy)
+            waterEnthalpyTextBox.Text = IIf(.MakeupWaterEnthalpy = EMPTY_DBL, "", .MakeupWaterEnthalpy)
             manufacturerTextBox.Text = .Manufacturer
             modelTextBox.Text = .Model
-            lineSizeTextBox.Text = IIf(.LineSize = -32768, "", .LineSize)
-            orificeSizeTextBox.Text = IIf(.OrificeSize = -32768, "", .OrificeSize)
-            leakageRateTextBox.Text = IIf(.LeakageRate = -32768, "", .LeakageRate)
+            lineSizeTextBox.Text = IIf(.LineSize = EMPTY_DBL, "", .LineSize)
+            orificeSizeTextBox.Text = IIf(.OrificeSize = EMPTY_DBL, "", .OrificeSize)
+            leakageRateTextBox.Text = IIf(.LeakageRate = EMPTY_DBL, "", .LeakageRate)
             condensateComboBox.SelectedIndex = .CondensateRecovered
             surveySourceTextBox.Text = .SurveySource
             surveyDateTextBox.Text = .SurveyDate
@@ -118,7 +118,7 @@ Public Class SteamTrap2
             Else
                 ' Steam temperature is the one optional number that is reset to -32768 when blank,
                 ' so the item records that saturation temperature should be used.
-                .SteamTemperature = -32768
+                .SteamTemperature = EMPTY_DBL
             End If
             If VB.Trim(makeupWaterTempTextBox.Text) <> "" Then .MakeupWaterTemperature = Utils.SafeCDbl(makeupWaterTempTextBox.Text)
             ' Efficiency is entered as a percent but stored as a fraction, so 85 becomes 0.85;
