@@ -565,32 +565,28 @@ Friend Module IncentiveFuncs
     Function getElectricRate(ByRef iProjID As Short) As Double
         Dim sSQL As String
         Dim RecordSet As ADODB.Recordset
-        Dim curTemp, curTemp_Renamed As Double
+        Dim curTemp As Double
 
         sSQL = "SELECT UtilityRate FROM Project WHERE ID =" & iProjID
         RecordSet = WorkingDatabase.Execute(sSQL)
         If Not RecordSet.EOF Then curTemp = SafeCDbl(RecordSet.Fields("UtilityRate"))
         RecordSet.Close()
 
-        curTemp_Renamed = curTemp
-
-        getElectricRate = curTemp_Renamed
+        getElectricRate = curTemp
 
     End Function
 
     Function getPaybackPeriod(ByRef iMeasID As Short) As Double
         Dim sSQL As String
         Dim RecordSet As ADODB.Recordset
-        Dim curTemp, curTemp_Renamed As Double
+        Dim curTemp As Double
 
         sSQL = "SELECT PaybackPeriod FROM Measure WHERE ID =" & iMeasID
         RecordSet = WorkingDatabase.Execute(sSQL)
         If Not RecordSet.EOF Then curTemp = SafeCDbl(RecordSet.Fields("PaybackPeriod"))
         RecordSet.Close()
 
-        curTemp_Renamed = curTemp
-
-        getPaybackPeriod = curTemp_Renamed
+        getPaybackPeriod = curTemp
 
     End Function
 
@@ -607,7 +603,6 @@ Friend Module IncentiveFuncs
     End Function
 
     Function getDispatchableDemandAdjustment(ByRef iProjID As Short) As Double
-        Dim curAdj As Double
         Dim curTemp As Double = 0.0#
         Dim curTotalTemp As Double = 0.0#
         Dim sSQL As String = "SELECT (mdr.Incentive - mdr.DREquipmentCost) As Adjustment FROM Project p, Measure AS m, ProjectMeasure AS pm, MeasureDemandReduction AS mdr " & _
@@ -622,9 +617,7 @@ Friend Module IncentiveFuncs
             RecordSet.MoveNext()
         Loop
         RecordSet.Close()
-        curAdj = curTotalTemp
-
-        getDispatchableDemandAdjustment = curAdj
+        getDispatchableDemandAdjustment = curTotalTemp
     End Function
 
     Function getComprehensiveAdjustment(ByRef iProjID As Short) As Double
@@ -1342,7 +1335,6 @@ Friend Module IncentiveFuncs
 
     ' Code below is related to cost cap calculations for individual measures.
     Public Function getMeasureDispatchableDemandAdjustment(ByRef iMeasID As Short) As Double
-        Dim curAdj As Double
         Dim curTemp As Double = 0.0#
         Dim curTotalTemp As Double = 0.0#
         Dim sSQL As String = "SELECT (mdr.Incentive - mdr.DREquipmentCost) As Adjustment FROM " & _
@@ -1356,9 +1348,7 @@ Friend Module IncentiveFuncs
             If curTemp > 0.0# Then curTotalTemp = curTemp
         End If
         RecordSet.Close()
-        curAdj = curTotalTemp
-
-        getMeasureDispatchableDemandAdjustment = curAdj
+        getMeasureDispatchableDemandAdjustment = curTotalTemp
     End Function
 
 

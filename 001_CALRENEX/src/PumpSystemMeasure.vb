@@ -508,14 +508,11 @@ Imports ADODB
         ' parsed by CDate under the current culture. If the result is not a valid date, CDate
         ' throws.
         Dim arrPieces() As String
-        Dim dtStart As Date
 
         Dim DH As Object
         DH = DatabaseFuncs.GetDemandHours(CShort(iZone))
         arrPieces = DH.Split(" "c)
-        dtStart = CDate(arrPieces(0) & "/2012")
-
-        getStartDate = dtStart
+        getStartDate = CDate(arrPieces(0) & "/2012")
     End Function
 
 

@@ -309,7 +309,6 @@ Partial Module ReportFuncs
         Dim SQLStr As String
         Dim rs As Recordset
         Dim dStr As String
-        Dim dAfter As String
         Dim sDate As String
         Dim eDate As String
 
@@ -330,9 +329,7 @@ Partial Module ReportFuncs
         sDate = CStr(DatePart("m", myDate, FirstDayOfWeek.Monday)) & "/" & CStr(DatePart("d", myDate, FirstDayOfWeek.Monday)) & " to "
         eDate = sDate & CStr(DateAdd("d", 2, myDate))
 
-        dAfter = eDate
-
-        GetDeerDates = dAfter
+        GetDeerDates = eDate
 
     End Function
 

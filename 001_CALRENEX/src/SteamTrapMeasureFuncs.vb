@@ -182,13 +182,10 @@ Module SteamTrapMeasureFuncs
         End Function
         Public Function EnergyIncentiveAmount(ByRef iMeasID As Short) As Double
             Dim dblIncentiveRate As Double
-            Dim dblIncentiveAmount As Double
 
             ' iMeasID only selects the rate. Savings always come from this item's own fields.
             dblIncentiveRate = getMeasureIncentiveRate(iMeasID)
-            dblIncentiveAmount = dblIncentiveRate * ThermsSavings()
-
-            EnergyIncentiveAmount = dblIncentiveAmount
+            EnergyIncentiveAmount = dblIncentiveRate * ThermsSavings()
         End Function
         Public Function LeakageRateBasedManufOrificeSize() As Double
             Dim dblTemperature As Double

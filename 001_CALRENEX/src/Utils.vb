@@ -2112,9 +2112,7 @@ Except:
 	End Function
 	
 	Public Function ProgramSubmittalAddress() As String
-		Dim sReturn As String
-        sReturn = "<b>Example Utility Company<br> Business Incentives and Services<br> P.O. Box 100<br> Exampletown, CA 90000<br> Fax: 555-555-0100<br><br> Questions? 555-555-0199</b>"
-		ProgramSubmittalAddress = sReturn
+        ProgramSubmittalAddress = "<b>Example Utility Company<br> Business Incentives and Services<br> P.O. Box 100<br> Exampletown, CA 90000<br> Fax: 555-555-0100<br><br> Questions? 555-555-0199</b>"
 	End Function
 
     Public Sub LoadStateList(ByRef ctrl As System.Windows.Forms.ComboBox)
