@@ -48,7 +48,7 @@ Public Class frmAppEmail
 	
 	Private Sub frmAppEmail_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
-        Utils2.SetFormColors(CType(Me, System.Windows.Forms.Control))
+        Utils2.SetFormColors(Me)
         Utils.PositionForm(Me, True)
         ' Only the body is cleared on each load; To and Subject keep their text.
         txtBody.Text = ""

@@ -69,7 +69,7 @@ Friend Class frmDCV1
         ' In step mode an Ok answer moves straight on to sheet 2, which runs the same checks and
         ' save as the Next button.
         If iEntryMode = DataEntryMode.MODE_STEP Then
-            If ProcessStepByStep(CType(Me, Form)) = MsgBoxResult.Ok Then
+            If ProcessStepByStep(Me) = MsgBoxResult.Ok Then
                 Call cmdNextPage_Click(Me, New System.EventArgs())
             End If
         End If
@@ -78,9 +78,9 @@ Friend Class frmDCV1
 
     Private Sub frmDCV1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
-        Call SetFormColors(CType(Me, Control))
-        Call PositionForm(CType(Me, Form), False)
-        Call SetToolTips(CType(Me, Form))
+        Call SetFormColors(Me)
+        Call PositionForm(Me, False)
+        Call SetToolTips(Me)
 
         ' City is saved as its list position + 1, so the list order decides which stored number
         ' means which city.
@@ -129,7 +129,7 @@ Friend Class frmDCV1
     Private Sub SaveData()
 
         ' The missing-data flag is recorded on every save, whether or not fields are missing.
-        If GetMissingFields(CType(Me, Form)) <> "" Then
+        If GetMissingFields(Me) <> "" Then
             Call SetMissingData(Me.Name, iCurMeasureID, FormType.FORM_MEASURE, True)
         Else
             Call SetMissingData(Me.Name, iCurMeasureID, FormType.FORM_MEASURE, False)
@@ -148,11 +148,11 @@ Friend Class frmDCV1
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.BackClicked
         ' Back does not save; a False from ExitMeasure cancels the navigation entirely.
-        If Not ExitMeasure(CType(Me, Form)) Then
+        If Not ExitMeasure(Me) Then
             Exit Sub
         End If
-        Call SavePosition(CType(Me, Form), False)
-        Call GotoPrevPage(CType(Me, Form))
+        Call SavePosition(Me, False)
+        Call GotoPrevPage(Me)
         ' Only the preliminary and application levels reopen the measure data sheet; the other
         ' levels stop after GotoPrevPage.
         Select Case iSubmitLevel
@@ -166,13 +166,13 @@ Friend Class frmDCV1
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.HelpClicked
-        Call HandleHelpButton(CType(Me, Form), "")
+        Call HandleHelpButton(Me, "")
     End Sub
 
     Private Sub cmdMainPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.HomeClicked
         Call SaveData()
-        Call SavePosition(CType(Me, Form), False)
-        Call GotoMainPage(CType(Me, Form))
+        Call SavePosition(Me, False)
+        Call GotoMainPage(Me)
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.FinishClicked
@@ -189,11 +189,11 @@ Friend Class frmDCV1
     End Sub
 
     Private Sub frmDCV1_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
-        Call PositionForm(CType(Me, Form), False)
+        Call PositionForm(Me, False)
     End Sub
 
     Private Sub Form_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        Call SavePosition(CType(Me, Form), False)
+        Call SavePosition(Me, False)
     End Sub
 
     Private Sub RebindControls()
@@ -318,20 +318,20 @@ Friend Class frmDCV1
     Private Sub cmdNextPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpcNavBar1.NextClicked
 
         ' Nothing is saved and the sheet stays open unless the required fields pass.
-        If Not CheckRequired(CType(Me, Form)) Then
+        If Not CheckRequired(Me) Then
             Exit Sub
         End If
 
         Call SaveData()
 
-        Call SavePosition(CType(Me, Form), False)
+        Call SavePosition(Me, False)
 
         ' The second sheet must receive the measure before DoFormDisplay runs, because that call
         ' displays it.
         frmDCV2.DefInstance.DCVMeas = m_DCVMeasure
 
         Call frmDCV2.DefInstance.Show()
-        Call PushForm(CType(Me, Form))
+        Call PushForm(Me)
         ' Gives the second sheet the form to return to on Back.
         frmDCV2.DefInstance.m_PrevForm = Me
 

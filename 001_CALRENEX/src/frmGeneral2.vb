@@ -55,36 +55,36 @@ Friend Class frmGeneral2
 		
 		SaveData()
 		
-		Call Utils.SavePosition(CType(Me, System.Windows.Forms.Form), False)
-		Call FormStack.GotoPrevPage(CType(Me, System.Windows.Forms.Form))
+		Call Utils.SavePosition(Me, False)
+		Call FormStack.GotoPrevPage(Me)
 		
 	End Sub
 	
 	Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.HelpClicked
-		Call Utils.HandleHelpButton(CType(Me, System.Windows.Forms.Form), "")
+		Call Utils.HandleHelpButton(Me, "")
 	End Sub
 	
 	Private Sub cmdMainPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.HomeClicked
 		
 		SaveData()
 		
-		Call Utils.SavePosition(CType(Me, System.Windows.Forms.Form), False)
-		Call FormStack.GotoMainPage(CType(Me, System.Windows.Forms.Form))
+		Call Utils.SavePosition(Me, False)
+		Call FormStack.GotoMainPage(Me)
 		
 	End Sub
 	
 	Private Sub cmdNextPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.NextClicked
 		
 		' Next is blocked until the required fields are filled.
-		If Not Utils.CheckRequired(CType(Me, System.Windows.Forms.Form)) Then Exit Sub
+		If Not Utils.CheckRequired(Me) Then Exit Sub
 		
 		'Save inputs
 		SaveData()
 		
-		Call Utils.SavePosition(CType(Me, System.Windows.Forms.Form), False)
+		Call Utils.SavePosition(Me, False)
 		
 		frmGeneral3.DefInstance.Show()
-		Call FormStack.PushForm(CType(Me, System.Windows.Forms.Form))
+		Call FormStack.PushForm(Me)
 		Me.Visible = False
 		frmGeneral3.DefInstance.DoFormDisplay(iCurProjID, iCurSponID, iCurSiteID, iCurMeasureID)
 		
@@ -151,18 +151,18 @@ Friend Class frmGeneral2
 	End Sub
 	
 	Private Sub frmGeneral2_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
-		Call Utils.PositionForm(CType(Me, System.Windows.Forms.Form), False)
+		Call Utils.PositionForm(Me, False)
 	End Sub
 	
 	Private Sub Form_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-		Call Utils.SavePosition(CType(Me, System.Windows.Forms.Form), False)
+		Call Utils.SavePosition(Me, False)
 	End Sub
 	
 	Private Sub frmGeneral2_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		Call Utils2.SetFormColors(CType(Me, System.Windows.Forms.Control))
-		Call Utils.PositionForm(CType(Me, System.Windows.Forms.Form), False)
-		Call FormStack.SetToolTips(CType(Me, System.Windows.Forms.Form))
+		Call Utils2.SetFormColors(Me)
+		Call Utils.PositionForm(Me, False)
+		Call FormStack.SetToolTips(Me)
 		
 	End Sub
 	
