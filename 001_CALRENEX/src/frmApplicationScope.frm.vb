@@ -396,7 +396,7 @@ SubmitErr:
 
                 ' Type 0 is shown the same as type 1, and SaveCustomerType is called only in that
                 ' case.
-                Select Case CInt(SafeCInt(rsTemp.Fields("CustomerType")))
+                Select Case SafeCInt(rsTemp.Fields("CustomerType"))
                     Case 0
                         cmbCustomerType.SelectedIndex = 1
                         SaveCustomerType()

@@ -1138,7 +1138,7 @@ SubmitErr:
         End If
         ' Only the date is stored; the time of day is dropped. The #...# form is an Access date
         ' literal.
-        dateResult = CDate(dateResult).Date
+        dateResult = dateResult.Date
         lblActualInstallDate.Text = FormatDateTime(dateResult, DateFormat.ShortDate)
         WorkingDatabase.Execute("UPDATE Project SET ActualInstallDate=#" & dateResult.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE ID=" & iProjID)
         FinalDatabase.Execute("UPDATE Project SET ActualInstallDate=#" & dateResult.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE ID=" & iProjID)

@@ -263,7 +263,7 @@ Friend Class frmLighting3
 		SC_CLOSE = &HF060
 		' Returning without calling MyBase.WndProc swallows the close when HandleQueryUnload
 		' refuses it.
-		If (m.Msg = WM_SYSCOMMAND) AndAlso (CInt(m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
+		If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If
