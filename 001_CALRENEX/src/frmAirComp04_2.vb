@@ -419,11 +419,10 @@ Friend Class frmAirComp04_2
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpcNavBar1.SaveClicked
-        Dim tempadoCon As ADODB.Connection = Nothing
         SaveData()
         ' After the working database is copied, the measure is reloaded so the controls bind to
         ' freshly loaded objects.
-        CopyFromWorkingDB(tempadoCon)
+        CopyFromWorkingDB(Nothing)
         LoadData()
     End Sub
 

@@ -464,14 +464,10 @@ Friend Class frmAirComp04_4
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpcNavBar1.SaveClicked
-        Dim TempConn As ADODB.Connection
-
         SaveData()
         ' copy the working DB back to the measure DB so that the changes are written to disk
 
-        TempConn = Nothing
-
-        DatabaseFuncs.CopyFromWorkingDB(TempConn)
+        DatabaseFuncs.CopyFromWorkingDB(Nothing)
 
         ' Reloading rebuilds the measure, table and bindings from the stored data.
         LoadData()

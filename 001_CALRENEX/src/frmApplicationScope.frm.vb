@@ -462,7 +462,6 @@ SubmitErr:
         Dim TmpNumSite As Short
         Dim TmpNumMeas As Short
         Dim Response As Boolean
-        Dim hWorkingBackup As ADODB.Connection
         If iProjectYear < 2004 Then
             TmpNumCust = cmbNumCust.SelectedIndex + 1
         Else
@@ -533,7 +532,7 @@ SubmitErr:
         If Response Then
             ' Need to back up current database here...
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-            CopyFromWorkingDB(hWorkingBackup)
+            CopyFromWorkingDB(Nothing)
             ClearWorkingDB()
             CopyToWorkingDB(sProjName, Nothing)
             Me.Cursor = System.Windows.Forms.Cursors.Default

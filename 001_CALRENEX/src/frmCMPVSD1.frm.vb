@@ -106,9 +106,8 @@ Partial Friend Class frmCMPVSD1
 	End Sub
 
 	Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
-		Dim MeasureDB2 As ADODB.Connection = Nothing
 		SaveData()
-		Call CALRENEX.DatabaseFuncs.CopyFromWorkingDB(MeasureDB2)
+		Call CALRENEX.DatabaseFuncs.CopyFromWorkingDB(Nothing)
 		' Reloading fires every change handler again, so the totals and labels are rebuilt from
 		' the stored data.
 		LoadPVSDData()

@@ -138,8 +138,7 @@ Friend Class frmCSDairyPumps1
 
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
         Call SaveData()
-        Dim Cnn As ADODB.Connection = Nothing 'DB connection not needed here, supplying a dummy one
-        CopyFromWorkingDB(Cnn)
+        CopyFromWorkingDB(Nothing)
     End Sub
 
     Private Sub frmCSDairyPumps1_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated

@@ -361,8 +361,7 @@ Friend Class frmCalcSavings2
 		gridSummary.set_TextMatrix(gridSummary.Rows - 1, 7, VB6.Format(SavingsRes.dProposedKWH, "0.00"))
         ' Total demand reduction is the difference of summed Quantity × Demand. It is not the sum
         ' of the per-row column 8 values.
-        Dim placeHolder As Double = SavingsRes.dBaselineKW - SavingsRes.dProposedKW
-		gridSummary.set_TextMatrix(gridSummary.Rows - 1, 8, VB6.Format(placeHolder, "0.00"))
+		gridSummary.set_TextMatrix(gridSummary.Rows - 1, 8, VB6.Format(SavingsRes.dBaselineKW - SavingsRes.dProposedKW, "0.00"))
 		gridSummary.set_TextMatrix(gridSummary.Rows - 1, 9, VB6.Format(SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH, "0.00"))
 		gridSummary.set_TextMatrix(gridSummary.Rows - 1, 10, VB6.Format((SavingsRes.dBaselineKWH - SavingsRes.dProposedKWH) * fIncentRate, "$0.00"))
 

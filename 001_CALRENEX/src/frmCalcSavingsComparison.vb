@@ -86,10 +86,8 @@ Friend Class frmCalcSavingsComparison
 
 
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
-        Dim TudAdoDb As ADODB.Connection
         SaveData()
-        TudAdoDb = Nothing
-        Call CopyFromWorkingDB(TudAdoDb)
+        Call CopyFromWorkingDB(Nothing)
     End Sub
 
 

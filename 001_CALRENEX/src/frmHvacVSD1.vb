@@ -127,8 +127,7 @@ Friend Class frmHvacVSD1
         'Notes:   none
         '//////////////////////////////////////////////////////////////////////
         SaveData()
-        Dim dbConn As Connection = Nothing
-        CopyFromWorkingDB(dbConn)
+        CopyFromWorkingDB(Nothing)
         ' Reloading shows the stored values, including the trimmed text fields.
         Call LoadData()
 

@@ -89,8 +89,7 @@ Friend Class frmInjMolder1
         ' CopyFromWorkingDB is called.
         SaveData()
 
-        Dim NullConnection As ADODB.Connection = Nothing
-        CopyFromWorkingDB(NullConnection)
+        CopyFromWorkingDB(Nothing)
     End Sub
 
 	Private Sub frmInjMolder1_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated

@@ -116,8 +116,7 @@ Friend Class frmInjMolder2
         ' Results are written before CopyFromWorkingDB, so the copy includes the current figures.
         SaveData()
 
-        Dim db As Connection = Nothing
-        DatabaseFuncs.CopyFromWorkingDB(db)
+        DatabaseFuncs.CopyFromWorkingDB(Nothing)
 
     End Sub
 

@@ -130,13 +130,10 @@ Friend Class frmLighting3
 	End Sub
 
 	Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
-		Dim DestDB As ADODB.Connection
-		DestDB = Nothing
-
 		' SaveData runs first so the working database holds the current results before it is
 		' copied.
 		SaveData()
-		DatabaseFuncs.CopyFromWorkingDB(DestDB)
+		DatabaseFuncs.CopyFromWorkingDB(Nothing)
 	End Sub
 
 	Public Sub DoFormDisplay(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short)
