@@ -346,7 +346,7 @@ Partial Friend Class frmLighting1
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         'WM_SYSCOMMAND with SC_CLOSE:
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And 65520) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

@@ -1513,7 +1513,7 @@ Friend Class frmLighting2
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Handles the top-right corner "x" like a Cancel button if
         ' called from the main form
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And 65520) = SC_CLOSE Then
             ' Returning without calling the base WndProc drops the close request, so the form
             ' stays open when HandleQueryUnload answers False.
             If HandleQueryUnload(Me) = False Then

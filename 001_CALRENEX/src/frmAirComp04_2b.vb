@@ -238,7 +238,7 @@ Friend Class frmAirComp04_2b
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Intercepts the window close command (WM_SYSCOMMAND with SC_CLOSE). If HandleQueryUnload
         ' returns False, the message is never passed on, so the form stays open.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not Utils.HandleQueryUnload(Me) Then
                 Return
             End If

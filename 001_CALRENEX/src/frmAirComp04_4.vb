@@ -199,7 +199,7 @@ Friend Class frmAirComp04_4
 
 
         ' Handle X out behaviour for Form.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             ' When X is clicked, WM_SYSCOMMAND. 
 
             If Not Utils.HandleQueryUnload(Me) Then

@@ -204,7 +204,7 @@ Friend Class frmAirComp04_5
   Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
     ' WM_SYSCOMMAND with SC_CLOSE is the title-bar close. If HandleQueryUnload returns False the
     ' message is dropped and the form stays open.
-    If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
+    If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
       If Not HandleQueryUnload(Me) Then
         Return
       End If

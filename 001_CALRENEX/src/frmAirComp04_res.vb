@@ -76,7 +76,7 @@ Friend Class frmAirComp04_res
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' A close from the window menu or title bar is passed on only when HandleQueryUnload
         ' allows it; otherwise the message is dropped and the form stays open.
-        If (m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060) Then ' WM_SYSCOMMAND, SC_CLOSE
+        If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             If Not Utils.HandleQueryUnload(Me) Then Return
         End If
         MyBase.WndProc(m)

@@ -230,10 +230,9 @@ Friend Class frmBuildingDef1
 	
     '75001 NEW BUILDING SCREENS
     Protected Overrides Sub WndProc(ByRef m As Message)
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, as sent by the title-bar close button or
-        ' the system menu. When HandleQueryUnload returns False the message is dropped and the
-        ' form stays open.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        ' WM_SYSCOMMAND with SC_CLOSE is sent by the title-bar close button or the system menu.
+        ' When HandleQueryUnload returns False the message is dropped and the form stays open.
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If
         MyBase.WndProc(m)

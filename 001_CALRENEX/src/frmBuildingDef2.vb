@@ -227,9 +227,8 @@ Friend Class frmBuildingDef2
 
     '----------------------------------------------------------------------------
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' 274 is WM_SYSCOMMAND and 61536 is SC_CLOSE, which come from the title-bar close button
-        ' or Alt+F4.
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536 Then
+        ' WM_SYSCOMMAND with SC_CLOSE comes from the title-bar close button or Alt+F4.
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And 65520) = SC_CLOSE Then
             ' Returning without calling the base handler cancels the close.
             If Not Utils.HandleQueryUnload(Me) Then Exit Sub
         End If

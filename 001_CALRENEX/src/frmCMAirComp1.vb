@@ -414,7 +414,7 @@ Friend Class frmCMAirComp1
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' WM_SYSCOMMAND with SC_CLOSE is the X box. Returning without calling the base cancels the
 		' close.
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload(Me) Then Exit Sub 'handles close via X box
 		End If
 		MyBase.WndProc(m)

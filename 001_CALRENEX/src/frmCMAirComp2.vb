@@ -275,9 +275,9 @@ Friend Class frmCMAirComp2
 		' * or the 'HELP' button. *
 		Const WM_SYSCOMMAND As Integer = &H112
 		
-		' &HF060 is the close command from the title bar or system menu. If HandleQueryUnload
+		' SC_CLOSE is the close command from the title bar or system menu. If HandleQueryUnload
 		' refuses, the message is dropped and the form stays open.
-		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

@@ -186,10 +186,10 @@ Friend Class frmCMMotors2a
     End Sub
 
     Protected Overrides Sub WndProc(ByRef m As Message)
-        ' 274 is WM_SYSCOMMAND and 61536 is SC_CLOSE. A close from the title bar or system menu
+        ' A close from the title bar or system menu (WM_SYSCOMMAND with SC_CLOSE)
         ' goes through HandleQueryUnload, and returning without calling the base keeps the form
         ' open.
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And 65520) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

@@ -184,7 +184,7 @@ Friend Class frmCOSensor2
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' WM_SYSCOMMAND with SC_CLOSE, sent by the title-bar close box or system menu; returning
 		' early when HandleQueryUnload is False keeps the form open.
-		If (m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060) Then
+		If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
 			If Not HandleQueryUnload(Me) Then
 				Return
 			End If

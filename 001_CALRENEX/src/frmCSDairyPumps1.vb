@@ -177,7 +177,7 @@ Friend Class frmCSDairyPumps1
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' WM_SYSCOMMAND with SC_CLOSE means the window close box was clicked. When
         ' HandleQueryUnload returns False, the message is not passed on, and the form stays open.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then 'SC_CLOSE
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

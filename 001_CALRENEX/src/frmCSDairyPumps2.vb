@@ -142,9 +142,9 @@ Friend Class frmCSDairyPumps2
 	End Sub
 	
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-		' 61536 is SC_CLOSE. If HandleQueryUnload refuses, the message is dropped and the window
+		' If HandleQueryUnload refuses a close, the message is dropped and the window
 		' stays open.
-		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And 65520) = SC_CLOSE Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

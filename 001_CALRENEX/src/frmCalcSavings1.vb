@@ -481,7 +481,7 @@ Friend Class frmCalcSavings1
         ' Only this one message and parameter pair goes through HandleQueryUnload. Returning
         ' before MyBase.WndProc drops the message, so the form stays open when HandleQueryUnload
         ' returns False.
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And 65520) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

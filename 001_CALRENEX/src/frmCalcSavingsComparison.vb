@@ -201,9 +201,9 @@ Friend Class frmCalcSavingsComparison
     End Sub
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, so this catches the close box and Alt+F4.
+        ' WM_SYSCOMMAND with SC_CLOSE catches the close box and Alt+F4.
         ' When HandleQueryUnload returns False the message is dropped and the form stays open.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

@@ -129,10 +129,10 @@ Friend Class frmCoolRoof2
 	End Sub
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' Windows sends WM_SYSCOMMAND (&H112) with SC_CLOSE (&HF060) when the title-bar close is
+        ' Windows sends WM_SYSCOMMAND with SC_CLOSE when the title-bar close is
         ' pressed. Returning without calling the base handler cancels the close when
         ' HandleQueryUnload returns False.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             If Utils.HandleQueryUnload(Me) = False Then Exit Sub
         End If
         MyBase.WndProc(m)

@@ -282,9 +282,9 @@ Friend Class frmDripIrrigation1
 	
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		
-		' &H112 with &HF060 is WM_SYSCOMMAND/SC_CLOSE, the title-bar close. Returning without
+		' WM_SYSCOMMAND with SC_CLOSE is the title-bar close. Returning without
 		' calling the base procedure keeps the form open.
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload(Me) Then Exit Sub
 		End If
 		

@@ -124,7 +124,7 @@ Friend Class frmDripIrrigation2
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' WM_SYSCOMMAND with SC_CLOSE
-        If ((m.Msg = &H112) AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060)) Then
+        If ((m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE)) Then
             ' Returning without calling the base procedure cancels the close when
             ' HandleQueryUnload says not to close.
             If Not HandleQueryUnload(Me) Then

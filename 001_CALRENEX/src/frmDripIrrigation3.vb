@@ -159,9 +159,9 @@ Friend Class frmDripIrrigation3
 	
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
-		' 274 and 61536 are the Win32 WM_SYSCOMMAND message and its SC_CLOSE command. Returning
+		' WM_SYSCOMMAND with SC_CLOSE is a window close. Returning
 		' without calling the base handler cancels the close when HandleQueryUnload refuses it.
-		If m.Msg = 274 AndAlso ((m.WParam.ToInt32 And 65520) = 61536) Then
+		If m.Msg = WM_SYSCOMMAND AndAlso ((m.WParam.ToInt32 And 65520) = SC_CLOSE) Then
 			If Not HandleQueryUnload(Me) Then
 				Return
 			End If

@@ -234,7 +234,7 @@ Friend Class frmEconoCycle1
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' When the message matches this pair, HandleQueryUnload can veto it. A vetoed message
         ' never reaches the base form, so the form stays open.
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And 65520) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If
         MyBase.WndProc(m)

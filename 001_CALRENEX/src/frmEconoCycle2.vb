@@ -128,7 +128,7 @@ Friend Class frmEconoCycle2
     End Sub
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         'Track mouse clicks on the X to close the window
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             ' A close from the title-bar X or the system menu arrives as a system close command.
             ' Returning without calling the base WndProc cancels the close.
             If Not HandleQueryUnload(Me) Then Exit Sub

@@ -169,7 +169,7 @@ Friend Class frmGeneral2
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' Intercepts WM_SYSCOMMAND with SC_CLOSE (title-bar close or system menu). If
 		' HandleQueryUnload returns False, the message is swallowed and the form stays open.
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

@@ -283,7 +283,7 @@ Friend Class frmHVACClgUnit2a
 
         ' A WM_SYSCOMMAND with SC_CLOSE means the close box was pressed. When HandleQueryUnload
         ' refuses, the message is dropped and the form stays open.
-        If ((m.Msg = &H112) AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060)) AndAlso Not HandleQueryUnload(Me) Then
+        If ((m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE)) AndAlso Not HandleQueryUnload(Me) Then
             Exit Sub
 
         End If

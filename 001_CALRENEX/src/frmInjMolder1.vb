@@ -128,9 +128,9 @@ Friend Class frmInjMolder1
 
    
 	Protected Overrides Sub WndProc(ByRef m As Message)
-		' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE. Returning without calling the base
+		' WM_SYSCOMMAND with SC_CLOSE is a window close. Returning without calling the base
 		' handler cancels the window close.
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

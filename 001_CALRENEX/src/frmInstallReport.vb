@@ -375,10 +375,8 @@ Friend Class frmInstallReport
         CType(ScaleLayout1, System.ComponentModel.ISupportInitialize).EndInit()
     End Sub
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        '//The #define for WM_SYSCOMMAND is 274
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
-            '//then we know that 61536 [hex 0xF060] int value of the
-            '//SC_CLOSE sys command was sent
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And 65520) = SC_CLOSE Then
+            '//then we know that the SC_CLOSE sys command was sent
             If HandleQueryUnload(Me) Then
                 'allow customer to completly exit application
                 MyBase.WndProc(m)

@@ -536,7 +536,7 @@ Friend Class frmLightingControl2
         ' When the message matches both values and HandleQueryUnload returns False, the message is
         ' dropped before the base window procedure sees it. All other messages pass through
         ' unchanged.
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536 AndAlso Not HandleQueryUnload(Me) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And 65520) = SC_CLOSE AndAlso Not HandleQueryUnload(Me) Then
 
         Else
             MyBase.WndProc(m)

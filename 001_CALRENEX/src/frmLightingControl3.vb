@@ -195,9 +195,9 @@ Friend Class frmLightingControl3
 	End Sub
 	
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-		' &H112 with &HF060 is a system close (title-bar X or system menu). If HandleQueryUnload
+		' WM_SYSCOMMAND with SC_CLOSE is a system close (title-bar X or system menu). If HandleQueryUnload
 		' returns False the message is dropped and the form stays open.
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload(Me) Then
 				Exit Sub
 			End If
