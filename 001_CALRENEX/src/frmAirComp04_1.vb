@@ -126,7 +126,7 @@ Friend Class frmAirComp04_1
         Else
             Me.lblNumCompressors.Text = "Number of Existing Compressors"
         End If
-        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(8), "Sheet 1")
+        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(MeasureType.TYPE_AIR_COMP), "Sheet 1")
 		
 		LoadData()
 		

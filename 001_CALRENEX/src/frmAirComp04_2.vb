@@ -135,7 +135,7 @@ Friend Class frmAirComp04_2
         Else
             form_number = 8
         End If
-        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(8), "Sheet " & CStr(form_number))
+        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(MeasureType.TYPE_AIR_COMP), "Sheet " & CStr(form_number))
 
         LoadData()
 

@@ -159,7 +159,7 @@ Friend Class frmAirComp04_2b
             iSheet = 9
         End If
 
-        SetFormHeader(Me, MeasureTypeIDToStr(8), "Sheet " & iSheet)
+        SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_AIR_COMP), "Sheet " & iSheet)
 
         LoadData()
 

@@ -130,7 +130,7 @@ Partial Friend Class frmAirComp04_3
 		End If
 		' set form title considering installation and replacement types
 		'this is sheet 4 for existing/new install; sheet 10 for replacement
-		Utils.SetFormHeader(Me, MeasureTypeIDToStr(8), "Sheet " & SheetNum)
+		Utils.SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_AIR_COMP), "Sheet " & SheetNum)
 
 		' load draft data in forms controls
 		LoadData()

@@ -95,7 +95,7 @@ Friend Class frmAirComp04_4
             pnlNewInstall.Visible = False
         End If
 
-        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(8), "Sheet 5")
+        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(MeasureType.TYPE_AIR_COMP), "Sheet 5")
 
         ' and load up any data currently present in the database
         LoadData()

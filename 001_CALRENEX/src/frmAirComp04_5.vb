@@ -141,7 +141,7 @@ Friend Class frmAirComp04_5
 		iCurSponID = iSponID
 		iCurSiteID = iSiteID
 		iCurMeasureID = iMeasID
-		SetFormHeader(Me, MeasureTypeIDToStr(8), "Sheet 6")
+		SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_AIR_COMP), "Sheet 6")
 		LoadData()
 		bModifiedInit = False
 		

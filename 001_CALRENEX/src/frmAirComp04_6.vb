@@ -93,7 +93,7 @@ Friend Class frmAirComp04_6
         End If
 		
 		' Setup the titles Header
-        Utils.SetFormHeader((Me), DatabaseFuncs.MeasureTypeIDToStr(8), "Sheet 7")
+        Utils.SetFormHeader((Me), DatabaseFuncs.MeasureTypeIDToStr(MeasureType.TYPE_AIR_COMP), "Sheet 7")
 
         Call LoadData()
 		

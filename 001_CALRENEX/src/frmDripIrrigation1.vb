@@ -69,7 +69,7 @@ Friend Class frmDripIrrigation1
 		iCurMeasureID = iMeasID
 		
 		' Set the titles at the top of the form
-		SetFormHeader(Me, MeasureTypeIDToStr(21), "Sheet 1 of " & SheetsPerMeasure(LookupMeasureType(iCurMeasureID), CalcMethod.METHOD_MEASURED_SAVINGS))
+		SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_DRIP_IRRIGATION), "Sheet 1 of " & SheetsPerMeasure(LookupMeasureType(iCurMeasureID), CalcMethod.METHOD_MEASURED_SAVINGS))
 		
 		' Load the data from the measure info record into the form
 		LoadData()

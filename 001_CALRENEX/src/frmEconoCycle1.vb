@@ -77,7 +77,7 @@ Friend Class frmEconoCycle1
 
         iTotalSheets = Utils.SheetsPerMeasure(DatabaseFuncs.LookupMeasureType(iCurMeasureID), GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)
 
-        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(9), "Sheet 1 of " & CStr(iTotalSheets))
+        Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(MeasureType.TYPE_ECONO_CYCLE), "Sheet 1 of " & CStr(iTotalSheets))
 
         LoadData()
 

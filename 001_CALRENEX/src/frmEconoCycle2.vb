@@ -76,7 +76,7 @@ Friend Class frmEconoCycle2
         End If
         PrepCommonVars(iProjID, iSponID, iSiteID, iMeasID)
 
-        SetFormHeader(Me, MeasureTypeIDToStr(9), "Sheet 3 of " & iSheets)
+        SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_ECONO_CYCLE), "Sheet 3 of " & iSheets)
 
         ' Set the caption
         lblIncentiveDesc.Text = "Incentive  (@ $" & VB6.Format(fIncentRate, "###,###,##0.00#") & " kWh/yr)"

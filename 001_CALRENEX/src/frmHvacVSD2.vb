@@ -137,7 +137,7 @@ Friend Class frmHvacVSD2
 		' count, rate and IDs it sets.
 		PrepCommonVars(iProjID, iSponID, iSiteID, iMeasID)
 		
-        SetFormHeader(Me, MeasureTypeIDToStr(3), "Sheet 3 of " & iSheets)
+        SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.MEASTYPEID_HVAC_VSD), "Sheet 3 of " & iSheets)
         ' Example: a rate of 1.5 shows as "1.50" and 0.025 as "0.025".
         lblIncentiveDesc.Text = "Incentive  (@ $" & VB6.Format(fIncentRate, "###,###,##0.00#") & " kWh/yr)"
 
