@@ -50,7 +50,7 @@ Friend Class frmInstallReport
         Dim dKW As Double
         Dim sMsg As String
         Dim iKWh, iSKWh, iTherms As Integer
-        Dim iSTherms As Double
+        Dim dTotIncentive As Double
         Dim bDEER As Boolean
         Dim bStandard As Short 'flag to indicate standard incentive structure
         Dim bMetDeadline As Boolean
@@ -112,7 +112,7 @@ Friend Class frmInstallReport
         End If
         oRec = GlobalVars.WorkingDatabase.Execute(sql)
         
-        Dim iSiteKWh As Double
+        Dim dTotal As Double
         Dim dSiteKW As Double
         Try
         Do While Not oRec.EOF
@@ -162,14 +162,14 @@ Friend Class frmInstallReport
                 sMsg = sMsg & IIf(iEnergyUse = 1, "/Therm", "/KWh")
                 grdCalc.set_TextMatrix(iNumMeas, 3, sMsg)
             End If
-            ' From here dKW holds the incentive and then the cost. iSTherms sums incentive dollars
-            ' and iSiteKWh sums measure cost, despite their names.
+            ' From here dKW holds the incentive and then the cost. dTotIncentive sums the incentives
+            ' and dTotal the measure costs.
             dKW = CDbl(oRec.Fields("Incentive").Value)
-            iSTherms = iSTherms + dKW
+            dTotIncentive = dTotIncentive + dKW
             sMsg = Format(dKW, "$###,###,##0.00")
             grdCalc.set_TextMatrix(iNumMeas, 4, sMsg)
             dKW = CDbl(oRec.Fields("Cost").Value)
-            iSiteKWh = iSiteKWh + dKW
+            dTotal = dTotal + dKW
             sMsg = Format(dKW, "$###,###,##0.00")
             grdCalc.set_TextMatrix(iNumMeas, 5, sMsg)
             ' DoEvents lets queued events run inside the loop, including Activated, which calls
@@ -198,24 +198,24 @@ Friend Class frmInstallReport
             sMsg = Format(iTherms, "###,###,##0") & " Therms, " & Format(iSKWh, "###,###,##0") & " KWh"
             grdCalc.set_TextMatrix(iNumMeas, 2, sMsg)
         End If
-        sMsg = Format(iSTherms, "$###,###,##0.00")
+        sMsg = Format(dTotIncentive, "$###,###,##0.00")
         grdCalc.set_TextMatrix(iNumMeas, 4, sMsg)
-        sMsg = Format(iSiteKWh, "$###,###,##0.00")
+        sMsg = Format(dTotal, "$###,###,##0.00")
         grdCalc.set_TextMatrix(iNumMeas, 5, sMsg)
 
-        lblIncentive.Text = Format(iSTherms, "$###,###,##0.00")
+        lblIncentive.Text = Format(dTotIncentive, "$###,###,##0.00")
         ' Project year 2001 uses the older bonus breakdown whatever the program type.
         If GlobalVars.iProjectYear = 2001 Then
             ' The adjustment is the full pre-bonus amount minus the base incentive. The total
             ' therefore equals pre-bonus plus bonus plus first-time.
-            lblIncentiveAdj.Text = Format(getFullPreBonus(iProjID, True) - iSTherms, "$###,###,##0.00")
+            lblIncentiveAdj.Text = Format(getFullPreBonus(iProjID, True) - dTotIncentive, "$###,###,##0.00")
             lblBonus.Text = Format(getPeakBonus(iProjID, True), "$###,###,##0.00")
             lblFirstTime.Text = Format(getFTCustomerBonus(iProjID, True), "$###,###,##0.00")
             ' The total is summed from the label text after formatting, so it uses the
             ' cent-rounded values shown. For example, 100.004 and 0.004 display as $100.00 and
             ' $0.00, and the total is $100.00.
-            iSiteKWh = iSTherms + CDbl(lblIncentiveAdj.Text) + CDbl(lblBonus.Text) + CDbl(lblFirstTime.Text)
-            lblTotal.Text = Format(iSiteKWh, "$###,###,##0.00")
+            dTotal = dTotIncentive + CDbl(lblIncentiveAdj.Text) + CDbl(lblBonus.Text) + CDbl(lblFirstTime.Text)
+            lblTotal.Text = Format(dTotal, "$###,###,##0.00")
         Else
             If Not bStandard Then
                 If bMetDeadline Then
