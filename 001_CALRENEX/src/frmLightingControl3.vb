@@ -210,7 +210,7 @@ Friend Class frmLightingControl3
 		Dim dRatio, tKW As Double
 		Dim i As Short
 		Dim ActHoursE(2) As Double
-		Dim tKWhE(2), tHours(2) As Double
+		Dim tSumKW(2), tKWh(2) As Double
 		Dim tIKW, tIKWh, tITherms, dPrevKW, dPrevKWh As Double
 		Dim tFactors() As Double
 		
@@ -249,11 +249,11 @@ Friend Class frmLightingControl3
 			gridSummary.RemoveItem(2)
 		Loop
 
-		tKWhE(1) = 0
-		tHours(1) = 0
+		tSumKW(1) = 0
+		tKWh(1) = 0
 		ActHoursE(1) = 0
-		tKWhE(2) = 0
-		tHours(2) = 0
+		tSumKW(2) = 0
+		tKWh(2) = 0
 		ActHoursE(2) = 0
 		tIKW = 0
 		tIKWh = 0
@@ -299,9 +299,9 @@ Friend Class frmLightingControl3
 				CurInfo(i).SpaceType = rsTemp.Fields("SpaceTypeID").Value
 				dRatio = SpaceType2UsagePerc(CurInfo(i).SpaceType)
 				For nFetch = 1 To 2
-					' tKWhE holds summed kW for each side, not kWh; the interactive kW below uses
+					' tSumKW holds the summed kW of each side; the interactive kW below uses
 					' their difference.
-					tKWhE(nFetch) = tKWhE(nFetch) + CurInfo(i).NumFixtures(nFetch) * CurInfo(i).WattsPerFix(nFetch) / 1000#
+					tSumKW(nFetch) = tSumKW(nFetch) + CurInfo(i).NumFixtures(nFetch) * CurInfo(i).WattsPerFix(nFetch) / 1000#
 					tKWe = tKWe + CurInfo(i).NumFixtures(nFetch) * CurInfo(i).WattsPerFix(nFetch) / 1000#
 					If nFetch = 2 Then
 						tKW = CurInfo(i).NumFixtures(1) * CurInfo(i).WattsPerFix(1) / 1000#
@@ -310,44 +310,44 @@ Friend Class frmLightingControl3
 							' CInt rounds the running total at every line, using banker's
 							' rounding. It throws OverflowException if the total passes the Int32
 							' range.
-							tHours(nFetch) = CInt(tHours(nFetch) + tKW * CurInfo(i).OpHours(1) * dRatio)
+							tKWh(nFetch) = CInt(tKWh(nFetch) + tKW * CurInfo(i).OpHours(1) * dRatio)
 							' Proposed kW is the baseline kW scaled by proposed over baseline
 							' hours, e.g. 2 kW at 3,000 of 4,000 hours gives 1.5 kW. For occupancy
 							' sensors the hours cancel, leaving kW times the space-type factor.
 							tKWp = tKWp + tKW * dRatio
 						Else
 							ActHoursE(nFetch) = ActHoursE(nFetch) + CurInfo(i).NewOpHours
-							tHours(nFetch) = CInt(tHours(nFetch) + tKW * CurInfo(i).NewOpHours)
+							tKWh(nFetch) = CInt(tKWh(nFetch) + tKW * CurInfo(i).NewOpHours)
 							If CurInfo(i).OpHours(1) <> 0 Then tKWp = tKWp + tKW * CurInfo(i).NewOpHours / CurInfo(i).OpHours(1)
 						End If
 					Else
 						ActHoursE(nFetch) = ActHoursE(nFetch) + CurInfo(i).OpHours(nFetch)
 					End If
-					tHours(nFetch) = CInt(tHours(nFetch) + CurInfo(i).NumFixtures(nFetch) * CurInfo(i).WattsPerFix(nFetch) * CurInfo(i).OpHours(nFetch) / 1000#)
+					tKWh(nFetch) = CInt(tKWh(nFetch) + CurInfo(i).NumFixtures(nFetch) * CurInfo(i).WattsPerFix(nFetch) * CurInfo(i).OpHours(nFetch) / 1000#)
 				Next 
-				tKWhE(2) = tKWp
+				tSumKW(2) = tKWp
 			End If
             rsTemp.Close()
             ' This runs for every line, including lines with no record. Factors are chosen by the
             ' line's baseline lamp type.
             Call GetInteractiveEffects(iCurMeasureID, CurInfo(i).LampType(1), tFactors)
-            tIKW = tIKW + ((tKWhE(1) - tKWhE(2)) - dPrevKW) * tFactors(0)
-            tIKWh = tIKWh + ((tHours(1) - tHours(2)) - dPrevKWh) * tFactors(1)
-            tITherms = tITherms + ((tHours(1) - tHours(2)) - dPrevKWh) * tFactors(2)
-            dPrevKW = tKWhE(1) - tKWhE(2)
-            dPrevKWh = tHours(1) - tHours(2)
+            tIKW = tIKW + ((tSumKW(1) - tSumKW(2)) - dPrevKW) * tFactors(0)
+            tIKWh = tIKWh + ((tKWh(1) - tKWh(2)) - dPrevKWh) * tFactors(1)
+            tITherms = tITherms + ((tKWh(1) - tKWh(2)) - dPrevKWh) * tFactors(2)
+            dPrevKW = tSumKW(1) - tSumKW(2)
+            dPrevKWh = tKWh(1) - tKWh(2)
 
 			DisplayRow(i)
 		Next i
 		SavingsRes.dBaselineHourFL = 0
 		SavingsRes.dBaselineKW = tKWe
 		SavingsRes.dBaselineHourMod = ActHoursE(1)
-		SavingsRes.dBaselineKWH = tHours(1)
+		SavingsRes.dBaselineKWH = tKWh(1)
 		SavingsRes.dBaselineTherms = 0#
 		SavingsRes.dProposedHourFL = 0
 		SavingsRes.dProposedKW = tKWp
 		SavingsRes.dProposedHourMod = ActHoursE(2)
-		SavingsRes.dProposedKWH = tHours(2)
+		SavingsRes.dProposedKWH = tKWh(2)
 		SavingsRes.dProposedTherms = 0#
         SavingsRes.dInteractiveKw = tIKW
         SavingsRes.dInteractiveKwh = tIKWh
@@ -370,8 +370,8 @@ Friend Class frmLightingControl3
 		Dim dHoursE As Double
 		Dim dKWp As Double
 		Dim dHoursP As Double
-		Dim tHours1 As Double
-		Dim tHours2 As Double
+		Dim dKWhE As Double
+		Dim dKWhP As Double
 		
 		If iRow < 1 Or iRow > 20 Then Exit Sub
 		If CurInfo(iRow).ControlType > -1 Then
@@ -381,7 +381,7 @@ Friend Class frmLightingControl3
 			
 			dKWe = CurInfo(iRow).NumFixtures(1) * CurInfo(iRow).WattsPerFix(1) / 1000#
 			dHoursE = CurInfo(iRow).OpHours(1)
-			tHours1 = CInt(dKWe * dHoursE)
+			dKWhE = CInt(dKWe * dHoursE)
 			dKWp = CurInfo(iRow).NumFixtures(1) * CurInfo(iRow).WattsPerFix(1) / 1000#
 			' The sensor test goes through LineItem2ControlType, not CurInfo.ControlType. Sensor
 			' hours are baseline hours times the space-type factor, e.g. 4,000 × 0.7 = 2,800.
@@ -390,21 +390,21 @@ Friend Class frmLightingControl3
 			Else
 				dHoursP = CurInfo(iRow).NewOpHours
 			End If
-			tHours2 = CInt(dKWp * dHoursP)
+			dKWhP = CInt(dKWp * dHoursP)
 			
 			' Shown kW is rounded kWh divided back by hours, e.g. 1.234 kW × 1,000 h = 1,234 kWh,
 			' shown as 1.2.
-			gridSummary.TextMatrix(gridSummary.Rows - 2, 1) = VB6.Format(tHours1 / dHoursE, "#,##0.0")
+			gridSummary.TextMatrix(gridSummary.Rows - 2, 1) = VB6.Format(dKWhE / dHoursE, "#,##0.0")
 			gridSummary.TextMatrix(gridSummary.Rows - 2, 2) = VB6.Format(dHoursE, "#,##0")
-			gridSummary.TextMatrix(gridSummary.Rows - 2, 3) = VB6.Format(tHours1, "#,##0")
+			gridSummary.TextMatrix(gridSummary.Rows - 2, 3) = VB6.Format(dKWhE, "#,##0")
 			' Proposed kW is rounded proposed kWh over baseline hours, e.g. 2 kW at 3,000 of 4,000
 			' hours gives 6,000 / 4,000 = 1.5. Fixtures and watts are the same as baseline; only
 			' the hours differ.
-			gridSummary.TextMatrix(gridSummary.Rows - 2, 4) = VB6.Format(tHours2 / dHoursE, "#,##0.0")
+			gridSummary.TextMatrix(gridSummary.Rows - 2, 4) = VB6.Format(dKWhP / dHoursE, "#,##0.0")
 			gridSummary.TextMatrix(gridSummary.Rows - 2, 5) = VB6.Format(dHoursP, "#,##0")
-			gridSummary.TextMatrix(gridSummary.Rows - 2, 6) = VB6.Format(tHours2, "#,##0")
-			gridSummary.TextMatrix(gridSummary.Rows - 2, 7) = VB6.Format(tHours1 - tHours2, "#,##0")
-			gridSummary.TextMatrix(gridSummary.Rows - 2, 8) = VB6.Format((tHours1 - tHours2) * fIncentRate, "$#,##0.00")
+			gridSummary.TextMatrix(gridSummary.Rows - 2, 6) = VB6.Format(dKWhP, "#,##0")
+			gridSummary.TextMatrix(gridSummary.Rows - 2, 7) = VB6.Format(dKWhE - dKWhP, "#,##0")
+			gridSummary.TextMatrix(gridSummary.Rows - 2, 8) = VB6.Format((dKWhE - dKWhP) * fIncentRate, "$#,##0.00")
 		End If
 	End Sub
 	
