@@ -590,7 +590,7 @@ Friend Class frmBuildingDef1
 	
 	
     Public Sub UpdateAnnualHours()
-        Dim sngTempHrsPerWek As Double
+        Dim sngWeeksPerYear As Double
         Dim sngTempStartTime As Double
         Dim sngTempEndTime As Double
         Dim sngTotalWorkHrs As Double
@@ -600,7 +600,7 @@ Friend Class frmBuildingDef1
         ' A year has 365/7 ≈ 52.142857 weeks, so each day's hours are scaled by that. Monday to
         ' Friday 8:00–18:00 gives 5 × 10 × 52.142857 = 2607.1; all seven days 0:00–24:00 give 168
         ' × 52.142857 = 8760.0.
-        sngTempHrsPerWek = 365.0# / 7.0#
+        sngWeeksPerYear = 365.0# / 7.0#
         For iIndex = 0 To 6
             sngTempStartTime = txtOnTime(iIndex).SelectedIndex
             sngTempEndTime = txtOffTime(iIndex).SelectedIndex
@@ -608,7 +608,7 @@ Friend Class frmBuildingDef1
             ' midnight such as 22:00 to 6:00, add nothing, and so does a list with no selection
             ' (index -1).
             If sngTempStartTime >= 0.0# And sngTempEndTime > sngTempStartTime Then
-                sngTotalWorkHrs = sngTotalWorkHrs + (sngTempEndTime - sngTempStartTime) * sngTempHrsPerWek
+                sngTotalWorkHrs = sngTotalWorkHrs + (sngTempEndTime - sngTempStartTime) * sngWeeksPerYear
             End If
         Next iIndex
 

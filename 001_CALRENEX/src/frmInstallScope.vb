@@ -811,15 +811,15 @@ Friend Class frmInstallScope
     Private Sub cmdExpressEntry_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdExpressEntry.Click
 
         'If defined, turns on Express Entry
-        Dim responsex As Short
+        Dim response As Short
         ' Express entry is only offered in step mode. Any other mode leaves this a no-op.
         If iEntryMode = DataEntryMode.MODE_STEP Then
             bExpressEntry = True
-            responsex = MsgBox("Would you like to edit the sponsor information?", MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question, "CALRENEX")
+            response = MsgBox("Would you like to edit the sponsor information?", MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question, "CALRENEX")
 
-            If responsex = vbCancel Then
+            If response = vbCancel Then
                 bExpressEntry = False
-            ElseIf responsex = vbYes Then
+            ElseIf response = vbYes Then
                 cmdEditSponsor_Click(cmdEditSponsor, New System.EventArgs())
             Else
                 ReturnFromForm("frmProjSponsor1")
