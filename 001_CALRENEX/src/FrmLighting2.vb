@@ -226,7 +226,7 @@ Friend Class frmLighting2
         End If
 
         Select Case cmbFixType.SelectedIndex
-            Case 0      'Standard fixture
+            Case FT_STANDARD
                 'Restore LampType
                 If bLoading = False Then
                     ' The restore is skipped while loading, so refilling the controls cannot
@@ -251,7 +251,7 @@ Friend Class frmLighting2
                 lblWattsPerFix.BackColor = System.Drawing.ColorTranslator.FromOle(&HE0E0E0)
                 lblWattsPerFix.BorderStyle = System.Windows.Forms.BorderStyle.None
 
-            Case 1      'Custom fixture
+            Case FT_CUSTOM
                 'Set LampType to special "custom fixture" code and save current
                 'Lamp Type
                 If CurInfo(iCurItem).LampType(iExisting) <> 999 Then sLampType(iCurItem) = CurInfo(iCurItem).LampType(iExisting)
@@ -455,7 +455,7 @@ Friend Class frmLighting2
             ' A lamp type of 0 means nothing entered yet and 999 means a custom fixture. Any other
             ' value is a standard fixture.
             If CurInfo(iCurItem).LampType(iExisting) > 0 And CurInfo(iCurItem).LampType(iExisting) <> 999 Then 'Standard fluorescent
-                cmbFixType.SelectedIndex = 0
+                cmbFixType.SelectedIndex = FT_STANDARD
 
                 'Lamp type
                 Utils.SelMatchingItem(cmbLampType, LookupLightingDesc(CurInfo(iCurItem).LampType(iExisting), "LampTypeID"))
@@ -504,7 +504,7 @@ Friend Class frmLighting2
                 End If
 
             ElseIf CurInfo(iCurItem).LampType(iExisting) = 999 Then   'Custom fixture
-                cmbFixType.SelectedIndex = 1
+                cmbFixType.SelectedIndex = FT_CUSTOM
                 txtLampType.Text = Custom(iCurItem).LampType
                 txtLength.Text = Custom(iCurItem).TubeLength
                 txtBallastType.Text = Custom(iCurItem).BallastType
@@ -513,7 +513,7 @@ Friend Class frmLighting2
                 lblWattsPerFix.Text = VB6.Format(CurInfo(iCurItem).WattsPerFix(iExisting))
 
             Else    'Not yet entered
-                cmbFixType.SelectedIndex = 0
+                cmbFixType.SelectedIndex = FT_STANDARD
                 cmbLampType.SelectedIndex = -1
                 cmbLength.SelectedIndex = -1
                 cmbBallastType.SelectedIndex = -1
