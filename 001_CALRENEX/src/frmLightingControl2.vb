@@ -490,11 +490,11 @@ Friend Class frmLightingControl2
         SavePosition(Me, False)
     End Sub
     ''' <summary>
-    ''' Control type 3, the same value as OCCUPANCY_SENSOR, replaces the New Op Hours box with the
-    ''' space type combo. The new hours are then derived from the space type.
+    ''' An OCCUPANCY_SENSOR control type replaces the New Op Hours box with the space type combo.
+    ''' The new hours are then derived from the space type.
     ''' </summary>
     Private Sub DisplayInputBox(ByRef iControlType As Short)
-        If iControlType = 3 Then
+        If iControlType = OCCUPANCY_SENSOR Then
             lblNewOpHours.Text = "Space Type"
             txtNewOpHours.Visible = False
             cmbSpaceType.Visible = True
@@ -684,7 +684,7 @@ Friend Class frmLightingControl2
 
                     r.Fields("OpHoursE").Value = CurInfo(i).OpHours(iExisting)
 
-                    If LineItem2ControlType(i, iCurMeasureID) = 3 Then
+                    If LineItem2ControlType(i, iCurMeasureID) = OCCUPANCY_SENSOR Then
                         r.Fields("SpaceTypeID").Value = CurInfo(i).SpaceType
                         ' The proposed hours are stored as previous hours times the usage factor
                         ' of the space type. For example, 4000 × 0.75 stores 3000.
@@ -781,7 +781,7 @@ Friend Class frmLightingControl2
             gridSummary.set_TextMatrix(iRow, 7, SafeCStr(CurInfo(iRow).WattsPerFix(iExisting)))
             gridSummary.set_TextMatrix(iRow, 8, SafeCStr(CurInfo(iRow).OpHours(iExisting)))
 
-            If LineItem2ControlType(iRow, iCurMeasureID) = 3 Then
+            If LineItem2ControlType(iRow, iCurMeasureID) = OCCUPANCY_SENSOR Then
                 ' Column 9 is formatted as "#,##0", so 3000.4 shows as "3,000".
                 gridSummary.set_TextMatrix(iRow, 9, VB6.Format(CurInfo(iRow).OpHours(iExisting) * SpaceType2UsagePerc(CurInfo(iRow).SpaceType), "#,##0"))
             Else
