@@ -354,9 +354,9 @@ Partial Friend Class frmInstallMeasure
         Me.lblPeakSavings.Text = VB6.Format(InstMeas(Me.cmbMeasures.SelectedIndex).PeakReduction, "###,###,##0.000")
         Me.lblSavings.Text = strSavings
 
-        ' A measure with CalcMethodID 1 is always forced to verified (1) and the user cannot
+        ' A calculated-savings measure is always forced to verified (1) and the user cannot
         ' uncheck it. The value is written back so SaveData stores it.
-        If InstMeas(Me.cmbMeasures.SelectedIndex).CalcMethodID = 1 Then
+        If InstMeas(Me.cmbMeasures.SelectedIndex).CalcMethodID = GlobalVars.CalcMethod.METHOD_CALC_SAVINGS Then
             Me.chkVerified.Enabled = False
             Me.chkVerified.CheckState = System.Windows.Forms.CheckState.Checked
             InstMeas(Me.cmbMeasures.SelectedIndex).isVerified = Me.chkVerified.CheckState
