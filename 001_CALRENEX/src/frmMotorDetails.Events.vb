@@ -407,7 +407,6 @@ Partial Friend Class frmMotorDetails
         End If
 
         ' Set default HP size for fans/motors >= 200hp?
-        ' See JIRA CCMBE-344
         If iProjectYear >= 2007 AndAlso LookupMeasureType(iMeasID) = MeasureType.TYPE_MOTOR Then
             If MeasureID2UtilityID(iMeasID) = 2 Then
                 ' The test is strict, so a 200 hp entry stays in the list.

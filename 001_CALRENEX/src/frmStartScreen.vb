@@ -121,7 +121,7 @@ Friend Class frmStartScreen
 
         GlobalVars.iProjectYear = 2012
 
-        'ENG-299. Set global settings
+        'Set global settings
         SetDefaultProjectYear(2012)
 
         'Get a project name from the user.
