@@ -861,11 +861,11 @@ Friend Class frmMeasure
                 pId(m - 1).iCalcMethod = CType(SafeCInt(rs.Fields("CalcMethodID")), CalcMethod)  'Measure.CalcMethod
                 pId(m - 1).HasEarlyRet = CBool(IIf(rs.Fields("EarlyRetirement").Value > 0, True, False)) 'Measure.EarlyRetireDetailID
                 Dim iProgID As Integer
-                iProgID = CInt(SafeCInt(rs.Fields("ProgramTypeID").Value))
+                iProgID = SafeCInt(rs.Fields("ProgramTypeID").Value)
                 ' A ProgramTypeID below 1 is filled from UtilityID and written back to Final2012,
                 ' so building the list can change stored rows.
                 If iProgID < 1 Then
-                    iProgID = CInt(SafeCInt(rs.Fields("UtilityID").Value))
+                    iProgID = SafeCInt(rs.Fields("UtilityID").Value)
                     SetIntegerField("ProgramTypeID", "Measure", "ID=" & pId(m - 1).ID, iProgID, Final2012)
                 End If
                 pId(m - 1).Util = ProgramTypeID2UtilityID(iProgID) 'Measure.UtilityID

@@ -869,7 +869,7 @@ Friend Class frmPeakLighting2
 
 		If txtLampType.Text <> CurInfo(iCurItem).CustomLampType(iExisting) Then
             GlobalVars.bModified = True
-			CurInfo(iCurItem).CustomLampType(iExisting) = CStr(txtLampType.Text)
+			CurInfo(iCurItem).CustomLampType(iExisting) = txtLampType.Text
 		End If
 		gridSummary.set_TextMatrix(iCurItem, 3, CurInfo(iCurItem).CustomLampType(iExisting))
 	End Sub

@@ -307,7 +307,7 @@ Public Class frmPumpOffController2
     End Sub
 
     Private Sub frmPumpOffController2_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        SetFormColors(CType(Me, System.Windows.Forms.Control))
+        SetFormColors(Me)
         ' Row 0 merges neighbouring cells that hold the same text, which is why each group heading
         ' is repeated across its columns.
         gridSummary.set_MergeRow(0, True)

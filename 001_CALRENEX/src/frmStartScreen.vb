@@ -411,10 +411,10 @@ Fix_Exit:
             lblPicPkgAC.Visible = False
         End If
 
-        sLastCheck = CStr(LookupStringField("Message", "Messages", "Code='LastVersionCheck'", Format(Now.AddDays(-1), "MM/dd/yy"), Final2012))
+        sLastCheck = LookupStringField("Message", "Messages", "Code='LastVersionCheck'", Format(Now.AddDays(-1), "MM/dd/yy"), Final2012)
         dLastCheck = sLastCheck
 
-        sLastMsg = CStr(LookupStringField("Message", "Messages", "Code='LastVersionMsg'", Format(Now.AddDays(-1), "MM/dd/yy"), Final2012))
+        sLastMsg = LookupStringField("Message", "Messages", "Code='LastVersionMsg'", Format(Now.AddDays(-1), "MM/dd/yy"), Final2012)
         dLastMsg = sLastMsg
 
         sbcProgressBar = New StatusBarChild(pbDownloadProgress, StatusBar1, 2, 2)
@@ -839,7 +839,7 @@ Restore_Year:
                 Dim screenX, screenY, guiX, guiY As Short
                 Dim myVer As System.Version
 
-                sInstanceId = CStr(LookupStringField("Message", "Messages", "Code='InstanceId'", "", Final2012))
+                sInstanceId = LookupStringField("Message", "Messages", "Code='InstanceId'", "", Final2012)
 
                 myVer = New System.Version(SafeCStr(Application.ProductVersion))
                 sOS = GetOSVersion()

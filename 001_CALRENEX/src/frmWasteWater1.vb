@@ -113,7 +113,7 @@ Partial Friend Class frmWasteWater1
 		'SAVE DATA NOW
 		SaveData()
 		'COPY DATABASE
-		DatabaseFuncs.CopyFromWorkingDB(CType(Nothing, Connection))
+		DatabaseFuncs.CopyFromWorkingDB(Nothing)
 		'RE-LOAD DATA
 		LoadData()
 	End Sub
@@ -232,7 +232,7 @@ Partial Friend Class frmWasteWater1
 		' Intercepts WM_SYSCOMMAND with SC_CLOSE (the close box); if HandleQueryUnload returns
 		' False the message is dropped and the form stays open.
 		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
-			If Not Utils.HandleQueryUnload(CType(Me, Form)) Then
+			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If
 		End If

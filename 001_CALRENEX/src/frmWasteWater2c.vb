@@ -162,7 +162,7 @@ Partial Friend Class frmWasteWater2c
 		
 		' Each load builds a new WasteWaterMeasure, and SaveData later writes through this same
 		' instance.
-		m_WasteWaterMeasure.LoadFromDatabase(CShort(iCurMeasureID), m_CurInfo)
+		m_WasteWaterMeasure.LoadFromDatabase(iCurMeasureID, m_CurInfo)
 		
 		txtExTemperature.Text = CStr(m_CurInfo.BETemperature(iBaseID))
 		txtExBlowerEffcy.Text = CStr(m_CurInfo.BEBlowerEffcy(iBaseID))
@@ -215,7 +215,7 @@ Partial Friend Class frmWasteWater2c
 		' The record is written first. The missing-data flag is then worked out from the controls
 		' on screen, not from what was stored, and is set either way so an old flag is cleared
 		' once all fields are filled.
-		m_WasteWaterMeasure.SaveToDatabase(CShort(iCurMeasureID), m_CurInfo)
+		m_WasteWaterMeasure.SaveToDatabase(iCurMeasureID, m_CurInfo)
 		
 		If (Utils.GetMissingFields(Me) <> "") Then
             DatabaseFuncs.SetMissingData(Me.Name, iCurMeasureID, GlobalVars.FormType.FORM_MEASURE, True)
