@@ -1032,7 +1032,7 @@ Friend Class frmMeasureData1
 
         'start measure type logic here: if this is a SCEI or SCEP project measure type is set here
         If iAppType = ApplicationType.BELRAVEL_PEAK_LIGHTING Then
-            iMeasType = 31
+            iMeasType = MeasureType.TYPE_BELRAVEL_PEAK_LIGHTING
             iCalcMethod = CalcMethod.METHOD_MEASURED_SAVINGS
             iInstallType = InstallType.RETROFIT
         Else

@@ -84,7 +84,7 @@ Partial Class frmThermalOxidizers3
 		iCurMeasureID = iMeasID
 		
 		' Get number of sheets for this measure type
-		SheetsPerForm = SheetsPerMeasure(CType(24, MeasureType), CalcMethod.METHOD_MEASURED_SAVINGS)
+		SheetsPerForm = SheetsPerMeasure(MeasureType.TYPE_THERMAL_OXIDIZER, CalcMethod.METHOD_MEASURED_SAVINGS)
 		
 		' Clear combo box
 		cmbOxidizerType.Items.Clear()
@@ -92,9 +92,9 @@ Partial Class frmThermalOxidizers3
 		' Set form title
 		If m_IsExisting Then
             ' One form serves two sheets: existing is sheet 2 and proposed is sheet 3.
-            SetFormHeader(Me, MeasureTypeIDToStr(24), "Sheet 2 of " & SheetsPerForm)
+            SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_THERMAL_OXIDIZER), "Sheet 2 of " & SheetsPerForm)
         Else
-            SetFormHeader(Me, MeasureTypeIDToStr(24), "Sheet 3 of " & SheetsPerForm)
+            SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_THERMAL_OXIDIZER), "Sheet 3 of " & SheetsPerForm)
         End If
         LoadData()
 

@@ -83,7 +83,7 @@ Friend Class frmThermalOxidizers4
         Else
             iSheetNum = 3
         End If
-        SetFormHeader(Me, MeasureTypeIDToStr(24), "Sheet " & CStr(iSheetNum) & " of " & CStr(iSheetNum))
+        SetFormHeader(Me, MeasureTypeIDToStr(MeasureType.TYPE_THERMAL_OXIDIZER), "Sheet " & CStr(iSheetNum) & " of " & CStr(iSheetNum))
 
         If m_ThermalOxMeasure.MeasureType = ThermalOxidizerMeasure.OxidizerMeasureTypes.OXIDIZER_REPLACEMENT Then
             grpElectrical.Visible = True

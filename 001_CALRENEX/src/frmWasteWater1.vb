@@ -139,7 +139,7 @@ Partial Friend Class frmWasteWater1
         End If
 
         'SET HEADER INFORMATION
-        Utils.SetFormHeader((Me), DatabaseFuncs.MeasureTypeIDToStr(CType(23, Short)), "Sheet 1 of " & Utils.SheetsPerMeasure(GlobalVars.MeasureType.MEASURE_WastewaterSystem, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS))
+        Utils.SetFormHeader((Me), DatabaseFuncs.MeasureTypeIDToStr(GlobalVars.MeasureType.MEASURE_WastewaterSystem), "Sheet 1 of " & Utils.SheetsPerMeasure(GlobalVars.MeasureType.MEASURE_WastewaterSystem, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS))
 
 
         'LOAD MEASURE

@@ -136,7 +136,7 @@ Partial Friend Class frmWasteWater2c
 		
 		' The same measure type id feeds both the title and the sheet count, so change both
 		' together.
-		Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(23), "Sheet 2 of " & CStr(Utils.SheetsPerMeasure(23, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)))
+		Utils.SetFormHeader(Me, DatabaseFuncs.MeasureTypeIDToStr(GlobalVars.MeasureType.TYPE_WASTEWATER_RETRO), "Sheet 2 of " & CStr(Utils.SheetsPerMeasure(GlobalVars.MeasureType.TYPE_WASTEWATER_RETRO, GlobalVars.CalcMethod.METHOD_MEASURED_SAVINGS)))
         
         LoadData()
 

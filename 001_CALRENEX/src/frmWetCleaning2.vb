@@ -88,11 +88,8 @@ Friend Class frmWetCleaning2
 		
 		LoadData()
 		
-		' Both this line and the MeasureTypeIDToStr call use 19; keep them the same.
-		Dim iMeasTypeID As Integer = 19
-		
-		Dim iTotalSteps As Integer = SheetsPerMeasure(iMeasTypeID, CalcMethod.METHOD_MEASURED_SAVINGS)
-		Dim strMeasureType As String = MeasureTypeIDToStr(19)
+		Dim iTotalSteps As Integer = SheetsPerMeasure(MeasureType.MEASURE_WET_CLEAN, CalcMethod.METHOD_MEASURED_SAVINGS)
+		Dim strMeasureType As String = MeasureTypeIDToStr(MeasureType.MEASURE_WET_CLEAN)
 		
 		' The total rows appear only for early-retirement measures on projects before 2005;
 		' otherwise they stay hidden.
