@@ -217,9 +217,8 @@ Friend Class frmMnV2
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
 
         SaveData()
-        Dim oTempDB As ADODB.Connection = Nothing
         ' Reloading after the copy makes the screen show the stored state.
-        CopyFromWorkingDB(oTempDB)
+        CopyFromWorkingDB(Nothing)
         LoadData()
 
     End Sub

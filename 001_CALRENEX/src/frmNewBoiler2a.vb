@@ -93,12 +93,8 @@ Friend Class frmNewBoiler2a
 	End Sub
 
 	Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
-		Dim dbWork As ADODB.Connection
-
-
 		SaveData() 'save control contents to database
-		dbWork = Nothing
-		DatabaseFuncs.CopyFromWorkingDB(dbWork) 'copy database to Access database
+		DatabaseFuncs.CopyFromWorkingDB(Nothing) 'copy database to Access database
 		LoadData() 'repopulate controls
 
 	End Sub

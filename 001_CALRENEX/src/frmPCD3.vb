@@ -137,11 +137,8 @@ Public m_PrevForm As System.Windows.Forms.Form
         SaveData()
 
         'end measure... or just update??
-        Dim SourceCon As ADODB.Connection
-
-        SourceCon = Nothing
         ' Results are saved first so the copy out of the working database includes them.
-        CopyFromWorkingDB(SourceCon)
+        CopyFromWorkingDB(Nothing)
 
     End Sub
 

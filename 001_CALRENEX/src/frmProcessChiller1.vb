@@ -102,12 +102,10 @@ Friend Class frmProcessChiller1
 	End Sub
 	
 	Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
-        Dim dbTemp As ADODB.Connection = Nothing
-
         ' SaveData runs first so the copy taken from the working database includes the current
         ' entries.
         SaveData()
-        CopyFromWorkingDB(dbTemp)
+        CopyFromWorkingDB(Nothing)
 	End Sub
 	
 	

@@ -91,11 +91,9 @@ Partial Friend Class frmProcessChiller2
     End Sub
 
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
-        Dim conn As ADODB.Connection
         ' Save first so the working database holds the current results before it is copied.
         SaveData()
-        conn = Nothing
-        CopyFromWorkingDB(conn)
+        CopyFromWorkingDB(Nothing)
     End Sub
 
     Public Sub DoFormDisplay(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short)

@@ -138,14 +138,11 @@ Friend Class frmProjSponsor1
     ' PURPOSE: Executed when user clicks on "Save" button.
     '------------------------------------------------------------------
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
-        Dim cnSaved As ADODB.Connection
-
         ' Writes this form's fields to the working database first, so the copy below includes
         ' them.
         SaveSponsorData()
 
-        cnSaved = Nothing
-        CopyFromWorkingDB(cnSaved)
+        CopyFromWorkingDB(Nothing)
     End Sub
     Private Sub frmProjSponsor1_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         Utils.PositionForm(Me, False)

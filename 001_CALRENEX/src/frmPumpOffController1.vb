@@ -469,10 +469,9 @@ Public Class frmPumpOffController1
     End Sub
 
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
-        Dim dbTempWorking As ADODB.Connection = Nothing
         SaveData()
         ' save working database
-        DatabaseFuncs.CopyFromWorkingDB(dbTempWorking)
+        DatabaseFuncs.CopyFromWorkingDB(Nothing)
         ' Reloads from the database so the sheet shows what was stored.
         LoadData()
     End Sub

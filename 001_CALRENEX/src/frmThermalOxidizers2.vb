@@ -80,8 +80,7 @@ Friend Class frmThermalOxidizers2
     Private Sub cmdSave_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles SpcNavBar1.SaveClicked
         SaveData()
         ' Commit changes to the database
-        Dim unusedNewCcDB As ADODB.Connection = Nothing
-        DatabaseFuncs.CopyFromWorkingDB(unusedNewCcDB)
+        DatabaseFuncs.CopyFromWorkingDB(Nothing)
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles SpcNavBar1.BackClicked

@@ -103,8 +103,7 @@ Friend Class frmThermalOxidizers3a
         ' is not done.
         SaveData()
         ' The copy runs after SaveData, so it includes what is currently on screen.
-        Dim tmpCon As ADODB.Connection = Nothing
-        DatabaseFuncs.CopyFromWorkingDB(tmpCon)
+        DatabaseFuncs.CopyFromWorkingDB(Nothing)
 	End Sub
 
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.BackClicked

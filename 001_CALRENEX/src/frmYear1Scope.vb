@@ -755,9 +755,8 @@ SubmitErr:
     End Sub
 
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpcNavBar1.SaveClicked
-        Dim dbCopy As ADODB.Connection
         Call SaveData()
-        Call DatabaseFuncs.CopyFromWorkingDB(dbCopy)
+        Call DatabaseFuncs.CopyFromWorkingDB(Nothing)
     End Sub
 
     ''' <summary>
