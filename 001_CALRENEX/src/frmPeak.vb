@@ -200,10 +200,7 @@ Friend Class frmPeak
         Dim cityStr As String
         res1 = ""
         cityStr = ""
-        Dim zip As String = "ZipCode"
-        Dim wz As String = "WeatherZone"
-        Dim myW As String = "ID=" & cityID
-        res1 = LookupStringField(zip, wz, myW, "", Nothing)
+        res1 = LookupStringField("ZipCode", "WeatherZone", "ID=" & cityID, "", Nothing)
 
         If res1 = "" Then
             cityStr = LookupStringField("PlainCity", "WeatherZone", "ID=" & cityID, Nothing, Nothing)
@@ -290,15 +287,11 @@ Friend Class frmPeak
     ''' that city's ZIPs when the zone has no ZipCode.
     ''' </summary>
     Function FixCityFromClimateZoneTable(cityid As Integer, cityStr As String) As String
-        Dim myRes As String
         Dim res1 As String
         Dim cityStr1 As String
         res1 = ""
         cityStr1 = ""
-        Dim zip As String = "ZipCode"
-        Dim wz As String = "WeatherZone"
-        Dim myW As String = "ID=" & cityid
-        res1 = LookupStringField(zip, wz, myW, "", Nothing)
+        res1 = LookupStringField("ZipCode", "WeatherZone", "ID=" & cityid, "", Nothing)
 
         If res1 = "" Then
             cityStr1 = LookupStringField("PlainCity", "WeatherZone", "ID=" & cityid, Nothing, Nothing)
@@ -306,8 +299,7 @@ Friend Class frmPeak
         Else
             cityStr1 = LookupStringField("PlainCity", "WeatherZone", "ID=" & cityid, Nothing, Nothing)
         End If
-        myRes = cityStr1
-        Return myRes
+        Return cityStr1
     End Function
 
     Public Sub DoFormDisplay(ByRef iProjID As Short, ByRef iSponID As Short, ByRef iSiteID As Short, ByRef iMeasID As Short)

@@ -120,9 +120,7 @@ Friend Class frmThermalOxidizers4
                 strInfoMsg = strInfoMsg & vbCrLf & vbTab & lblIncentiveKWh.Text & " kWh"
                 strInfoMsg = strInfoMsg & vbCrLf & vbCrLf & "Press OK to continue."
 
-                Dim VBStyle As Microsoft.VisualBasic.MsgBoxStyle
-                VBStyle = MsgBoxStyle.Information
-                MsgBox(strInfoMsg, VBStyle, "CALRENEX")
+                MsgBox(strInfoMsg, MsgBoxStyle.Information, "CALRENEX")
 
                 ' If CheckRequired fails, nothing is saved and the form stays shown.
                 cmdOK_Click(Me, New System.EventArgs())
