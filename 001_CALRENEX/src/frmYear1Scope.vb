@@ -662,7 +662,7 @@ ProjNameEntry:
 
     ''' <summary>
     ''' Builds the final submittal. Savings are recalculated, then the project is checked, and only
-    ''' a check result of 6 goes on. Fresh measure and report form instances, not DefInstance, are
+    ''' a check result of Yes goes on. Fresh measure and report form instances, not DefInstance, are
     ''' loaded and saved. Then the totals are stamped on the project, the save runs, and the export
     ''' dialog opens.
     ''' </summary>
@@ -689,7 +689,7 @@ ProjNameEntry:
 
         iErr = CheckAllProjectData(iProjID)
 
-        If iErr <> 6 Then
+        If iErr <> MsgBoxResult.Yes Then
 
         Else
             fMeasFormy1.LoadData()
