@@ -38,10 +38,9 @@ Public Class frmMarketTransformation
 
 	'CLOSING FROM THE SYSTEM MENU ASKS FIRST
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-		' 274 is WM_SYSCOMMAND and 61536 is SC_CLOSE. When HandleQueryUnload returns False the
-		' message is dropped and the form stays open. HandleQueryUnload only runs for that close
-		' command.
-		If m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536 AndAlso Not Utils.HandleQueryUnload(Me) Then
+		' When HandleQueryUnload returns False the message is dropped and the form stays open.
+		' HandleQueryUnload only runs for the close command.
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And 65520) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
 		Else
 			MyBase.WndProc(m)
 		End If

@@ -69,11 +69,11 @@ Friend Class frmMeasure
     End Sub
 
     ''' <summary>
-    ''' 0x112 is WM_SYSCOMMAND and 0xF060 is SC_CLOSE. Returning without calling the base class
-    ''' keeps the form open when HandleQueryUnload refuses.
+    ''' Returning without calling the base class keeps the form open when HandleQueryUnload
+    ''' refuses the close command.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then Return
         End If
         MyBase.WndProc(m)

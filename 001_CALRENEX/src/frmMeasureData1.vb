@@ -807,10 +807,9 @@ Friend Class frmMeasureData1
 
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' &H112 with &HF060 is WM_SYSCOMMAND with SC_CLOSE, the close from the title bar or system
-        ' menu. When HandleQueryUnload returns False the message is dropped and the form stays
-        ' open.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        ' WM_SYSCOMMAND with SC_CLOSE is the close from the title bar or system menu. When
+        ' HandleQueryUnload returns False the message is dropped and the form stays open.
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Exit Sub
             End If

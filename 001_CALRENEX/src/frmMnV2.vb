@@ -300,7 +300,7 @@ Friend Class frmMnV2
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' WM_SYSCOMMAND with SC_CLOSE. If HandleQueryUnload returns False, the message is dropped
         ' and the form stays open.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then    'a Close command
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then    'a Close command
             If Not HandleQueryUnload(Me) Then Exit Sub
         End If
         MyBase.WndProc(m)

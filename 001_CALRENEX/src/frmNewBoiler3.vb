@@ -140,7 +140,7 @@ Friend Class frmNewBoiler3
 	End Sub
 
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not Utils.HandleQueryUnload(Me) Then Exit Sub
 		End If
 		MyBase.WndProc(m)

@@ -248,7 +248,7 @@ Friend Class frmPCD2
    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
       ' The close box and system-menu Close arrive as WM_SYSCOMMAND with SC_CLOSE; when
       ' HandleQueryUnload returns False the message is dropped and the form stays open.
-      If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 AndAlso Not HandleQueryUnload(Me) Then
+      If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not HandleQueryUnload(Me) Then
          Exit Sub
       End If
       MyBase.WndProc(m)

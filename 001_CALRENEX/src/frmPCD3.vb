@@ -237,7 +237,7 @@ Public m_PrevForm As System.Windows.Forms.Form
         ' Intercepts WM_SYSCOMMAND with SC_CLOSE (the title-bar close or system-menu Close). It is
         ' passed on only when HandleQueryUnload returns True; otherwise the message is dropped and
         ' the form stays open.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And 65520) = SC_CLOSE Then
             If HandleQueryUnload(Me) Then
                 MyBase.WndProc(m)
             End If

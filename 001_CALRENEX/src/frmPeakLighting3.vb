@@ -274,9 +274,9 @@ Friend Class frmPeakLighting3
 	End Sub
 	
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-		' 0x112 is WM_SYSCOMMAND and 0xF060 is SC_CLOSE. Returning without calling the base
-		' handler cancels the window close when HandleQueryUnload refuses it.
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060& Then
+		' Returning without calling the base handler cancels the window close when
+		' HandleQueryUnload refuses it.
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

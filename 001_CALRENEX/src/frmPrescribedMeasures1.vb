@@ -45,7 +45,7 @@ Partial Public Class frmPrescribedMeasures1
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Ask before closing the window from the system menu
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 AndAlso Not Utils.HandleQueryUnload(Me) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
             Exit Sub
         End If
         MyBase.WndProc(m)

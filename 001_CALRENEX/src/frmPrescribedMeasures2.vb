@@ -316,7 +316,7 @@ Public Class frmPrescribedMeasures2
 
     Protected Overrides Sub WndProc(ByRef m As Message)
         ' WM_SYSCOMMAND with SC_CLOSE
-        If (m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536) Then
+        If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And 65520) = SC_CLOSE) Then
             ' Returning without calling the base procedure cancels the close when
             ' HandleQueryUnload refuses it.
             If Not HandleQueryUnload(Me) Then Exit Sub

@@ -248,10 +248,9 @@ Friend Class frmProcessChiller1
 	
 	
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-		' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, so this catches closing from the title
-		' bar or system menu. When HandleQueryUnload returns False the message is dropped and the
-		' form stays open.
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		' This catches closing from the title bar or system menu. When HandleQueryUnload returns
+		' False the message is dropped and the form stays open.
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If HandleQueryUnload(Me) = False Then Exit Sub
 		End If
 		MyBase.WndProc(m)

@@ -243,7 +243,7 @@ Friend Class frmProjectSelection
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' These are WM_SYSCOMMAND and SC_CLOSE. Returning early skips the base handler and cancels
         ' the close when HandleQueryUnload refuses.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then
                 Return
             End If

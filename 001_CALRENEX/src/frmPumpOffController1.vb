@@ -516,8 +516,7 @@ Public Class frmPumpOffController1
     ''' is not passed on and the form stays open; every other message goes to the base handler.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' &H112 = WM_SYSCOMMAND, &HF060 = SC_CLOSE
-        If ((m.Msg = &H112) AndAlso ((m.WParam.ToInt32() And &HFFF0) = &HF060)) AndAlso Not (Utils.HandleQueryUnload(Me)) Then
+        If ((m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE)) AndAlso Not (Utils.HandleQueryUnload(Me)) Then
             ' cancel close 
         Else
             MyBase.WndProc(m)

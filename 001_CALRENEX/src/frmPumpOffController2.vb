@@ -343,7 +343,7 @@ Public Class frmPumpOffController2
 
         ' These are WM_SYSCOMMAND with SC_CLOSE, the title-bar close. Returning before the base
         ' call cancels the close when HandleQueryUnload refuses it.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             If Not HandleQueryUnload(Me) Then Return
         End If
         MyBase.WndProc(m)

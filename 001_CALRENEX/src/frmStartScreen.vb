@@ -1270,7 +1270,7 @@ Restore_Year:
     End Sub
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        If m.Msg = 274 AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
             SavePosition(Me, False)        ' We get messages so that we can save the form size before exiting
         End If
         MyBase.WndProc(m)

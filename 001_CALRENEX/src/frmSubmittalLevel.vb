@@ -198,7 +198,7 @@ Friend Class frmSubmittalLevel
     '       Such a situatio would be the case of the Main Windows EXIT selection
     Protected Overloads Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         'Only intercept the CLOSE button and NOT the minimize or maximize buttons
-        If (m.Msg = &H112) AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060) Then
+        If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
             'If the user cancels a close form request they have clicked on Ye Olde close button 
             'then simply return and do NOT pass the event messages on up the event tree
             If Not HandleQueryUnload(Me) Then

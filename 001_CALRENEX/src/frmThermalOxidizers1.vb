@@ -277,9 +277,8 @@ Friend Class frmThermalOxidizers1
     End Sub
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
-        ' 274 and 61536 are the Windows WM_SYSCOMMAND and SC_CLOSE values, so closing from the
-        ' title bar or Alt+F4 is dropped when HandleQueryUnload returns False.
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And 65520) = 61536 Then
+        ' Closing from the title bar or Alt+F4 is dropped when HandleQueryUnload returns False.
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And 65520) = SC_CLOSE Then
             If HandleQueryUnload(Me) = False Then
                 Exit Sub
             End If

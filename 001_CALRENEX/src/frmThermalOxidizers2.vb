@@ -239,7 +239,7 @@ Friend Class frmThermalOxidizers2
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         'WM_SYSCOMMAND with SC_CLOSE
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32() And 65520) = 61536 AndAlso Not Utils.HandleQueryUnload(Me) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And 65520) = SC_CLOSE AndAlso Not Utils.HandleQueryUnload(Me) Then
             Exit Sub
         End If
         MyBase.WndProc(m)

@@ -301,9 +301,9 @@ Friend Class frmThermalOxidizers4
     End Function
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, so this catches the title-bar close. If
-        ' HandleQueryUnload returns False the message is dropped and the form stays open.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then 'handle event before form closes
+        ' This catches the title-bar close. If HandleQueryUnload returns False the message is
+        ' dropped and the form stays open.
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then 'handle event before form closes
             If Not Utils.HandleQueryUnload(Me) Then Exit Sub
         End If
 

@@ -167,10 +167,9 @@ Friend Class frmThirdPartyPayee
 	
 	Protected Overrides Sub WndProc(ByRef m As Message)
 
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, so this catches a close from the title
-        ' bar or system menu. When HandleQueryUnload returns False, the message is dropped and the
-        ' window stays open.
-        If (m.Msg = &H112) AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060) Then
+        ' This catches a close from the title bar or system menu. When HandleQueryUnload returns
+        ' False, the message is dropped and the window stays open.
+        If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
             If HandleQueryUnload(Me) = False Then
                 Exit Sub
             End If

@@ -231,7 +231,7 @@ Partial Friend Class frmWasteWater1
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' Intercepts WM_SYSCOMMAND with SC_CLOSE (the close box); if HandleQueryUnload returns
 		' False the message is dropped and the form stays open.
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			If Not Utils.HandleQueryUnload(Me) Then
 				Exit Sub
 			End If

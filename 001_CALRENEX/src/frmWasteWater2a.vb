@@ -131,9 +131,8 @@ Friend Class frmWasteWater2a
     End Sub
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' WM_SYSCOMMAND is &H112 and SC_CLOSE is &HF060. Returning without calling MyBase.WndProc
-        ' cancels the close.
-        If (m.Msg = &H112& AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060) Then    ' WM_SYSCOMMAND, SC_Close
+        ' Returning without calling MyBase.WndProc cancels the close.
+        If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then    ' WM_SYSCOMMAND, SC_Close
             If (Not Utils.HandleQueryUnload(Me)) Then Exit Sub
         End If
         MyBase.WndProc(m)

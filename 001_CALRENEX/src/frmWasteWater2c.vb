@@ -110,7 +110,7 @@ Partial Friend Class frmWasteWater2c
 		' Catches WM_SYSCOMMAND with SC_CLOSE, the title-bar close. Returning without calling
 		' MyBase.WndProc cancels the close when HandleQueryUnload returns False; every other
 		' message passes through unchanged.
-		If (m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060) Then
+		If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
 			If (Not Utils.HandleQueryUnload(Me)) Then
 				Exit Sub
 			End If

@@ -825,12 +825,11 @@ SubmitErr:
     End Sub
 
     ''' <summary>
-    ''' &amp;H112 is WM_SYSCOMMAND and &amp;HF060 is SC_CLOSE, so this catches the title-bar close
-    ''' and Alt+F4. When HandleQueryUnload returns False the message is swallowed and the form stays
-    ''' open. All other messages go to the base handler.
+    ''' This catches the title-bar close and Alt+F4. When HandleQueryUnload returns False the
+    ''' message is swallowed and the form stays open. All other messages go to the base handler.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        If (m.Msg = &H112) AndAlso ((m.WParam.ToInt32() And &HFFF0) = &HF060) Then
+        If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             If Not HandleQueryUnload(Me) Then
                 Return
             End If
