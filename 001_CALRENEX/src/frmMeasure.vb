@@ -1026,8 +1026,8 @@ Friend Class frmMeasure
         Dim iProjYear As Short
         Dim iResponse As Short
 
-        ' Key code 46 is the Delete key named in the list's tooltip.
-        If KeyCode = 46 Then
+        ' Delete is the key named in the list's tooltip.
+        If KeyCode = System.Windows.Forms.Keys.Delete Then
             If lstMeasures.SelectedIndex < 0 Then
                 MsgBox("Please selected the measure you wish to delete.", MsgBoxStyle.OkOnly, gsAppName)
                 Exit Sub
