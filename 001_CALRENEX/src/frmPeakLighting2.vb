@@ -73,7 +73,7 @@ Friend Class frmPeakLighting2
             GlobalVars.bModified = True
 		End If
 		Select Case cmbFixType.SelectedIndex
-			Case 0 'Choosing standard fixtures
+			Case FT_STANDARD 'Choosing standard fixtures
 				If Not bLoading Then
 					' Restores the standard lamp type saved on entry to custom mode. While a line
 					' item is loading, the stored value from the database stands instead.
@@ -94,7 +94,7 @@ Friend Class frmPeakLighting2
 				' with a border for custom ones. It is made editable in both cases.
 				lblWattsPerFix.BackColor = System.Drawing.ColorTranslator.FromOle(&HE0E0E0)
 				lblWattsPerFix.BorderStyle = System.Windows.Forms.BorderStyle.None
-			Case 1 'Choosing custom fixtures
+			Case FT_CUSTOM 'Choosing custom fixtures
 				' Entering custom mode replaces the lamp type with the 999 marker, so the standard
 				' ID is kept here first. The guard stops a second custom selection from
 				' overwriting the saved ID with 999.
