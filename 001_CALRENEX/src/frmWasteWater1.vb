@@ -294,9 +294,9 @@ Partial Friend Class frmWasteWater1
     Private Sub cmdAerationControls_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAerationControls.Click
 
         ' Reads the stored info, not the checkbox, so it reflects the last load or save. Blocked
-        ' only when aeration device is on and all eight fields for both indices 1 and 2 are below
+        ' only when aeration device is on and all eight fields for both iBaseID and iPropID are below
         ' zero; AndAlso binds looser than And, so ADChecked guards the whole chain.
-        If ((m_curInfo.ADChecked = True AndAlso m_curInfo.ADAerationType(1) < 0 And m_curInfo.ADEffluentBOD(1) < 0 And m_curInfo.ADInfluentBOD(1) < 0 And m_curInfo.ADFlowrate(1) < 0 And m_curInfo.ADAerationType(2) < 0 And m_curInfo.ADEffluentBOD(2) < 0 And m_curInfo.ADInfluentBOD(2) < 0 And m_curInfo.ADFlowrate(2) < 0)) Then
+        If ((m_curInfo.ADChecked = True AndAlso m_curInfo.ADAerationType(iBaseID) < 0 And m_curInfo.ADEffluentBOD(iBaseID) < 0 And m_curInfo.ADInfluentBOD(iBaseID) < 0 And m_curInfo.ADFlowrate(iBaseID) < 0 And m_curInfo.ADAerationType(iPropID) < 0 And m_curInfo.ADEffluentBOD(iPropID) < 0 And m_curInfo.ADInfluentBOD(iPropID) < 0 And m_curInfo.ADFlowrate(iPropID) < 0)) Then
             MsgBox("Please complete the Aeration Device information before continue.", MsgBoxStyle.OkOnly, "CALRENEX")
         Else
 

@@ -186,8 +186,8 @@ Partial Friend Class frmWasteWater2b
         ' in read-only labels placed over the hidden inputs.
         If (m_CurInfo.ADChecked) Then
             'look up the air diffuser Aeration type for the existing
-            If m_CurInfo.ADAerationType(1) > 0 Then
-                Desc = DatabaseFuncs.LookupStringField("AerationType", "WasteWaterAeratorDef", "[ID]=" & m_CurInfo.ADAerationType(1), "", Nothing)
+            If m_CurInfo.ADAerationType(iBaseID) > 0 Then
+                Desc = DatabaseFuncs.LookupStringField("AerationType", "WasteWaterAeratorDef", "[ID]=" & m_CurInfo.ADAerationType(iBaseID), "", Nothing)
                 Utils.SelMatchingItem(cmbExAerationType, Desc)
                 lblAerationType.Text = Desc
             Else
@@ -208,16 +208,16 @@ Partial Friend Class frmWasteWater2b
             lblExFlowrate.Visible = True
             ' SaveData reads only the text boxes, so they are filled even while hidden. The AD
             ' values shown here are written back into the AC fields on the next save.
-            txtExFlowrate.Text = m_CurInfo.ADFlowrate(1)
-            lblExFlowrate.Text = m_CurInfo.ADFlowrate(1)
-            txtExInfluentBOD.Text = m_CurInfo.ADInfluentBOD(1)
-            txtExEffluentBOD.Text = m_CurInfo.ADEffluentBOD(1)
-            txtInfluentTKN.Text = m_CurInfo.ADInfluentTKN(1)
-            lblCapacity.Text = m_CurInfo.ADCapacity(1)
-            txtCapacity.Text = m_CurInfo.ADCapacity(1)
+            txtExFlowrate.Text = m_CurInfo.ADFlowrate(iBaseID)
+            lblExFlowrate.Text = m_CurInfo.ADFlowrate(iBaseID)
+            txtExInfluentBOD.Text = m_CurInfo.ADInfluentBOD(iBaseID)
+            txtExEffluentBOD.Text = m_CurInfo.ADEffluentBOD(iBaseID)
+            txtInfluentTKN.Text = m_CurInfo.ADInfluentTKN(iBaseID)
+            lblCapacity.Text = m_CurInfo.ADCapacity(iBaseID)
+            txtCapacity.Text = m_CurInfo.ADCapacity(iBaseID)
         Else
-            If m_CurInfo.ACAerationType(1) > 0 Then
-                Desc = DatabaseFuncs.LookupStringField("AerationType", "WasteWaterAeratorDef", "[ID]=" & m_CurInfo.ACAerationType(1), "", Nothing)
+            If m_CurInfo.ACAerationType(iBaseID) > 0 Then
+                Desc = DatabaseFuncs.LookupStringField("AerationType", "WasteWaterAeratorDef", "[ID]=" & m_CurInfo.ACAerationType(iBaseID), "", Nothing)
                 Utils.SelMatchingItem(cmbExAerationType, Desc)
             Else
                 cmbExAerationType.SelectedIndex = -1
@@ -234,34 +234,34 @@ Partial Friend Class frmWasteWater2b
             lblCapacity.Visible = False
             txtExFlowrate.Visible = True
             lblExFlowrate.Visible = False
-            txtExFlowrate.Text = m_CurInfo.ACFlowrate(1)
-            txtExInfluentBOD.Text = m_CurInfo.ACInfluentBOD(1)
-            txtExEffluentBOD.Text = m_CurInfo.ACEffluentBOD(1)
-            txtInfluentTKN.Text = m_CurInfo.ACInfluentTKN(1)
-            txtCapacity.Text = m_CurInfo.ACCapacity(1)
+            txtExFlowrate.Text = m_CurInfo.ACFlowrate(iBaseID)
+            txtExInfluentBOD.Text = m_CurInfo.ACInfluentBOD(iBaseID)
+            txtExEffluentBOD.Text = m_CurInfo.ACEffluentBOD(iBaseID)
+            txtInfluentTKN.Text = m_CurInfo.ACInfluentTKN(iBaseID)
+            txtCapacity.Text = m_CurInfo.ACCapacity(iBaseID)
         End If
 
         ' Fan types are matched by name rather than by position, so a name missing from the list
         ' leaves the earlier selection as it was.
-        If (m_CurInfo.ACFanType(1) > 0) Then
-            Desc = DatabaseFuncs.LookupStringField("Name", "WastewaterFanType", "ID=" & m_CurInfo.ACFanType(1), "", Nothing)
+        If (m_CurInfo.ACFanType(iBaseID) > 0) Then
+            Desc = DatabaseFuncs.LookupStringField("Name", "WastewaterFanType", "ID=" & m_CurInfo.ACFanType(iBaseID), "", Nothing)
             Utils.SelMatchingItem(cmbExFanType, Desc)
         Else
             cmbExFanType.SelectedIndex = -1
         End If
         ' Trimmed so padding stored with the description does not show up or get saved back.
-        txtExDescription.Text = Trim(m_CurInfo.ACDescription(1))
-        txtExOxygenLevel.Text = m_CurInfo.ACOxygenLevel(1)
+        txtExDescription.Text = Trim(m_CurInfo.ACDescription(iBaseID))
+        txtExOxygenLevel.Text = m_CurInfo.ACOxygenLevel(iBaseID)
 
 
-        If (m_CurInfo.ACFanType(2) > 0) Then
-            Desc = DatabaseFuncs.LookupStringField("Name", "WastewaterFanType", "ID=" & m_CurInfo.ACFanType(2), "", Nothing)
+        If (m_CurInfo.ACFanType(iPropID) > 0) Then
+            Desc = DatabaseFuncs.LookupStringField("Name", "WastewaterFanType", "ID=" & m_CurInfo.ACFanType(iPropID), "", Nothing)
             Utils.SelMatchingItem(cmbPrFanType, Desc)
         Else
             cmbPrFanType.SelectedIndex = -1
         End If
-        txtPrDescription.Text = Trim(m_CurInfo.ACDescription(2))
-        txtPrOxygenLevel.Text = m_CurInfo.ACOxygenLevel(2)
+        txtPrDescription.Text = Trim(m_CurInfo.ACDescription(iPropID))
+        txtPrOxygenLevel.Text = m_CurInfo.ACOxygenLevel(iPropID)
 
     End Sub
 
@@ -269,18 +269,18 @@ Partial Friend Class frmWasteWater2b
         ' The stored type is the list position plus one, and LoadData treats 0 as nothing chosen.
         ' No selection (-1) saves 0, and the third item (index 2) saves 3. This matches the table
         ' IDs only while the lists are loaded in ID order with IDs running 1, 2, 3 without gaps.
-        m_CurInfo.ACAerationType(1) = CShort(cmbExAerationType.SelectedIndex + 1)
-        m_CurInfo.ACFanType(1) = CShort(cmbExFanType.SelectedIndex + 1)
-        m_CurInfo.ACDescription(1) = Utils.SafeCStr(txtExDescription.Text)
-        m_CurInfo.ACOxygenLevel(1) = Utils.SafeCDbl(txtExOxygenLevel.Text)
-        m_CurInfo.ACFlowrate(1) = Utils.SafeCDbl(txtExFlowrate.Text)
-        m_CurInfo.ACInfluentBOD(1) = Utils.SafeCDbl(txtExInfluentBOD.Text)
-        m_CurInfo.ACEffluentBOD(1) = Utils.SafeCDbl(txtExEffluentBOD.Text)
-        m_CurInfo.ACInfluentTKN(1) = Utils.SafeCDbl(txtInfluentTKN.Text)
-        m_CurInfo.ACCapacity(1) = Utils.SafeCDbl(txtCapacity.Text)
-        m_CurInfo.ACFanType(2) = CShort(cmbPrFanType.SelectedIndex + 1)
-        m_CurInfo.ACDescription(2) = Utils.SafeCStr(txtPrDescription.Text)
-        m_CurInfo.ACOxygenLevel(2) = Utils.SafeCDbl(txtPrOxygenLevel.Text)
+        m_CurInfo.ACAerationType(iBaseID) = CShort(cmbExAerationType.SelectedIndex + 1)
+        m_CurInfo.ACFanType(iBaseID) = CShort(cmbExFanType.SelectedIndex + 1)
+        m_CurInfo.ACDescription(iBaseID) = Utils.SafeCStr(txtExDescription.Text)
+        m_CurInfo.ACOxygenLevel(iBaseID) = Utils.SafeCDbl(txtExOxygenLevel.Text)
+        m_CurInfo.ACFlowrate(iBaseID) = Utils.SafeCDbl(txtExFlowrate.Text)
+        m_CurInfo.ACInfluentBOD(iBaseID) = Utils.SafeCDbl(txtExInfluentBOD.Text)
+        m_CurInfo.ACEffluentBOD(iBaseID) = Utils.SafeCDbl(txtExEffluentBOD.Text)
+        m_CurInfo.ACInfluentTKN(iBaseID) = Utils.SafeCDbl(txtInfluentTKN.Text)
+        m_CurInfo.ACCapacity(iBaseID) = Utils.SafeCDbl(txtCapacity.Text)
+        m_CurInfo.ACFanType(iPropID) = CShort(cmbPrFanType.SelectedIndex + 1)
+        m_CurInfo.ACDescription(iPropID) = Utils.SafeCStr(txtPrDescription.Text)
+        m_CurInfo.ACOxygenLevel(iPropID) = Utils.SafeCDbl(txtPrOxygenLevel.Text)
         ' The missing-data flag is set after the save, so it is recorded even when required fields
         ' are blank.
         m_WasteWaterMeasure.SaveToDatabase(iCurMeasureID, m_CurInfo)
