@@ -146,7 +146,7 @@ Friend Class frmOptionInputPrompt
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
 
-        Dim short1 As Short
+        Dim iHelpPage As Short
         Dim file As String
         Dim stokens() As String
 
@@ -157,8 +157,8 @@ Friend Class frmOptionInputPrompt
             file = stokens(0)
             frmHelpViewer.DefInstance.LoadFile(sManualDir & file)
             If UBound(stokens) > 0 Then
-                short1 = SafeCInt(stokens(1))
-                frmHelpViewer.DefInstance.ShowPage(short1)
+                iHelpPage = SafeCInt(stokens(1))
+                frmHelpViewer.DefInstance.ShowPage(iHelpPage)
             End If
             frmHelpViewer.DefInstance.Show()
             SetWindowAbove(Me, frmHelpViewer.DefInstance)

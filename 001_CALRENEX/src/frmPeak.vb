@@ -178,12 +178,12 @@ Friend Class frmPeak
     ''' </summary>
     Function getMyDeerCity(ImeasID As Integer) As String
         Dim res As String
-        Dim iMeasureQuery As String
+        Dim sMeasureQuery As String
         Dim rsMeasure As Recordset
 
         res = ""
-        iMeasureQuery = "SELECT m.DEERCity FROM Measure m WHERE m.ID = " & ImeasID
-        rsMeasure = WorkingDatabase.Execute(iMeasureQuery)
+        sMeasureQuery = "SELECT m.DEERCity FROM Measure m WHERE m.ID = " & ImeasID
+        rsMeasure = WorkingDatabase.Execute(sMeasureQuery)
         If Not rsMeasure.EOF Then
             res = SafeCStr(rsMeasure.Fields(0))
         End If
@@ -906,7 +906,7 @@ Friend Class frmPeak
     ''' with "(", equals "Area" or contains a digit. A digit token is kept as the ZIP, so "Two Words
     ''' 12345" queries by Zip 12345. With no digit token, the query uses the city name instead.
     ''' </summary>
-    Protected Function LookupIzone(ByVal citee As String) As Integer
+    Protected Function LookupIzone(ByVal cityEntry As String) As Integer
         Dim cityRs As ADODB.Recordset
         Dim cityCmd As String
         Dim Result As String = "0"
@@ -919,7 +919,7 @@ Friend Class frmPeak
         Dim fieldValue As String = ""
         cityNameOnly = ""
 
-        cityArray = citee.Split(" "c)
+        cityArray = cityEntry.Split(" "c)
         cityNameOnly = cityArray(0)
 
         If (cityArray.Length >= 2) Then

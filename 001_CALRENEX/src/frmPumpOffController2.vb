@@ -220,16 +220,16 @@ Public Class frmPumpOffController2
         Dim fActualOpHours As Double
         Dim fKWHSavings, fIncentive As Double
         If isValidMeasure(CurInfo.LineItems(iRow)) = True Then
-            Dim fest_fun As Double
+            Dim fVolEfficiency As Double
             fAvgMotorHP = GetAveragePowerDemand(CurInfo.LineItems(iRow).MotorHP)
             fBaseKWH = GetBaselineEnergyConsumption(fAvgMotorHP, CurInfo.LineItems(iRow).AnnualHours)
-            fest_fun = GetVolumetricEfficiency(CurInfo.LineItems(iRow))
-            fPostKWHours = GetPercentageRuntime(fest_fun)
+            fVolEfficiency = GetVolumetricEfficiency(CurInfo.LineItems(iRow))
+            fPostKWHours = GetPercentageRuntime(fVolEfficiency)
 
             fPostKWH = GetPostEnergyConsumption(fPostKWHours, fBaseKWH)
             fActualOpHours = (fPostKWHours * CurInfo.LineItems(iRow).AnnualHours) / 100
 
-            If fest_fun > 100 Then ' Percent runtime will be on the margin.
+            If fVolEfficiency > 100 Then ' Percent runtime will be on the margin.
                 fPostKWH = fBaseKWH
                 bPRTout = True
                 bPRagreaterPRt = True
