@@ -186,7 +186,7 @@ Friend Class frmInjMolder1
         txtManufacturer(0).Text = Trim(InjMolder.Manufacturer)
         txtModelNum(0).Text = Trim(InjMolder.Model)
         txtSerialNum(0).Text = Trim(InjMolder.Serial)
-        txtQtyMachine(0).Text = CStr(InjMolder.Quanity)
+        txtQtyMachine(0).Text = CStr(InjMolder.Quantity)
         ' A stored type of 0 or less means no type was recorded, so the combo is left with no
         ' selection.
         If InjMolder.Type > 0 Then
@@ -201,7 +201,7 @@ Friend Class frmInjMolder1
         txtManufacturer(1).Text = Trim(InjMolder.PrManufacturer)
         txtModelNum(1).Text = Trim(InjMolder.PrModel)
         txtSerialNum(1).Text = Trim(InjMolder.PrSerial)
-        txtQtyMachine(1).Text = CStr(InjMolder.PrQuanity)
+        txtQtyMachine(1).Text = CStr(InjMolder.PrQuantity)
         If InjMolder.PrType > 0 Then
             cboMachineType(1).Text = InjMolderTypeIDToStr(InjMolder.PrType)
         Else
@@ -219,7 +219,7 @@ Friend Class frmInjMolder1
 		InjMolder.Model = NonEmptyString(txtModelNum(0).Text)
 		InjMolder.Serial = NonEmptyString(txtSerialNum(0).Text)
 
-		InjMolder.Quanity = SafeCInt(txtQtyMachine(0).Text)
+		InjMolder.Quantity = SafeCInt(txtQtyMachine(0).Text)
         ' For a new install the existing panel is disabled, so the existing type is stored as
         ' STANDARD_HYDRAULIC_MACHINE whatever the combo shows. The proposed type below has no such
         ' override.
@@ -235,7 +235,7 @@ Friend Class frmInjMolder1
 		InjMolder.PrManufacturer = NonEmptyString(txtManufacturer(1).Text)
 		InjMolder.PrModel = NonEmptyString(txtModelNum(1).Text)
 		InjMolder.PrSerial = NonEmptyString(txtSerialNum(1).Text)
-		InjMolder.PrQuanity = SafeCInt(txtQtyMachine(1).Text)
+		InjMolder.PrQuantity = SafeCInt(txtQtyMachine(1).Text)
         InjMolder.PrType = InjMolderTypeStrToID(cboMachineType(1).Text)
         InjMolder.PrCapacity = SafeCDbl(txtMachCapacity(1).Text)
         InjMolder.PrProdRate = SafeCDbl(txtAverageRate(1).Text)

@@ -12,7 +12,7 @@ Module modCMInjMolder
 		Dim Manufacturer As String
 		Dim Model As String
 		Dim Serial As String
-		Dim Quanity As Short
+		Dim Quantity As Short
         Dim Type As InjMolderType
 		Dim Capacity As Double
         Dim ProdRate As Double
@@ -20,7 +20,7 @@ Module modCMInjMolder
 		Dim PrManufacturer As String
 		Dim PrModel As String
 		Dim PrSerial As String
-		Dim PrQuanity As Short
+		Dim PrQuantity As Short
         Dim PrType As InjMolderType
 		Dim PrCapacity As Double
         Dim PrProdRate As Double
@@ -111,7 +111,7 @@ Module modCMInjMolder
                 .Manufacturer = CStr("" & rs.Fields("Manufacturer").Value)
                 .Model = CStr("" & rs.Fields("ModelNum").Value)
                 .Serial = CStr("" & rs.Fields("SerialNum").Value)
-                .Quanity = CShort(SafeCInt(rs.Fields("QtyMachine").Value))
+                .Quantity = CShort(SafeCInt(rs.Fields("QtyMachine").Value))
                 .Type = CType(SafeCInt(rs.Fields("Type").Value), InjMolderType)
                 .Capacity = SafeCDbl(rs.Fields("Capacity").Value)
                 .ProdRate = SafeCDbl(rs.Fields("ProductionRate").Value)
@@ -119,7 +119,7 @@ Module modCMInjMolder
                 .PrManufacturer = CStr("" & rs.Fields("PropManufacturer").Value)
                 .PrModel = CStr("" & rs.Fields("PropModelNum").Value)
                 .PrSerial = CStr("" & rs.Fields("PropSerialNum").Value)
-                .PrQuanity = CShort(SafeCInt(rs.Fields("PropQtyMachine").Value))
+                .PrQuantity = CShort(SafeCInt(rs.Fields("PropQtyMachine").Value))
                 .PrType = CType(SafeCInt(rs.Fields("PropType").Value), InjMolderType)
                 .PrCapacity = SafeCDbl(rs.Fields("PropCapacity").Value)
                 .PrProdRate = SafeCDbl(rs.Fields("PropProductionRate").Value)
@@ -151,7 +151,7 @@ Module modCMInjMolder
         rs.Fields("Manufacturer").Value = NonEmptyString(CurData.Manufacturer)
         rs.Fields("ModelNum").Value = NonEmptyString(CurData.Model)
         rs.Fields("SerialNum").Value = NonEmptyString(CurData.Serial)
-        rs.Fields("QtyMachine").Value = CurData.Quanity
+        rs.Fields("QtyMachine").Value = CurData.Quantity
         rs.Fields("Type").Value = CurData.Type
         rs.Fields("Capacity").Value = CurData.Capacity
         rs.Fields("ProductionRate").Value = CurData.ProdRate
@@ -159,7 +159,7 @@ Module modCMInjMolder
         rs.Fields("PropManufacturer").Value = NonEmptyString(CurData.PrManufacturer)
         rs.Fields("PropModelNum").Value = NonEmptyString(CurData.PrModel)
         rs.Fields("PropSerialNum").Value = NonEmptyString(CurData.PrSerial)
-        rs.Fields("PropQtyMachine").Value = CurData.PrQuanity
+        rs.Fields("PropQtyMachine").Value = CurData.PrQuantity
         rs.Fields("PropType").Value = CurData.PrType
         rs.Fields("PropCapacity").Value = CurData.PrCapacity
         rs.Fields("PropProductionRate").Value = CurData.PrProdRate
@@ -189,7 +189,7 @@ Module modCMInjMolder
         Dim iKwLimit As Double ' KW output threshold from screw drive motors
         Dim base_throughput, prop_throughput As Double 'Production throughputs, lbs/yr
         Dim hourly_throughput As Double 'Production throughput, lbs/hr
-        Dim iQuanity As Double
+        Dim iQuantity As Double
         Dim base_rate As Double, prop_rate As Double
         Dim base_kwh As Double, prop_kwh As Double
         Dim base_kw, prop_kw As Double
@@ -205,29 +205,29 @@ Module modCMInjMolder
         ' figure comes out 0.
         Select Case iInstType
             Case GlobalVars.InstallType.RETROFIT
-                base_throughput = CurInfo.ProdRate * CurInfo.OpHours * CurInfo.Quanity
-                prop_throughput = CurInfo.PrProdRate * CurInfo.PrOpHours * CurInfo.PrQuanity
+                base_throughput = CurInfo.ProdRate * CurInfo.OpHours * CurInfo.Quantity
+                prop_throughput = CurInfo.PrProdRate * CurInfo.PrOpHours * CurInfo.PrQuantity
                 ' A retrofit uses the smaller annual throughput (rate * hours * quantity, lbs/yr)
                 ' and that side's hours. Zero hours gives Infinity or NaN rather than an error.
                 If base_throughput <= prop_throughput Then
-                    iQuanity = base_throughput
+                    iQuantity = base_throughput
                     hourly_throughput = base_throughput / CurInfo.OpHours
                 Else
-                    iQuanity = prop_throughput
+                    iQuantity = prop_throughput
                     hourly_throughput = prop_throughput / CurInfo.PrOpHours
                 End If
             ' The proposed machines set the throughput here, and the hourly figure is rate *
             ' quantity.
             Case GlobalVars.InstallType.RETROFIT_INCREASED_LOAD, GlobalVars.InstallType.NEW_INSTALL
-                iQuanity = CurInfo.PrProdRate * CurInfo.PrOpHours * CurInfo.PrQuanity
-                hourly_throughput = CurInfo.PrProdRate * CurInfo.PrQuanity
+                iQuantity = CurInfo.PrProdRate * CurInfo.PrOpHours * CurInfo.PrQuantity
+                hourly_throughput = CurInfo.PrProdRate * CurInfo.PrQuantity
         End Select
 
         ' Both sides use the same throughput, so only the type rates differ. For example, 400,000
         ' lbs with standard hydraulic (0.93) against all electric (0.2) gives 151,837 - 32,653 =
         ' 119,184 kWh.
-        base_kwh = iQuanity * base_rate * 0.9 / 2.205
-        prop_kwh = iQuanity * prop_rate * 0.9 / 2.205
+        base_kwh = iQuantity * base_rate * 0.9 / 2.205
+        prop_kwh = iQuantity * prop_rate * 0.9 / 2.205
 
         venergy = base_kwh - prop_kwh
         ' Retrofits get only 80% of the savings unless the baseline production rate exceeds

@@ -17,7 +17,7 @@ Public Class MotorsAndDrivesTests
         Dim info As New modCMInjMolder.tInjMolderInfo
         info.Type = modCMInjMolder.InjMolderType.STANDARD_HYDRAULIC_MACHINE
         info.PrType = modCMInjMolder.InjMolderType.ALL_ELECTRIC_MACHINE
-        info.PrProdRate = 100 : info.PrOpHours = 4000 : info.PrQuanity = 1
+        info.PrProdRate = 100 : info.PrOpHours = 4000 : info.PrQuantity = 1
         Dim res As CalcResults.CALC_RESULTS, incent As Double
         modCMInjMolder.InjectionEnergySavings(info, 0.1, 0, incent, GlobalVars.InstallType.NEW_INSTALL, res)
         ' 400,000 lbs/yr: 0.93 against 0.2 kWh per 2.205 lbs at 90% gives 151,837 - 32,653 kWh.
