@@ -2379,7 +2379,7 @@ Except:
         End If
     End Function
 
-    Public Function PrompProjectSize(ByRef bOpt1IsSel As Boolean, ByRef frmOwner As System.Windows.Forms.Form, ByRef sHelpRef As String, ByRef iResult As Short) As Short
+    Public Function PromptProjectSize(ByRef bOpt1IsSel As Boolean, ByRef frmOwner As System.Windows.Forms.Form, ByRef sHelpRef As String, ByRef iResult As Short) As Short
         Dim sTitle As String
         Dim sOpt1 As String
         Dim sOpt2 As String
@@ -2395,7 +2395,7 @@ Except:
             sOpt1 = "< 500 kW or 250,000 therms/year"
             sOpt2 = ">= 500 kW or 250,000 therms/year"
         End If
-        PrompProjectSize = InputBoxFuncs.getOptionInput(sTitle, sOpt1, sOpt2, bOpt1IsSel, frmOwner, sHelpRef, iResult)
+        PromptProjectSize = InputBoxFuncs.getOptionInput(sTitle, sOpt1, sOpt2, bOpt1IsSel, frmOwner, sHelpRef, iResult)
     End Function
 
     Public Function NewerVersion(ByVal s As String) As Boolean

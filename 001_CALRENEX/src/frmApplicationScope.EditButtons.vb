@@ -28,7 +28,7 @@ Private Sub cmdEditProjType_Click(ByVal eventSender As System.Object, ByVal even
 		Dim lNewProjType As Short
 		Dim iReturn As Short
 		' A return of 2, or choosing the current type, leaves without any change.
-		iReturn = Utils.PrompProjectSize(iProjType = ProjectType.PROJECT_SMALL, Me, "", lNewProjType)
+		iReturn = Utils.PromptProjectSize(iProjType = ProjectType.PROJECT_SMALL, Me, "", lNewProjType)
 		If iReturn = 2 Or lNewProjType = iProjType Then Exit Sub
 		
 		iProjType = lNewProjType

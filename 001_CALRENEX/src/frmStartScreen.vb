@@ -165,7 +165,7 @@ Friend Class frmStartScreen
                     myFrm = Me
                     AblePictureBoxes(myFrm, False)
                     myFrm = Me
-                    nStatus = PrompProjectSize(True, myFrm, "", nProjSize)
+                    nStatus = PromptProjectSize(True, myFrm, "", nProjSize)
                     myFrm = Me
                     AblePictureBoxes(myFrm, True)
 
