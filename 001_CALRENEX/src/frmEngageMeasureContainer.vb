@@ -19,7 +19,7 @@ Public Class frmEngageMeasureContainer
 
     Private m_BuildingProject As EngageAPI.BuildingProject
     Private m_ProjectName As String
-    Private m_AppDir As String = sEngangeDir
+    Private m_AppDir As String = sEngageDir
 
     Private sTitle As String
     Public Sub New()

@@ -1489,7 +1489,7 @@ Namespace EngageEngine
 			m_analInps.iStorageOption = CInt(appCfg.GetValue("StorageOption", GetType(Integer), 0))
 			m_analInps.iNumErrors = CInt(appCfg.GetValue("NumErrors", GetType(Integer), 0))
 			m_analInps.iDebugOutput = CInt(appCfg.GetValue("DebugOutput", GetType(Integer), 0))
-			engageDir = GlobalVars.sEngangeDir
+			engageDir = GlobalVars.sEngageDir
 			If m_calcResults.ProjectName <> "" Then
 				workDir = GlobalVars.sEngageProcDir & RTrim(m_calcResults.ProjectName)
 			Else
