@@ -235,7 +235,7 @@ Friend Class frmCoolRoof2
         utilName = DatabaseFuncs.Id2Name(DatabaseFuncs.ProjectID2UtilityID(iCurProjID), "Utility")
         ' Added for REBATE INCENTIVE
         fKWHIncentRate = getMeasureIncentiveRate(iCurMeasureID)
-        fThermIncentRate = getMeasureTypeIncentiveRate(4)
+        fThermIncentRate = getMeasureTypeIncentiveRate(GlobalVars.MeasureType.TYPE_BOILER)
 		
 		baseKWH = SavingsRes.dBaselineKWH
 		propKWH = SavingsRes.dProposedKWH
