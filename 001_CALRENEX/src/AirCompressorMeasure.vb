@@ -5,7 +5,7 @@ Imports CALRENEX.Utils
 
 <Serializable()> Partial Public Class AirCompressorMeasure
 
-	Public Const BHP_PER_KW As Double = 0.7457
+	Public Const KW_PER_BHP As Double = 0.7457
 
 	Private m_Site As AirCompressorSite
 	Private m_BaselineCompressors(2) As AirCompressor

@@ -13,7 +13,7 @@ Public Class AirCompressorMotor : Implements System.ICloneable
     ''' Multiplies horsepower to give kilowatts in FullLoadKW and PartLoadKW. For example, 10 HP
     ''' gives 7.457 before dividing by efficiency.
     ''' </summary>
-    Private Const BHP_PER_KW As Double = 0.7457
+    Private Const KW_PER_BHP As Double = 0.7457
 
     Private m_Manufacturer As String = ""
     Public Event ManufacturerChanged As EventHandler
@@ -117,7 +117,7 @@ Public Class AirCompressorMotor : Implements System.ICloneable
             ' Zero or negative efficiency returns 0 rather than dividing by zero. For example, 10
             ' HP at 93 gives 0.7457 * 10 / 0.93, about 8.02 kW.
             If m_Efficiency > 0 Then
-                Return BHP_PER_KW * m_HP / (m_Efficiency / 100)
+                Return KW_PER_BHP * m_HP / (m_Efficiency / 100)
             Else
                 Return 0
             End If
@@ -171,7 +171,7 @@ Public Class AirCompressorMotor : Implements System.ICloneable
                     ' The quadratic in the load fraction scales efficiency. With A = 1 and B = C =
                     ' 0 the result equals FullLoadKW.
                     DbCoeffs = CoeffA + CoeffB * PartLoad + CoeffC * PartLoad ^ 2
-                    PartLoadKW = BHP_PER_KW * m_HP / (DbCoeffs * m_Efficiency / 100)
+                    PartLoadKW = KW_PER_BHP * m_HP / (DbCoeffs * m_Efficiency / 100)
                 Else
                     '	No coefficients, use FullLoadKw
                     PartLoadKW = FullLoadKW

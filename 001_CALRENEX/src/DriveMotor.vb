@@ -6,7 +6,7 @@ Public Class DriveMotor
     Implements ICloneable
 
 #Region " Constants "
-    Private Const BHP_PER_KW As Double = 0.7457
+    Private Const KW_PER_BHP As Double = 0.7457
 #End Region 'constants
 
     ''' <summary>
@@ -134,7 +134,7 @@ Public Class DriveMotor
             ' Guards the division; for example 10 hp at 90 percent gives 0.7457 * 10 / 0.9 = 8.29
             ' kW.
             If _Efficiency > 0 Then
-                FullLoadKW = BHP_PER_KW * _Size / (_Efficiency / 100.0#)
+                FullLoadKW = KW_PER_BHP * _Size / (_Efficiency / 100.0#)
             Else : FullLoadKW = 0.0#
             End If
         End Get

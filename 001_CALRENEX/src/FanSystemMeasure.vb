@@ -36,7 +36,7 @@ Imports ADODB
 
     Public Const MAX_FANS As Integer = 2
     Public Const MAX_MODES As Integer = 9
-    Const BHP_PER_KW As Double = 0.7457
+    Const KW_PER_BHP As Double = 0.7457
     ''' <summary>cfm * in. w.g. per air horsepower</summary>
     Const CFM_INWG_PER_HP As Double = 6356
 
@@ -234,7 +234,7 @@ Imports ADODB
             Case Else : dDriveEff = 1
         End Select
         DebugMessages = "FanKW - Fan " & fan.FanID & " r=" & r & " bhp=" & dBhp & " motor eff=" & dMotorEff
-        FanKW = dBhp * BHP_PER_KW / (dMotorEff * dDriveEff)
+        FanKW = dBhp * KW_PER_BHP / (dMotorEff * dDriveEff)
     End Function
 
     Private Function SystemKW(ByVal fans() As FanProperties, ByVal dSysFlow As Double, ByVal bReport As Boolean) As Double

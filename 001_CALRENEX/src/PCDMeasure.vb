@@ -18,7 +18,7 @@ Imports ADODB
         KW = 2
     End Enum
 
-    Const BHP_PER_KW As Double = 0.7457
+    Const KW_PER_BHP As Double = 0.7457
 
     Public Site As New PCDData
     Public ThermType As Integer = 0          '1 = oil, 2 = water
@@ -36,7 +36,7 @@ Imports ADODB
         Results = New CalcResults.CALC_RESULTS
         dThermKW = Site.ThermUnits * Site.ThermInputPower
         dPumpKW = Site.PumpUnits * Site.PumpInputPower
-        If PumpInputUnit = PumpInputTypes.HP Then dPumpKW = dPumpKW * BHP_PER_KW
+        If PumpInputUnit = PumpInputTypes.HP Then dPumpKW = dPumpKW * KW_PER_BHP
         dHours = Site.ThermAnnualOpHours
         Results.dBaselineKW = dThermKW + dPumpKW
         Results.dProposedKW = dPumpKW

@@ -11,7 +11,7 @@ Option Explicit On
         ODP = 0
         TEFC_TXPL = 1
     End Enum
-    Const BHP_PER_KW As Double = 0.7457
+    Const KW_PER_BHP As Double = 0.7457
     Dim m_Manufacturer As String = ""
     Dim m_Model As String = ""
     Dim m_HP As Double = 0
@@ -111,7 +111,7 @@ Option Explicit On
     ReadOnly Property FullLoadKW() As Double
         Get
             If m_Efficiency > 0 Then
-                FullLoadKW = BHP_PER_KW * m_HP / (m_Efficiency / 100)
+                FullLoadKW = KW_PER_BHP * m_HP / (m_Efficiency / 100)
             Else : FullLoadKW = 0
             End If
         End Get

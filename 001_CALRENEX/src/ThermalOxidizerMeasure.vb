@@ -31,7 +31,7 @@ Public Class ThermalOxidizerMeasure
     Const DEFAULT_TURNDOWN As Double = 3.0
     Const BTU_PER_THERM As Double = 100000.0
     Const KW_PER_THERM As Double = 10.0
-    Const BHP_PER_KW As Double = 0.7457
+    Const KW_PER_BHP As Double = 0.7457
     Const VSD_INEFFICIENCY As Double = 0.05
 #End Region
 #Region "Module-level Variables"
@@ -621,9 +621,9 @@ Public Class ThermalOxidizerMeasure
                 Do While ops <= OperatingMode.FULL
                     m_CombustionBlowerBHP(index, ops) = CalcBlowerBHP(index, ops)
                     ' Multiplying by 0.7457 converts horsepower to kW.
-                    m_CombustionBlowerKW(index, ops) = m_CombustionBlowerBHP(index, ops) * BHP_PER_KW
+                    m_CombustionBlowerKW(index, ops) = m_CombustionBlowerBHP(index, ops) * KW_PER_BHP
                     m_OxidationFanBHP(index, ops) = CalcFanBHP(index, ops)
-                    m_OxidationFanKW(index, ops) = m_OxidationFanBHP(index, ops) * BHP_PER_KW
+                    m_OxidationFanKW(index, ops) = m_OxidationFanBHP(index, ops) * KW_PER_BHP
                     ops += 1
                 Loop
                 ' The idle fan load gets 5% of the full-load fan kW added. This must come after
@@ -681,9 +681,9 @@ Public Class ThermalOxidizerMeasure
                 ops = OperatingMode.IDLE
                 Do While ops <= OperatingMode.FULL
                     m_CombustionBlowerBHP(index, ops) = CalcBlowerBHP(index, ops)
-                    m_CombustionBlowerKW(index, ops) = m_CombustionBlowerBHP(index, ops) * BHP_PER_KW
+                    m_CombustionBlowerKW(index, ops) = m_CombustionBlowerBHP(index, ops) * KW_PER_BHP
                     m_OxidationFanBHP(index, ops) = CalcFanBHP(index, ops)
-                    m_OxidationFanKW(index, ops) = m_OxidationFanBHP(index, ops) * BHP_PER_KW
+                    m_OxidationFanKW(index, ops) = m_OxidationFanBHP(index, ops) * KW_PER_BHP
                     ops += 1
                 Loop
                 ' As in the replacement path, idle fan kW picks up 5% of full-load fan kW, so this

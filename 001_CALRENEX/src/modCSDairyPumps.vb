@@ -36,7 +36,7 @@ Module modCSDairyPumps
         BLOWER = 4
     End Enum
 
-    Const BHP_PER_KW As Double = 0.7457
+    Const KW_PER_BHP As Double = 0.7457
     ''' <summary>Part of the operating hours spent washing; the rest is milking.</summary>
     Const WASH_FRACTION As Double = 0.25
     ''' <summary>Power of a speed-controlled pump during milking, as a fraction of full speed
@@ -82,7 +82,7 @@ Module modCSDairyPumps
     ''' 86% for standard and 91% for premium-efficiency motors.
     ''' </summary>
     Private Function MotorKW(ByVal iSize As Short, ByVal iMotorType As Short) As Double
-        MotorKW = getPumpSizeHP(iSize) * BHP_PER_KW / IIf(iMotorType = 2, 0.91, 0.86)
+        MotorKW = getPumpSizeHP(iSize) * KW_PER_BHP / IIf(iMotorType = 2, 0.91, 0.86)
     End Function
 
     ''' <summary>
