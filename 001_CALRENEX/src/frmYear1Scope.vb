@@ -78,7 +78,7 @@ Friend Class frmYear1Scope
             picMessage.Visible = True
             System.Windows.Forms.Application.DoEvents()
             ' The entry mode is forced to MODE_PAGE for the load and saves in this branch, and the
-            ' caller's mode is restored at 721.
+            ' caller's mode is restored after the Year 1 report is saved.
             Dim ot As GlobalVars.DataEntryMode = GlobalVars.iEntryMode
             GlobalVars.iEntryMode = GlobalVars.DataEntryMode.MODE_PAGE
             frmYear1Measure.DefInstance.LoadData()
