@@ -924,6 +924,9 @@ Imports CALRENEX.Utils
 		Dim obj As Object
 		Dim idx As Integer
 
+		' Only the compressed air types may be read back from the file
+		mFormatter.Binder = New TypeBinder
+
 		' Load the file into the xml document
 		mData.XmlResolver = Nothing
 		mData.Load(sFile)
@@ -1347,5 +1350,26 @@ Imports CALRENEX.Utils
         Return True
 
 	End Function
+
+	''' <summary>
+	''' Lets the SOAP formatter build only numbers, strings and the compressed air classes, their
+	''' enums and arrays of these. Any other type in a file makes loading throw.
+	''' </summary>
+	Friend NotInheritable Class TypeBinder
+		Inherits System.Runtime.Serialization.SerializationBinder
+
+		Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+			Dim t As Type = Type.GetType(typeName & ", " & assemblyName)
+			If t IsNot Nothing Then
+				Dim et As Type = If(t.IsArray, t.GetElementType(), t)
+				Dim sName As String = If(et.DeclaringType Is Nothing, et.Name, et.DeclaringType.Name)
+				If et.IsPrimitive OrElse et Is GetType(String) _
+					OrElse (et.Assembly Is GetType(AirCompressorMeasure).Assembly AndAlso sName.StartsWith("AirCompressor")) Then
+					Return t
+				End If
+			End If
+			Throw New System.Runtime.Serialization.SerializationException("Unexpected type in compressed air data: " & typeName)
+		End Function
+	End Class
 
 End Class

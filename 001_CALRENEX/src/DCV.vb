@@ -39,7 +39,7 @@ Imports ADODB
         Dim strSQL As String
 
         strSQL = "SELECT * FROM DCVMeasure WHERE ID =" & iID
-        rs.Open(strSQL, WorkingDatabase, ADODB.CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
+        rs.Open(strSQL, DBConn, ADODB.CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockPessimistic)
 
         ' With no row for this ID a new one is added with the ID set. Otherwise the existing row
         ' is overwritten.
@@ -236,9 +236,9 @@ Imports ADODB
         ElseIf Area.GetValue(2) < inputArea And Area.GetValue(3) > inputArea Then
             m_Area1 = Area.GetValue(2)
             m_Area2 = Area.GetValue(3)
-        ElseIf Area.GetValue(3) < inputArea Then
-            m_Area1 = Area.GetValue(2)
-            m_Area2 = Area.GetValue(3)
+        ElseIf Area.GetValue(n - 1) < inputArea Then
+            m_Area1 = Area.GetValue(n - 2)
+            m_Area2 = Area.GetValue(n - 1)
         End If
     End Sub
 

@@ -565,6 +565,7 @@ Module InputBoxFuncs
 		' Load the prompt
 		frmFlexGridPrompt.DefInstance.Visible = False
 		frmFlexGridPrompt.DefInstance.lblPrompt.Text = sPrompt
+		frmFlexGridPrompt.DefInstance.sHelpRef = sHelpRef
 
 		'Load the data into the grid
         frmFlexGridPrompt.DefInstance.gridSummary.Rows = (UBound(sDataCol0) + 1)
@@ -697,18 +698,18 @@ Module InputBoxFuncs
         ' makes the input dialog work more like a check box (tick/cross) than an option
         ' (first one/second one).
         Dim sLabel1, sLabel2 As String
-        Dim bOpt1, iResults As Boolean
-        Dim iStat As Short
+        Dim bOpt1 As Boolean
+        Dim iStat, iResults As Short
         ' Get starting value and names of buttons
         Dim optThisOpt As System.Windows.Forms.RadioButton = CType(Utils2.GetControlByName(f1, sName), System.Windows.Forms.RadioButton)
         sLabel1 = optThisOpt.Text
-        bOpt1 = Not optThisOpt.Checked
+        bOpt1 = optThisOpt.Checked
         If sLabel1 = "Commercial" Then sLabel2 = "Industrial"
 
-        'get the result
+        'get the result: 1 picks this button's option (the first), 2 the other
         iStat = getOptionInput(sPrompt, sLabel1, sLabel2, bOpt1, f1, sHelp, iResults)
 
-        optThisOpt.Checked = IIf(iResults, 1, 2)
+        If iStat = 1 Then optThisOpt.Checked = (iResults = 1)
         'And return status
         DoOptionStep = iStat
     End Function

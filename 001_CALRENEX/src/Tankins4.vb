@@ -138,6 +138,8 @@ Public Class Tankins4
 		
 		Call MeasInfo.LoadFromDatabase(iCurMeasureID)
 		
+		' Back to the two header rows and the Total row, so a second load does not add the tanks again.
+		gridSummary.Rows = 3
 		For iRow = 1 To MeasInfo.NumTankTypes
 			Call DisplayRow(iRow)
 		Next iRow
@@ -205,9 +207,9 @@ Public Class Tankins4
 		SavingsRes.dProposedTherms = 0
 		
 		
-		' Rows 0 and 1 are headers. Totals are rebuilt from the one-decimal grid text, so they add
-		' rounded values: rows of 1.04 and 1.04 kW show 1.0 each and total 2.0.
-		For iRow = 2 To gridSummary.Rows - 1
+		' Rows 0 and 1 are headers and the last row is the Total row. Totals are rebuilt from the
+		' one-decimal grid text, so they add rounded values: rows of 1.04 and 1.04 kW show 1.0 each and total 2.0.
+		For iRow = 2 To gridSummary.Rows - 2
 			SavingsRes.dBaselineKW = SavingsRes.dBaselineKW + Utils.SafeCDbl(gridSummary.get_TextMatrix(iRow, 1))
 			SavingsRes.dBaselineKWH = SavingsRes.dBaselineKWH + Utils.SafeCDbl(gridSummary.get_TextMatrix(iRow, 2))
 			SavingsRes.dProposedKW = SavingsRes.dProposedKW + Utils.SafeCDbl(gridSummary.get_TextMatrix(iRow, 3))

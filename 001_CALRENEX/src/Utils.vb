@@ -127,7 +127,7 @@ Except:
     Public Function ApproachName2ID(ByRef sApproach As String) As GlobalVars.Approach
         ' Both the pre-2004 and the later labels are accepted, so projects saved under either
         ' wording map back to the same approach.
-        If sApproach = "Calculated (Statewide Customized Offering)" Or sApproach = "M&V not required" Then
+        If sApproach = "Calculated (Statewide Customized Offering)" Or sApproach = "Calculated" Or sApproach = "M&V not required" Then
             ApproachName2ID = GlobalVars.Approach.APPROACH_CALCULATED
         ElseIf sApproach = "Measured" Or sApproach = "M&V required" Then
             ApproachName2ID = GlobalVars.Approach.APPROACH_MEASURED
@@ -1622,10 +1622,11 @@ Except:
 
         If KeyAscii = 8 Then Exit Sub
 
-        ' A lone "." would fail conversion but is accepted, so a value can be started as ".5".
-        If sCurVal & Chr(KeyAscii) = "." Then Exit Sub
+        ' Control keys, digits, "." and "-" pass: they may start a value (".5", "-2") or replace a
+        ' selected one. Any other key must leave text that still converts, so letters are refused.
+        If KeyAscii < 32 Or InStr("0123456789.-", Chr(KeyAscii)) > 0 Then Exit Sub
 
-        dTemp = SafeCDbl(sCurVal & Chr(KeyAscii))
+        dTemp = CDbl(sCurVal & Chr(KeyAscii))
 
         If Err.Number > 0 Then KeyAscii = 0
 

@@ -52,6 +52,7 @@ Friend Class frmAirComp04_1
 			ElseIf IO.File.Exists("AirComp.xml") Then
 				Dim mystream As Stream = IO.File.Open("AirComp.xml", FileMode.Open)
 				serializer = New SoapFormatter
+				serializer.Binder = New AirCompressorMeasure.TypeBinder
 				
 				Try
 					m_MeasureInfo = CType(serializer.Deserialize(mystream), AirCompressorMeasure)

@@ -174,7 +174,8 @@ Public Class frmAppExport
 
                 ' SaveToDB sets sMDBFile and SaveToHTML sets sHTMLFile. Both must run before the
                 ' attachment list is built.
-                SaveToDB(sFile)
+                ' A failed copy or open has been reported; the dialog stays open for another try.
+                If Not SaveToDB(sFile) Then Exit Sub
                 SaveToHTML(sFile)
                 ' Attachments are joined with ";": the database, the HTML report, then the logo
                 ' from the program folder.
@@ -234,7 +235,7 @@ Public Class frmAppExport
 
                     sFile = sDocDir & Trim(LookupProjectName(iProjID)) & "-" & SubmitLevelName(iSubmitLevel) & ".mdx"
 
-                    SaveToDB(sFile)
+                    If Not SaveToDB(sFile) Then Exit Sub
                     SaveToHTML(sFile)
 
                     ' The recipient is locked to the utility's address from the Utility table.
@@ -280,7 +281,8 @@ Public Class frmAppExport
 
         Err.Clear()
         ' The file starts as a copy of the DEFAULT_SUBMITTAL_FILE template in sDBDir and replaces
-        ' any existing file at sFile.
+        ' any existing file at sFile. A missing template or a locked target is reported below.
+        On Error Resume Next
         FileCopy(sDBDir & DEFAULT_SUBMITTAL_FILE, sFile)
         ' Clear the error bit in case the file didn't exist
         If Err.Number > 0 Then
@@ -291,6 +293,7 @@ Public Class frmAppExport
 
             Exit Function
         End If
+        On Error GoTo 0
 
         ' Resets the attributes copied from the template, so a read-only flag cannot block opening
         ' the file.

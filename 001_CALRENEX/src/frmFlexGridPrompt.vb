@@ -88,8 +88,6 @@ Friend Class frmFlexGridPrompt
 		End If
 		
 		Call Utils.PositionForm(Me, True)
-		' A help reference set before the form loads is wiped here, so set it afterwards.
-		sHelpRef = ""
 	End Sub
 	
 	Private Sub frmFlexGridPrompt_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed

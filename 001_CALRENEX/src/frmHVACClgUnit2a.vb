@@ -431,6 +431,9 @@ Friend Class frmHVACClgUnit2a
         iCurMeasureID = iMeasID
 
         iType = LookupMeasureType(iCurMeasureID)
+        ' The size category of the unit type chosen on frmHVACClgUnit1 decides the savings basis.
+        iCoolCategory = LookupIntegerField("EarlyRetirementCategory", "CoolSystemType", "ID=" & LookupIntegerField("UnitType", "HVACDetail", _
+            "ID=" & LookupIntegerField("HVACDetail", "HVACMeasure", "ID=" & iCurMeasureID, 0, Nothing), 0, Nothing), 0, Nothing)
         iSheets = SheetsPerMeasure(iType, CalcMethod.METHOD_MEASURED_SAVINGS)
         sTitle = MeasureTypeIDToStr(iType)
 

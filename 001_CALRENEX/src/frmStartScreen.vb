@@ -30,6 +30,8 @@ Friend Class frmStartScreen
     Private sbcProgressBar As StatusBarChild
     Private sbcCancelButton As StatusBarChild
     Private m_NewDownloader As Boolean = False
+    ' The downloader's next progress line, read in the background so the idle handler never waits for it.
+    Private m_ProgressLine As Threading.Tasks.Task(Of String)
     Private m_InitializeComplete As Boolean = False
 
     Private m_SingleInstanceMutex As System.Threading.Mutex
@@ -1031,6 +1033,7 @@ Restore_Year:
             If m_DownloadProc.HasExited Then
 
                 m_VerDownloading = False
+                m_ProgressLine = Nothing
 
                 m_WorkerComplete = True
 
@@ -1051,7 +1054,9 @@ Restore_Year:
                 End If
             Else
                 If m_NewDownloader Then
-                    Dim sData As String = m_DownloadProc.StandardOutput.ReadLine()
+                    If m_ProgressLine Is Nothing Then m_ProgressLine = m_DownloadProc.StandardOutput.ReadLineAsync()
+                    Dim sData As String = Nothing
+                    If m_ProgressLine.IsCompleted Then sData = m_ProgressLine.Result : m_ProgressLine = Nothing
 
                     If Not sData Is Nothing Then
                         If sData.Substring(0, 1) = "L" Then

@@ -292,6 +292,8 @@ Friend Class frmThirdPartyPayee
 		End If
 		
 		rsPayee.Update()
+		' A field or the Update that failed is reported, so the edits are not taken for saved.
+		If Err.Number <> 0 Then MsgBox("The payee could not be saved: " & Err.Description, MsgBoxStyle.Exclamation, "CALRENEX")
 		rsPayee.Close()
 		Call SetMissingData(Me.Name, iPayeeID, FormType.FORM_PAYEE, GetMissingFields(Me) <> "")
 		

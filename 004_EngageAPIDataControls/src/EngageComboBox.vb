@@ -57,7 +57,12 @@ Public Class EngageComboBox
     Protected Sub OnEnableChanged(ByVal Sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
         m_EngageChanging = True
         If Me.Enabled Then
-            Me.SelectedIndex = m_EngageData.SelectedIndex
+            ' As in EngageDataSource, no item yet or an index the bound list cannot take is ignored.
+            Try
+                Me.SelectedIndex = m_EngageData.SelectedIndex
+            Catch ex As Exception
+
+            End Try
         Else
             Me.SelectedIndex = -1
         End If

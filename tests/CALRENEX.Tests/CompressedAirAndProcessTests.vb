@@ -158,6 +158,35 @@ Public Class CompressedAirAndProcessTests
             Assert.Equal(m.GetExistingTotalPowerConsumption(iMeas, 1) - m.GetProposedTotalPowerConsumption(iMeas, 1), kWh(i), 1)
         Next
         Assert.True(kWh(1) > kWh(0) And kWh(0) > 0, kWh(0) & " " & kWh(1))
+        ' Recalculated again on the same open sheet, the tank is counted once.
+        Dim f As New Tankins4
+        f.RecalcSavings(0, 0, 0, iMeas, False)
+        f.RecalcSavings(0, 0, 0, iMeas, True)
+        Assert.Equal(kWh(1), Stored("SavedKWh", iMeas), 1)
+    End Sub
+
+    ' A compressed air measure saved to a file reads back; a file holding any other type is refused.
+    <Fact>
+    Public Sub AirCompressorFileReadsBackOnlyCompressedAirData()
+        TestDatabases.Start()
+        Dim sFile As String = "/tmp/CALRENEX.Tests/AirComp2.xml"
+        Dim m As New AirCompressorMeasure
+        m.Site.NumCompressors = 2
+        m.SaveToFile(sFile)
+        ' The site node alone: Mono's SOAP reader closes the stream that LoadFromFile reuses for each node.
+        Dim doc As New Xml.XmlDocument
+        doc.Load(sFile)
+        Dim site As Xml.XmlNode = doc.DocumentElement.FirstChild
+        Do While site.NextSibling IsNot Nothing : doc.DocumentElement.RemoveChild(site.NextSibling) : Loop
+        doc.Save(sFile)
+        Dim loaded As New AirCompressorMeasure
+        loaded.LoadFromFile(sFile)
+        Assert.Equal(2, loaded.Site.NumCompressors)
+        Dim ms As New IO.MemoryStream
+        Call New Runtime.Serialization.Formatters.Soap.SoapFormatter().Serialize(ms, New Specialized.StringCollection From {"1"})
+        site.InnerXml = Text.Encoding.UTF8.GetString(ms.ToArray())
+        doc.Save(sFile)
+        Assert.Throws(Of Runtime.Serialization.SerializationException)(Sub() loaded.LoadFromFile(sFile))
     End Sub
     <Fact>
     Public Sub OxidizerHeatExchangerSavesTheGasOfTheLowerExhaustTemperature()

@@ -110,4 +110,20 @@ Public Class HvacBoilerDcvTests
         Assert.InRange(d51, d50 + 1, d80 - 1)
         Assert.InRange(d80, d51 + 1, 2 * d50)
     End Sub
+
+    ' With only two sizes in the table (Riverside schools without 25,000 and 100,000 ft2), an area above the
+    ' larger one extrapolates from the two.
+    <Fact>
+    Public Sub DCVAboveTheLargestOfTwoSizesExtrapolates()
+        TestDatabases.Start()
+        Dim d50, d80 As Double
+        WorkingDatabase.Execute("UPDATE DCVDef SET WeatherZone=-11 WHERE WeatherZone=11 AND [Bldg Types]=0 AND [Bldg Area] IN (25000, 100000)")
+        Try
+            d50 = DCVSavedKWh("Riverside", "School", "50000")
+            d80 = DCVSavedKWh("Riverside", "School", "80000")
+        Finally
+            WorkingDatabase.Execute("UPDATE DCVDef SET WeatherZone=11 WHERE WeatherZone=-11")
+        End Try
+        Assert.InRange(d80, d50 + 1, 2 * d50)
+    End Sub
 End Class

@@ -69,6 +69,20 @@ Public Class ProjectReportAndSubmittalTests
         cn.Close()
     End Sub
 
+    ' Each approach the install scope page offers maps back to its approach, in the pre-2004 and the later wording.
+    <Fact>
+    Public Sub ApproachLabelsMapBackToTheirApproach()
+        Dim iYear As Short = GlobalVars.iProjectYear
+        Try
+            For Each iY As Short In New Short() {2003, 2005}
+                GlobalVars.iProjectYear = iY
+                Assert.Equal(New GlobalVars.Approach() {GlobalVars.Approach.APPROACH_CALCULATED, GlobalVars.Approach.APPROACH_MEASURED}, Utils.ApproachStrArr().Select(Function(s) Utils.ApproachName2ID(s)).ToArray())
+            Next
+        Finally
+            GlobalVars.iProjectYear = iYear
+        End Try
+    End Sub
+
     <Fact>
     Public Sub InstallReportShowsTheMeasuresIncentiveAndSavesIt()
         Dim iProj As Short = TestProject.Make("Installation", 5000, 700)

@@ -140,6 +140,74 @@ Public Class WizardSubmittalTests
         Assert.Equal("", DatabaseFuncs.GetMissingData(iPayee, GlobalVars.FormType.FORM_PAYEE))
     End Sub
 
+    ' A payee page whose project names no stored payee says that the edits could not be saved.
+    <Fact>
+    Public Sub PayeeThatCannotBeSavedIsReported()
+        Dim iProj As Short = TestProject.Make("Wiz Lost Payee", 100, 10)
+        GlobalVars.WorkingDatabase.Execute("UPDATE Project SET PayeeTypeID=2, PayeeID=32000 WHERE ID=" & iProj)
+        Dim seen As New List(Of String)
+        Dim f As New frmThirdPartyPayee
+        Using Answer(seen, Function(s) "OK")
+            f.Show()
+            f.txtPayeeName.Text = "Lost Payee Co"
+            Run(f, "cmdSave_Click")
+        End Using
+        f.Close()
+        Assert.Contains(seen, Function(s) s.StartsWith("The payee could not be saved"))
+    End Sub
+
+    ' An option step answered with OK leaves its button as it was.
+    <Fact>
+    Public Sub OptionStepKeepsTheButtonOnOK()
+        TestDatabases.Start()
+        Dim f As New Form
+        Dim opt As New RadioButton With {.Name = "optCommercial", .Text = "Commercial"}
+        f.Controls.Add(opt)
+        f.Show()
+        Dim shown As New List(Of Boolean)
+        Using Answer(New List(Of String), Function(s) "OK")
+            For Each b As Boolean In {False, True}
+                opt.Checked = b
+                InputBoxFuncs.DoOptionStep(f, "optCommercial", "Customer type", "")
+                shown.Add(opt.Checked)
+            Next
+        End Using
+        f.Close()
+        Assert.Equal({False, True}, shown)
+    End Sub
+
+    ' Without the blank submittal database, E-Mail and Submit To Utility report it and send nothing.
+    <Fact>
+    Public Sub ExportWithoutTheBlankDatabaseSendsNoMail()
+        Dim iProj As Short = TestProject.Make("Wiz No Blank", 5000, 700)
+        Dim sBox As String = "/tmp/CALRENEX.Tests/OutboxNoBlank"
+        Environment.SetEnvironmentVariable("CALRENEX_OUTBOX", sBox)
+        Dim sBlank As String = GlobalVars.DEFAULT_SUBMITTAL_FILE, iLevel As GlobalVars.SubmittalLevel = GlobalVars.iSubmitLevel
+        GlobalVars.DEFAULT_SUBMITTAL_FILE = "Missing.MDB"
+        GlobalVars.iSubmitLevel = GlobalVars.SubmittalLevel.SUBMIT_APP
+        Dim seen As New List(Of String)
+        Try
+            Using Answer(seen, Function(s) "OK")
+                For Each bUtility As Boolean In {False, True}
+                    Dim f As New frmAppExport
+                    f.iProjID = iProj
+                    f.fParentForm = frmApplicationScope.DefInstance
+                    f.Show()
+                    f.txtEmail.Text = "someone@example.com"
+                    f.optEmailMDB.Checked = True : f.optUtilityMDX.Checked = True
+                    If bUtility Then f.optSubmitToUtility.Checked = True Else f.optEmail.Checked = True
+                    f.cmdOK.PerformClick()
+                    f.Close()
+                Next
+            End Using
+        Finally
+            GlobalVars.DEFAULT_SUBMITTAL_FILE = sBlank
+            GlobalVars.iSubmitLevel = iLevel
+        End Try
+        Assert.Equal(2, seen.Where(Function(s) s.Contains("Missing.MDB")).Count())
+        Assert.False(Directory.Exists(sBox))
+    End Sub
+
     ' Submit To Utility leaves the subject blank for this program; the mail still lands in the outbox.
     <Fact>
     Public Sub SubmitToUtilityLandsAMailInTheOutbox()

@@ -5,13 +5,15 @@ Imports EngageAPI.DataControls
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class EngageBindingTests
-    ' A message box (Mono disables the form under it) leaves the drop-downs' items as they were.
+    ' A message box (Mono disables the form under it) leaves the drop-downs' items as they were, and
+    ' a drop-down not yet given its list takes it in its stride.
     <Fact>
     Public Sub DropDownsKeepTheirItemsUnderAMessageBox()
         Dim Project As EngageAPI.BuildingProject = BoundControlsTests.NewProject()
         Using Host As New Form
             Dim Specs As New EngageAPI.UserControls.Ctrl_BuildingSpecifications(Project)
             Host.Controls.Add(Specs)
+            Host.Controls.Add(New EngageComboBox)
             Host.Show()
             DirectCast(Specs.Controls.Find("cmbLocation", True)(0), EngageComboBox).SelectedIndex = 3
             ' What Mono does to the form while a message box is up.
