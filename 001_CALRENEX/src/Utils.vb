@@ -1622,11 +1622,10 @@ Except:
 
         If KeyAscii = 8 Then Exit Sub
 
-        ' Control keys, digits, "." and "-" pass: they may start a value (".5", "-2") or replace a
-        ' selected one. Any other key must leave text that still converts, so letters are refused.
-        If KeyAscii < 32 Or InStr("0123456789.-", Chr(KeyAscii)) > 0 Then Exit Sub
+        ' A lone "." would fail conversion but is accepted, so a value can be started as ".5".
+        If sCurVal & Chr(KeyAscii) = "." Then Exit Sub
 
-        dTemp = CDbl(sCurVal & Chr(KeyAscii))
+        dTemp = SafeCDbl(sCurVal & Chr(KeyAscii))
 
         If Err.Number > 0 Then KeyAscii = 0
 

@@ -330,11 +330,12 @@ Friend Class frmHVACClgUnit2a
         lblPropKW.Text = VB6.Format(Results.ProposedKW, "#,##0.0")
         lblPropKWh.Text = VB6.Format(Results.ProposedKWH, "#,##0")
 
-        ' Small and medium packaged units of the HVAC or chiller VSD types measure savings against
-        ' the standard rather than the proposed unit. The HasUpstream flag set here later hides
-        ' the proposed row.
+        ' Small and medium packaged units of the HVAC or chiller VSD types retired early measure
+        ' savings against the standard rather than the proposed unit. Without early retirement the
+        ' baseline already is the standard unit and the engine gives no standard figures, so the
+        ' proposed unit stays the basis. The HasUpstream flag set here later hides the proposed row.
         If (iCoolCategory = CoolSystemERCategory.CAT_SMALL_PACKAGED Or iCoolCategory = CoolSystemERCategory.CAT_MEDIUM_PACKAGED) And _
-            (iType = MeasureType.TYPE_HVAC Or iType = MeasureType.TYPE_CHILLER_VSD) Then
+            (iType = MeasureType.TYPE_HVAC Or iType = MeasureType.TYPE_CHILLER_VSD) And bHasEarlyRet Then
             Results.HasUpstream = True
             Results.SavedKW = Results.BaselineKW - Results.StandardKW
             Results.SavedKWH = Results.BaselineKWH - Results.StandardKWH

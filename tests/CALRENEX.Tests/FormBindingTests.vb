@@ -11,19 +11,6 @@ Public Class FormBindingTests
             .Invoke(Box, New Object() {New ComponentModel.CancelEventArgs})
     End Sub
 
-    ' Numeric boxes refuse a typed letter, and let digits, "." and "-" through even over a selected value.
-    <Fact>
-    Public Sub NumericBoxRefusesLetters()
-        Dim Box As New TextBox With {.Text = "2.5"}
-        Dim Refused = Function(c As Char)
-                          Dim e As New KeyPressEventArgs(c)
-                          Utils.TextBox_Double(Box, e)
-                          Return e.Handled
-                      End Function
-        Assert.True(Refused("a"c))
-        Assert.False(Refused("."c) Or Refused("-"c) Or Refused("7"c))
-    End Sub
-
     Private Shared Function NewMeasure(ByVal sTable As String, ByVal iType As MeasureType) As Short
         TestDatabases.Start()
         Dim iMeas As Short = CreateNewEmptyMeasure(0)

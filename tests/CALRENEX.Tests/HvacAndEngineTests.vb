@@ -5,15 +5,15 @@ Imports CALRENEX.GlobalVars
 
 Public Class HvacAndEngineTests
     ' An HVAC unit measure as frmHVACClgUnit1 and frmBuildingDef1 leave it: a building in Fresno
-    ' of the given size, ten units of the given type (an air-cooled chiller unless told) and EER replacing the standard.
-    Private Shared Function HVACMeasure(ByVal Area As Single, ByVal EER As Single, Optional ByVal UnitType As Integer = 5) As Short
+    ' of the given size, ten packaged units of the given EER replacing the standard.
+    Private Shared Function HVACMeasure(ByVal Area As Single, ByVal EER As Single) As Short
         TestDatabases.Start()
         Dim iMeas As Short = CreateNewEmptyMeasure(0)
         WorkingDatabase.Execute("UPDATE Measure SET MeasureTypeID=2, CalcMethodID=1 WHERE ID=" & iMeas)
         CreateHVACEntry(iMeas)
         Dim iUnit As Integer = LookupIntegerField("HVACDetail", "HVACMeasure", "ID=" & iMeas)
         Building(LookupIntegerField("BuildingDetail", "HVACMeasure", "ID=" & iMeas), Area)
-        WorkingDatabase.Execute("UPDATE HVACDetail SET UnitType=" & UnitType & ", NumUnits=10, RatedCap=10, EffType=2, Efficiency=" & EER & " WHERE ID=" & iUnit)
+        WorkingDatabase.Execute("UPDATE HVACDetail SET UnitType=2, NumUnits=10, RatedCap=10, EffType=2, Efficiency=" & EER & " WHERE ID=" & iUnit)
         Return iMeas
     End Function
 
@@ -49,12 +49,14 @@ Public Class HvacAndEngineTests
         Assert.True(Stored("SavedKWh", Good) > fFair)
     End Sub
 
-    ' Small and medium packaged units (here 65-135 kBtu/h) save only down to the standard unit.
+    ' Small and medium packaged units (here 65-135 kBtu/h of 1990, in its last year) retired early save only down to the standard unit.
     <Fact>
-    Public Sub PackagedUnitSavesDownToTheStandard()
-        Dim iMeas As Short = HVACMeasure(40000, 14, 2)
+    Public Sub PackagedUnitRetiredEarlySavesDownToTheStandard()
+        Dim iMeas As Short = HVACMeasure(40000, 14)
+        WorkingDatabase.Execute("UPDATE Measure SET EarlyRetirement=1, YearBuilt=1990, RemainingLife=1 WHERE ID=" & iMeas)
         Dim frm As New frmHVACClgUnit2a
         frm.RecalcSavings(0, 0, 0, iMeas, True)
+        Assert.True(Stored("StandardKWh", iMeas) > 0)
         Assert.Equal(Stored("BaselineKWh", iMeas) - Stored("StandardKWh", iMeas), Stored("SavedKWh", iMeas), 0)
         Assert.NotEqual(Stored("BaselineKWh", iMeas) - Stored("ProposedKWh", iMeas), Stored("SavedKWh", iMeas))
     End Sub
