@@ -139,7 +139,9 @@ Public Class Tankins4
 		Call MeasInfo.LoadFromDatabase(iCurMeasureID)
 		
 		' Back to the two header rows and the Total row, so a second load does not add the tanks again.
-		gridSummary.Rows = 3
+		Do While gridSummary.Rows > 3
+			gridSummary.RemoveItem(2)
+		Loop
 		For iRow = 1 To MeasInfo.NumTankTypes
 			Call DisplayRow(iRow)
 		Next iRow
